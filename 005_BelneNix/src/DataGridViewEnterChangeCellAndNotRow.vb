@@ -1,0 +1,202 @@
+Public Class DataGridViewEnterChangeCellAndNotRow
+    Inherits DataGridView
+
+    Public Sub New()
+        ' EditOnEnter puts each cell into edit mode as soon as it becomes current, which is what
+        ' routes Enter through ProcessDialogKey.
+        Me.EditMode = DataGridViewEditMode.EditOnEnter
+    End Sub
+
+    Protected Overrides Function ProcessDialogKey(ByVal keyData As Keys) As Boolean
+        ' Enter reaches this method while a cell editor has focus, and ProcessDataGridViewKey
+        ' otherwise, so both send it to the next cell. Tab is swallowed and does nothing.
+        If keyData = Keys.Enter Then
+            Me.MoveToNextCell("Destra")
+            Return True
+        ElseIf keyData = Keys.Tab Then
+            Return True
+        End If
+
+        Return MyBase.ProcessDialogKey(keyData)
+
+    End Function
+
+    Protected Overrides Function ProcessDataGridViewKey(ByVal e As System.Windows.Forms.KeyEventArgs) As Boolean
+
+        ' Arrow keys never use the default movement. In grids whose names are not listed in
+        ' MoveToNextCell, Right, Down and Left do nothing, and only Up still moves.
+        Select Case e.KeyData
+            Case Keys.Enter
+                Me.MoveToNextCell("Destra")
+                Return True
+            Case Keys.Right
+                Me.MoveToNextCell("Destra")
+                Return True
+            Case Keys.Down
+                Me.MoveToNextCell("Giu")
+                Return True
+            Case Keys.Up
+                Me.MoveToNextCell("Su")
+                Return True
+            Case Keys.Left
+                Me.MoveToNextCell("Sinistra")
+                Return True
+            Case Else
+                Return MyBase.ProcessDialogKey(e.KeyData)
+        End Select
+
+    End Function
+
+    Private Sub MoveToNextCell(ByVal Dove As String)
+        Dim iColIndex As Integer = CurrentCell.ColumnIndex
+        Dim iRowIndex As Integer = CurrentCell.RowIndex
+
+        If Dove = "Destra" Then
+
+            ' Navigation depends on the control's Name and on fixed column indexes, so renaming a
+            ' grid or reordering its columns changes where Enter and the arrows lead. Home
+            ' followed by Down goes to the first column of the next row.
+            If Me.Name = "Righe" Then
+                ' On the last row nothing happens at column 9. From 17, Right still moves to 18,
+                ' and column 18 never moves further.
+                If (iColIndex = 9 Or iColIndex = 17) AndAlso iRowIndex <> Me.RowCount - 1 Then
+                    MyBase.ProcessDataGridViewKey(New KeyEventArgs(Keys.Home))
+                    MyBase.ProcessDataGridViewKey(New KeyEventArgs(Keys.Down))
+                ElseIf iColIndex <> 9 And iColIndex <> 18 Then
+                    MyBase.ProcessDataGridViewKey(New KeyEventArgs(Keys.Right))
+                End If
+            End If
+
+            If Me.Name = "RigheAssistenza" Or Me.Name = "RigheCreazioneMultiplaDocumenti" Then
+                If iColIndex = 7 AndAlso iRowIndex <> Me.RowCount - 1 Then
+                    MyBase.ProcessDataGridViewKey(New KeyEventArgs(Keys.Home))
+                    MyBase.ProcessDataGridViewKey(New KeyEventArgs(Keys.Down))
+                ElseIf iColIndex < 7 Then
+                    MyBase.ProcessDataGridViewKey(New KeyEventArgs(Keys.Right))
+                ElseIf iColIndex > 7 Then
+                    MyBase.ProcessDataGridViewKey(New KeyEventArgs(Keys.Home))
+                    MyBase.ProcessDataGridViewKey(New KeyEventArgs(Keys.Down))
+                End If
+            End If
+
+            If Me.Name = "GrigliaSpostamento" Then
+                If iColIndex = 5 AndAlso iRowIndex <> Me.RowCount - 1 Then
+                    ' The grid wraps only when the first cell of the row has a value. An empty or
+                    ' Nothing value counts as "".
+                    If Me.Rows(Me.CurrentRow.Index).Cells(0).Value <> "" Then
+                        MyBase.ProcessDataGridViewKey(New KeyEventArgs(Keys.Home))
+                        MyBase.ProcessDataGridViewKey(New KeyEventArgs(Keys.Down))
+                    End If
+                ElseIf iColIndex <> 5 Then
+                    If iColIndex <> 0 Then
+                        MyBase.ProcessDataGridViewKey(New KeyEventArgs(Keys.Right))
+                    Else
+                        ' Three Right moves from column 0 skip columns 1 and 2. The three Left
+                        ' moves from column 3 below mirror this.
+                        MyBase.ProcessDataGridViewKey(New KeyEventArgs(Keys.Right))
+                        MyBase.ProcessDataGridViewKey(New KeyEventArgs(Keys.Right))
+                        MyBase.ProcessDataGridViewKey(New KeyEventArgs(Keys.Right))
+                    End If
+                End If
+            End If
+
+            If Me.Name = "GrigliaContribuisci" Then
+                If iColIndex = 3 AndAlso iRowIndex <> Me.RowCount - 1 Then
+                    MyBase.ProcessDataGridViewKey(New KeyEventArgs(Keys.Home))
+                    MyBase.ProcessDataGridViewKey(New KeyEventArgs(Keys.Down))
+                ElseIf iColIndex <> 3 Then
+                    MyBase.ProcessDataGridViewKey(New KeyEventArgs(Keys.Right))
+                End If
+            End If
+
+            If Me.Name = "GrigliaEvasioneArticoli" Then
+                ' In this grid only column 9 moves on, going down in the same column; every other
+                ' column stays put, and Left does nothing.
+                If iColIndex = 9 AndAlso iRowIndex <> Me.RowCount - 1 Then
+                    MyBase.ProcessDataGridViewKey(New KeyEventArgs(Keys.Down))
+                End If
+            End If
+
+            If Me.Name = "GrigliaStampaEtichette" Then
+                If iColIndex = 7 AndAlso iRowIndex <> Me.RowCount - 1 Then
+                    MyBase.ProcessDataGridViewKey(New KeyEventArgs(Keys.Home))
+                    MyBase.ProcessDataGridViewKey(New KeyEventArgs(Keys.Down))
+                ElseIf iColIndex <> 7 Then
+                    MyBase.ProcessDataGridViewKey(New KeyEventArgs(Keys.Right))
+                End If
+            End If
+
+            If Me.Name = "GrigliaEtichette" Then
+                If iColIndex = 6 AndAlso iRowIndex <> Me.RowCount - 1 Then
+                    MyBase.ProcessDataGridViewKey(New KeyEventArgs(Keys.Home))
+                    MyBase.ProcessDataGridViewKey(New KeyEventArgs(Keys.Down))
+                ElseIf iColIndex <> 6 Then
+                    MyBase.ProcessDataGridViewKey(New KeyEventArgs(Keys.Right))
+                End If
+            End If
+
+
+        End If
+
+        If Dove = "Giu" Then
+            If Me.Name = "Righe" Or Me.Name = "RigheAssistenza" Or Me.Name = "RigheCreazioneMultiplaDocumenti" Then
+                MyBase.ProcessDataGridViewKey(New KeyEventArgs(Keys.Down))
+            End If
+
+            If Me.Name = "GrigliaSpostamento" Then
+                If Me.Rows(Me.CurrentRow.Index).Cells(0).Value <> "" Then
+                    MyBase.ProcessDataGridViewKey(New KeyEventArgs(Keys.Down))
+                End If
+            End If
+
+            If Me.Name = "GrigliaContribuisci" Then
+                If Me.Rows(Me.CurrentRow.Index).Cells(0).Value <> "" Then
+                    MyBase.ProcessDataGridViewKey(New KeyEventArgs(Keys.Down))
+                End If
+            End If
+
+            If Me.Name = "GrigliaEvasioneArticoli" Then
+                MyBase.ProcessDataGridViewKey(New KeyEventArgs(Keys.Down))
+            End If
+
+            If Me.Name = "GrigliaStampaEtichette" Then
+                MyBase.ProcessDataGridViewKey(New KeyEventArgs(Keys.Down))
+            End If
+
+            If Me.Name = "GrigliaEtichette" Then
+                MyBase.ProcessDataGridViewKey(New KeyEventArgs(Keys.Down))
+            End If
+
+        End If
+
+        If Dove = "Su" Then
+            MyBase.ProcessDataGridViewKey(New KeyEventArgs(Keys.Up))
+        End If
+
+        If Dove = "Sinistra" Then
+            If Me.Name = "Righe" Or Me.Name = "RigheAssistenza" Or Me.Name = "RigheCreazioneMultiplaDocumenti" Then
+                MyBase.ProcessDataGridViewKey(New KeyEventArgs(Keys.Left))
+            End If
+            If Me.Name = "GrigliaSpostamento" Then
+                If iColIndex = 3 Then
+                    MyBase.ProcessDataGridViewKey(New KeyEventArgs(Keys.Left))
+                    MyBase.ProcessDataGridViewKey(New KeyEventArgs(Keys.Left))
+                    MyBase.ProcessDataGridViewKey(New KeyEventArgs(Keys.Left))
+                Else
+                    MyBase.ProcessDataGridViewKey(New KeyEventArgs(Keys.Left))
+                End If
+            End If
+            If Me.Name = "GrigliaContribuisci" Then
+                MyBase.ProcessDataGridViewKey(New KeyEventArgs(Keys.Left))
+            End If
+            If Me.Name = "GrigliaStampaEtichette" Then
+                MyBase.ProcessDataGridViewKey(New KeyEventArgs(Keys.Left))
+            End If
+            If Me.Name = "GrigliaEtichette" Then
+                MyBase.ProcessDataGridViewKey(New KeyEventArgs(Keys.Left))
+            End If
+
+        End If
+    End Sub
+
+End Class

@@ -1,0 +1,49 @@
+Partial Class F_Commessa
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ResetCampiCommessa As System.Windows.Forms.Button
+    Friend WithEvents IndiceCommessa As System.Windows.Forms.ComboBox
+    Friend WithEvents AnnotazioniCommessa As System.Windows.Forms.TextBox
+    Friend WithEvents DescrizioneCommessa As System.Windows.Forms.ComboBox
+    Friend WithEvents CodiceCommessa As System.Windows.Forms.TextBox
+    Friend WithEvents GrigliaTempDocumenti As System.Windows.Forms.DataGridView
+    Friend WithEvents GrigliaTempScadenze As System.Windows.Forms.DataGridView
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents GrigliaDocumenti As System.Windows.Forms.DataGridView
+    Friend WithEvents GrigliaScadenzeDaSaldare As System.Windows.Forms.DataGridView
+    Friend WithEvents GrigliaArticoli As System.Windows.Forms.DataGridView
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents GrigliaScadenzeSaldate As System.Windows.Forms.DataGridView
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents GrigliaTempArticoli As System.Windows.Forms.DataGridView
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents SoloDocumentiCheNonCreanoCreditoDebito As System.Windows.Forms.RadioButton
+    Friend WithEvents TuttiDocumenti As System.Windows.Forms.RadioButton
+    Friend WithEvents SoloDocumentiCheCreanoCreditoDebito As System.Windows.Forms.RadioButton
+    Friend WithEvents RaggruppaPerCodice As System.Windows.Forms.CheckBox
+    Friend WithEvents TuttiArticoli As System.Windows.Forms.RadioButton
+    Friend WithEvents SoloArticoli As System.Windows.Forms.RadioButton
+    Friend WithEvents SoloArticoliMovimentati As System.Windows.Forms.RadioButton
+    Friend WithEvents SaldaPiùScadenze As System.Windows.Forms.Label
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+    Friend WithEvents Stampa As System.Windows.Forms.Button
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents StampaArticoli As System.Windows.Forms.CheckBox
+    Friend WithEvents StampaScadenzeSaldate As System.Windows.Forms.CheckBox
+    Friend WithEvents StampaScadenzeDaSaldare As System.Windows.Forms.CheckBox
+    Friend WithEvents StampaDocumenti As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox9 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBoxRaggruppaPerCodice As System.Windows.Forms.GroupBox
+End Class

@@ -1,0 +1,56 @@
+Partial Class F_Configurazioni
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents ImmagineNoPredefinito As System.Windows.Forms.PictureBox
+    Friend WithEvents ImmaginePredefinito As System.Windows.Forms.PictureBox
+    Friend WithEvents Label61 As System.Windows.Forms.Label
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents DimensioneCarattereRigheDocumento As System.Windows.Forms.ComboBox
+    Friend WithEvents Label62 As System.Windows.Forms.Label
+    Friend WithEvents DimensioneCarattereDescrizioneModelloSemplificato As System.Windows.Forms.ComboBox
+    Friend WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents DimensioneCarattereOggettoModelloSemplificato As System.Windows.Forms.ComboBox
+    Friend WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox29 As System.Windows.Forms.GroupBox
+    Friend WithEvents SezioneTotaliInMinuscolo As System.Windows.Forms.CheckBox
+    Friend WithEvents Label67 As System.Windows.Forms.Label
+    Friend WithEvents Label68 As System.Windows.Forms.Label
+    Friend WithEvents PercentualeCalcoloRitenutaProposta As System.Windows.Forms.TextBox
+    Friend WithEvents TabUtentiMobili As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox30 As System.Windows.Forms.GroupBox
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents InserisciUtenteDispositiviMobili As System.Windows.Forms.Button
+    Friend WithEvents IndiceUtenteDispositiviMobili As System.Windows.Forms.TextBox
+    Friend WithEvents Utente As System.Windows.Forms.TextBox
+    Friend WithEvents UtenteAttivo As System.Windows.Forms.CheckBox
+    Friend WithEvents Password As System.Windows.Forms.TextBox
+    Friend WithEvents Griglia As System.Windows.Forms.DataGridView
+    Friend WithEvents TimerTabUtentiDispositiviMobili As System.Windows.Forms.Timer
+    Friend WithEvents GroupBox31 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label69 As System.Windows.Forms.Label
+    Friend WithEvents ImportoMinimoLiquidazioneIva As System.Windows.Forms.TextBox
+    Friend WithEvents IvaPerCassa As System.Windows.Forms.CheckBox
+    Friend WithEvents Label70 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox33 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label74 As System.Windows.Forms.Label
+    Friend WithEvents Label71 As System.Windows.Forms.Label
+    Friend WithEvents PercentualeContributoCassaPrevidenziale As System.Windows.Forms.TextBox
+    Friend WithEvents Label72 As System.Windows.Forms.Label
+    Friend WithEvents Label73 As System.Windows.Forms.Label
+    Friend WithEvents PercentualeRivalsaINPS As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox35 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox34 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label66 As System.Windows.Forms.Label
+    Friend WithEvents CodiceRigaContributoCassaPrevidenziale As System.Windows.Forms.TextBox
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents CodiceRigaRivalsaINPS As System.Windows.Forms.TextBox
+End Class

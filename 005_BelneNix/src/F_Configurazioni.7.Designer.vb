@@ -1,0 +1,55 @@
+Partial Class F_Configurazioni
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabGenerale As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Provincia As System.Windows.Forms.TextBox
+    Friend WithEvents Cap As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Comune As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Indirizzo As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents RagioneSociale As System.Windows.Forms.TextBox
+    Friend WithEvents Riga1 As System.Windows.Forms.TextBox
+    Friend WithEvents CodiceFiscale As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents PIva As System.Windows.Forms.TextBox
+    Friend WithEvents Riga3 As System.Windows.Forms.TextBox
+    Friend WithEvents Riga2 As System.Windows.Forms.TextBox
+    Friend WithEvents TabUtenti As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents NomeUtente As System.Windows.Forms.TextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents PasswordUtente As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents LogoAzienda As System.Windows.Forms.PictureBox
+    Friend WithEvents CancellaImmagine As System.Windows.Forms.Button
+    Friend WithEvents SelezionaImmagine As System.Windows.Forms.Button
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents ConfermaPasswordUtente As System.Windows.Forms.TextBox
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents NuovoUtente As System.Windows.Forms.Button
+    Friend WithEvents CancellaUtente As System.Windows.Forms.Button
+    Friend WithEvents InserisciUtente As System.Windows.Forms.Button
+    Friend WithEvents PercorsoImmagine As System.Windows.Forms.TextBox
+    Friend WithEvents Attivo As System.Windows.Forms.CheckBox
+    Friend WithEvents IndiceSelezioneUtente As System.Windows.Forms.TextBox
+    Friend WithEvents GrigliaUtenti As System.Windows.Forms.DataGridView
+    Friend WithEvents TimerTabUtenti As System.Windows.Forms.Timer
+    Friend WithEvents VisualizzaLogoInStampa As System.Windows.Forms.CheckBox
+    Friend WithEvents VisualizzaIntestazioneInStampa As System.Windows.Forms.CheckBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents NomeUtenteAmministratore As System.Windows.Forms.TextBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents ConfermaPasswordProgramma As System.Windows.Forms.TextBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents PasswordProgramma As System.Windows.Forms.TextBox
+    Friend WithEvents ImmagineAmministratore As System.Windows.Forms.PictureBox
+    Friend WithEvents GroupBox9 As System.Windows.Forms.GroupBox
+End Class

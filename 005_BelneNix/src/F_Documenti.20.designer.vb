@@ -1,0 +1,52 @@
+Partial Class F_Documenti
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TipoPercentualeAgente As System.Windows.Forms.TextBox
+    Friend WithEvents AnnotazioniCommessa As System.Windows.Forms.TextBox
+    Friend WithEvents DescrizioneCommessa As System.Windows.Forms.ComboBox
+    Friend WithEvents CodiceCommessa As System.Windows.Forms.TextBox
+    Friend WithEvents IndiceCommessa As System.Windows.Forms.ComboBox
+    Friend WithEvents ResetCampiCommessa As System.Windows.Forms.Button
+    Friend WithEvents ApriCommessa As System.Windows.Forms.Button
+    Friend WithEvents InserisciCodiceArticoloFornitore As System.Windows.Forms.CheckBox
+    Friend WithEvents TipoDocumentoFatturaElettronica As System.Windows.Forms.TextBox
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents EsistenzaProvvigioniPerGruppo As System.Windows.Forms.CheckBox
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents LabelSelezionaAgente As System.Windows.Forms.Label
+    Friend WithEvents RitenutaSuSpese As System.Windows.Forms.CheckBox
+    Friend WithEvents RitenutaPagata As System.Windows.Forms.CheckBox
+    Friend WithEvents Altro As System.Windows.Forms.TextBox
+    Friend WithEvents MenuStrip2 As System.Windows.Forms.MenuStrip
+    Friend WithEvents Chiudi As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Allegati As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SalvaDocumento As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CancellaDocumento As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NuovoDocumento As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Stampa As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Indietro As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Avanti As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GroupBox10 As System.Windows.Forms.GroupBox
+    Friend WithEvents ImmagineAllegati As System.Windows.Forms.PictureBox
+    Friend WithEvents ImmagineAllegati1 As System.Windows.Forms.PictureBox
+    Friend WithEvents StampaDirettaDocumento As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StampaDocumento As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VisualizzaAnteprima As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Esporta As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StampaPdf As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InviaEmail As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ProgressBarMenu As System.Windows.Forms.ProgressBar
+    Friend WithEvents UtilityToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StampaEtichetteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CalcolaGuadagnoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBoxBloccaDocumento As System.Windows.Forms.GroupBox
+    Friend WithEvents DocumentoBloccato As System.Windows.Forms.CheckBox
+    Friend WithEvents ImmagineLucchettoChiuso As System.Windows.Forms.PictureBox
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents StampaFoglioAdesivoPerPaccoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpzioniStampaDocumentoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,54 @@
+Partial Class F_Documenti
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Campo2 As System.Windows.Forms.ComboBox
+    Friend WithEvents Campo1 As System.Windows.Forms.ComboBox
+    Friend WithEvents GroupBox29 As System.Windows.Forms.GroupBox
+    Friend WithEvents FunzioniRighe As System.Windows.Forms.ComboBox
+    Friend WithEvents GroupBox33 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents LabelMagazzino As System.Windows.Forms.Label
+    Friend WithEvents GroupBox34 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBoxDatiAccompagnatori As System.Windows.Forms.GroupBox
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents GroupBoxNoteDocumento As System.Windows.Forms.GroupBox
+    Friend WithEvents Label67 As System.Windows.Forms.Label
+    Friend WithEvents VisualizzaDatiAccompagnatori As System.Windows.Forms.Button
+    Friend WithEvents VisualizzaNote As System.Windows.Forms.Button
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox35 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox36 As System.Windows.Forms.GroupBox
+    Friend WithEvents LabelSplitPayment As System.Windows.Forms.Label
+    Friend WithEvents LinkLabelChiudiAnteprimaDocumento As System.Windows.Forms.LinkLabel
+    Friend WithEvents QRCode As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GroupBox37 As System.Windows.Forms.GroupBox
+    Friend WithEvents AbilitaEnasarco As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox38 As System.Windows.Forms.GroupBox
+    Friend WithEvents EnasarcoPagato As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBoxEnasarco As System.Windows.Forms.GroupBox
+    Friend WithEvents PercentualeCalcoloEnasarco As System.Windows.Forms.TextBox
+    Friend WithEvents TotaleEnasarco As System.Windows.Forms.TextBox
+    Friend WithEvents TotaleImponibileEnasarco As System.Windows.Forms.TextBox
+    Friend WithEvents PercentualeEnasarco As System.Windows.Forms.TextBox
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents SelezionaEnasarco As System.Windows.Forms.Button
+    Friend WithEvents DeselezionaEnasarco As System.Windows.Forms.Button
+    Friend WithEvents LabelCalcoloRitenuta As System.Windows.Forms.Label
+    Friend WithEvents LabelCalcoloEnasarco As System.Windows.Forms.Label
+    Friend WithEvents LabelCalcoloRitenutaImporto As System.Windows.Forms.Label
+    Friend WithEvents LabelCalcoloEnasarcoImporto As System.Windows.Forms.Label
+    Friend WithEvents InfoEnasarco As System.Windows.Forms.PictureBox
+    Friend WithEvents DataRiferimentoEnasarco As System.Windows.Forms.TextBox
+    Friend WithEvents Commessa As System.Windows.Forms.RadioButton
+    Friend WithEvents Destinazione As System.Windows.Forms.RadioButton
+    Friend WithEvents Intestatario As System.Windows.Forms.RadioButton
+    Friend WithEvents CodiceUfficio As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,56 @@
+Partial Class F_Documenti
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PEC As System.Windows.Forms.TextBox
+    Friend WithEvents LabelCampoAltro As System.Windows.Forms.Label
+    Friend WithEvents GroupBox39 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBoxIntestatario As System.Windows.Forms.GroupBox
+    Friend WithEvents LabelCodiceFiscale As System.Windows.Forms.Label
+    Friend WithEvents LabelPartitaIva As System.Windows.Forms.Label
+    Friend WithEvents LabelPEC As System.Windows.Forms.Label
+    Friend WithEvents LabelCodiceUfficio As System.Windows.Forms.Label
+    Friend WithEvents LabelNazione As System.Windows.Forms.Label
+    Friend WithEvents LabelProvincia As System.Windows.Forms.Label
+    Friend WithEvents LabelComune As System.Windows.Forms.Label
+    Friend WithEvents LabelCap As System.Windows.Forms.Label
+    Friend WithEvents LabelIndirizzo As System.Windows.Forms.Label
+    Friend WithEvents LabelRagioneSociale As System.Windows.Forms.Label
+    Friend WithEvents LabelCodiceAnagrafica As System.Windows.Forms.Label
+    Friend WithEvents GroupBoxDestinazione As System.Windows.Forms.GroupBox
+    Friend WithEvents LabelNoteDestinazione As System.Windows.Forms.Label
+    Friend WithEvents LabelTelefonoDestinazione As System.Windows.Forms.Label
+    Friend WithEvents LabelStatoDestinazione As System.Windows.Forms.Label
+    Friend WithEvents LabelProvinciaDestinazione As System.Windows.Forms.Label
+    Friend WithEvents LabelComuneDestinazione As System.Windows.Forms.Label
+    Friend WithEvents LabelCapDestinazione As System.Windows.Forms.Label
+    Friend WithEvents LabelRagioneSocialeDestinazione As System.Windows.Forms.Label
+    Friend WithEvents LabelIndirizzoDestinazione As System.Windows.Forms.Label
+    Friend WithEvents GroupBoxCommessa As System.Windows.Forms.GroupBox
+    Friend WithEvents LabelCodiceCommessa As System.Windows.Forms.Label
+    Friend WithEvents LabelAnnotazioniCommessa As System.Windows.Forms.Label
+    Friend WithEvents InviaFatturaElettronica As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GroupBoxStatoInvioFE As System.Windows.Forms.GroupBox
+    Friend WithEvents LabelStatoFE As System.Windows.Forms.Label
+    Friend WithEvents LabelProgressivoFE As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents LabelProgressivoInvioFEInviato As System.Windows.Forms.Label
+    Friend WithEvents GroupBox42 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents ApriRiferimenti As System.Windows.Forms.CheckBox
+    Friend WithEvents ComboRiferimentoDocumento As System.Windows.Forms.ComboBox
+    Friend WithEvents GroupBoxDatiAggiuntiviParametriPagamento As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox43 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents GiorniPosticipaDicembre As System.Windows.Forms.TextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox44 As System.Windows.Forms.GroupBox
+    Friend WithEvents RateDiDicembre As System.Windows.Forms.ComboBox
+    Friend WithEvents GroupBox45 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents GiorniPosticipaAgosto As System.Windows.Forms.TextBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox46 As System.Windows.Forms.GroupBox
+    Friend WithEvents RateDiAgosto As System.Windows.Forms.ComboBox
+    Friend WithEvents CercaAnagrafica As System.Windows.Forms.Button
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+End Class

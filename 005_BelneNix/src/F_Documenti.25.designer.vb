@@ -1,0 +1,52 @@
+Partial Class F_Documenti
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents StampaEtichettaDestinazione As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents StampaEtichettaRigheDocumento As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GroupBoxAltriDati As System.Windows.Forms.GroupBox
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents GrigliaAltriDati As System.Windows.Forms.DataGridView
+    Friend WithEvents CodiceDestinazione As System.Windows.Forms.TextBox
+    Friend WithEvents TabPageFatturazioneElettronica As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBoxAltriDatiGestionali As System.Windows.Forms.GroupBox
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents RiferimentoNumero As System.Windows.Forms.TextBox
+    Friend WithEvents TipoDato As System.Windows.Forms.TextBox
+    Friend WithEvents RiferimentoData As System.Windows.Forms.TextBox
+    Friend WithEvents RiferimentoTesto As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox47 As System.Windows.Forms.GroupBox
+    Friend WithEvents CausaleFE As System.Windows.Forms.TextBox
+    Friend WithEvents Label61 As System.Windows.Forms.Label
+    Friend WithEvents Label62 As System.Windows.Forms.Label
+    Friend WithEvents EsportaArticoliInVenditaAlBancoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InserisciTotaleScontoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CaricaDatiFEUltimoDocumento As System.Windows.Forms.Button
+    Friend WithEvents LucidatriceLPL80108ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ConfiguraAspettoBeni As System.Windows.Forms.Button
+    Friend WithEvents ConfiguraPorto As System.Windows.Forms.Button
+    Friend WithEvents ConfiguraCausale As System.Windows.Forms.Button
+    Friend WithEvents ConfiguraTrasportoAMezzoDi As System.Windows.Forms.Button
+    Friend WithEvents CercaDestinazione As System.Windows.Forms.Button
+    Friend WithEvents ConfiguraDescrizioneSpeseDiTrasporto As System.Windows.Forms.CheckBox
+    Friend WithEvents EsportaRigheInExcel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents GroupBox48 As System.Windows.Forms.GroupBox
+    Friend WithEvents ResetCampiSpeseIncasso As System.Windows.Forms.PictureBox
+    Friend WithEvents CodicePagamentoScadenza As System.Windows.Forms.TextBox
+    Friend WithEvents DescrizionePagamentoScadenza As System.Windows.Forms.ComboBox
+    Friend WithEvents ImmagineLucchettoAperto As System.Windows.Forms.PictureBox
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBoxInfoDocumento As System.Windows.Forms.GroupBox
+    Friend WithEvents GrigliaInfo As System.Windows.Forms.DataGridView
+    Friend WithEvents PanelFatturato As System.Windows.Forms.Panel
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox12 As System.Windows.Forms.GroupBox
+    Friend WithEvents CreatoDa As System.Windows.Forms.TextBox
+    Friend WithEvents VisualizzaEstrattoContoCliente As Button
+End Class

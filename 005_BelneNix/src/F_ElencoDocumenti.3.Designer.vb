@@ -1,0 +1,52 @@
+Partial Class F_ElencoDocumenti
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents NumeroDocumento As System.Windows.Forms.TextBox
+    Friend WithEvents CodiceBanca As System.Windows.Forms.ComboBox
+    Friend WithEvents Banca As System.Windows.Forms.ComboBox
+    Friend WithEvents AlRiferimento As System.Windows.Forms.TextBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents CodiceFiscale As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents LabelDestinazione As System.Windows.Forms.Label
+    Friend WithEvents LabelProvinciaDestinazione As System.Windows.Forms.Label
+    Friend WithEvents LabelComuneDestinazione As System.Windows.Forms.Label
+    Friend WithEvents LabelCapDestinazione As System.Windows.Forms.Label
+    Friend WithEvents LabelIndirizzoDestinazione As System.Windows.Forms.Label
+    Friend WithEvents LabelTelefonoDestinazione As System.Windows.Forms.Label
+    Friend WithEvents LabelStatoDestinazione As System.Windows.Forms.Label
+    Friend WithEvents LabelAlRiferimento As System.Windows.Forms.Label
+    Friend WithEvents LabelDalRiferimento As System.Windows.Forms.Label
+    Friend WithEvents LabelNumeroRiferimento As System.Windows.Forms.Label
+    Friend WithEvents LabelRiferimento As System.Windows.Forms.Label
+    Friend WithEvents LabelRagioneSociale As System.Windows.Forms.Label
+    Friend WithEvents LabelCodice As System.Windows.Forms.Label
+    Friend WithEvents LabelCodiceFiscale As System.Windows.Forms.Label
+    Friend WithEvents LabelPartitaIva As System.Windows.Forms.Label
+    Friend WithEvents LabelAlDocumento As System.Windows.Forms.Label
+    Friend WithEvents LabelDalDocumento As System.Windows.Forms.Label
+    Friend WithEvents LabelNumeroDocumento As System.Windows.Forms.Label
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents Pagamento As System.Windows.Forms.ComboBox
+    Friend WithEvents CodicePagamento As System.Windows.Forms.ComboBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents MenuStrip2 As System.Windows.Forms.MenuStrip
+    Friend WithEvents Chiudi As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LabelMenuTitolo As System.Windows.Forms.Label
+    Friend WithEvents ProgressBarMenu As System.Windows.Forms.ProgressBar
+    Friend WithEvents GroupBox9 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents ComboRiferimentoDocumento As System.Windows.Forms.ComboBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox10 As System.Windows.Forms.GroupBox
+    Friend WithEvents LabelDescrizioneArticolo As System.Windows.Forms.Label
+    Friend WithEvents LabelCodiceArticolo As System.Windows.Forms.Label
+    Friend WithEvents DescrizioneArticolo As System.Windows.Forms.TextBox
+    Friend WithEvents CodiceArticolo As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents ResetCorpoDocumento As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,54 @@
+Partial Class F_FEInviate
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ProgressBarMenu As System.Windows.Forms.ProgressBar
+    Friend WithEvents MenuStrip2 As System.Windows.Forms.MenuStrip
+    Friend WithEvents Chiudi As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LabelMenuTitolo As System.Windows.Forms.Label
+    Friend WithEvents LanvaNix_Hub1 As BelneNix.com.welretec.LanvaNix_Hub
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents TimerProgressBarEsportazione As System.Windows.Forms.Timer
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+    Friend WithEvents InformazioneEsportazione As System.Windows.Forms.PictureBox
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents DelimitatorePuntoeVirgola As System.Windows.Forms.RadioButton
+    Friend WithEvents DelimitatoreTab As System.Windows.Forms.RadioButton
+    Friend WithEvents Esporta As System.Windows.Forms.Button
+    Friend WithEvents EsportaInZip As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents LabelAl As System.Windows.Forms.Label
+    Friend WithEvents LabelDal As System.Windows.Forms.Label
+    Friend WithEvents ResetDalAl As System.Windows.Forms.Button
+    Friend WithEvents Mese As System.Windows.Forms.ComboBox
+    Friend WithEvents Dal As System.Windows.Forms.TextBox
+    Friend WithEvents Anno As System.Windows.Forms.ComboBox
+    Friend WithEvents MeseCorrente As System.Windows.Forms.Button
+    Friend WithEvents Al As System.Windows.Forms.TextBox
+    Friend WithEvents GrigliaTemp As System.Windows.Forms.DataGridView
+    Friend WithEvents Griglia As System.Windows.Forms.DataGridView
+    Friend WithEvents ImmagineVuota As System.Windows.Forms.PictureBox
+    Friend WithEvents ImmagineXML As System.Windows.Forms.PictureBox
+    Friend WithEvents SelezionaTutte As System.Windows.Forms.Button
+    Friend WithEvents DeselezionaTutte As System.Windows.Forms.Button
+    Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents LabelNumeroDocumenti As System.Windows.Forms.Label
+    Friend WithEvents ImmagineInviaEmail As System.Windows.Forms.PictureBox
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Formato As System.Windows.Forms.ComboBox
+    Friend WithEvents InfoEsiti As System.Windows.Forms.PictureBox
+    Friend WithEvents DecorrenzaTermini As System.Windows.Forms.CheckBox
+    Friend WithEvents MancataConsegna As System.Windows.Forms.CheckBox
+    Friend WithEvents Consegnata As System.Windows.Forms.CheckBox
+    Friend WithEvents InAttesaDiEsito As System.Windows.Forms.CheckBox
+    Friend WithEvents Accettata As System.Windows.Forms.CheckBox
+    Friend WithEvents Scartata As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents TuttiEsiti As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+End Class

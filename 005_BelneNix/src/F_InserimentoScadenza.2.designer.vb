@@ -1,0 +1,50 @@
+Partial Class F_InserimentoScadenza
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Anagrafica As System.Windows.Forms.ComboBox
+    Friend WithEvents Data As System.Windows.Forms.TextBox
+    Friend WithEvents Descrizione As System.Windows.Forms.TextBox
+    Friend WithEvents Dare As System.Windows.Forms.TextBox
+    Friend WithEvents Riferimento As System.Windows.Forms.TextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Indice As System.Windows.Forms.TextBox
+    Friend WithEvents IndiceAnagrafica As System.Windows.Forms.ComboBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Avere As System.Windows.Forms.TextBox
+    Friend WithEvents Insoluta As System.Windows.Forms.RadioButton
+    Friend WithEvents Aperta As System.Windows.Forms.RadioButton
+    Friend WithEvents Saldata As System.Windows.Forms.RadioButton
+    Friend WithEvents Griglia As System.Windows.Forms.DataGridView
+    Friend WithEvents GroupBoxPagamenti As System.Windows.Forms.GroupBox
+    Friend WithEvents ImportoPagamento As System.Windows.Forms.TextBox
+    Friend WithEvents DescrizionePagamento As System.Windows.Forms.TextBox
+    Friend WithEvents DataPagamento As System.Windows.Forms.TextBox
+    Friend WithEvents PulsantePerImmagine As System.Windows.Forms.Button
+    Friend WithEvents IndicePagamento As System.Windows.Forms.TextBox
+    Friend WithEvents AbilitaDare As System.Windows.Forms.RadioButton
+    Friend WithEvents AbilitaAvere As System.Windows.Forms.RadioButton
+    Friend WithEvents Residuo As Windows.Forms.TextBox
+    Friend WithEvents Label10 As Windows.Forms.Label
+    Friend WithEvents Pagato As Windows.Forms.TextBox
+    Friend WithEvents Label6 As Windows.Forms.Label
+    Friend WithEvents GroupBox3 As Windows.Forms.GroupBox
+    Friend WithEvents Label13 As Windows.Forms.Label
+    Friend WithEvents Nascosta As Windows.Forms.RadioButton
+    Friend WithEvents Visibile As Windows.Forms.RadioButton
+    Friend WithEvents Pagamento As Windows.Forms.ComboBox
+    Friend WithEvents CodicePagamento As Windows.Forms.TextBox
+    Friend WithEvents CodiceBanca As Windows.Forms.ComboBox
+    Friend WithEvents Banca As Windows.Forms.TextBox
+    Friend WithEvents GroupBoxImporti As Windows.Forms.GroupBox
+    Friend WithEvents DataSaldo As Windows.Forms.TextBox
+    Friend WithEvents Note As Windows.Forms.TextBox
+    Friend WithEvents Label15 As Windows.Forms.Label
+    Friend WithEvents LabelIva As System.Windows.Forms.Label
+    Friend WithEvents MetodoDiPagamento As System.Windows.Forms.ComboBox
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents GroupBoxResiduoPagato As System.Windows.Forms.GroupBox
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,52 @@
+Partial Class F_MovimentiMagazzino
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Griglia As System.Windows.Forms.DataGridView
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents Al As System.Windows.Forms.TextBox
+    Friend WithEvents Dal As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents CodiceRagioneSociale As System.Windows.Forms.TextBox
+    Friend WithEvents IndiceAnagrafica As System.Windows.Forms.ComboBox
+    Friend WithEvents RagioneSociale As System.Windows.Forms.ComboBox
+    Friend WithEvents CodiceArticolo As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBoxCampiRinominabili As System.Windows.Forms.GroupBox
+    Friend WithEvents Campo4 As System.Windows.Forms.ComboBox
+    Friend WithEvents Campo3 As System.Windows.Forms.ComboBox
+    Friend WithEvents Campo2 As System.Windows.Forms.ComboBox
+    Friend WithEvents Campo1 As System.Windows.Forms.ComboBox
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBoxMagazzino As System.Windows.Forms.GroupBox
+    Friend WithEvents Magazzino As System.Windows.Forms.ComboBox
+    Friend WithEvents LabelMagazzino As System.Windows.Forms.Label
+    Friend WithEvents CodiceMagazzino As System.Windows.Forms.ComboBox
+    Friend WithEvents LabelCodice As System.Windows.Forms.Label
+    Friend WithEvents LabelRagioneSociale As System.Windows.Forms.Label
+    Friend WithEvents LabelCodiceRagioneSociale As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents LabelCampo4 As System.Windows.Forms.Label
+    Friend WithEvents LabelCampo3 As System.Windows.Forms.Label
+    Friend WithEvents LabelCampo2 As System.Windows.Forms.Label
+    Friend WithEvents LabelCampo1 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents MenuStrip2 As System.Windows.Forms.MenuStrip
+    Friend WithEvents Chiudi As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ProgressBarMenu As System.Windows.Forms.ProgressBar
+    Friend WithEvents LabelMenuTitolo As System.Windows.Forms.Label
+    Friend WithEvents VisualizzaDatiLotto As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+    Friend WithEvents CodiceDocumento As System.Windows.Forms.ComboBox
+    Friend WithEvents TipoDocumento As System.Windows.Forms.TextBox
+    Friend WithEvents Doc As System.Windows.Forms.ComboBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Anno As System.Windows.Forms.ComboBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Esporta As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Aggiorna As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TimerProgressBarEsportazione As System.Windows.Forms.Timer
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents LabelCampo5 As System.Windows.Forms.Label
+End Class

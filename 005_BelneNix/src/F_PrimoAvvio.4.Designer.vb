@@ -1,0 +1,57 @@
+Partial Class F_PrimoAvvio
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents NuovaAnagrafica As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ElencoAnagrafiche As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NuovoArticolo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Magazzin As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Produzione As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Inventario As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Finanza As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Statistiche As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrimaNota As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Scadenzario As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Analisi As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Aiuto As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VisitaIlSitoWeb As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CronologiaAggiornamenti As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ApriNuovoDocumentoSelezionato As System.Windows.Forms.Button
+    Friend WithEvents NuovaSchedaProduzione As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ElencoSchedeProduzione As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NuovoInventario As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ElencoInventari As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Opzioni As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Configurazioni As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Tabelle As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Utility As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DocumentiToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DicitureDocumentiToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CodiciIvaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PagamentiToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MagazziniToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UnitàDiMisuraToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BancheToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AutomezziToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AgentiToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CommesseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RiallineamentoPrezziMagazzino As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Importazione As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents FattureElettroniche As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GroupBoxMenu As System.Windows.Forms.GroupBox
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents LineaMagazzino As System.Windows.Forms.Panel
+    Friend WithEvents LabelMagazzino As System.Windows.Forms.Label
+    Friend WithEvents ImmagineOrdinamentoDocumenti As System.Windows.Forms.PictureBox
+    Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents LogoSoftware As System.Windows.Forms.PictureBox
+    Friend WithEvents Menu2 As System.Windows.Forms.Panel
+    Friend WithEvents Assistenza As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Manuale As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Forum As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImmaginePredefinito As System.Windows.Forms.PictureBox
+    Friend WithEvents Strumenti As System.Windows.Forms.ToolStripMenuItem
+End Class

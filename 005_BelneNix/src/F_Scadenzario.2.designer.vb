@@ -1,0 +1,55 @@
+Partial Class F_Scadenzario
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Griglia As System.Windows.Forms.DataGridView
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents TotaleDare As System.Windows.Forms.TextBox
+    Friend WithEvents TotaleAvere As System.Windows.Forms.TextBox
+    Friend WithEvents Indice As System.Windows.Forms.TextBox
+    Friend WithEvents Saldo As System.Windows.Forms.TextBox
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Insolute As System.Windows.Forms.RadioButton
+    Friend WithEvents Saldate As System.Windows.Forms.RadioButton
+    Friend WithEvents Aperte As System.Windows.Forms.RadioButton
+    Friend WithEvents Tutte As System.Windows.Forms.RadioButton
+    Friend WithEvents Anagrafica As System.Windows.Forms.ComboBox
+    Friend WithEvents SelezionaTutte As System.Windows.Forms.Button
+    Friend WithEvents DeselezionaTutte As System.Windows.Forms.Button
+    Friend WithEvents ColoreCheck As System.Windows.Forms.TextBox
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents ResiduoSaldo As System.Windows.Forms.TextBox
+    Friend WithEvents ResiduoAvere As System.Windows.Forms.TextBox
+    Friend WithEvents ResiduoDare As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents PagatoSaldo As System.Windows.Forms.TextBox
+    Friend WithEvents PagatoAvere As System.Windows.Forms.TextBox
+    Friend WithEvents PagatoDare As System.Windows.Forms.TextBox
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents TutteVisibiliNascoste As System.Windows.Forms.RadioButton
+    Friend WithEvents Nascoste As System.Windows.Forms.RadioButton
+    Friend WithEvents Visibili As System.Windows.Forms.RadioButton
+    Friend WithEvents PulsantePerImmagine As System.Windows.Forms.Button
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents TutteDareAvere As System.Windows.Forms.RadioButton
+    Friend WithEvents SoloAvere As System.Windows.Forms.RadioButton
+    Friend WithEvents SoloDare As System.Windows.Forms.RadioButton
+    Friend WithEvents TimerProgressBarEsportazione As System.Windows.Forms.Timer
+    Friend WithEvents TutteClientiFornitori As System.Windows.Forms.RadioButton
+    Friend WithEvents SoloClienti As System.Windows.Forms.RadioButton
+    Friend WithEvents SoloFornitori As System.Windows.Forms.RadioButton
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents LabelAl As Label
+End Class

@@ -1,0 +1,53 @@
+Partial Class F_Scadenzario
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents LabelDal As System.Windows.Forms.Label
+    Friend WithEvents Mese As System.Windows.Forms.ComboBox
+    Friend WithEvents Dal As System.Windows.Forms.TextBox
+    Friend WithEvents Anno As System.Windows.Forms.ComboBox
+    Friend WithEvents MeseCorrente As System.Windows.Forms.Button
+    Friend WithEvents Al As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox11 As System.Windows.Forms.GroupBox
+    Friend WithEvents LabelRagioneSociale As System.Windows.Forms.Label
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents CodicePagamento As System.Windows.Forms.ComboBox
+    Friend WithEvents Pagamento As System.Windows.Forms.ComboBox
+    Friend WithEvents GroupBox12 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Banca As System.Windows.Forms.ComboBox
+    Friend WithEvents CodiceBanca As System.Windows.Forms.ComboBox
+    Friend WithEvents GroupBoxAgente As System.Windows.Forms.GroupBox
+    Friend WithEvents PercentualeProvvigioneAgente As System.Windows.Forms.Label
+    Friend WithEvents CodiceAgente As System.Windows.Forms.ComboBox
+    Friend WithEvents Agente As System.Windows.Forms.ComboBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents MenuStrip2 As System.Windows.Forms.MenuStrip
+    Friend WithEvents Chiudi As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PagaScadenzeClienteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ProgressBarMenu As System.Windows.Forms.ProgressBar
+    Friend WithEvents LabelMenuTitolo As System.Windows.Forms.Label
+    Friend WithEvents InserisciScadenza As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CancellazioneMultipla As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaldaScadenze As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ApertaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaldataToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InsolutaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PagamentoAltro As System.Windows.Forms.RadioButton
+    Friend WithEvents TuttiTipiPagamento As System.Windows.Forms.RadioButton
+    Friend WithEvents PagamentoRiba As System.Windows.Forms.RadioButton
+    Friend WithEvents PagamentoBonifico As System.Windows.Forms.RadioButton
+    Friend WithEvents IndiceAnagrafica As System.Windows.Forms.ComboBox
+    Friend WithEvents GroupBoxCampiParametriciAnagrafiche As System.Windows.Forms.GroupBox
+    Friend WithEvents LabelCampo9Anagrafiche As System.Windows.Forms.Label
+    Friend WithEvents LabelCampo8Anagrafiche As System.Windows.Forms.Label
+    Friend WithEvents LabelCampo7Anagrafiche As System.Windows.Forms.Label
+    Friend WithEvents LabelCampo6Anagrafiche As System.Windows.Forms.Label
+    Friend WithEvents LabelCampo5Anagrafiche As System.Windows.Forms.Label
+    Friend WithEvents LabelCampo4Anagrafiche As System.Windows.Forms.Label
+    Friend WithEvents LabelCampo3Anagrafiche As System.Windows.Forms.Label
+    Friend WithEvents LabelCampo2Anagrafiche As System.Windows.Forms.Label
+End Class

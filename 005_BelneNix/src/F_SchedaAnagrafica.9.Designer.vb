@@ -1,0 +1,53 @@
+Partial Class F_SchedaAnagrafica
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CopiaAnagrafica As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InserisciAnagraficaInDocumento As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ProgressBarMenu As System.Windows.Forms.ProgressBar
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox10 As System.Windows.Forms.GroupBox
+    Friend WithEvents LabeIdentificativo As System.Windows.Forms.Label
+    Friend WithEvents LabelMenuTitolo As System.Windows.Forms.Label
+    Friend WithEvents Nuova As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Cancella As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InfoAltro As System.Windows.Forms.PictureBox
+    Friend WithEvents QRCode As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DicituraIva As System.Windows.Forms.TextBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents UtentePrivato As System.Windows.Forms.CheckBox
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents AvvisaSuperamentoFidoInTuttiIDocumenti As System.Windows.Forms.CheckBox
+    Friend WithEvents SplitPayment As System.Windows.Forms.CheckBox
+    Friend WithEvents AggiornaAnagraficaWebService As System.Windows.Forms.Button
+    Friend WithEvents TimerAggiornamentoAnagraficaTramiteWebService As System.Windows.Forms.Timer
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents ConfiguraZone As System.Windows.Forms.Button
+    Friend WithEvents ZonaDestinazione As System.Windows.Forms.ComboBox
+    Friend WithEvents CopiaDatiFiscali As System.Windows.Forms.LinkLabel
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents Label68 As System.Windows.Forms.Label
+    Friend WithEvents PercentualeCalcoloRitenuta As System.Windows.Forms.TextBox
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents RitenutaAcconto As System.Windows.Forms.TextBox
+    Friend WithEvents ApplicaRitenutaATutteLeRighe As System.Windows.Forms.CheckBox
+    Friend WithEvents Etichette As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CodiceDestinazione As System.Windows.Forms.TextBox
+    Friend WithEvents ProponiCodiceDestinazione As System.Windows.Forms.Button
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents ScontoTEXT As System.Windows.Forms.TextBox
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents CreazioneMultiplaDocumenti As System.Windows.Forms.CheckBox
+    Friend WithEvents Indice As System.Windows.Forms.TextBox
+    Friend WithEvents RagioneSociale As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox11 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents ConfiguraCampo9 As System.Windows.Forms.Button
+    Friend WithEvents ConfiguraCampo8 As System.Windows.Forms.Button
+End Class

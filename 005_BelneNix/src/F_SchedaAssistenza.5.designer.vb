@@ -1,0 +1,54 @@
+Partial Class F_SchedaAssistenza
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ProgressBarMenu As System.Windows.Forms.ProgressBar
+    Friend WithEvents LabelMenuTitolo As System.Windows.Forms.Label
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents Chiudi As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Indietro As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Avanti As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Allegati As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SalvaSchedaAssistenza As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CancellaSchedaAssistenza As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NuovoSchedaAssistenza As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Stampa As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Indice As System.Windows.Forms.TextBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents NumeroSchedaAssistenza As System.Windows.Forms.TextBox
+    Friend WithEvents DataSchedaAssistenza As System.Windows.Forms.TextBox
+    Friend WithEvents TipoSchedaAssistenza As System.Windows.Forms.ComboBox
+    Friend WithEvents CodiceSchedaAssistenza As System.Windows.Forms.ComboBox
+    Friend WithEvents ImmagineAllegati1 As System.Windows.Forms.PictureBox
+    Friend WithEvents ImmagineAllegati As System.Windows.Forms.PictureBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents DataInterventoRiparazione As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents Intervallo As System.Windows.Forms.ComboBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents OraFine As System.Windows.Forms.ComboBox
+    Friend WithEvents OraInizio As System.Windows.Forms.ComboBox
+    Friend WithEvents OraIntervento As System.Windows.Forms.ComboBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents GroupBoxIntestatario As System.Windows.Forms.GroupBox
+    Friend WithEvents ComuniTrovati As System.Windows.Forms.ListBox
+    Friend WithEvents AggiornaAnagraficaWebService As System.Windows.Forms.Button
+    Friend WithEvents LabelNome As System.Windows.Forms.Label
+    Friend WithEvents LabelCognome As System.Windows.Forms.Label
+    Friend WithEvents Nome As System.Windows.Forms.TextBox
+    Friend WithEvents Cognome As System.Windows.Forms.TextBox
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents UtentePrivato As System.Windows.Forms.RadioButton
+    Friend WithEvents PubblicaAmministrazione As System.Windows.Forms.RadioButton
+    Friend WithEvents AziendaPrivata As System.Windows.Forms.RadioButton
+    Friend WithEvents CercaAnagrafica As System.Windows.Forms.Button
+    Friend WithEvents LabelCodiceAnagrafica As System.Windows.Forms.Label
+    Friend WithEvents CapTrovato As System.Windows.Forms.TextBox
+    Friend WithEvents LabelNazione As System.Windows.Forms.Label
+    Friend WithEvents LabelProvincia As System.Windows.Forms.Label
+    Friend WithEvents LabelComune As System.Windows.Forms.Label
+    Friend WithEvents LabelCap As System.Windows.Forms.Label
+End Class

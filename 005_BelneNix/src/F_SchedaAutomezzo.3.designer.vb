@@ -1,0 +1,49 @@
+Partial Class F_SchedaAutomezzo
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents GrigliaBollo As System.Windows.Forms.DataGridView
+    Friend WithEvents ImportoAssicurazione As System.Windows.Forms.TextBox
+    Friend WithEvents TipologiaAssicurazione As System.Windows.Forms.TextBox
+    Friend WithEvents NumeroPolizzaAssicurazione As System.Windows.Forms.TextBox
+    Friend WithEvents CompagniaAssicurazione As System.Windows.Forms.TextBox
+    Friend WithEvents InserisciAssicurazione As System.Windows.Forms.Button
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox9 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents DataAssicurazione As System.Windows.Forms.TextBox
+    Friend WithEvents NumeroIdentificativoBollo As System.Windows.Forms.TextBox
+    Friend WithEvents DataBollo As System.Windows.Forms.TextBox
+    Friend WithEvents InserisciBollo As System.Windows.Forms.Button
+    Friend WithEvents IndiceAssicurazione As System.Windows.Forms.TextBox
+    Friend WithEvents IndiceBollo As System.Windows.Forms.TextBox
+    Friend WithEvents ResetCampiAssicurazione As System.Windows.Forms.Button
+    Friend WithEvents ResetCampiBollo As System.Windows.Forms.Button
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents TimerTabBollo As System.Windows.Forms.Timer
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents PulsanteAllegati As System.Windows.Forms.Button
+    Friend WithEvents ImmagineAllegato As System.Windows.Forms.PictureBox
+    Friend WithEvents ImmagineAllegatoBianca As PictureBox
+    Friend WithEvents Litri As TextBox
+    Friend WithEvents GroupBox5 As GroupBox
+    Friend WithEvents GroupBox10 As GroupBox
+    Friend WithEvents Label9 As Label
+    Friend WithEvents FiltraPerAnnoDiRiferimento As Button
+    Friend WithEvents AnnoDiRiferimento As TextBox
+    Friend WithEvents PulisciAnnoDiRiferimento As Button
+    Friend WithEvents LabelKmOre As Label
+    Friend WithEvents ScadenzaAssicurazione As DateTimePicker
+    Friend WithEvents ScadenzaBollo As DateTimePicker
+    Friend WithEvents ScadenzaRevisione As DateTimePicker
+    Friend WithEvents AbilitaScadenzaBollo As CheckBox
+    Friend WithEvents AbilitaScadenzaRevisione As CheckBox
+    Friend WithEvents AbilitaScadenzaAssicurazione As CheckBox
+    Friend WithEvents CopriScadenzaRevisione As Panel
+    Friend WithEvents CopriScadenzaBollo As Panel
+    Friend WithEvents CopriScadenzaAssicurazione As Panel
+    Friend WithEvents MenuStrip2 As MenuStrip
+    Friend WithEvents Chiudi As ToolStripMenuItem
+    Friend WithEvents Allegati As ToolStripMenuItem
+End Class

@@ -1,0 +1,53 @@
+Partial Class F_StampaEtichette
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents XDescrizioneArticolo As System.Windows.Forms.TextBox
+    Friend WithEvents CCodiceArticolo As System.Windows.Forms.TextBox
+    Friend WithEvents DCodiceArticolo As System.Windows.Forms.TextBox
+    Friend WithEvents YCodiceArticolo As System.Windows.Forms.TextBox
+    Friend WithEvents XCodiceArticolo As System.Windows.Forms.TextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents HBarcode As System.Windows.Forms.TextBox
+    Friend WithEvents LBarcode As System.Windows.Forms.TextBox
+    Friend WithEvents YBarcode As System.Windows.Forms.TextBox
+    Friend WithEvents XBarcode As System.Windows.Forms.TextBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox13 As System.Windows.Forms.GroupBox
+    Friend WithEvents MargineSuperiore As System.Windows.Forms.TextBox
+    Friend WithEvents DistanzaTraRighe As System.Windows.Forms.TextBox
+    Friend WithEvents NumeroRighe As System.Windows.Forms.TextBox
+    Friend WithEvents DistanzaTraColonne As System.Windows.Forms.TextBox
+    Friend WithEvents NumeroColonne As System.Windows.Forms.TextBox
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents MargineSinistro As System.Windows.Forms.TextBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents GroupBoxSalvaConfigurazione As System.Windows.Forms.GroupBox
+    Friend WithEvents IndiceConfigurazione As System.Windows.Forms.ComboBox
+    Friend WithEvents NuovaConfigurazione As System.Windows.Forms.Button
+    Friend WithEvents CancellaConfigurazione As System.Windows.Forms.Button
+    Friend WithEvents SalvaConfigurazione As System.Windows.Forms.Button
+    Friend WithEvents NomeConfigurazione As System.Windows.Forms.ComboBox
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents PanelCopriAnteprima As System.Windows.Forms.Panel
+    Friend WithEvents ImmagineAnimata As System.Windows.Forms.PictureBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Viewer1 As DataDynamics.ActiveReports.Viewer.Viewer
+    Friend WithEvents PdfExport1 As DataDynamics.ActiveReports.Export.Pdf.PdfExport
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents GroupBox9 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents NumeroRigaPrimaEtichetta As System.Windows.Forms.TextBox
+    Friend WithEvents NumeroColonnaPrimaEtichetta As System.Windows.Forms.TextBox
+    Friend WithEvents CBarcode As System.Windows.Forms.TextBox
+    Friend WithEvents DBarcode As System.Windows.Forms.TextBox
+End Class

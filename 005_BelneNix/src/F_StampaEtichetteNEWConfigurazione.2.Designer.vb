@@ -1,0 +1,57 @@
+Partial Class F_StampaEtichetteNEWConfigurazione
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents LabelMenuTitolo As Label
+    Friend WithEvents ProgressBarMenu As ProgressBar
+    Friend WithEvents MenuStrip2 As MenuStrip
+    Friend WithEvents Chiudi As ToolStripMenuItem
+    Friend WithEvents GroupBox13 As GroupBox
+    Friend WithEvents Riga5Verticale As CheckBox
+    Friend WithEvents Riga4Verticale As CheckBox
+    Friend WithEvents Riga3Verticale As CheckBox
+    Friend WithEvents Riga2Verticale As CheckBox
+    Friend WithEvents Riga1Verticale As CheckBox
+    Friend WithEvents CodiceABarre As TextBox
+    Friend WithEvents VisualizzaRiga5 As CheckBox
+    Friend WithEvents VisualizzaRiga4 As CheckBox
+    Friend WithEvents VisualizzaCodiceABarre As CheckBox
+    Friend WithEvents Label40 As Label
+    Friend WithEvents VisualizzaRiga3 As CheckBox
+    Friend WithEvents VisualizzaRiga2 As CheckBox
+    Friend WithEvents VisualizzaRiga1 As CheckBox
+    Friend WithEvents Label31 As Label
+    Friend WithEvents Riga5 As TextBox
+    Friend WithEvents GroupBox12 As GroupBox
+    Friend WithEvents Label32 As Label
+    Friend WithEvents ColoreRiga5 As Button
+    Friend WithEvents GrassettoRiga5 As CheckBox
+    Friend WithEvents Label34 As Label
+    Friend WithEvents FontRiga5 As ComboBox
+    Friend WithEvents DimensioneRiga5 As ComboBox
+    Friend WithEvents CorsivoRiga5 As CheckBox
+    Friend WithEvents Label36 As Label
+    Friend WithEvents GroupBox14 As GroupBox
+    Friend WithEvents Label37 As Label
+    Friend WithEvents Label38 As Label
+    Friend WithEvents YRiga5 As TextBox
+    Friend WithEvents XRiga5 As TextBox
+    Friend WithEvents Label25 As Label
+    Friend WithEvents Label33 As Label
+    Friend WithEvents Label9 As Label
+    Friend WithEvents GroupBox19 As GroupBox
+    Friend WithEvents SoloBarcode As CheckBox
+    Friend WithEvents Label48 As Label
+    Friend WithEvents Riga4 As TextBox
+    Friend WithEvents GroupBoxDimensioniBarcode As GroupBox
+    Friend WithEvents AltezzaBarcode As TextBox
+    Friend WithEvents LarghezzaBarcode As TextBox
+    Friend WithEvents Label45 As Label
+    Friend WithEvents Label46 As Label
+    Friend WithEvents GroupBox3 As GroupBox
+    Friend WithEvents Label10 As Label
+    Friend WithEvents ColoreRiga4 As Button
+    Friend WithEvents GrassettoRiga4 As CheckBox
+    Friend WithEvents Label11 As Label
+    Friend WithEvents FontRiga4 As ComboBox
+    Friend WithEvents DimensioneRiga4 As ComboBox
+End Class

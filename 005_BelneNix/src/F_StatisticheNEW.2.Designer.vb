@@ -1,0 +1,50 @@
+Partial Class F_StatisticheNEW
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents GroupBoxCampiRinominabili As System.Windows.Forms.GroupBox
+    Friend WithEvents LabelCampo5 As System.Windows.Forms.Label
+    Friend WithEvents Campo5 As System.Windows.Forms.ComboBox
+    Friend WithEvents LabelCampo4 As System.Windows.Forms.Label
+    Friend WithEvents Campo4 As System.Windows.Forms.ComboBox
+    Friend WithEvents LabelCampo3 As System.Windows.Forms.Label
+    Friend WithEvents LabelCampo2 As System.Windows.Forms.Label
+    Friend WithEvents LabelCampo1 As System.Windows.Forms.Label
+    Friend WithEvents Campo3 As System.Windows.Forms.ComboBox
+    Friend WithEvents Campo2 As System.Windows.Forms.ComboBox
+    Friend WithEvents Campo1 As System.Windows.Forms.ComboBox
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents LabelCodiceFiscale As System.Windows.Forms.Label
+    Friend WithEvents LabelPartitaIva As System.Windows.Forms.Label
+    Friend WithEvents LabelRagioneSociale As System.Windows.Forms.Label
+    Friend WithEvents LabelCodice As System.Windows.Forms.Label
+    Friend WithEvents CodiceFiscale As System.Windows.Forms.TextBox
+    Friend WithEvents RagioneSociale As System.Windows.Forms.ComboBox
+    Friend WithEvents PartitaIva As System.Windows.Forms.TextBox
+    Friend WithEvents IndiceAnagrafica As System.Windows.Forms.ComboBox
+    Friend WithEvents CodiceAnagrafica As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents TotaleQuantitaArticoliUscita As System.Windows.Forms.TextBox
+    Friend WithEvents TotaleRecordUscita As System.Windows.Forms.Label
+    Friend WithEvents TotaleRitenutaUscita As System.Windows.Forms.TextBox
+    Friend WithEvents TotaleIvaUscita As System.Windows.Forms.TextBox
+    Friend WithEvents TotaleUscita As System.Windows.Forms.TextBox
+    Friend WithEvents TotaleImponibileUscita As System.Windows.Forms.TextBox
+    Friend WithEvents TimerTotali As System.Windows.Forms.Timer
+    Friend WithEvents TimerStampa As System.Windows.Forms.Timer
+    Friend WithEvents LabelMenuTitolo As System.Windows.Forms.Label
+    Friend WithEvents GroupBoxComboRiferimentoDocumento As System.Windows.Forms.GroupBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents ComboRiferimentoDocumento As System.Windows.Forms.ComboBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents TipoVisualizzazione As System.Windows.Forms.ComboBox
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents TabControl2 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBoxCampiParametriciAnagrafiche As System.Windows.Forms.GroupBox
+    Friend WithEvents LabelCampo9Anagrafiche As System.Windows.Forms.Label
+    Friend WithEvents LabelCampo8Anagrafiche As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,54 @@
+Partial Class MeltaRix
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Software As System.Windows.Forms.ComboBox
+    Friend WithEvents TipoDatabase As System.Windows.Forms.ComboBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents GroupBoxParametriSQLServer As System.Windows.Forms.GroupBox
+    Friend WithEvents LabelPortaSQLLocale As System.Windows.Forms.Label
+    Friend WithEvents LabelNomeDatabaseSQLLocale As System.Windows.Forms.Label
+    Friend WithEvents LabelPasswordSQLLocale As System.Windows.Forms.Label
+    Friend WithEvents LabelUtenteSQLLocale As System.Windows.Forms.Label
+    Friend WithEvents LabelIndirizzoSQLLocale As System.Windows.Forms.Label
+    Friend WithEvents IndirizzoSQLLocale As System.Windows.Forms.TextBox
+    Friend WithEvents UtenteSQLLocale As System.Windows.Forms.TextBox
+    Friend WithEvents PortaSQLLocale As System.Windows.Forms.TextBox
+    Friend WithEvents PasswordSQLLocale As System.Windows.Forms.TextBox
+    Friend WithEvents NomeDatabaseSQLLocale As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBoxParametriCloud As System.Windows.Forms.GroupBox
+    Friend WithEvents LabelCloudCode As System.Windows.Forms.Label
+    Friend WithEvents LabelPasswordCloud As System.Windows.Forms.Label
+    Friend WithEvents PasswordAccessoCloud As System.Windows.Forms.TextBox
+    Friend WithEvents CloudCode As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBoxParametriAccess As System.Windows.Forms.GroupBox
+    Friend WithEvents SelezionaDatabaseMSAccess As System.Windows.Forms.Button
+    Friend WithEvents LabelPercorsoDatabase As System.Windows.Forms.Label
+    Friend WithEvents PercorsoDatabaseMSAccess As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Password As System.Windows.Forms.TextBox
+    Friend WithEvents Account As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents Importa As System.Windows.Forms.Button
+    Friend WithEvents LabelTotaleRecord As System.Windows.Forms.Label
+    Friend WithEvents GrigliaTabelleDBati As System.Windows.Forms.DataGridView
+    Friend WithEvents GrigliaTabelleDBFile As System.Windows.Forms.DataGridView
+    Friend WithEvents ImmagineCopiaInCorso As System.Windows.Forms.PictureBox
+    Friend WithEvents ImmagineSelezione As System.Windows.Forms.PictureBox
+    Friend WithEvents ImmagineBianca As System.Windows.Forms.PictureBox
+    Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents ColoreInfo As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents Sblocca As System.Windows.Forms.Button
+    Friend WithEvents PasswordSoftware As System.Windows.Forms.TextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+End Class
