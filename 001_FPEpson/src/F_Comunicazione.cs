@@ -126,6 +126,50 @@ namespace FP_Epson
 			}
 		}
 		#endregion
+		#region Avvio
+		/// <summary>
+		/// The caller (BelneNix starts "FP_Epson.exe BelneNix") has written the request in
+		/// %AppData%\&lt;caller&gt;\Temp\Scontrino.ini; the operation runs at once, and once the printer
+		/// has answered an "ok" ends the program, while any other answer stays on screen.
+		/// </summary>
+		private void F_Comunicazione_Load(object sender, EventArgs e)
+		{
+			NomeSoftwareChiamante = Strings.Trim(Interaction.Command());
+			FileScontrino = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\\" + NomeSoftwareChiamante + "\\Temp\\Scontrino.ini";
+			CartellaScontriniCreati = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\\" + NomeSoftwareChiamante + "\\ScontriniCreati";
+			if (!System.IO.Directory.Exists(CartellaScontriniCreati))
+				System.IO.Directory.CreateDirectory(CartellaScontriniCreati);
+			FP_IP = LeggiSuIni(FileScontrino, "Parametri", "IP", "", false);
+			FP_Porta = LeggiSuIni(FileScontrino, "Parametri", "Porta", "", false);
+			FP_Operazione = LeggiSuIni(FileScontrino, "Parametri", "Operazione", "", false);
+			FP_Operator = LeggiSuIni(FileScontrino, "Parametri", "Operatore", "", false);
+			FP_Seriale = LeggiSuIni(FileScontrino, "Parametri", "SerialeStampante", "", false);
+			FP_MessaggioFineScontrino = LeggiSuIni(FileScontrino, "Parametri", "MessaggioFineScontrino", "", false);
+			FP_ScontoSuTotale = LeggiSuIni(FileScontrino, "Parametri", "ScontoSuTotale", "", false);
+			FP_CodiceFiscale = LeggiSuIni(FileScontrino, "Parametri", "CodiceFiscale", "", false);
+			FP_CodiceLotteria = LeggiSuIni(FileScontrino, "Parametri", "CodiceLotteria", "", false);
+			FP_AccontiFatturati = LeggiSuIni(FileScontrino, "Parametri", "AccontiFatturati", "", false);
+			FP_RepartoAccontiFatturati = LeggiSuIni(FileScontrino, "Parametri", "RepartoAccontiFatturati", "", false);
+			FP_NumeroScontrino = LeggiSuIni(FileScontrino, "Parametri", "NumeroScontrino", "", false);
+			FP_DataScontrino = LeggiSuIni(FileScontrino, "Parametri", "DataScontrino", "", false);
+			FP_NumeroChiusura = LeggiSuIni(FileScontrino, "Parametri", "NumeroChiusura", "", false);
+			FP_Giorno = LeggiSuIni(FileScontrino, "Parametri", "Giorno", "", false);
+			FP_Mese = LeggiSuIni(FileScontrino, "Parametri", "Mese", "", false);
+			FP_Anno = LeggiSuIni(FileScontrino, "Parametri", "Anno", "", false);
+			FP_DaNumero = LeggiSuIni(FileScontrino, "Parametri", "DaNumero", "", false);
+			FP_ANumero = LeggiSuIni(FileScontrino, "Parametri", "ANumero", "", false);
+			this.Show();
+			Application.DoEvents();
+			EseguiOperazione();
+			// The printer's reply comes as an event (fiscalInst_AnEvent), which sets StampaTerminata.
+			while (!StampaTerminata) {
+				Application.DoEvents();
+				System.Threading.Thread.Sleep(10);
+			}
+			if (Operators.CompareString(LeggiSuIni(FileScontrino, "Risposta", "Esito", "", false), "ok", false) == 0)
+				ProjectData.EndApp();
+		}
+		#endregion
 		#region Eventi Pulsanti
 		private void Griglia_MouseUp(object sender, MouseEventArgs e)
 		{
@@ -138,6 +182,44 @@ namespace FP_Epson
 		}
 		#endregion
 		#region Funzioni Stampante fiscale
+		public double ConvertiInNumero(object dato)
+		{
+			//DESCRIZIONE: trasforma un dato passato in input in un numero usando la notazione americana (es. 10000.49876)
+			//INPUT      : dato 
+			//OUTPUT     : dato come numero americano
+			try {
+				// An empty value gives 0 without parsing. The conversion follows the current regional settings.
+				if (Operators.ConditionalCompareObjectEqual(dato, "", false))
+					return 0;
+				return Conversions.ToDouble(dato);
+			} catch (Exception) {
+				// Fallback when the conversion fails: keep the digits and only the first comma, and drop
+				// every other character. Each "-" anywhere flips the sign.
+				int Segno = 1;
+				int Virgola = 0;
+				string ValoreTMP = "";
+				string DatoTMP = Conversions.ToString(dato);
+				string CifraTMP;
+				for (int pos = 1, loopTo = Strings.Len(DatoTMP); pos <= loopTo; pos++) {
+					CifraTMP = Strings.Mid(DatoTMP, pos, 1);
+					if (Operators.CompareString(CifraTMP, ",", false) == 0) {
+						Virgola = Virgola + 1;
+						if (Virgola > 1)
+							continue;
+					}
+					if (Operators.CompareString(CifraTMP, "-", false) == 0)
+						Segno = -Segno;
+					if (Operators.CompareString(CifraTMP, ",", false) != 0 & (Operators.CompareString(CifraTMP, "0", false) < 0 | Operators.CompareString(CifraTMP, "9", false) > 0))
+						continue;
+					ValoreTMP = ValoreTMP + CifraTMP;
+				}
+				if (Operators.CompareString(ValoreTMP, "", false) != 0 & Operators.CompareString(ValoreTMP, ",", false) != 0 & Operators.CompareString(ValoreTMP, "-", false) != 0)
+					return Segno * Conversions.ToDouble(ValoreTMP);
+				else
+					return 0;
+			}
+		}
+
 		public string ConvertiInStringa(string StringaIn)
 		{
 			if (Operators.CompareString(Strings.Trim(StringaIn), "", false) == 0)
@@ -198,7 +280,7 @@ namespace FP_Epson
 			DatiDaInviare += "</printerFiscalReceipt>";
 			// Each command gets a fresh DOM for the reply; fiscalInst_AnEvent reads it and then
 			// sets mDOM to null.
-			mDOM = (MSXML2.DOMDocument60)Activator.CreateInstance(Type.GetTypeFromCLSID(new System.Guid("88D96A05-F192-11D4-A65F-0040963251E5")));
+			mDOM = new MSXML2.DOMDocument60();
 			fiscalInst.setDataToSend(ref DatiDaInviare);
 			fiscalInst.setTimeout(TimeOut);
 			fiscalInst.setDevId(devId);
@@ -214,7 +296,7 @@ namespace FP_Epson
 			DatiDaInviare = "<printerFiscalReport>";
 			DatiDaInviare = DatiDaInviare + "<printZReport Ope=\"" + this.FP_Operator + "\"/>";
 			DatiDaInviare += "</printerFiscalReport>";
-			mDOM = (MSXML2.DOMDocument60)Activator.CreateInstance(Type.GetTypeFromCLSID(new System.Guid("88D96A05-F192-11D4-A65F-0040963251E5")));
+			mDOM = new MSXML2.DOMDocument60();
 			fiscalInst.setDataToSend(ref DatiDaInviare);
 			fiscalInst.setTimeout(TimeOut);
 			fiscalInst.setDevId(devId);
@@ -229,7 +311,7 @@ namespace FP_Epson
 			DatiDaInviare = "<printerCommand>";
 			this.DatiDaInviare = this.DatiDaInviare + "<printContentByNumbers operator=\"" + this.FP_Operator + "\" dataType=\"1\" day=\"" + this.FP_Giorno + "\" month=\"" + this.FP_Mese + "\" year=\"" + this.FP_Anno + "\" fromNumber=\"" + this.FP_DaNumero + "\" toNumber=\"" + this.FP_ANumero + "\"/>";
 			DatiDaInviare += "</printerCommand>";
-			mDOM = (MSXML2.DOMDocument60)Activator.CreateInstance(Type.GetTypeFromCLSID(new System.Guid("88D96A05-F192-11D4-A65F-0040963251E5")));
+			mDOM = new MSXML2.DOMDocument60();
 			fiscalInst.setDataToSend(ref DatiDaInviare);
 			fiscalInst.setTimeout(TimeOut);
 			fiscalInst.setDevId(devId);
@@ -348,7 +430,7 @@ namespace FP_Epson
 				this.DatiDaInviare = this.DatiDaInviare + "<printRecMessage  Ope=\"" + this.FP_Operator + "\" messageType=\"3\" index=\"1\" font=\"2\" message=\"" + this.FP_MessaggioFineScontrino + "\" />";
 			}
 			DatiDaInviare += "<endFiscalReceipt Ope=\"" + FP_Operator + "\"/></printerFiscalReceipt>";
-			mDOM = (MSXML2.DOMDocument60)Activator.CreateInstance(Type.GetTypeFromCLSID(new System.Guid("88D96A05-F192-11D4-A65F-0040963251E5")));
+			mDOM = new MSXML2.DOMDocument60();
 			fiscalInst.setDataToSend(ref DatiDaInviare);
 			fiscalInst.setTimeout(TimeOut);
 			fiscalInst.setDevId(devId);
