@@ -141,10 +141,10 @@ Public Class F_AltriDatiGestionali
         ' A date that cannot be converted is blanked, not rejected, so the row is saved with no
         ' date.
         RiferimentoData.Text = ConvertiInDataSenzaMsgbox(RiferimentoData.Text)
-        If IsDateBratevia(RiferimentoData.Text) = False Then RiferimentoData.Text = ""
+        If IsDateCris(RiferimentoData.Text) = False Then RiferimentoData.Text = ""
 
         If Trim(RiferimentoData.Text) <> "" Then
-            If IsDateBratevia(RiferimentoData.Text) = False Then
+            If IsDateCris(RiferimentoData.Text) = False Then
                 MsgBox("Valorizzare correttamente il campo data!", MsgBoxStyle.Critical)
                 RiferimentoData.Focus()
                 Exit Sub
@@ -152,7 +152,7 @@ Public Class F_AltriDatiGestionali
         End If
 
         ' At least one of text, number or date must be present, besides the data type.
-        If Trim(RiferimentoTesto.Text) = "" And Trim(RiferimentoNumero.Text) = "" And IsDateBratevia(Trim(RiferimentoData.Text)) = False Then
+        If Trim(RiferimentoTesto.Text) = "" And Trim(RiferimentoNumero.Text) = "" And IsDateCris(Trim(RiferimentoData.Text)) = False Then
             MsgBox("Valorizzare correttamente i campi!", MsgBoxStyle.Critical)
             Exit Sub
         End If
@@ -173,7 +173,7 @@ Public Class F_AltriDatiGestionali
             End If
 
             ' With no valid date the cell stays unset, unlike the number cell, which gets "".
-            If IsDateBratevia(Trim(RiferimentoData.Text)) = True Then GrigliaAltriDati.Rows(GrigliaAltriDati.RowCount - 1).Cells(3).Value = FormatDateTime(DateValue(Trim(RiferimentoData.Text)), DateFormat.ShortDate)
+            If IsDateCris(Trim(RiferimentoData.Text)) = True Then GrigliaAltriDati.Rows(GrigliaAltriDati.RowCount - 1).Cells(3).Value = FormatDateTime(DateValue(Trim(RiferimentoData.Text)), DateFormat.ShortDate)
 
         Else
 
@@ -186,7 +186,7 @@ Public Class F_AltriDatiGestionali
                 GrigliaAltriDati.Rows(Val(RigaSelezionata.Text)).Cells(2).Value = ""
             End If
 
-            If IsDateBratevia(Trim(RiferimentoData.Text)) = True Then GrigliaAltriDati.Rows(Val(RigaSelezionata.Text)).Cells(3).Value = FormatDateTime(DateValue(Trim(RiferimentoData.Text)), DateFormat.ShortDate)
+            If IsDateCris(Trim(RiferimentoData.Text)) = True Then GrigliaAltriDati.Rows(Val(RigaSelezionata.Text)).Cells(3).Value = FormatDateTime(DateValue(Trim(RiferimentoData.Text)), DateFormat.ShortDate)
 
             GrigliaAltriDati.Rows.RemoveAt(Val(RigaSelezionata.Text) + 1)
 
@@ -362,7 +362,7 @@ Public Class F_AltriDatiGestionali
                 GrigliaAltriDati.Rows(GrigliaAltriDati.RowCount - 1).Cells(1).Value = F_Documenti.GrigliaAltriDati.Rows(t).Cells(9).FormattedValue
                 GrigliaAltriDati.Rows(GrigliaAltriDati.RowCount - 1).Cells(2).Value = F_Documenti.GrigliaAltriDati.Rows(t).Cells(10).FormattedValue
                 GrigliaAltriDati.Rows(GrigliaAltriDati.RowCount - 1).Cells(3).Value = F_Documenti.GrigliaAltriDati.Rows(t).Cells(11).FormattedValue
-                If IsDateBratevia(Trim(RiferimentoData.Text)) = True Then GrigliaAltriDati.Rows(GrigliaAltriDati.RowCount - 1).Cells(3).Value = FormatDateTime(DateValue(Trim(RiferimentoData.Text)), DateFormat.ShortDate)
+                If IsDateCris(Trim(RiferimentoData.Text)) = True Then GrigliaAltriDati.Rows(GrigliaAltriDati.RowCount - 1).Cells(3).Value = FormatDateTime(DateValue(Trim(RiferimentoData.Text)), DateFormat.ShortDate)
             End If
         Next
         GrigliaAltriDati.ClearSelection()
@@ -405,7 +405,7 @@ Public Class F_AltriDatiGestionali
                 F_Documenti.GrigliaAltriDati.Rows(F_Documenti.GrigliaAltriDati.RowCount - 1).Cells(9).Value = GrigliaAltriDati.Rows(t).Cells(1).FormattedValue
                 F_Documenti.GrigliaAltriDati.Rows(F_Documenti.GrigliaAltriDati.RowCount - 1).Cells(10).Value = GrigliaAltriDati.Rows(t).Cells(2).FormattedValue
                 ' An invalid date leaves column 11 unset.
-                If IsDateBratevia(GrigliaAltriDati.Rows(t).Cells(3).FormattedValue) = True Then F_Documenti.GrigliaAltriDati.Rows(F_Documenti.GrigliaAltriDati.RowCount - 1).Cells(11).Value = FormatDateTime(DateValue(GrigliaAltriDati.Rows(t).Cells(3).FormattedValue), DateFormat.ShortDate)
+                If IsDateCris(GrigliaAltriDati.Rows(t).Cells(3).FormattedValue) = True Then F_Documenti.GrigliaAltriDati.Rows(F_Documenti.GrigliaAltriDati.RowCount - 1).Cells(11).Value = FormatDateTime(DateValue(GrigliaAltriDati.Rows(t).Cells(3).FormattedValue), DateFormat.ShortDate)
 
             Next
         End If

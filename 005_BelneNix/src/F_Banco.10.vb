@@ -526,7 +526,7 @@ Partial Public Class F_Banco
         g_Comando = g_Comando & "'" & ConvertiInStringa(Mid(Descrizione, 1, 255)) & "', "
         g_Comando = g_Comando & "'" & ConvertiInStringa(g_CodiceMagazzino) & "', "
         g_Comando = g_Comando & "'" & ConvertiInStringa(Trim(LottoTMP)) & "', "
-        If IsDateBratevia(ScadenzaLottoTMP) = True Then
+        If IsDateCris(ScadenzaLottoTMP) = True Then
             g_Comando = g_Comando & "'" & ConvertiInDataPerDBMySQL(DateValue(ConvertiInStringa(ScadenzaLottoTMP))) & "', "
         Else
             g_Comando = g_Comando & "Null, "

@@ -3,7 +3,7 @@ Public Class F_Calendario
         'icona form
         If g_IconaFormImposta Then Icon = g_IconaForm
 
-        If IsDateBratevia(g_DataSelezionata) Then
+        If IsDateCris(g_DataSelezionata) Then
             Calendario.SetDate(CDate(g_DataSelezionata))
         Else
             ' Stored text that fails the date check opens on today.

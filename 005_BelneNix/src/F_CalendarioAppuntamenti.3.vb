@@ -154,7 +154,7 @@ Partial Public Class F_CalendarioAppuntamenti
 
         If NonAggiornareParametriIntervalli _
             Or Intervallo.Text = "" Or OraInizio.Text = "" Or OraFine.Text = "" _
-            Or IsDateBratevia(Dal.Text) = False Then Exit Sub
+            Or IsDateCris(Dal.Text) = False Then Exit Sub
 
         Dim IntervalloMinuti As Integer
 

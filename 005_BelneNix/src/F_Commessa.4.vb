@@ -40,9 +40,9 @@ Partial Public Class F_Commessa
         If SoloDocumentiCheNonCreanoCreditoDebito.Checked = True Then
             g_Comando = g_Comando & " and TabellaParametriDocumenti.CreaDebito = 0 and TabellaParametriDocumenti.CreaCredito = 0 "
         End If
-        ' An upper date bound is added only when IsDateBratevia accepts the text. Otherwise every
+        ' An upper date bound is added only when IsDateCris accepts the text. Otherwise every
         ' date is included.
-        If IsDateBratevia(SituazioneAl.Text) = True Then
+        If IsDateCris(SituazioneAl.Text) = True Then
             g_Comando = g_Comando & " and TabellaDocumenti.DataDocumento <= '" & ConvertiInDataPerDBMySQL(DateValue(SituazioneAl.Text)) & "' "
         End If
 
@@ -164,7 +164,7 @@ Partial Public Class F_Commessa
         ' The date limit applies to the linked document's DataDocumento, not to the deadline's own
         ' Data. A deadline due after SituazioneAl still appears if its document is dated on or
         ' before it.
-        If IsDateBratevia(SituazioneAl.Text) = True Then
+        If IsDateCris(SituazioneAl.Text) = True Then
             g_Comando = g_Comando & " and DataDocumento <= '" & ConvertiInDataPerDBMySQL(DateValue(SituazioneAl.Text)) & "' "
         End If
 
@@ -242,7 +242,7 @@ Partial Public Class F_Commessa
         ' selected on Saldata alone.
         g_Comando = "Select * From TabellaScadenze INNER JOIN TabellaDocumenti ON TabellaScadenze.IndiceDocumentoAssociato = TabellaDocumenti.Indice " & _
                     "Where TabellaScadenze.IndiceCommessa = " & Val(IndiceCommessa.Text) & " and Saldata = 1 "
-        If IsDateBratevia(SituazioneAl.Text) = True Then
+        If IsDateCris(SituazioneAl.Text) = True Then
             g_Comando = g_Comando & " and DataDocumento <= '" & ConvertiInDataPerDBMySQL(DateValue(SituazioneAl.Text)) & "' "
         End If
         g_Comando = g_Comando & " ORDER BY Data, TabellaScadenze.Indice"

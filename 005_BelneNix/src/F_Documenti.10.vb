@@ -245,7 +245,7 @@ Partial Public Class F_Documenti
         Modificato = True
         ' The numbering year label changes only for a valid date. The VAT settlement date,
         ' Enasarco and withholding updates run on every change, including partial text.
-        If IsDateBratevia(DataDocumento.Text) = True Then
+        If IsDateCris(DataDocumento.Text) = True Then
             AggiornaLabelAnnoNumerazione()
         End If
         AggiornaCampoDataLiquidazioneIva()

@@ -514,7 +514,7 @@ LabelEliminaNumeroDocumento:
             DichiarazioniGenerali.g_Comando = DichiarazioniGenerali.g_Comando & "NoteDocumento = '" & ConvertiInStringa(NoteDocumento.Text) & "', "
             DichiarazioniGenerali.g_Comando = DichiarazioniGenerali.g_Comando & "TrasportoAMezzoDi = '" & ConvertiInStringa(TrasportoAMezzoDi.Text) & "', "
 
-            If IsDateBratevia(DataInizioTrasporto.Text) = True Then
+            If IsDateCris(DataInizioTrasporto.Text) = True Then
 
                 DichiarazioniGenerali.g_Comando = DichiarazioniGenerali.g_Comando & "DataInizioTrasporto = '" & ConvertiInDataPerDBMySQL(DateValue(DataInizioTrasporto.Text)) & "', "
 
@@ -656,7 +656,7 @@ LabelEliminaNumeroDocumento:
             DichiarazioniGenerali.g_Comando = DichiarazioniGenerali.g_Comando & "CodiceMagazzino = '" & ConvertiInStringa(CodiceMagazzino.Text) & "', "
             DichiarazioniGenerali.g_Comando = DichiarazioniGenerali.g_Comando & "SplitPayment = " & SplitPayment.Checked.GetHashCode() & ", "
 
-            If IsDateBratevia(DataLiquidazioneIva.Text) Then
+            If IsDateCris(DataLiquidazioneIva.Text) Then
 
                 DichiarazioniGenerali.g_Comando = DichiarazioniGenerali.g_Comando & "DataLiquidazioneIva = '" & ConvertiInDataPerDBMySQL(DateValue(DataLiquidazioneIva.Text)) & "', "
 
@@ -768,7 +768,7 @@ LabelEliminaNumeroDocumento:
             DichiarazioniGenerali.g_Comando = DichiarazioniGenerali.g_Comando & "PercentualeCalcoloEnasarco = " & Str(ConvertiInNumero(PercentualeCalcoloEnasarco.Text)) & ", "
             DichiarazioniGenerali.g_Comando = DichiarazioniGenerali.g_Comando & "EnasarcoPagato = " & EnasarcoPagato.Checked.GetHashCode() & ", "
 
-            If IsDateBratevia(DataRiferimentoEnasarco.Text) Then
+            If IsDateCris(DataRiferimentoEnasarco.Text) Then
 
 
                 DichiarazioniGenerali.g_Comando = DichiarazioniGenerali.g_Comando & "DataRiferimentoEnasarco = '" & ConvertiInDataPerDBMySQL(DateValue(DataRiferimentoEnasarco.Text)) & "', "
@@ -830,7 +830,7 @@ LabelEliminaNumeroDocumento:
             DichiarazioniGenerali.g_Comando = DichiarazioniGenerali.g_Comando & "RiferimentoTesto = '" & ConvertiInStringa(Trim(RiferimentoTesto.Text)) & "', "
             DichiarazioniGenerali.g_Comando = DichiarazioniGenerali.g_Comando & "RiferimentoNumero = " & Str(ConvertiInNumero(RiferimentoNumero.Text)) & ", "
 
-            If IsDateBratevia(RiferimentoData.Text) Then
+            If IsDateCris(RiferimentoData.Text) Then
 
                 DichiarazioniGenerali.g_Comando = DichiarazioniGenerali.g_Comando & "RiferimentoData = '" & ConvertiInDataPerDBMySQL(DateValue(RiferimentoData.Text)) & "', "
 
@@ -1063,7 +1063,7 @@ LabelEliminaNumeroDocumento:
             DichiarazioniGenerali.g_Comando = DichiarazioniGenerali.g_Comando & "'" & ConvertiInStringa(NoteDocumento.Text) & "', "
             DichiarazioniGenerali.g_Comando = DichiarazioniGenerali.g_Comando & "'" & ConvertiInStringa(TrasportoAMezzoDi.Text) & "', "
 
-            If IsDateBratevia(DataInizioTrasporto.Text) = True Then
+            If IsDateCris(DataInizioTrasporto.Text) = True Then
 
                 DichiarazioniGenerali.g_Comando = DichiarazioniGenerali.g_Comando & "'" & ConvertiInDataPerDBMySQL(DateValue(DataInizioTrasporto.Text)) & "', "
 
@@ -1207,7 +1207,7 @@ LabelEliminaNumeroDocumento:
             DichiarazioniGenerali.g_Comando = DichiarazioniGenerali.g_Comando & "'" & ConvertiInStringa(CodiceMagazzino.Text) & "', "
             DichiarazioniGenerali.g_Comando = DichiarazioniGenerali.g_Comando & "" & SplitPayment.Checked.GetHashCode() & ", "
 
-            If IsDateBratevia(DataLiquidazioneIva.Text) Then
+            If IsDateCris(DataLiquidazioneIva.Text) Then
 
                 DichiarazioniGenerali.g_Comando = DichiarazioniGenerali.g_Comando & "'" & ConvertiInDataPerDBMySQL(DateValue(DataLiquidazioneIva.Text)) & "', "
 
@@ -1321,7 +1321,7 @@ LabelEliminaNumeroDocumento:
             DichiarazioniGenerali.g_Comando = DichiarazioniGenerali.g_Comando & "" & Str(ConvertiInNumero(PercentualeCalcoloEnasarco.Text)) & ", "
             DichiarazioniGenerali.g_Comando = DichiarazioniGenerali.g_Comando & "" & EnasarcoPagato.Checked.GetHashCode() & ", "
 
-            If IsDateBratevia(DataRiferimentoEnasarco.Text) Then
+            If IsDateCris(DataRiferimentoEnasarco.Text) Then
 
                 DichiarazioniGenerali.g_Comando = DichiarazioniGenerali.g_Comando & "'" & ConvertiInDataPerDBMySQL(DateValue(DataRiferimentoEnasarco.Text)) & "', "
 
@@ -1382,7 +1382,7 @@ LabelEliminaNumeroDocumento:
             DichiarazioniGenerali.g_Comando = DichiarazioniGenerali.g_Comando & "'" & ConvertiInStringa(Trim(RiferimentoTesto.Text)) & "', "
             DichiarazioniGenerali.g_Comando = DichiarazioniGenerali.g_Comando & "" & Str(ConvertiInNumero(RiferimentoNumero.Text)) & ", "
 
-            If IsDateBratevia(RiferimentoData.Text) Then
+            If IsDateCris(RiferimentoData.Text) Then
 
                 DichiarazioniGenerali.g_Comando = DichiarazioniGenerali.g_Comando & "'" & ConvertiInDataPerDBMySQL(DateValue(RiferimentoData.Text)) & "', "
 
@@ -1581,7 +1581,7 @@ LabelEliminaNumeroDocumento:
         '
         'VERIFICO ESISTENZA DATA LIQUIDAZIONE IVA
         '
-        If RegistroIva.Text <> "" And IsDateBratevia(DataLiquidazioneIva.Text) Then
+        If RegistroIva.Text <> "" And IsDateCris(DataLiquidazioneIva.Text) Then
 
             Select Case RegistroIva.Text
 

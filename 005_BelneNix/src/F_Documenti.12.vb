@@ -126,9 +126,9 @@ Partial Public Class F_Documenti
             ' " followed by the document date. An empty series leaves two spaces.
             MySituazione = TipoDocumento.Text & " N° " & NumeroDocumento.Text & " " & SerieDocumento.Text & " del " & DataDocumento.Text
 
-            ' Without a reference date that IsDateBratevia accepts, the reference description stays
+            ' Without a reference date that IsDateCris accepts, the reference description stays
             ' empty, so third-party rows get just "Rif. ".
-            If IsDateBratevia(Me.DataRiferimento.Text) = True Then
+            If IsDateCris(Me.DataRiferimento.Text) = True Then
                 DescrizioneRiferimento = Riferimento.Text & " N° " & NumeroRiferimento.Text & " del " & Me.DataRiferimento.Text
             Else
                 DescrizioneRiferimento = ""

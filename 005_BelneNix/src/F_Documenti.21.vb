@@ -250,7 +250,7 @@ Partial Public Class F_Documenti
 
             ' The lot expiry is written only when the cell holds a valid date. Otherwise it is
             ' NULL.
-            If IsDateBratevia(Righe.Rows(i).Cells(NumColScadenzaLotto).FormattedValue) Then
+            If IsDateCris(Righe.Rows(i).Cells(NumColScadenzaLotto).FormattedValue) Then
                 g_Comando = g_Comando & "'" & ConvertiInDataPerDBMySQL(DateValue(Righe.Rows(i).Cells(NumColScadenzaLotto).FormattedValue)) & "', "
             Else
                 g_Comando = g_Comando & "Null, "

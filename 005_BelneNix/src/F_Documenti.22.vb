@@ -171,7 +171,7 @@ Partial Public Class F_Documenti
                     g_Comando = g_Comando & "VALUES ("
                     g_Comando = g_Comando & "" & Val(Me.Indice.Text) & ", "
 
-                    If IsDateBratevia(DataCreazione) Then
+                    If IsDateCris(DataCreazione) Then
                         g_Comando = g_Comando & "'" & ConvertiInDataPerDBMySQL(DateValue(DataCreazione)) & "', "
                     Else
                         g_Comando = g_Comando & "'" & ConvertiInDataPerDBMySQL(DateValue(Now.Date)) & "', "
@@ -257,7 +257,7 @@ Partial Public Class F_Documenti
                     g_Comando = g_Comando & "'" & ConvertiInStringa(Mid(Me.Righe.Rows(r).Cells(NumColCodiceMagazzino).FormattedValue, 1, 2)) & "',"
                     g_Comando = g_Comando & "'" & ConvertiInStringa(Me.Righe.Rows(r).Cells(NumColNumeroLotto).FormattedValue) & "',"
 
-                    If IsDateBratevia(Me.Righe.Rows(r).Cells(NumColScadenzaLotto).FormattedValue) Then
+                    If IsDateCris(Me.Righe.Rows(r).Cells(NumColScadenzaLotto).FormattedValue) Then
                         g_Comando = g_Comando & "'" & ConvertiInDataPerDBMySQL(DateValue(ConvertiInStringa(Me.Righe.Rows(r).Cells(NumColScadenzaLotto).FormattedValue))) & "', "
                     Else
                         g_Comando = g_Comando & "Null, "

@@ -228,7 +228,7 @@ Partial Public Class F_Documenti
                                     ' If the user declines or enters no valid date, the expiry
                                     ' stays blank but the new lot number is kept.
                                     ScadenzaInsInBoxString = ConvertiInDataSenzaMsgbox(ScadenzaInsInBoxString)
-                                    If IsDateBratevia(ScadenzaInsInBoxString) = False Then
+                                    If IsDateCris(ScadenzaInsInBoxString) = False Then
                                         Righe.Rows(Righe.CurrentRow.Index).Cells(NumColScadenzaLotto).Value = ""
                                     Else
                                         Righe.Rows(Righe.CurrentRow.Index).Cells(NumColScadenzaLotto).Value = ScadenzaInsInBoxString

@@ -48,8 +48,8 @@ Partial Public Class F_Documenti
             CercaInGriglia()
         Else
             ' Outside the article view, the warehouse of the existing rows is updated unless
-            ' g_NonChiedereDiModificareIMgazziniDiOgniArticolo is set.
-            If Not g_NonChiedereDiModificareIMgazziniDiOgniArticolo Then
+            ' NonChiedereDiModificareIMgazziniDiOgniArticolo is set.
+            If Not NonChiedereDiModificareIMgazziniDiOgniArticolo Then
                 CambiaMagazziniInRighe()
             End If
         End If

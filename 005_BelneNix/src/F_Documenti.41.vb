@@ -149,7 +149,7 @@ Partial Public Class F_Documenti
         DataLiquidazioneIva.Text = ConvertiInData(DataLiquidazioneIva.Text)
 
         ' After normalising, an invalid or empty date falls back to today.
-        If Not IsDateBratevia(DataLiquidazioneIva.Text) Then
+        If Not IsDateCris(DataLiquidazioneIva.Text) Then
             DataLiquidazioneIva.Text = Now.Date
         End If
 

@@ -122,7 +122,7 @@ Partial Public Class F_Documenti
     Public Sub AggiornaEnasarcoAnagrafica()
 
         ' DateValue below would throw on an invalid date, so both dates must be valid first.
-        If Not IsDateBratevia(DataDocumento.Text) Or Not IsDateBratevia(DataRiferimentoEnasarco.Text) Then Exit Sub
+        If Not IsDateCris(DataDocumento.Text) Or Not IsDateCris(DataRiferimentoEnasarco.Text) Then Exit Sub
 
         LabelCalcoloEnasarco.Text = "Tot. Cliente al " & DateValue(DataRiferimentoEnasarco.Text) & " »"
 
@@ -190,7 +190,7 @@ Partial Public Class F_Documenti
     End Sub
     Public Sub AggiornaRitenutaAnagrafica()
 
-        If Not IsDateBratevia(DataDocumento.Text) Then Exit Sub
+        If Not IsDateCris(DataDocumento.Text) Then Exit Sub
 
         LabelCalcoloRitenuta.Text = "Ritenute al " & DateValue(DataDocumento.Text) & " »"
 
@@ -207,7 +207,7 @@ Partial Public Class F_Documenti
 
     End Sub
     Private Sub DataRiferimentoEnasarco_DoubleClick(sender As Object, e As EventArgs) Handles DataRiferimentoEnasarco.DoubleClick
-        If Not IsDateBratevia(DataRiferimentoEnasarco.Text) Then
+        If Not IsDateCris(DataRiferimentoEnasarco.Text) Then
             ' The calendar opens on the document date when the reference date is not valid.
             g_DataSelezionata = DataDocumento.Text
         Else
@@ -247,7 +247,7 @@ Partial Public Class F_Documenti
 
     Private Sub DataRiferimentoEnasarco_TextChanged(sender As Object, e As EventArgs) Handles DataRiferimentoEnasarco.TextChanged
         If AbilitaEnasarco.Enabled Then
-            If IsDateBratevia(DataRiferimentoEnasarco.Text) Then
+            If IsDateCris(DataRiferimentoEnasarco.Text) Then
                 ValorizzaVariabiliEnasarco(DateValue(DataRiferimentoEnasarco.Text).Year.ToString)
                 PercentualeEnasarco.Text = g_EnasarcoProposto
                 PercentualeCalcoloEnasarco.Text = g_PercentualeCalcoloEnasarcoProposto

@@ -516,7 +516,7 @@ Partial Public Class F_Documenti
             ComandoDB.Parameters.AddWithValue("@RiferimentoNumero" & I, CStr(GrigliaAltriDati.Rows(I).Cells(NumColPrezzoTotale).FormattedValue))
 
             ' A cell that is not a valid date is saved as NULL instead of failing the save.
-            If IsDateBratevia(GrigliaAltriDati.Rows(I).Cells(NumColRitenuta).FormattedValue) Then
+            If IsDateCris(GrigliaAltriDati.Rows(I).Cells(NumColRitenuta).FormattedValue) Then
                 g_Comando = g_Comando & "'" & ConvertiInDataPerDBMySQL(DateValue(GrigliaAltriDati.Rows(I).Cells(NumColRitenuta).FormattedValue)) & "',"
             Else
                 g_Comando = g_Comando & "Null" & ","

@@ -249,7 +249,7 @@ Partial Public Class F_Documenti
         DataDocumento.Text = ConvertiInData(DataDocumento.Text)
         ' An unreadable document date falls back to today. The reference date below is cleared
         ' instead, so it may be empty.
-        If IsDateBratevia(DataDocumento.Text) = False Then DataDocumento.Text = Now.Date
+        If IsDateCris(DataDocumento.Text) = False Then DataDocumento.Text = Now.Date
     End Sub
     Private Sub DataRiferimento_DoubleClick(sender As Object, e As System.EventArgs) Handles DataRiferimento.DoubleClick
         On Error Resume Next
@@ -266,7 +266,7 @@ Partial Public Class F_Documenti
     End Sub
     Private Sub DataRiferimento_LostFocus(sender As Object, e As System.EventArgs) Handles DataRiferimento.LostFocus
         DataRiferimento.Text = ConvertiInData(DataRiferimento.Text)
-        If IsDateBratevia(DataRiferimento.Text) = False Then DataRiferimento.Text = ""
+        If IsDateCris(DataRiferimento.Text) = False Then DataRiferimento.Text = ""
 
         If DaTerzi.Checked = True Then
             If GrigliaScadenze.RowCount > 0 Then CreaScadenze()

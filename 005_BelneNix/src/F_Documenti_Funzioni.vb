@@ -168,8 +168,8 @@ Partial Public Class F_Documenti
 
 
                 If IsDBNull(MyRd("ScadenzaLotto")) = False Then
-                    ' A stored expiry that IsDateBratevia rejects is shown as blank.
-                    If IsDateBratevia(MyRd("ScadenzaLotto")) = True Then
+                    ' A stored expiry that IsDateCris rejects is shown as blank.
+                    If IsDateCris(MyRd("ScadenzaLotto")) = True Then
                         Righe.Rows(Riga).Cells(NumColScadenzaLotto).Value = MyRd("ScadenzaLotto")
                     Else
                         Righe.Rows(Riga).Cells(NumColScadenzaLotto).Value = ""
@@ -238,7 +238,7 @@ Partial Public Class F_Documenti
                         MyCmd.Parameters.AddWithValue("@CodiceArticolo" & Riga, Trim(ConvertiInStringa(Righe.Rows(Riga).Cells(0).FormattedValue)))
                         sql = sql & "@NumeroLotto" & Riga & ", "
                         MyCmd.Parameters.AddWithValue("@NumeroLotto" & Riga, Trim(ConvertiInStringa(Righe.Rows(Riga).Cells(NumColNumeroLotto).FormattedValue)))
-                        If IsDateBratevia(Righe.Rows(Riga).Cells(NumColScadenzaLotto).FormattedValue) Then
+                        If IsDateCris(Righe.Rows(Riga).Cells(NumColScadenzaLotto).FormattedValue) Then
                             ' The expiry is written as a MySQL date literal when valid, otherwise
                             ' as NULL.
                             sql = sql & "'" & ConvertiInDataPerDBMySQL(DateValue(Righe.Rows(Riga).Cells(NumColScadenzaLotto).FormattedValue)) & "', "
@@ -250,7 +250,7 @@ Partial Public Class F_Documenti
                         ' Statements are joined with ";" and sent as a single batch after the
                         ' loop.
                         sqlLotti = sqlLotti & sql & ";"
-                        If IsDateBratevia(Righe.Rows(Riga).Cells(NumColScadenzaLotto).FormattedValue) Then
+                        If IsDateCris(Righe.Rows(Riga).Cells(NumColScadenzaLotto).FormattedValue) Then
                             Scadenza = DateValue(Righe.Rows(Riga).Cells(NumColScadenzaLotto).FormattedValue)
                         Else
                             Scadenza = ""

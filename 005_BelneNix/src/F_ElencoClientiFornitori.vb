@@ -281,13 +281,13 @@ Public Class F_ElencoClientiFornitori
         If Tipologia.Text = "Fornitori" Then
             g_Comando = g_Comando & " and TabellaParametriDocumenti.DocumentoDaTerzi = 1 and (TabellaParametriDocumenti.CreaCredito = 1 or TabellaParametriDocumenti.CreaDebito = 1) "
         End If
-        If IsDateBratevia(Dal.Text) = True And IsDateBratevia(Al.Text) = True Then
+        If IsDateCris(Dal.Text) = True And IsDateCris(Al.Text) = True Then
             g_Comando = g_Comando & " and TabellaDocumenti.DataDocumento >= '" & ConvertiInDataPerDBMySQL(DateValue(Dal.Text)) & "' " & " and TabellaDocumenti.DataDocumento <= '" & ConvertiInDataPerDBMySQL(DateValue(Al.Text)) & "' "
         End If
-        If IsDateBratevia(Dal.Text) = True And IsDateBratevia(Al.Text) = False Then
+        If IsDateCris(Dal.Text) = True And IsDateCris(Al.Text) = False Then
             g_Comando = g_Comando & " and TabellaDocumenti.DataDocumento >= '" & ConvertiInDataPerDBMySQL(DateValue(Dal.Text)) & "' "
         End If
-        If IsDateBratevia(Dal.Text) = False And IsDateBratevia(Al.Text) = True Then
+        If IsDateCris(Dal.Text) = False And IsDateCris(Al.Text) = True Then
             g_Comando = g_Comando & " and TabellaDocumenti.DataDocumento <= '" & ConvertiInDataPerDBMySQL(DateValue(Al.Text)) & "' "
         End If
         If ConvertiInNumero(ImportoMinimo.Text) > 0 Then
@@ -374,13 +374,13 @@ Public Class F_ElencoClientiFornitori
         End If
         ' Both ends of the range are inclusive. A date that is missing or invalid leaves that side
         ' open, and with neither date the period is unlimited.
-        If IsDateBratevia(Dal.Text) = True And IsDateBratevia(Al.Text) = True Then
+        If IsDateCris(Dal.Text) = True And IsDateCris(Al.Text) = True Then
             g_Comando = g_Comando & " and TabellaDocumenti.DataDocumento >= '" & ConvertiInDataPerDBMySQL(DateValue(Dal.Text)) & "' " & " and TabellaDocumenti.DataDocumento <= '" & ConvertiInDataPerDBMySQL(DateValue(Al.Text)) & "' "
         End If
-        If IsDateBratevia(Dal.Text) = True And IsDateBratevia(Al.Text) = False Then
+        If IsDateCris(Dal.Text) = True And IsDateCris(Al.Text) = False Then
             g_Comando = g_Comando & " and TabellaDocumenti.DataDocumento >= '" & ConvertiInDataPerDBMySQL(DateValue(Dal.Text)) & "' "
         End If
-        If IsDateBratevia(Dal.Text) = False And IsDateBratevia(Al.Text) = True Then
+        If IsDateCris(Dal.Text) = False And IsDateCris(Al.Text) = True Then
             g_Comando = g_Comando & " and TabellaDocumenti.DataDocumento <= '" & ConvertiInDataPerDBMySQL(DateValue(Al.Text)) & "' "
         End If
         If ConvertiInNumero(ImportoMinimo.Text) > 0 Then
@@ -478,13 +478,13 @@ Public Class F_ElencoClientiFornitori
             g_Comando = g_Comando & " and (TabellaParametriDocumenti.CreaCredito = 1 or TabellaParametriDocumenti.CreaDebito = 1) "
         End If
 
-        If IsDateBratevia(Dal.Text) = True And IsDateBratevia(Al.Text) = True Then
+        If IsDateCris(Dal.Text) = True And IsDateCris(Al.Text) = True Then
             g_Comando = g_Comando & " and TabellaDocumenti.DataDocumento >= '" & ConvertiInDataPerDBMySQL(DateValue(Dal.Text)) & "' " & " and TabellaDocumenti.DataDocumento <= '" & ConvertiInDataPerDBMySQL(DateValue(Al.Text)) & "' "
         End If
-        If IsDateBratevia(Dal.Text) = True And IsDateBratevia(Al.Text) = False Then
+        If IsDateCris(Dal.Text) = True And IsDateCris(Al.Text) = False Then
             g_Comando = g_Comando & " and TabellaDocumenti.DataDocumento >= '" & ConvertiInDataPerDBMySQL(DateValue(Dal.Text)) & "' "
         End If
-        If IsDateBratevia(Dal.Text) = False And IsDateBratevia(Al.Text) = True Then
+        If IsDateCris(Dal.Text) = False And IsDateCris(Al.Text) = True Then
             g_Comando = g_Comando & " and TabellaDocumenti.DataDocumento <= '" & ConvertiInDataPerDBMySQL(DateValue(Al.Text)) & "' "
         End If
 
@@ -566,13 +566,13 @@ Public Class F_ElencoClientiFornitori
         If Tipologia.Text = "Clienti e Fornitori" Then
             Comando = Comando & " and (TabellaParametriDocumenti.CreaCredito = 1 or TabellaParametriDocumenti.CreaDebito = 1) "
         End If
-        If IsDateBratevia(Dal.Text) = True And IsDateBratevia(Al.Text) = True Then
+        If IsDateCris(Dal.Text) = True And IsDateCris(Al.Text) = True Then
             Comando = Comando & " and TabellaDocumenti.DataDocumento >= '" & ConvertiInDataPerDBMySQL(DateValue(Dal.Text)) & "' " & " and TabellaDocumenti.DataDocumento <= '" & ConvertiInDataPerDBMySQL(DateValue(Al.Text)) & "' "
         End If
-        If IsDateBratevia(Dal.Text) = True And IsDateBratevia(Al.Text) = False Then
+        If IsDateCris(Dal.Text) = True And IsDateCris(Al.Text) = False Then
             Comando = Comando & " and TabellaDocumenti.DataDocumento >= '" & ConvertiInDataPerDBMySQL(DateValue(Dal.Text)) & "' "
         End If
-        If IsDateBratevia(Dal.Text) = False And IsDateBratevia(Al.Text) = True Then
+        If IsDateCris(Dal.Text) = False And IsDateCris(Al.Text) = True Then
             Comando = Comando & " and TabellaDocumenti.DataDocumento <= '" & ConvertiInDataPerDBMySQL(DateValue(Al.Text)) & "' "
         End If
 
@@ -1235,10 +1235,10 @@ L0:
             LabelDal.Visible = False
         End If
 
-        ' Normalizes the text and blanks anything IsDateBratevia rejects. The queries then see
+        ' Normalizes the text and blanks anything IsDateCris rejects. The queries then see
         ' either a valid date or an empty box, which drops that end of the range.
         Dal.Text = ConvertiInData(Dal.Text)
-        If Not IsDateBratevia(Dal.Text) Then
+        If Not IsDateCris(Dal.Text) Then
             Dal.Text = ""
         End If
     End Sub
@@ -1278,7 +1278,7 @@ L0:
         End If
 
         Al.Text = ConvertiInData(Al.Text)
-        If Not IsDateBratevia(Al.Text) Then
+        If Not IsDateCris(Al.Text) Then
             Al.Text = ""
         End If
     End Sub

@@ -51,7 +51,7 @@ Partial Public Class F_ElencoDocumenti
         ' document then repeats once per matching reference and row. Every filter that reads
         ' TabellaRiferimentiDocumenti or TabellaRighe must be listed in this condition. Otherwise
         ' its column is unknown in the simpler query below.
-        If FunzioniGenerali.IsDateBratevia(DalRiferimento.Text) = True Or FunzioniGenerali.IsDateBratevia(AlRiferimento.Text) = True Or Riferimento.Text <> "" Or NumeroRiferimento.Text <> "" Or CodiceArticolo.Text <> "" Or DescrizioneArticolo.Text <> "" Then
+        If FunzioniGenerali.IsDateCris(DalRiferimento.Text) = True Or FunzioniGenerali.IsDateCris(AlRiferimento.Text) = True Or Riferimento.Text <> "" Or NumeroRiferimento.Text <> "" Or CodiceArticolo.Text <> "" Or DescrizioneArticolo.Text <> "" Then
             ' Both command texts must keep the same select list and aliases, since the grid
             ' columns bind to them through DataPropertyName. The MIN wrappers let every column sit
             ' beside the GROUP BY on the document key alone.
@@ -101,19 +101,19 @@ Partial Public Class F_ElencoDocumenti
         ' The three date checks are mutually exclusive: both bounds, only the start, or only the
         ' end. Bounds are inclusive, and a field that does not hold a valid date leaves that side
         ' open.
-        If (FunzioniGenerali.IsDateBratevia(Dal.Text)) = True And FunzioniGenerali.IsDateBratevia(Al.Text) = True Then
+        If (FunzioniGenerali.IsDateCris(Dal.Text)) = True And FunzioniGenerali.IsDateCris(Al.Text) = True Then
 
             Comando = Comando & " and TabellaDocumenti.DataDocumento >= '" & FunzioniGenerali.ConvertiInDataPerDBMySQL(DateValue(Dal.Text)) & "'  and TabellaDocumenti.DataDocumento <= '" & FunzioniGenerali.ConvertiInDataPerDBMySQL(DateValue(Al.Text)) & "' "
 
         End If
 
-        If FunzioniGenerali.IsDateBratevia(Dal.Text) = True And FunzioniGenerali.IsDateBratevia(Al.Text) = False Then
+        If FunzioniGenerali.IsDateCris(Dal.Text) = True And FunzioniGenerali.IsDateCris(Al.Text) = False Then
 
             Comando = Comando & " and TabellaDocumenti.DataDocumento >= '" & FunzioniGenerali.ConvertiInDataPerDBMySQL(DateValue(Dal.Text)) & "' "
 
         End If
 
-        If FunzioniGenerali.IsDateBratevia(Dal.Text) = False And FunzioniGenerali.IsDateBratevia(Al.Text) = True Then
+        If FunzioniGenerali.IsDateCris(Dal.Text) = False And FunzioniGenerali.IsDateCris(Al.Text) = True Then
 
             Comando = Comando & " and TabellaDocumenti.DataDocumento <= '" & FunzioniGenerali.ConvertiInDataPerDBMySQL(DateValue(Al.Text)) & "' "
 
@@ -139,19 +139,19 @@ Partial Public Class F_ElencoDocumenti
         ' These are the same three cases as the document dates, applied to the reference date. The
         ' column exists only because the opening condition joins the reference table when either
         ' bound is a valid date.
-        If (FunzioniGenerali.IsDateBratevia(DalRiferimento.Text)) = True And FunzioniGenerali.IsDateBratevia(AlRiferimento.Text) = True Then
+        If (FunzioniGenerali.IsDateCris(DalRiferimento.Text)) = True And FunzioniGenerali.IsDateCris(AlRiferimento.Text) = True Then
 
             Comando = Comando & " and TabellaRiferimentiDocumenti.DataDocumentoRiferimento >= '" & FunzioniGenerali.ConvertiInDataPerDBMySQL(DateValue(DalRiferimento.Text)) & "'  and TabellaRiferimentiDocumenti.DataDocumentoRiferimento <= '" & FunzioniGenerali.ConvertiInDataPerDBMySQL(DateValue(AlRiferimento.Text)) & "' "
 
         End If
 
-        If FunzioniGenerali.IsDateBratevia(DalRiferimento.Text) = True And FunzioniGenerali.IsDateBratevia(AlRiferimento.Text) = False Then
+        If FunzioniGenerali.IsDateCris(DalRiferimento.Text) = True And FunzioniGenerali.IsDateCris(AlRiferimento.Text) = False Then
 
             Comando = Comando & " and TabellaRiferimentiDocumenti.DataDocumentoRiferimento >= '" & FunzioniGenerali.ConvertiInDataPerDBMySQL(DateValue(DalRiferimento.Text)) & "' "
 
         End If
 
-        If FunzioniGenerali.IsDateBratevia(DalRiferimento.Text) = False And FunzioniGenerali.IsDateBratevia(AlRiferimento.Text) = True Then
+        If FunzioniGenerali.IsDateCris(DalRiferimento.Text) = False And FunzioniGenerali.IsDateCris(AlRiferimento.Text) = True Then
 
             Comando = Comando & " and TabellaRiferimentiDocumenti.DataDocumentoRiferimento <= '" & FunzioniGenerali.ConvertiInDataPerDBMySQL(DateValue(AlRiferimento.Text)) & "' "
 

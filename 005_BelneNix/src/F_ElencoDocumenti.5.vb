@@ -420,8 +420,8 @@ Partial Public Class F_ElencoDocumenti
     Private Sub Dal_KeyUp(sender As Object, e As KeyEventArgs)
 
         ' While the date is only partly typed the grid is not reloaded. It reloads only when
-        ' IsDateBratevia accepts the text, or when the field is emptied.
-        If IsDateBratevia(Dal.Text) Or Dal.Text = "" Then AggiornaGriglia()
+        ' IsDateCris accepts the text, or when the field is emptied.
+        If IsDateCris(Dal.Text) Or Dal.Text = "" Then AggiornaGriglia()
 
     End Sub
 
@@ -443,7 +443,7 @@ Partial Public Class F_ElencoDocumenti
 
     Private Sub Al_KeyUp(sender As Object, e As KeyEventArgs)
 
-        If IsDateBratevia(Al.Text) Or Al.Text = "" Then AggiornaGriglia()
+        If IsDateCris(Al.Text) Or Al.Text = "" Then AggiornaGriglia()
 
     End Sub
 
@@ -620,7 +620,7 @@ Partial Public Class F_ElencoDocumenti
 
     Private Sub DalRiferimento_KeyUp(sender As Object, e As KeyEventArgs)
 
-        If IsDateBratevia(DalRiferimento.Text) Or DalRiferimento.Text = "" Then AggiornaGriglia()
+        If IsDateCris(DalRiferimento.Text) Or DalRiferimento.Text = "" Then AggiornaGriglia()
 
     End Sub
 
@@ -642,7 +642,7 @@ Partial Public Class F_ElencoDocumenti
 
     Private Sub AlRiferimento_KeyUp(sender As Object, e As KeyEventArgs)
 
-        If IsDateBratevia(AlRiferimento.Text) Or AlRiferimento.Text = "" Then AggiornaGriglia()
+        If IsDateCris(AlRiferimento.Text) Or AlRiferimento.Text = "" Then AggiornaGriglia()
 
     End Sub
 

@@ -53,7 +53,7 @@ Partial Public Class F_ElencoInterventiRiparazioni
         ' Typed text is converted to a date, and anything still invalid is cleared rather than
         ' used as a filter. The grid is not refreshed here.
         DalIntervento.Text = ConvertiInData(DalIntervento.Text)
-        If IsDateBratevia(DalIntervento.Text) = False Then
+        If IsDateCris(DalIntervento.Text) = False Then
             DalIntervento.Text = ""
         End If
     End Sub
@@ -93,7 +93,7 @@ Partial Public Class F_ElencoInterventiRiparazioni
         End If
         ' Same conversion and clearing as for the start date.
         AlIntervento.Text = ConvertiInData(AlIntervento.Text)
-        If IsDateBratevia(AlIntervento.Text) = False Then
+        If IsDateCris(AlIntervento.Text) = False Then
             AlIntervento.Text = ""
         End If
     End Sub

@@ -219,17 +219,17 @@ Public Class F_Enasarco
 
         ' The three date conditions are mutually exclusive: both dates, only Dal, or only Al. When
         ' neither date is valid, no date filter is applied.
-        If IsDateBratevia(Dal.Text) And IsDateBratevia(Al.Text) = True Then
+        If IsDateCris(Dal.Text) And IsDateCris(Al.Text) = True Then
             Sql = Sql & " and TabellaDocumenti.DataRiferimentoEnasarco >= '" & _
                         ConvertiInDataPerDBMySQL(DateValue(Dal.Text)) & "' " & _
                         "and TabellaDocumenti.DataRiferimentoEnasarco <= '" & _
                         ConvertiInDataPerDBMySQL(DateValue(Al.Text)) & "'"
         End If
-        If IsDateBratevia(Dal.Text) And IsDateBratevia(Al.Text) = False Then
+        If IsDateCris(Dal.Text) And IsDateCris(Al.Text) = False Then
             Sql = Sql & " and TabellaDocumenti.DataRiferimentoEnasarco >= '" & _
                         ConvertiInDataPerDBMySQL(DateValue(Dal.Text)) & "' "
         End If
-        If IsDateBratevia(Dal.Text) = False And IsDateBratevia(Al.Text) Then
+        If IsDateCris(Dal.Text) = False And IsDateCris(Al.Text) Then
             Sql = Sql & " and TabellaDocumenti.DataRiferimentoEnasarco <= '" & _
                         ConvertiInDataPerDBMySQL(DateValue(Al.Text)) & "' "
         End If
@@ -682,7 +682,7 @@ Public Class F_Enasarco
     Private Sub Dal_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Dal.LostFocus
         ' Invalid text is cleared rather than kept, so the query never gets an unparsable date.
         ' Valid text is rewritten by ConvertiInData. The grid reloads on every focus loss.
-        If IsDateBratevia(Dal.Text) = False Then
+        If IsDateCris(Dal.Text) = False Then
             Dal.Text = ""
         Else
             Dal.Text = ConvertiInData(Dal.Text)
@@ -710,7 +710,7 @@ Public Class F_Enasarco
     End Sub
 
     Private Sub Al_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Al.LostFocus
-        If IsDateBratevia(Al.Text) = False Then
+        If IsDateCris(Al.Text) = False Then
             Al.Text = ""
         Else
             Al.Text = ConvertiInData(Al.Text)

@@ -216,7 +216,7 @@ Partial Public Class F_EsportazioneInvioXML
         End If
 
         ' Blocked users cannot send, even with credentials set.
-        If UtenteEvnoLinDaBloccare(g_CodiceClientezalvoVo) = True Then
+        If UtenteXPlainDaBloccare(g_CodiceClientezalvoVo) = True Then
             MsgBox("Utente non abilitato al servizio di invio delle fatture elettroniche!" & vbLf & vbCr & _
                    "Contattare X-Plain a info@assistenza.example", vbCritical)
             Exit Sub

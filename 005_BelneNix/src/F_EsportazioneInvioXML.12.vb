@@ -700,7 +700,7 @@ Partial Public Class F_EsportazioneInvioXML
                 If ConvertiInNumero(Peso.Text) > 0 Then
                     xmlwriter.WriteElementString("PesoLordo", ConvertiInNumeroPerXML(Format(ConvertiInNumero(Peso.Text), "0.00")))
                 End If
-                If IsDateBratevia(Trim(DataInizioTrasporto.Text)) Then
+                If IsDateCris(Trim(DataInizioTrasporto.Text)) Then
                     xmlwriter.WriteElementString("DataInizioTrasporto", DateValue(Trim(DataInizioTrasporto.Text)).Year & "-" & Format(DateValue(Trim(DataInizioTrasporto.Text)).Month, "00") & "-" & Format(DateValue(Trim(DataInizioTrasporto.Text)).Day, "00"))
                 End If
             End If
@@ -864,7 +864,7 @@ Partial Public Class F_EsportazioneInvioXML
                         xmlwriter.WriteStartElement("AltriDatiGestionali")
                         xmlwriter.WriteElementString("TipoDato", "LOTTO")
                         xmlwriter.WriteElementString("RiferimentoTesto", Trim(PulisciStringaFeXml(Righe.Rows(I).Cells(18).FormattedValue)))
-                        If IsDateBratevia(Righe.Rows(I).Cells(19).FormattedValue) Then
+                        If IsDateCris(Righe.Rows(I).Cells(19).FormattedValue) Then
                             xmlwriter.WriteElementString("RiferimentoData", DateValue(Trim(Righe.Rows(I).Cells(19).FormattedValue)).Year & "-" & Format(DateValue(Trim(Righe.Rows(I).Cells(19).FormattedValue)).Month, "00") & "-" & Format(DateValue(Trim(Righe.Rows(I).Cells(19).FormattedValue)).Day, "00"))
                         End If
                         xmlwriter.WriteEndElement()
@@ -896,7 +896,7 @@ Partial Public Class F_EsportazioneInvioXML
                                 If Not ConvertiInNumero(GrigliaAltriDati.Rows(A).Cells(10).FormattedValue) = 0 Then
                                     xmlwriter.WriteElementString("RiferimentoNumero", ConvertiInNumeroPerXML(FormatNumber(ConvertiInNumero(GrigliaAltriDati.Rows(A).Cells(10).FormattedValue), 2)))
                                 End If
-                                If IsDateBratevia(GrigliaAltriDati.Rows(A).Cells(11).FormattedValue) Then
+                                If IsDateCris(GrigliaAltriDati.Rows(A).Cells(11).FormattedValue) Then
                                     xmlwriter.WriteElementString("RiferimentoData", DateValue(Trim(GrigliaAltriDati.Rows(A).Cells(11).FormattedValue)).Year & "-" & Format(DateValue(Trim(GrigliaAltriDati.Rows(A).Cells(11).FormattedValue)).Month, "00") & "-" & Format(DateValue(Trim(GrigliaAltriDati.Rows(A).Cells(11).FormattedValue)).Day, "00"))
                                 End If
                                 xmlwriter.WriteEndElement()
@@ -914,7 +914,7 @@ Partial Public Class F_EsportazioneInvioXML
                         If Not ConvertiInNumero(RiferimentoNumero.Text) = 0 Then
                             xmlwriter.WriteElementString("RiferimentoNumero", ConvertiInNumeroPerXML(FormatNumber(ConvertiInNumero(RiferimentoNumero.Text), 2)))
                         End If
-                        If IsDateBratevia(RiferimentoData.Text) Then
+                        If IsDateCris(RiferimentoData.Text) Then
                             xmlwriter.WriteElementString("RiferimentoData", DateValue(Trim(RiferimentoData.Text)).Year & "-" & Format(DateValue(Trim(RiferimentoData.Text)).Month, "00") & "-" & Format(DateValue(Trim(RiferimentoData.Text)).Day, "00"))
                         End If
                         xmlwriter.WriteEndElement()
@@ -1000,7 +1000,7 @@ Partial Public Class F_EsportazioneInvioXML
                                                 If Not ConvertiInNumero(GrigliaAltriDati.Rows(A).Cells(10).FormattedValue) = 0 Then
                                                     xmlwriter.WriteElementString("RiferimentoNumero", ConvertiInNumeroPerXML(FormatNumber(ConvertiInNumero(GrigliaAltriDati.Rows(A).Cells(10).FormattedValue), 2)))
                                                 End If
-                                                If IsDateBratevia(GrigliaAltriDati.Rows(A).Cells(11).FormattedValue) Then
+                                                If IsDateCris(GrigliaAltriDati.Rows(A).Cells(11).FormattedValue) Then
                                                     xmlwriter.WriteElementString("RiferimentoData", DateValue(Trim(GrigliaAltriDati.Rows(A).Cells(11).FormattedValue)).Year & "-" & Format(DateValue(Trim(GrigliaAltriDati.Rows(A).Cells(11).FormattedValue)).Month, "00") & "-" & Format(DateValue(Trim(GrigliaAltriDati.Rows(A).Cells(11).FormattedValue)).Day, "00"))
                                                 End If
                                                 xmlwriter.WriteEndElement()
@@ -1017,7 +1017,7 @@ Partial Public Class F_EsportazioneInvioXML
                                         If Not ConvertiInNumero(RiferimentoNumero.Text) = 0 Then
                                             xmlwriter.WriteElementString("RiferimentoNumero", ConvertiInNumeroPerXML(FormatNumber(ConvertiInNumero(RiferimentoNumero.Text), 2)))
                                         End If
-                                        If IsDateBratevia(RiferimentoData.Text) Then
+                                        If IsDateCris(RiferimentoData.Text) Then
                                             xmlwriter.WriteElementString("RiferimentoData", DateValue(Trim(RiferimentoData.Text)).Year & "-" & Format(DateValue(Trim(RiferimentoData.Text)).Month, "00") & "-" & Format(DateValue(Trim(RiferimentoData.Text)).Day, "00"))
                                         End If
                                         xmlwriter.WriteEndElement()
@@ -1094,7 +1094,7 @@ Partial Public Class F_EsportazioneInvioXML
                         If Not ConvertiInNumero(RiferimentoNumero.Text) = 0 Then
                             xmlwriter.WriteElementString("RiferimentoNumero", ConvertiInNumeroPerXML(FormatNumber(ConvertiInNumero(RiferimentoNumero.Text), 2)))
                         End If
-                        If IsDateBratevia(RiferimentoData.Text) Then
+                        If IsDateCris(RiferimentoData.Text) Then
                             xmlwriter.WriteElementString("RiferimentoData", DateValue(Trim(RiferimentoData.Text)).Year & "-" & Format(DateValue(Trim(RiferimentoData.Text)).Month, "00") & "-" & Format(DateValue(Trim(RiferimentoData.Text)).Day, "00"))
                         End If
                         xmlwriter.WriteEndElement()
@@ -1146,7 +1146,7 @@ Partial Public Class F_EsportazioneInvioXML
                                         ' fixed number of decimals.
                                         xmlwriter.WriteElementString("RiferimentoNumero", ConvertiInNumeroPerXML(CStr(Math.Abs(ConvertiInNumero(RiferimentoNumero.Text)))))
                                     End If
-                                    If IsDateBratevia(RiferimentoData.Text) Then
+                                    If IsDateCris(RiferimentoData.Text) Then
                                         xmlwriter.WriteElementString("RiferimentoData", DateValue(Trim(RiferimentoData.Text)).Year & "-" & Format(DateValue(Trim(RiferimentoData.Text)).Month, "00") & "-" & Format(DateValue(Trim(RiferimentoData.Text)).Day, "00"))
                                     End If
                                     xmlwriter.WriteEndElement()

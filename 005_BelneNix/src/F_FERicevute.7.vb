@@ -78,7 +78,7 @@ Partial Public Class F_FERicevute
                     ' FileIncoerente and Resume Next continues here, so this row skips the
                     ' rendering and metadata steps.
                     If FileIncoerente = False Then
-                        If DataRicezioneInNomeFile.Checked = True And IsDateBratevia(Griglia.Rows(i).Cells(0).FormattedValue) = True Then
+                        If DataRicezioneInNomeFile.Checked = True And IsDateCris(Griglia.Rows(i).Cells(0).FormattedValue) = True Then
                             ' Drops the last four characters of the file name in column 10, so
                             ' "ABC.xml.p7m" becomes "ABC.xml". With the date option, the cleaned
                             ' receipt date and "_" go in front.
@@ -140,7 +140,7 @@ Partial Public Class F_FERicevute
                     End If
 
                 Else
-                    If DataRicezioneInNomeFile.Checked = True And IsDateBratevia(Griglia.Rows(i).Cells(0).FormattedValue) = True Then
+                    If DataRicezioneInNomeFile.Checked = True And IsDateCris(Griglia.Rows(i).Cells(0).FormattedValue) = True Then
                         System.IO.File.WriteAllBytes(g_PercorsoCartellaZip & "\" & PulisciData(Griglia.Rows(i).Cells(0).FormattedValue) & "_" & Path.GetFileName(Trim(Griglia.Rows(i).Cells(10).FormattedValue)), FatturaPassivaPA1.GetFattura(g_CodiceClientezalvoVo, System.Text.Encoding.ASCII.GetBytes(g_PasswordCifratazalvoVo), "", Griglia.Rows(i).Cells(1).FormattedValue, True).FileFattura)
                     Else
                         System.IO.File.WriteAllBytes(g_PercorsoCartellaZip & "\" & Path.GetFileName(Trim(Griglia.Rows(i).Cells(10).FormattedValue)), FatturaPassivaPA1.GetFattura(g_CodiceClientezalvoVo, System.Text.Encoding.ASCII.GetBytes(g_PasswordCifratazalvoVo), "", Griglia.Rows(i).Cells(1).FormattedValue, True).FileFattura)
@@ -177,7 +177,7 @@ Partial Public Class F_FERicevute
                     Dim Cont As Integer
                     System.IO.File.WriteAllBytes(g_CartellaCondivisaFileTemporanei & "\" & NomeFileTemporaneoXML, FatturaPassivaPA1.GetFatturaDisinbustata(g_CodiceClientezalvoVo, System.Text.Encoding.ASCII.GetBytes(g_PasswordCifratazalvoVo), "", Griglia2.Rows(i).Cells(1).FormattedValue, True).FileFattura)
                     If FileIncoerente = False Then
-                        If DataRicezioneInNomeFile.Checked = True And IsDateBratevia(Griglia2.Rows(i).Cells(0).FormattedValue) = True Then
+                        If DataRicezioneInNomeFile.Checked = True And IsDateCris(Griglia2.Rows(i).Cells(0).FormattedValue) = True Then
                             NomeFileDaEsportare = PulisciData(Griglia2.Rows(i).Cells(0).FormattedValue) & "_" & Path.GetFileName(Mid(Griglia2.Rows(i).Cells(10).FormattedValue, 1, Len(Griglia2.Rows(i).Cells(10).FormattedValue) - 4))
                         Else
                             NomeFileDaEsportare = Path.GetFileName(Mid(Griglia2.Rows(i).Cells(10).FormattedValue, 1, Len(Griglia2.Rows(i).Cells(10).FormattedValue) - 4))
@@ -221,7 +221,7 @@ Partial Public Class F_FERicevute
                         End If
                     End If
                 Else
-                    If DataRicezioneInNomeFile.Checked = True And IsDateBratevia(Griglia2.Rows(i).Cells(0).FormattedValue) = True Then
+                    If DataRicezioneInNomeFile.Checked = True And IsDateCris(Griglia2.Rows(i).Cells(0).FormattedValue) = True Then
                         System.IO.File.WriteAllBytes(g_PercorsoCartellaZip & "\" & PulisciData(Griglia2.Rows(i).Cells(0).FormattedValue) & "_" & Path.GetFileName(Trim(Griglia2.Rows(i).Cells(10).FormattedValue)), FatturaPassivaPA1.GetFattura(g_CodiceClientezalvoVo, System.Text.Encoding.ASCII.GetBytes(g_PasswordCifratazalvoVo), "", Griglia2.Rows(i).Cells(1).FormattedValue, True).FileFattura)
                     Else
                         System.IO.File.WriteAllBytes(g_PercorsoCartellaZip & "\" & Path.GetFileName(Trim(Griglia2.Rows(i).Cells(10).FormattedValue)), FatturaPassivaPA1.GetFattura(g_CodiceClientezalvoVo, System.Text.Encoding.ASCII.GetBytes(g_PasswordCifratazalvoVo), "", Griglia2.Rows(i).Cells(1).FormattedValue, True).FileFattura)

@@ -24,11 +24,11 @@ Partial Public Class F_GestioneEvasi
         Else
             LabelDal.Visible = False
         End If
-        ' ConvertiInData runs even on empty text, and whatever it returns must pass IsDateBratevia
+        ' ConvertiInData runs even on empty text, and whatever it returns must pass IsDateCris
         ' or the box is emptied. Both writes to Text raise TextChanged, which decides the hint
         ' again, so the visibility set just above is not final when the date is rejected.
         Dal.Text = ConvertiInData(Dal.Text)
-        IsOK = IsDateBratevia(Dal.Text)
+        IsOK = IsDateCris(Dal.Text)
         If Not IsOK Then
             Dal.Text = ""
         End If
@@ -88,10 +88,10 @@ Partial Public Class F_GestioneEvasi
             LabelAl.Visible = False
         End If
 
-        ' As for Dal, a value that fails IsDateBratevia after conversion is wiped, and the
+        ' As for Dal, a value that fails IsDateCris after conversion is wiped, and the
         ' TextChanged this raises decides the hint again.
         Al.Text = ConvertiInData(Al.Text)
-        IsOK = IsDateBratevia(Al.Text)
+        IsOK = IsDateCris(Al.Text)
         If Not IsOK Then
             Al.Text = ""
         End If

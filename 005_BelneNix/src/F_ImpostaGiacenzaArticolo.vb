@@ -115,7 +115,7 @@ Public Class F_ImpostaGiacenzaArticolo
     Private Sub DataRiferimento_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DataRiferimento.KeyUp
 
         ' The query only runs once the typed text forms a valid date, not on partial keystrokes.
-        If IsDateBratevia(DataRiferimento.Text) Or DataRiferimento.Text = "" Then
+        If IsDateCris(DataRiferimento.Text) Or DataRiferimento.Text = "" Then
 
             AggiornaGiacenzaAData()
 
@@ -128,7 +128,7 @@ Public Class F_ImpostaGiacenzaArticolo
         ' Typed text is normalised to a date, and anything still invalid is cleared.
         DataRiferimento.Text = ConvertiInData(DataRiferimento.Text)
 
-        If Not IsDateBratevia(DataRiferimento.Text) Then DataRiferimento.Text = ""
+        If Not IsDateCris(DataRiferimento.Text) Then DataRiferimento.Text = ""
 
     End Sub
 
@@ -237,7 +237,7 @@ Public Class F_ImpostaGiacenzaArticolo
 
         Else
 
-            If Not IsDateBratevia(DataRiferimento.Text) Then
+            If Not IsDateCris(DataRiferimento.Text) Then
 
                 MsgBox("La data inserita non è corretta!", MsgBoxStyle.Critical)
                 DataRiferimento.Focus()

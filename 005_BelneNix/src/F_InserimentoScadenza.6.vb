@@ -9,7 +9,7 @@ Partial Public Class F_InserimentoScadenza
         If Tramite = "Indice" Then
             ' Val turns empty or non-numeric text into 0, so "abc" searches for Indice = 0, and
             ' "12abc" searches for 12. Only the first matching row is used.
-            Dim FoundRows() = g_DataSetGenericoDiAppoggio.Tables("TabellaCommesse").Select("Indice = " & Val(IndiceCommessa.Text) & "")
+            Dim FoundRows() = DataSetGenericoDiAppoggio.Tables("TabellaCommesse").Select("Indice = " & Val(IndiceCommessa.Text) & "")
             If FoundRows.Count > 0 Then
                 For Each Row As DataRow In FoundRows
                     ' Writing the code, description and notes fires their TextChanged handlers, so
@@ -33,7 +33,7 @@ Partial Public Class F_InserimentoScadenza
         ElseIf Tramite = "Codice" Then
             ' The code is matched as a quoted string. As with the index lookup, only the first
             ' matching row fills the fields.
-            Dim FoundRows2() = g_DataSetGenericoDiAppoggio.Tables("TabellaCommesse").Select("Codice = '" & ConvertiInStringa(CodiceCommessa.Text) & "'")
+            Dim FoundRows2() = DataSetGenericoDiAppoggio.Tables("TabellaCommesse").Select("Codice = '" & ConvertiInStringa(CodiceCommessa.Text) & "'")
             If FoundRows2.Count > 0 Then
                 For Each Row As DataRow In FoundRows2
                     IndiceCommessa.Text = Row("Indice")
@@ -131,7 +131,7 @@ Partial Public Class F_InserimentoScadenza
         ' The date is normalised first and then checked. Clearing an invalid date fires
         ' Data_TextChanged, which shows the hint again because the box no longer has focus.
         Data.Text = ConvertiInData(Data.Text)
-        If IsDateBratevia(Data.Text) = False Then
+        If IsDateCris(Data.Text) = False Then
             Data.Text = ""
         End If
     End Sub
@@ -320,10 +320,10 @@ Partial Public Class F_InserimentoScadenza
         ' The code stays empty when no description matches.
         CodicePagamentoScadenza.Text = ""
 
-        For Indice = 0 To g_DataSetGenericoDiAppoggio.Tables("TabellaPagamenti").Rows.Count - 1
+        For Indice = 0 To DataSetGenericoDiAppoggio.Tables("TabellaPagamenti").Rows.Count - 1
             ' The comparison ignores case, and the first matching row wins.
-            If UCase(g_DataSetGenericoDiAppoggio.Tables("TabellaPagamenti").Rows(Indice).Item("Descrizione").ToString) = UCase(ConvertiInStringa(MetodoDiPagamento.Text)) Then
-                CodicePagamentoScadenza.Text = g_DataSetGenericoDiAppoggio.Tables("TabellaPagamenti").Rows(Indice).Item("Codice").ToString
+            If UCase(DataSetGenericoDiAppoggio.Tables("TabellaPagamenti").Rows(Indice).Item("Descrizione").ToString) = UCase(ConvertiInStringa(MetodoDiPagamento.Text)) Then
+                CodicePagamentoScadenza.Text = DataSetGenericoDiAppoggio.Tables("TabellaPagamenti").Rows(Indice).Item("Codice").ToString
                 Exit For
             End If
         Next
@@ -421,9 +421,9 @@ Partial Public Class F_InserimentoScadenza
 
         CodiceMetodoSaldo.Text = ""
 
-        For Indice = 0 To g_DataSetGenericoDiAppoggio.Tables("TabellaPagamenti").Rows.Count - 1
-            If UCase(g_DataSetGenericoDiAppoggio.Tables("TabellaPagamenti").Rows(Indice).Item("Descrizione").ToString) = UCase(ConvertiInStringa(MetodoSaldo.Text)) Then
-                CodiceMetodoSaldo.Text = g_DataSetGenericoDiAppoggio.Tables("TabellaPagamenti").Rows(Indice).Item("Codice").ToString
+        For Indice = 0 To DataSetGenericoDiAppoggio.Tables("TabellaPagamenti").Rows.Count - 1
+            If UCase(DataSetGenericoDiAppoggio.Tables("TabellaPagamenti").Rows(Indice).Item("Descrizione").ToString) = UCase(ConvertiInStringa(MetodoSaldo.Text)) Then
+                CodiceMetodoSaldo.Text = DataSetGenericoDiAppoggio.Tables("TabellaPagamenti").Rows(Indice).Item("Codice").ToString
                 Exit For
             End If
         Next

@@ -250,8 +250,8 @@ Partial Public Class F_Inventario
         Griglia.Columns("Sconto").Width = 50
         Griglia.Columns("Iva").Width = 40
         Griglia.Columns("Qta").Width = 140
-        ' The header shows the reference date only when IsDateBratevia accepts it.
-        If IsDateBratevia(DataRiferimentoInventario.Text) = True Then
+        ' The header shows the reference date only when IsDateCris accepts it.
+        If IsDateCris(DataRiferimentoInventario.Text) = True Then
             Griglia.Columns("Qta").HeaderText = "Q.tà al " & DataRiferimentoInventario.Text
         Else
             Griglia.Columns("Qta").HeaderText = "Q.tà al ..."

@@ -123,7 +123,7 @@ Partial Public Class F_Inventario
 
         UltimoInventarioFatto = True
 
-        If IsDateBratevia(DataRiferimentoInventario.Text) = False Then
+        If IsDateCris(DataRiferimentoInventario.Text) = False Then
             Exit Function
         End If
 
@@ -275,11 +275,11 @@ Partial Public Class F_Inventario
         ' An invalid date is blanked rather than kept, so later DateValue calls meet either a
         ' valid date or an empty field.
         DataRiferimentoInventario.Text = ConvertiInData(DataRiferimentoInventario.Text)
-        If IsDateBratevia(DataRiferimentoInventario.Text) = False Then
+        If IsDateCris(DataRiferimentoInventario.Text) = False Then
             DataRiferimentoInventario.Text = ""
         End If
 
-        If IsDateBratevia(DataRiferimentoInventario.Text) Then
+        If IsDateCris(DataRiferimentoInventario.Text) Then
             ' Column 10 shows quantities as of the reference date and is labelled with it.
             Griglia.Columns(10).HeaderText = "Q.tà al " & DataRiferimentoInventario.Text
         Else

@@ -186,7 +186,7 @@ Partial Public Class F_LorvoTiaLPL80107
                 ' Enter on an empty box fills in today's date, so pressing Enter alone accepts
                 ' today.
                 If Data.Text = "" Then
-                    If FunzioniGenerali.IsDateBratevia(Data.Text) = False Then Data.Text = Now.Date
+                    If FunzioniGenerali.IsDateCris(Data.Text) = False Then Data.Text = Now.Date
                 End If
                 MQTotali.Focus()
         End Select
@@ -222,7 +222,7 @@ Partial Public Class F_LorvoTiaLPL80107
         ' The text is normalised first, then blanked if it is still not a valid date. The save
         ' then rejects the blank date.
         Data.Text = FunzioniGenerali.ConvertiInData(Data.Text)
-        If FunzioniGenerali.IsDateBratevia(Data.Text) = False Then Data.Text = ""
+        If FunzioniGenerali.IsDateCris(Data.Text) = False Then Data.Text = ""
     End Sub
 
     Private Sub MQTotaliCommesseFuture_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MQTotaliCommesseFuture.KeyPress
@@ -241,7 +241,7 @@ Partial Public Class F_LorvoTiaLPL80107
             Case 13
                 e.Handled = True
                 If DataCommesseFuture.Text = "" Then
-                    If FunzioniGenerali.IsDateBratevia(DataCommesseFuture.Text) = False Then DataCommesseFuture.Text = Now.Date
+                    If FunzioniGenerali.IsDateCris(DataCommesseFuture.Text) = False Then DataCommesseFuture.Text = Now.Date
                 End If
                 MQTotaliCommesseFuture.Focus()
         End Select
@@ -272,7 +272,7 @@ Partial Public Class F_LorvoTiaLPL80107
 
     Private Sub DataCommesseFuture_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataCommesseFuture.LostFocus
         DataCommesseFuture.Text = FunzioniGenerali.ConvertiInData(DataCommesseFuture.Text)
-        If FunzioniGenerali.IsDateBratevia(DataCommesseFuture.Text) = False Then DataCommesseFuture.Text = ""
+        If FunzioniGenerali.IsDateCris(DataCommesseFuture.Text) = False Then DataCommesseFuture.Text = ""
     End Sub
 
 #End Region
@@ -285,7 +285,7 @@ Partial Public Class F_LorvoTiaLPL80107
         Dim NuovoRecord As Boolean
         Dim Lettore As MySqlDataReader
 
-        If FunzioniGenerali.IsDateBratevia(Data.Text) = False Then
+        If FunzioniGenerali.IsDateCris(Data.Text) = False Then
             MsgBox("Attenzione, la data non è corretta!", MsgBoxStyle.Critical)
             Data.Focus()
             Exit Sub

@@ -391,7 +391,7 @@ Partial Public Class F_MovimentiMagazzino
     Private Sub Dal_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Dal.KeyUp
         ' The refresh is enabled only for a complete date or an empty field, so partly typed dates
         ' do not enable it.
-        If IsDateBratevia(Dal.Text) Or Dal.Text = "" Then Aggiorna.Enabled = True
+        If IsDateCris(Dal.Text) Or Dal.Text = "" Then Aggiorna.Enabled = True
     End Sub
 
     Private Sub Al_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Al.DoubleClick
@@ -414,7 +414,7 @@ Partial Public Class F_MovimentiMagazzino
 
     Private Sub Al_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Al.KeyUp
         ' The refresh is enabled only for a complete date or an empty field.
-        If IsDateBratevia(Al.Text) Or Al.Text = "" Then Aggiorna.Enabled = True
+        If IsDateCris(Al.Text) Or Al.Text = "" Then Aggiorna.Enabled = True
     End Sub
 
     Private Sub Magazzino_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Magazzino.SelectedIndexChanged

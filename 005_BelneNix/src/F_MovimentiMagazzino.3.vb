@@ -448,7 +448,7 @@ Partial Public Class F_MovimentiMagazzino
         ' Three cases cover the date range. Both dates valid gives a closed range, and one valid
         ' date gives an open bound on that side. Both bounds include the end day. With no valid
         ' date there is no date filter.
-        If IsDateBratevia(Dal.Text) = True And IsDateBratevia(Al.Text) = True Then
+        If IsDateCris(Dal.Text) = True And IsDateCris(Al.Text) = True Then
 
             ' These dates are written into the SQL text as strings, not passed as parameters, so
             ' they do not appear in Parametri.
@@ -457,13 +457,13 @@ Partial Public Class F_MovimentiMagazzino
 
         End If
 
-        If IsDateBratevia(Dal.Text) = True And IsDateBratevia(Al.Text) = False Then
+        If IsDateCris(Dal.Text) = True And IsDateCris(Al.Text) = False Then
 
             Condizione = Condizione & " and TabellaMovimentiArticoli.DataRiferimentoMovimentoArticoli >= '" & ConvertiInDataPerDBMySQL(DateValue(Dal.Text)) & "' "
 
         End If
 
-        If IsDateBratevia(Dal.Text) = False And IsDateBratevia(Al.Text) = True Then
+        If IsDateCris(Dal.Text) = False And IsDateCris(Al.Text) = True Then
 
             Condizione = Condizione & " and TabellaMovimentiArticoli.DataRiferimentoMovimentoArticoli <= '" & ConvertiInDataPerDBMySQL(DateValue(Al.Text)) & "' "
 

@@ -44,7 +44,7 @@ Partial Public Class F_MovimentiMagazzino
         ' Each date bound is used only if its text is a valid date. The three branches exclude one
         ' another, so @Dal and @Al are each added at most once. With neither date valid, there is
         ' no date filter.
-        If IsDateBratevia(Dal.Text) And IsDateBratevia(Al.Text) Then
+        If IsDateCris(Dal.Text) And IsDateCris(Al.Text) Then
 
             CommandSql = CommandSql & " and TabellaMovimentiArticoli.DataRiferimentoMovimentoArticoli >= @Dal " &
                                                    " and TabellaMovimentiArticoli.DataRiferimentoMovimentoArticoli <= @Al "
@@ -52,13 +52,13 @@ Partial Public Class F_MovimentiMagazzino
             CommMaxMin.Parameters.AddWithValue("@Al", ConvertiInDataPerDBMySQL(DateValue(Al.Text)))
         End If
 
-        If IsDateBratevia(Dal.Text) And Not IsDateBratevia(Al.Text) Then
+        If IsDateCris(Dal.Text) And Not IsDateCris(Al.Text) Then
 
             CommandSql = CommandSql & " and TabellaMovimentiArticoli.DataRiferimentoMovimentoArticoli >= @Dal "
             CommMaxMin.Parameters.AddWithValue("@Dal", ConvertiInDataPerDBMySQL(DateValue(Dal.Text)))
         End If
 
-        If Not IsDateBratevia(Dal.Text) And IsDateBratevia(Al.Text) Then
+        If Not IsDateCris(Dal.Text) And IsDateCris(Al.Text) Then
 
             CommandSql = CommandSql & " and TabellaMovimentiArticoli.DataRiferimentoMovimentoArticoli <= @Al "
             CommMaxMin.Parameters.AddWithValue("@Al", ConvertiInDataPerDBMySQL(DateValue(Al.Text)))

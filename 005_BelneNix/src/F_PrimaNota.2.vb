@@ -37,13 +37,13 @@ Partial Public Class F_PrimaNota
         QuerySel = ""
         ' These three date tests are mutually exclusive. Both dates give an inclusive range, and
         ' only one gives an open-ended bound.
-        If IsDateBratevia(Dal.Text) And IsDateBratevia(Al.Text) Then
+        If IsDateCris(Dal.Text) And IsDateCris(Al.Text) Then
             QuerySel = QuerySel & " and TabellaPrimaNota.data >= '" & ConvertiInDataPerDBMySQL(DateValue(Dal.Text)) & "'  and TabellaPrimaNota.data <= '" & ConvertiInDataPerDBMySQL(DateValue(Al.Text)) & "' "
         End If
-        If IsDateBratevia(Dal.Text) And IsDateBratevia(Al.Text) = False Then
+        If IsDateCris(Dal.Text) And IsDateCris(Al.Text) = False Then
             QuerySel = QuerySel & " and TabellaPrimaNota.data >= '" & ConvertiInDataPerDBMySQL(DateValue(Dal.Text)) & "' "
         End If
-        If IsDateBratevia(Dal.Text) = False And IsDateBratevia(Al.Text) Then
+        If IsDateCris(Dal.Text) = False And IsDateCris(Al.Text) Then
             QuerySel = QuerySel & " and TabellaPrimaNota.data <= '" & ConvertiInDataPerDBMySQL(DateValue(Al.Text)) & "' "
         End If
         If ContoRic.Text <> "" Then

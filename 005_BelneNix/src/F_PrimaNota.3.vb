@@ -474,7 +474,7 @@ Partial Public Class F_PrimaNota
         ' *****************************************************************************
         ' COMPLETO CON LE VOCI RIGUARDANTI IL "VISUALIZZATO" SOLO SE PRESENTE DATA INIZIO
         ' *****************************************************************************
-        If IsDateBratevia(Dal.Text) Then
+        If IsDateCris(Dal.Text) Then
 
             GrigliaTotali.Rows.Add()
             GrigliaTotali.Rows.Add()

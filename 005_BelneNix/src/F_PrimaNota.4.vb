@@ -21,7 +21,7 @@ Partial Public Class F_PrimaNota
         g_Comando = "Select sum(Entrate) as SommaDiEntrate, sum(Uscite) as SommaDiUscite from TabellaPrimaNota where indice > 0 "
         If ContoRic.Text <> "" Then g_Comando = g_Comando & " and Conto = @Conto"
         ' The date limit is inclusive. If Al is not a valid date, no date limit is applied.
-        If IsDateBratevia(Al.Text) Then g_Comando = g_Comando & " and data <= '" & ConvertiInDataPerDBMySQL(DateValue(Al.Text)) & "' "
+        If IsDateCris(Al.Text) Then g_Comando = g_Comando & " and data <= '" & ConvertiInDataPerDBMySQL(DateValue(Al.Text)) & "' "
 
         ConnessioneComando.CommandText = g_Comando
         ConnessioneComando.Connection = ConnessioneDB
@@ -108,7 +108,7 @@ Partial Public Class F_PrimaNota
             DatiAperti.Read()
 
             If Not IsDBNull(DatiAperti.Item("SaldoIniziale")) Then
-                If IsDateBratevia(ADataTMP) Then
+                If IsDateCris(ADataTMP) Then
                     If Not IsDBNull(DatiAperti.Item("DataSaldo")) Then
                         ' A balance dated after the requested date is left out, so it returns 0.
                         If DateValue(DatiAperti.Item("DataSaldo")) <= DateValue(ADataTMP) Then
@@ -195,7 +195,7 @@ Partial Public Class F_PrimaNota
                 ' Only an empty date gets today's date. A wrong non-empty date is left for
                 ' Data_LostFocus to handle.
                 If Data.Text = "" Then
-                    If IsDateBratevia(Data.Text) = False Then Data.Text = Now.Date
+                    If IsDateCris(Data.Text) = False Then Data.Text = Now.Date
                 End If
                 Conto.Focus()
         End Select
@@ -277,7 +277,7 @@ Partial Public Class F_PrimaNota
         End If
 
         'Data invalida
-        If IsDateBratevia(Data.Text) = False Then
+        If IsDateCris(Data.Text) = False Then
             MsgBox("Attenzione valorizzare la data in modo corretto!", MsgBoxStyle.Critical)
             Data.Focus()
             Exit Sub
@@ -554,7 +554,7 @@ Partial Public Class F_PrimaNota
 
         ' An invalid date is emptied here, and Inserisci_Click then rejects it.
         Data.Text = ConvertiInData(Data.Text)
-        If IsDateBratevia(Data.Text) = False Then Data.Text = ""
+        If IsDateCris(Data.Text) = False Then Data.Text = ""
 
     End Sub
 #End Region

@@ -132,7 +132,7 @@ Partial Public Class F_PrimaNota
         ' button does.
         If keyAscii = 13 Then
             DataSaldoConto.Text = ConvertiInData(DataSaldoConto.Text)
-            If IsDateBratevia(DataSaldoConto.Text) = False Then DataSaldoConto.Text = ""
+            If IsDateCris(DataSaldoConto.Text) = False Then DataSaldoConto.Text = ""
             InserisciConto_Click("", AcceptButton)
         End If
     End Sub
@@ -164,7 +164,7 @@ Partial Public Class F_PrimaNota
                     g_Comando = g_Comando & "SaldoIniziale = Null, "
                 End If
                 ' An invalid or empty date is stored as NULL.
-                If IsDateBratevia(DataSaldoConto.Text) = True Then
+                If IsDateCris(DataSaldoConto.Text) = True Then
                     g_Comando = g_Comando & "DataSaldo = '" & ConvertiInDataPerDBMySQL(DateValue(DataSaldoConto.Text)) & "' "
                 Else
                     g_Comando = g_Comando & "DataSaldo = Null "
@@ -180,7 +180,7 @@ Partial Public Class F_PrimaNota
                 Else
                     g_Comando = g_Comando & "Null, "
                 End If
-                If IsDateBratevia(DataSaldoConto.Text) = True Then
+                If IsDateCris(DataSaldoConto.Text) = True Then
                     g_Comando = g_Comando & "'" & ConvertiInDataPerDBMySQL(DateValue(DataSaldoConto.Text)) & "' "
                 Else
                     g_Comando = g_Comando & "Null "
@@ -428,7 +428,7 @@ Partial Public Class F_PrimaNota
     ''' </summary>
     Private Sub DataSaldoConto_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataSaldoConto.LostFocus
         DataSaldoConto.Text = ConvertiInData(DataSaldoConto.Text)
-        If IsDateBratevia(DataSaldoConto.Text) = False Then DataSaldoConto.Text = ""
+        If IsDateCris(DataSaldoConto.Text) = False Then DataSaldoConto.Text = ""
     End Sub
 
     ''' <summary>

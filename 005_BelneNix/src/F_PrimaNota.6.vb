@@ -147,7 +147,7 @@ Partial Public Class F_PrimaNota
     Private Sub DataInizioPrimaNota_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataInizioPrimaNota.LostFocus
 
         DataInizioPrimaNota.Text = ConvertiInData(DataInizioPrimaNota.Text)
-        If Not IsDateBratevia(DataInizioPrimaNota.Text) Then
+        If Not IsDateCris(DataInizioPrimaNota.Text) Then
             ' Text that is not a valid date after normalising falls back to the last accepted
             ' start date.
             DataInizioPrimaNota.Text = g_DataInizioPrimaNota

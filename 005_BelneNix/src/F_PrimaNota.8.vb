@@ -99,7 +99,7 @@ Partial Public Class F_PrimaNota
         ' On leaving, the text is normalised. If it is still not a valid date it is cleared, and
         ' TextChanged then shows the hint again.
         Dal.Text = ConvertiInData(Dal.Text)
-        If IsDateBratevia(Dal.Text) = False Then
+        If IsDateCris(Dal.Text) = False Then
             Dal.Text = ""
         End If
     End Sub
@@ -114,7 +114,7 @@ Partial Public Class F_PrimaNota
             LabelDal.Visible = False
         End If
 
-        If IsDateBratevia(Dal.Text) Then
+        If IsDateCris(Dal.Text) Then
         End If
     End Sub
     Private Sub LabelAl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelAl.Click
@@ -145,7 +145,7 @@ Partial Public Class F_PrimaNota
             LabelAl.Visible = False
         End If
         Al.Text = ConvertiInData(Al.Text)
-        If IsDateBratevia(Al.Text) = False Then
+        If IsDateCris(Al.Text) = False Then
             Al.Text = ""
         End If
     End Sub
@@ -158,7 +158,7 @@ Partial Public Class F_PrimaNota
         End If
 
         ' The totals caption names the end date only while Al holds a valid date.
-        If IsDateBratevia(Al.Text) Then
+        If IsDateCris(Al.Text) Then
             LabelDataAl.Text = Al.Text
             LabelTotaliGenerali.Text = "Totali al:"
         Else

@@ -58,7 +58,7 @@ Partial Public Class F_PrimoAvvio
     End Sub
 
 
-    Private Sub NuovoDocumento_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NuovoDocumento_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NuovoDocumento.Click
         ' The MediumBlue fore colour works as the enabled state of this menu item. With any other
         ' colour the click does nothing.
         If NuovoDocumento.ForeColor = Color.MediumBlue Then ApriNuovoDocumentoPredefinito()

@@ -688,7 +688,7 @@ Errore:
         Cursor = Cursors.Default
     End Sub
 
-    Private Sub TimerConnessioneDBCloudAttiva_Tick(sender As Object, e As EventArgs)
+    Private Sub TimerConnessioneDBCloudAttiva_Tick(sender As Object, e As EventArgs) Handles TimerConnessioneDBCloudAttiva.Tick
         F_SvegliaConnessione.Show()
         ' The timer fires once, then stays off until it is started again.
         TimerConnessioneDBCloudAttiva.Stop()

@@ -471,10 +471,10 @@ Partial Public Class F_PrimoAvvio
     ''' Clearing the selection removes only the highlight. CurrentCell stays where it was, so the
     ''' Click handler can still read CurrentCellAddress.
     ''' </summary>
-    Private Sub GrigliaUltimiDocumenti_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub GrigliaUltimiDocumenti_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles GrigliaUltimiDocumenti.MouseUp
         GrigliaUltimiDocumenti.ClearSelection()
     End Sub
-    Private Sub GrigliaUltimiDocumenti_SelectionChanged(sender As Object, e As System.EventArgs)
+    Private Sub GrigliaUltimiDocumenti_SelectionChanged(sender As Object, e As System.EventArgs) Handles GrigliaUltimiDocumenti.SelectionChanged
         GrigliaUltimiDocumenti.ClearSelection()
     End Sub
 
@@ -482,7 +482,7 @@ Partial Public Class F_PrimoAvvio
     ''' Column 9 is the clickable cell that opens a document. Column 0 holds the document index. Val
     ''' returns 0 for empty or non-numeric text, so such rows open nothing.
     ''' </summary>
-    Private Sub GrigliaUltimiDocumenti_Click(sender As Object, e As System.EventArgs)
+    Private Sub GrigliaUltimiDocumenti_Click(sender As Object, e As System.EventArgs) Handles GrigliaUltimiDocumenti.Click
         On Error Resume Next
         If GrigliaUltimiDocumenti.CurrentCellAddress.X = 9 Then
             If Val(GrigliaUltimiDocumenti.Rows(GrigliaUltimiDocumenti.CurrentRow.Index).Cells(0).Value) <> 0 Then
@@ -505,11 +505,11 @@ Partial Public Class F_PrimoAvvio
         On Error GoTo 0
     End Sub
 
-    Private Sub GrigliaUltimiDocumenti_CellMouseLeave(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub GrigliaUltimiDocumenti_CellMouseLeave(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles GrigliaUltimiDocumenti.CellMouseLeave
         Cursor = Cursors.Default
     End Sub
 
-    Private Sub GrigliaUltimiDocumenti_CellMouseMove(sender As Object, e As DataGridViewCellMouseEventArgs)
+    Private Sub GrigliaUltimiDocumenti_CellMouseMove(sender As Object, e As DataGridViewCellMouseEventArgs) Handles GrigliaUltimiDocumenti.CellMouseMove
         ' And binds tighter than Or. This gives a hand cursor on column 9 in every row, but on
         ' column 2 only in row 50. Keep these indices in step with the Click handler.
         If e.ColumnIndex = 9 Or e.ColumnIndex = 2 And e.RowIndex = 50 Then
@@ -518,10 +518,10 @@ Partial Public Class F_PrimoAvvio
             Cursor = Cursors.Default
         End If
     End Sub
-    Private Sub GrigliaScadenze_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub GrigliaScadenze_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles GrigliaScadenze.MouseUp
         GrigliaScadenze.ClearSelection()
     End Sub
-    Private Sub GrigliaScadenze_SelectionChanged(sender As Object, e As System.EventArgs)
+    Private Sub GrigliaScadenze_SelectionChanged(sender As Object, e As System.EventArgs) Handles GrigliaScadenze.SelectionChanged
         GrigliaScadenze.ClearSelection()
     End Sub
 
@@ -529,7 +529,7 @@ Partial Public Class F_PrimoAvvio
     ''' Column 6 is the clickable cell. Column 0 holds the due-payment index, and a value of 0 or
     ''' non-numeric text opens nothing.
     ''' </summary>
-    Private Sub GrigliaScadenze_Click(sender As Object, e As System.EventArgs)
+    Private Sub GrigliaScadenze_Click(sender As Object, e As System.EventArgs) Handles GrigliaScadenze.Click
         On Error Resume Next
         If GrigliaScadenze.CurrentCellAddress.X = 6 Then
             If Val(GrigliaScadenze.Rows(GrigliaScadenze.CurrentRow.Index).Cells(0).Value) <> 0 Then
@@ -543,10 +543,10 @@ Partial Public Class F_PrimoAvvio
         On Error GoTo 0
     End Sub
 
-    Private Sub GrigliaScadenze_CellMouseLeave(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub GrigliaScadenze_CellMouseLeave(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles GrigliaScadenze.CellMouseLeave
         Cursor = Cursors.Default
     End Sub
-    Private Sub GrigliaScadenze_CellMouseMove(sender As Object, e As DataGridViewCellMouseEventArgs)
+    Private Sub GrigliaScadenze_CellMouseMove(sender As Object, e As DataGridViewCellMouseEventArgs) Handles GrigliaScadenze.CellMouseMove
         ' Column 6 must match the column checked in GrigliaScadenze_Click.
         If e.ColumnIndex = 6 Then
             Cursor = Cursors.Hand

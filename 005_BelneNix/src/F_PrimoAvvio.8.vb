@@ -1,15 +1,15 @@
 Partial Public Class F_PrimoAvvio
     Inherits System.Windows.Forms.Form
 
-    Private Sub GrigliaMemo_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub GrigliaMemo_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles GrigliaMemo.MouseUp
         ' Selection is cleared on every mouse release and selection change, so the memo grid never
         ' keeps a highlighted row.
         GrigliaMemo.ClearSelection()
     End Sub
-    Private Sub GrigliaMemo_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub GrigliaMemo_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles GrigliaMemo.SelectionChanged
         GrigliaMemo.ClearSelection()
     End Sub
-    Private Sub GrigliaMemo_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub GrigliaMemo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles GrigliaMemo.Click
         ' Errors are swallowed, so a click with no current row does nothing.
         On Error Resume Next
 
@@ -37,10 +37,10 @@ Partial Public Class F_PrimoAvvio
         End If
         On Error GoTo 0
     End Sub
-    Private Sub GrigliaMemo_CellMouseLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub GrigliaMemo_CellMouseLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles GrigliaMemo.CellMouseLeave
         Me.Cursor = Cursors.Default
     End Sub
-    Private Sub GrigliaMemo_CellMouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+    Private Sub GrigliaMemo_CellMouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles GrigliaMemo.CellMouseMove
         ' The hand cursor marks column 5 as the clickable one. Column 8 plays the same role in the
         ' stock grid.
         If e.ColumnIndex = 5 Then
@@ -50,7 +50,7 @@ Partial Public Class F_PrimoAvvio
         End If
 
     End Sub
-    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         On Error Resume Next
         Dim TMPLetturaDaNet As String
         ' The link target comes from LinkData. If Process.Start fails, the error is ignored.
@@ -59,7 +59,7 @@ Partial Public Class F_PrimoAvvio
 
         On Error GoTo 0
     End Sub
-    Private Sub GrigliaSottoScorta_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub GrigliaSottoScorta_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles GrigliaSottoScorta.Click
         If GrigliaSottoScorta.CurrentCellAddress.X = 8 Then
             ' Column 8 works as a tick box holding 1 or 0. Any value other than 1, including an
             ' empty cell, is treated as unticked and becomes 1 on click.
@@ -72,10 +72,10 @@ Partial Public Class F_PrimoAvvio
         ' The selection is cleared after every click, so the grid shows no highlighted row.
         GrigliaSottoScorta.ClearSelection()
     End Sub
-    Private Sub GrigliaSottoScorta_CellMouseLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub GrigliaSottoScorta_CellMouseLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles GrigliaSottoScorta.CellMouseLeave
         Me.Cursor = Cursors.Default
     End Sub
-    Private Sub GrigliaSottoScorta_CellMouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+    Private Sub GrigliaSottoScorta_CellMouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles GrigliaSottoScorta.CellMouseMove
         If e.ColumnIndex = 8 Then
             Me.Cursor = Cursors.Hand
         Else
@@ -96,7 +96,7 @@ Partial Public Class F_PrimoAvvio
             End If
         Next
     End Function
-    Private Sub CreaOrdine_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub CreaOrdine_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles CreaOrdine.LinkClicked
         Dim I As Integer
         Dim TMPRiga As Integer
 
@@ -158,13 +158,13 @@ Partial Public Class F_PrimoAvvio
         ' document.
         F_Documenti.CalcolaTotali()
     End Sub
-    Private Sub SelTutti_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub SelTutti_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles SelTutti.LinkClicked
         Dim I As Integer
         For I = 0 To GrigliaSottoScorta.RowCount - 1
             GrigliaSottoScorta.Rows(I).Cells(8).Value = 1
         Next
     End Sub
-    Private Sub DeselTutti_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub DeselTutti_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles DeselTutti.LinkClicked
         Dim I As Integer
         For I = 0 To GrigliaSottoScorta.RowCount - 1
             GrigliaSottoScorta.Rows(I).Cells(8).Value = 0
@@ -343,7 +343,7 @@ Partial Public Class F_PrimoAvvio
         F_RiallineamentoPrezziArticoli.ReimpostaATuttiGliArticoli.Focus()
         On Error GoTo 0
     End Sub
-    Private Sub BackgroundWorkerCaricaDati_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs)
+    Private Sub BackgroundWorkerCaricaDati_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorkerCaricaDati.DoWork
         F_CaricaDati.Show()
     End Sub
 
@@ -365,7 +365,7 @@ Partial Public Class F_PrimoAvvio
             End If
         Next
     End Function
-    Private Sub ImmagineAggiungiMagazzino_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ImmagineAggiungiMagazzino_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ImmagineAggiungiMagazzino.Click
         On Error Resume Next
         Me.Cursor = Cursors.WaitCursor
 
@@ -379,7 +379,7 @@ Partial Public Class F_PrimoAvvio
     Private Sub WebBrowser1_DocumentCompleted(ByVal sender As System.Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs)
         PaginaCaricata = True
     End Sub
-    Private Sub PanelInfo_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub PanelInfo_Click(ByVal sender As Object, ByVal e As EventArgs) Handles PanelInfo.Click
         ' Hiding and then showing the four grids makes each one repaint.
         GrigliaScadenze.Visible = False
         GrigliaSottoScorta.Visible = False
@@ -391,7 +391,7 @@ Partial Public Class F_PrimoAvvio
         GrigliaUltimiDocumenti.Visible = True
         GrigliaMemo.Visible = True
     End Sub
-    Private Sub CreaMemo_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub CreaMemo_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles CreaMemo.LinkClicked
         ' The memo form is closed first, as ShowDialog cannot be used on a form that is already
         ' shown.
         F_Memo.Close()
@@ -401,7 +401,7 @@ Partial Public Class F_PrimoAvvio
         End If
         g_MemoInseritaModificata = False
     End Sub
-    Private Sub TutteMemo_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub TutteMemo_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TutteMemo.MouseUp
         ' The memo list is reloaded with the newly chosen filter.
         InserisciMemo()
 
@@ -411,14 +411,14 @@ Partial Public Class F_PrimoAvvio
         ScriviVarInteger("F_PrimoAvvio_SoloMemoDaEseguire", ConvertiTrueFalse(SoloMemoDaEseguire.Checked))
         ScriviVarInteger("F_PrimoAvvio_SoloMemoEseguite", ConvertiTrueFalse(SoloMemoEseguite.Checked))
     End Sub
-    Private Sub SoloMemoDaEseguire_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub SoloMemoDaEseguire_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SoloMemoDaEseguire.MouseUp
         InserisciMemo()
 
         ScriviVarInteger("F_PrimoAvvio_TutteMemo", ConvertiTrueFalse(TutteMemo.Checked))
         ScriviVarInteger("F_PrimoAvvio_SoloMemoDaEseguire", ConvertiTrueFalse(SoloMemoDaEseguire.Checked))
         ScriviVarInteger("F_PrimoAvvio_SoloMemoEseguite", ConvertiTrueFalse(SoloMemoEseguite.Checked))
     End Sub
-    Private Sub SoloMemoEseguite_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub SoloMemoEseguite_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SoloMemoEseguite.MouseUp
         InserisciMemo()
 
         ScriviVarInteger("F_PrimoAvvio_TutteMemo", ConvertiTrueFalse(TutteMemo.Checked))
@@ -469,20 +469,20 @@ Partial Public Class F_PrimoAvvio
         F_ElencoAutomezziAziendali.Tipologia.Focus()
         On Error GoTo 0
     End Sub
-    Private Sub GrigliaScadenzeAutomezziAziendali_CellMouseLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub GrigliaScadenzeAutomezziAziendali_CellMouseLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles GrigliaScadenzeAutomezziAziendali.CellMouseLeave
         Me.Cursor = Cursors.Default
     End Sub
-    Private Sub GrigliaScadenzeAutomezziAziendali_CellMouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+    Private Sub GrigliaScadenzeAutomezziAziendali_CellMouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles GrigliaScadenzeAutomezziAziendali.CellMouseMove
         If e.ColumnIndex = 5 Then
             Me.Cursor = Cursors.Hand
         Else
             Me.Cursor = Cursors.Default
         End If
     End Sub
-    Private Sub GrigliaScadenzeAutomezziAziendali_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub GrigliaScadenzeAutomezziAziendali_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles GrigliaScadenzeAutomezziAziendali.CellContentClick
         GrigliaScadenzeAutomezziAziendali.ClearSelection()
     End Sub
-    Private Sub GrigliaScadenzeAutomezziAziendali_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub GrigliaScadenzeAutomezziAziendali_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles GrigliaScadenzeAutomezziAziendali.Click
         On Error Resume Next
 
         Dim Posizione As System.Drawing.Point
@@ -502,7 +502,7 @@ Partial Public Class F_PrimoAvvio
         End If
         On Error GoTo 0
     End Sub
-    Private Sub GrigliaScadenzeAutomezziAziendali_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub GrigliaScadenzeAutomezziAziendali_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles GrigliaScadenzeAutomezziAziendali.MouseUp
         GrigliaScadenzeAutomezziAziendali.ClearSelection()
     End Sub
 End Class

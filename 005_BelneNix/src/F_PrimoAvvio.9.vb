@@ -4,7 +4,7 @@ Partial Public Class F_PrimoAvvio
     Inherits System.Windows.Forms.Form
 
     'PER EVITARE CHE SI SELEZIONI LA RIGA DI DEFAULT QUANDO SI SELEZIONA IL FORM
-    Private Sub GrigliaScadenzeAutomezziAziendali_SelectionChanged(sender As Object, e As EventArgs)
+    Private Sub GrigliaScadenzeAutomezziAziendali_SelectionChanged(sender As Object, e As EventArgs) Handles GrigliaScadenzeAutomezziAziendali.SelectionChanged
         GrigliaScadenzeAutomezziAziendali.ClearSelection()
     End Sub
 
@@ -457,7 +457,7 @@ Partial Public Class F_PrimoAvvio
         On Error GoTo 0
     End Sub
 
-    Private Sub StoricoDocumentiToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub StoricoDocumentiToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles StoricoDocumenti.Click
         'PER EVITARE ERRORI DI NOTHING REFERENCE
         On Error Resume Next
         Me.Cursor = Cursors.WaitCursor

@@ -89,7 +89,7 @@ Partial Public Class F_ProvvigioniAgenti
     End Sub
 
     Private Sub Dal_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
-        If IsDateBratevia(Dal.Text) Or Dal.Text = "" Then
+        If IsDateCris(Dal.Text) Or Dal.Text = "" Then
             AggiornaGriglia()
         End If
     End Sub
@@ -106,7 +106,7 @@ Partial Public Class F_ProvvigioniAgenti
     End Sub
 
     Private Sub Al_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
-        If IsDateBratevia(Al.Text) Or Al.Text = "" Then
+        If IsDateCris(Al.Text) Or Al.Text = "" Then
             AggiornaGriglia()
         End If
     End Sub

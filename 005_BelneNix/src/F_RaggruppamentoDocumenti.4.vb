@@ -42,19 +42,19 @@ Partial Public Class F_RaggruppamentoDocumenti
 
         ' The three date branches exclude each other, so @Dal and @Al are each added at most once.
         ' If neither date is valid, no date filter is applied.
-        If IsDateBratevia(Dal.Text) And IsDateBratevia(Al.Text) Then
+        If IsDateCris(Dal.Text) And IsDateCris(Al.Text) Then
             CondizioneSql = CondizioneSql & " and DataDocumento >= @Dal " _
             & " and DataDocumento <= @Al "
             Parametri.Add(New MySqlParameter("@Dal", ConvertiInDataPerDBMySQL(DateValue(Dal.Text))))
             Parametri.Add(New MySqlParameter("@Al", ConvertiInDataPerDBMySQL(DateValue(Al.Text))))
         End If
 
-        If IsDateBratevia(Dal.Text) And Not IsDateBratevia(Al.Text) Then
+        If IsDateCris(Dal.Text) And Not IsDateCris(Al.Text) Then
             CondizioneSql = CondizioneSql & " and DataDocumento >= @Dal "
             Parametri.Add(New MySqlParameter("@Dal", ConvertiInDataPerDBMySQL(DateValue(Dal.Text))))
         End If
 
-        If Not IsDateBratevia(Dal.Text) And IsDateBratevia(Al.Text) Then
+        If Not IsDateCris(Dal.Text) And IsDateCris(Al.Text) Then
             CondizioneSql = CondizioneSql & " and DataDocumento <= @Al "
             Parametri.Add(New MySqlParameter("@Al", ConvertiInDataPerDBMySQL(DateValue(Al.Text))))
         End If

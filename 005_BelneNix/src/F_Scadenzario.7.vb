@@ -66,7 +66,7 @@ Partial Public Class F_Scadenzario
             LabelDal.Visible = False
         End If
         Dal.Text = ConvertiInData(Dal.Text)
-        If IsDateBratevia(Dal.Text) = False Then
+        If IsDateCris(Dal.Text) = False Then
             ' Clearing here raises TextChanged while the box is unfocused, which shows the
             ' placeholder label again even though it was hidden just above.
             Dal.Text = ""
@@ -108,7 +108,7 @@ Partial Public Class F_Scadenzario
             LabelAl.Visible = False
         End If
         Al.Text = ConvertiInData(Al.Text)
-        If IsDateBratevia(Al.Text) = False Then
+        If IsDateCris(Al.Text) = False Then
             Al.Text = ""
         End If
     End Sub

@@ -14,7 +14,7 @@ Partial Public Class F_SchedaArticolo
             Exit Sub
         End If
 
-        If Not IsDateBratevia(DataSpostamento.Text) Then
+        If Not IsDateCris(DataSpostamento.Text) Then
             MsgBox("Attenzione, la data di riferimento dello spostamento non è corretta!", vbCritical)
             DataSpostamento.Focus()
             Exit Sub
@@ -234,7 +234,7 @@ Partial Public Class F_SchedaArticolo
         tasto = Asc(e.KeyChar)
         If tasto = 13 Then
             ' The date is normalised before the insert, because the save only writes an expiry
-            ' that passes IsDateBratevia.
+            ' that passes IsDateCris.
             ScadenzaLotto.Text = ConvertiInDataSenzaMsgbox(ScadenzaLotto.Text)
             InserisciLotto_Click("", AcceptButton)
         End If
@@ -262,7 +262,7 @@ Partial Public Class F_SchedaArticolo
     Private Sub ScadenzaLotto_LostFocus(sender As Object, e As EventArgs)
         ScadenzaLotto.Text = ConvertiInDataSenzaMsgbox(ScadenzaLotto.Text)
         ' An unreadable date is cleared, so saving stores NULL as the expiry.
-        If Not IsDateBratevia(ScadenzaLotto.Text) Then
+        If Not IsDateCris(ScadenzaLotto.Text) Then
             ScadenzaLotto.Text = ""
         End If
     End Sub
@@ -325,7 +325,7 @@ Partial Public Class F_SchedaArticolo
             ' This date test and the one that adds @ScadenzaLotto must stay in step. Otherwise the
             ' command names a parameter that was never supplied. An invalid or empty date stores
             ' NULL.
-            If IsDateBratevia(ScadenzaLotto.Text) Then
+            If IsDateCris(ScadenzaLotto.Text) Then
                 g_Comando = g_Comando & "ScadenzaLotto = @ScadenzaLotto, "
             Else
                 g_Comando = g_Comando & "ScadenzaLotto = Null, "
@@ -340,7 +340,7 @@ Partial Public Class F_SchedaArticolo
             g_Comando = g_Comando & "" & Val(Indice.Text) & ", "
             g_Comando = g_Comando & "@CodiceArticoloAssociato, "
             g_Comando = g_Comando & "@NumeroLotto, "
-            If IsDateBratevia(ScadenzaLotto.Text) Then
+            If IsDateCris(ScadenzaLotto.Text) Then
                 g_Comando = g_Comando & "@ScadenzaLotto, "
             Else
                 g_Comando = g_Comando & "Null, "
@@ -356,7 +356,7 @@ Partial Public Class F_SchedaArticolo
         CMD.Parameters.Clear()
         CMD.Parameters.AddWithValue("@CodiceArticoloAssociato", Trim(Codice.Text))
         CMD.Parameters.AddWithValue("@NumeroLotto", Trim(NumeroLotto.Text))
-        If IsDateBratevia(ScadenzaLotto.Text) Then
+        If IsDateCris(ScadenzaLotto.Text) Then
             CMD.Parameters.AddWithValue("@ScadenzaLotto", ConvertiInDataPerDBMySQL(DateValue(ScadenzaLotto.Text)))
         End If
         CMD.ExecuteNonQuery()

@@ -343,7 +343,7 @@ Partial Public Class F_SchedaAssistenza
     ''' </summary>
     Private Sub DataDocumentoTrasforma_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataDocumentoTrasforma.LostFocus
         DataDocumentoTrasforma.Text = ConvertiInData(DataDocumentoTrasforma.Text)
-        If Not IsDateBratevia(DataDocumentoTrasforma.Text) Then DataDocumentoTrasforma.Text = Now.Date
+        If Not IsDateCris(DataDocumentoTrasforma.Text) Then DataDocumentoTrasforma.Text = Now.Date
     End Sub
 
     ''' <summary>

@@ -392,7 +392,7 @@ Partial Public Class F_SchedaAutomezzo
         ' holds either a date or nothing.
         DataImmatricolazione.Text = ConvertiInDataSenzaMsgbox(DataImmatricolazione.Text)
 
-        If IsDateBratevia(DataImmatricolazione.Text) = False Then
+        If IsDateCris(DataImmatricolazione.Text) = False Then
             DataImmatricolazione.Text = ""
         End If
     End Sub

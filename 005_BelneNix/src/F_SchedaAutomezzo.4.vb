@@ -291,7 +291,7 @@ Partial Public Class F_SchedaAutomezzo
     Private Sub Data_LostFocus(sender As Object, e As System.EventArgs) Handles Data.LostFocus
         ' An unrecognised date is cleared, so Inserisci_Click then rejects the entry.
         Data.Text = ConvertiInDataSenzaMsgbox(Data.Text)
-        If IsDateBratevia(Data.Text) = False Then
+        If IsDateCris(Data.Text) = False Then
             Data.Text = ""
             Exit Sub
         End If
@@ -377,7 +377,7 @@ Partial Public Class F_SchedaAutomezzo
             Exit Sub
         End If
 
-        If IsDateBratevia(Data.Text) = False Then
+        If IsDateCris(Data.Text) = False Then
             MsgBox("Attenzione inserire la data!", MsgBoxStyle.Critical)
             Data.Focus()
             Exit Sub

@@ -169,7 +169,7 @@ Partial Public Class F_SchedaProduzione
             g_Comando = g_Comando & "'" & ConvertiInDataPerDBMySQL(DateValue(DataRiferimento.Text)) & "', "
             g_Comando = g_Comando & "'" & ConvertiInStringa(CodiceMagazzino.Text) & "',"
             g_Comando = g_Comando & "'" & ConvertiInStringa(GrigliaComponenti.Rows(RigaDaImpegnare).Cells(12).FormattedValue) & "', "
-            If IsDateBratevia(GrigliaComponenti.Rows(RigaDaImpegnare).Cells(13).FormattedValue) Then
+            If IsDateCris(GrigliaComponenti.Rows(RigaDaImpegnare).Cells(13).FormattedValue) Then
                 g_Comando = g_Comando & "'" & ConvertiInDataPerDBMySQL(DateValue(GrigliaComponenti.Rows(RigaDaImpegnare).Cells(13).FormattedValue)) & "', "
             Else
                 g_Comando = g_Comando & "" & "Null" & ", "

@@ -63,7 +63,7 @@ Partial Public Class F_SchedaProduzione
             g_Comando = g_Comando & Val(IndiceArticoloDaProdurre.Text) & ", "
             g_Comando = g_Comando & "'" & Trim(ConvertiInStringa(CodiceArticoloDaProdurre.Text)) & "', "
             g_Comando = g_Comando & "'" & Trim(ConvertiInStringa(NumeroLotto.Text)) & "', "
-            If IsDateBratevia(ScadenzaLotto.Text) = True Then
+            If IsDateCris(ScadenzaLotto.Text) = True Then
                 g_Comando = g_Comando & "'" & ConvertiInDataPerDBMySQL(DateValue(ScadenzaLotto.Text)) & "', "
             Else
                 g_Comando = g_Comando & "Null, "
@@ -75,7 +75,7 @@ Partial Public Class F_SchedaProduzione
 
         g_Comando = "UPDATE TabellaSchedaProduzione SET "
         g_Comando = g_Comando & "NumeroLotto = '" & ConvertiInStringa(NumeroLotto.Text) & "', "
-        If IsDateBratevia(ScadenzaLotto.Text) = True Then
+        If IsDateCris(ScadenzaLotto.Text) = True Then
             g_Comando = g_Comando & "ScadenzaLotto = '" & ConvertiInDataPerDBMySQL(DateValue(ScadenzaLotto.Text)) & "' "
         Else
             g_Comando = g_Comando & "ScadenzaLotto = Null "
@@ -125,7 +125,7 @@ Partial Public Class F_SchedaProduzione
             g_Comando = g_Comando & "'" & ConvertiInDataPerDBMySQL(DateValue(DataRiferimento.Text)) & "', "
             g_Comando = g_Comando & "'" & ConvertiInStringa(CodiceMagazzino.Text) & "',"
             g_Comando = g_Comando & "'" & ConvertiInStringa(NumeroLotto.Text) & "', "
-            If IsDateBratevia(ScadenzaLotto.Text) = True Then
+            If IsDateCris(ScadenzaLotto.Text) = True Then
                 g_Comando = g_Comando & "'" & ConvertiInDataPerDBMySQL(DateValue(ScadenzaLotto.Text)) & "', "
             Else
                 g_Comando = g_Comando & "Null, "
@@ -183,7 +183,7 @@ Partial Public Class F_SchedaProduzione
                 g_Comando = g_Comando & "'" & ConvertiInDataPerDBMySQL(DateValue(DataRiferimento.Text)) & "', "
                 g_Comando = g_Comando & "'" & ConvertiInStringa(CodiceMagazzino.Text) & "',"
                 g_Comando = g_Comando & "'" & ConvertiInStringa(GrigliaComponenti.Rows(I).Cells(12).FormattedValue) & "', "
-                If IsDateBratevia(GrigliaComponenti.Rows(I).Cells(13).FormattedValue) = True Then
+                If IsDateCris(GrigliaComponenti.Rows(I).Cells(13).FormattedValue) = True Then
                     g_Comando = g_Comando & "'" & ConvertiInDataPerDBMySQL(DateValue(GrigliaComponenti.Rows(I).Cells(13).FormattedValue)) & "', "
                 Else
                     g_Comando = g_Comando & "Null, "

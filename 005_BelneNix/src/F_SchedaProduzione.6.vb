@@ -165,7 +165,7 @@ Partial Public Class F_SchedaProduzione
     Private Sub DataSchedaProduzione_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataSchedaProduzione.LostFocus
         DataSchedaProduzione.Text = ConvertiInData(DataSchedaProduzione.Text)
         ' An invalid sheet date falls back to today, so the field is never left empty.
-        If Not IsDateBratevia(DataSchedaProduzione.Text) Then
+        If Not IsDateCris(DataSchedaProduzione.Text) Then
             DataSchedaProduzione.Text = Now.Date
         End If
     End Sub
@@ -192,7 +192,7 @@ Partial Public Class F_SchedaProduzione
     Private Sub DataRiferimento_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataRiferimento.LostFocus
         DataRiferimento.Text = ConvertiInData(DataRiferimento.Text)
         ' Unlike the sheet date, an invalid reference date is cleared, so this field may be blank.
-        If Not IsDateBratevia(DataRiferimento.Text) Then
+        If Not IsDateCris(DataRiferimento.Text) Then
             DataRiferimento.Text = ""
         End If
     End Sub

@@ -33,7 +33,7 @@ Partial Public Class F_SchedaProduzione
                 End If
 
                 ' The expiry is taken only when it parses as a date.
-                If IsDateBratevia(g_ScadenzaLottoSelezionato) Then
+                If IsDateCris(g_ScadenzaLottoSelezionato) Then
                     ScadenzaLottoTMP = g_ScadenzaLottoSelezionato
                 End If
 
@@ -62,7 +62,7 @@ Partial Public Class F_SchedaProduzione
                 CmdTMP.Parameters.AddWithValue("@NumeroLottoOK", NumeroLottoTMP)
 
                 'qui aggiorno anche la data di scadenza se è stata individuata dal numero lotto
-                If IsDateBratevia(ScadenzaLottoTMP) = True Then
+                If IsDateCris(ScadenzaLottoTMP) = True Then
                     g_Comando = g_Comando + "ScadenzaLottoOK = @ScadenzaLottoOK "
                     CmdTMP.Parameters.AddWithValue("@ScadenzaLottoOK", ConvertiInDataPerDBMySQL(DateValue(ScadenzaLottoTMP)))
                 Else
@@ -349,7 +349,7 @@ Partial Public Class F_SchedaProduzione
         ' The text is normalised first, and anything that still is not a date is blanked.
         ScadenzaLotto.Text = ConvertiInData(ScadenzaLotto.Text)
 
-        If IsDateBratevia(ScadenzaLotto.Text) = False Then
+        If IsDateCris(ScadenzaLotto.Text) = False Then
             ScadenzaLotto.Text = ""
         End If
     End Sub

@@ -10,7 +10,7 @@ Partial Public Class F_SituazioneCompletaPagamentiDocumenti
         ' The typed text is normalised first, and anything that still isn't a date is cleared
         ' rather than kept.
         Al.Text = ConvertiInData(Al.Text)
-        If IsDateBratevia(Al.Text) = False Then
+        If IsDateCris(Al.Text) = False Then
             Al.Text = ""
         End If
     End Sub
@@ -40,7 +40,7 @@ Partial Public Class F_SituazioneCompletaPagamentiDocumenti
 
     Private Sub Dal_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Dal.KeyUp
         ' Only a complete date or an empty box enables the refresh; this never disables it.
-        If IsDateBratevia(Dal.Text) Or Dal.Text = "" Then
+        If IsDateCris(Dal.Text) Or Dal.Text = "" Then
             VisualizzaSituazione.Enabled = True
         End If
     End Sub
@@ -57,7 +57,7 @@ Partial Public Class F_SituazioneCompletaPagamentiDocumenti
     End Sub
 
     Private Sub Al_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Al.KeyUp
-        If IsDateBratevia(Al.Text) Or Al.Text = "" Then
+        If IsDateCris(Al.Text) Or Al.Text = "" Then
             VisualizzaSituazione.Enabled = True
         End If
     End Sub

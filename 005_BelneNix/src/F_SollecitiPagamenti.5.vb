@@ -26,13 +26,13 @@ Partial Public Class F_SollecitiPagamenti
         End If
         ' The three range cases are exclusive: both dates, only Dal, only Al. With neither valid,
         ' no date range is applied.
-        If IsDateBratevia(Dal.Text) And IsDateBratevia(Al.Text) Then
+        If IsDateCris(Dal.Text) And IsDateCris(Al.Text) Then
             comando = comando & " and TabellaScadenze.data >= '" & ConvertiInDataPerDBMySQL(DateValue(Dal.Text)) & "'  and TabellaScadenze.data <= '" & ConvertiInDataPerDBMySQL(DateValue(Al.Text)) & "' "
         End If
-        If IsDateBratevia(Dal.Text) And IsDateBratevia(Al.Text) = False Then
+        If IsDateCris(Dal.Text) And IsDateCris(Al.Text) = False Then
             comando = comando & " and TabellaScadenze.data >= '" & ConvertiInDataPerDBMySQL(DateValue(Dal.Text)) & "' "
         End If
-        If IsDateBratevia(Dal.Text) = False And IsDateBratevia(Al.Text) Then
+        If IsDateCris(Dal.Text) = False And IsDateCris(Al.Text) Then
             comando = comando & " and TabellaScadenze.data <= '" & ConvertiInDataPerDBMySQL(DateValue(Al.Text)) & "' "
         End If
         ' Oldest due date first. Within the same date, the newest installment index comes first.
@@ -385,7 +385,7 @@ Partial Public Class F_SollecitiPagamenti
             Case 13
                 e.Handled = True
                 ' An empty field is filled with today's date. Enter then moves to Al.
-                If Dal.Text = "" Then If IsDateBratevia(Dal.Text) = False Then Dal.Text = Now.Date ' *** reimposta data Odierna se non indicata ***
+                If Dal.Text = "" Then If IsDateCris(Dal.Text) = False Then Dal.Text = Now.Date ' *** reimposta data Odierna se non indicata ***
                 Al.Focus()
         End Select
         Dim keyAscii As Integer = Convert.ToInt32(e.KeyChar)
@@ -398,7 +398,7 @@ Partial Public Class F_SollecitiPagamenti
         Select Case Asc(e.KeyChar)
             Case 13
                 e.Handled = True
-                If Al.Text = "" Then If IsDateBratevia(Al.Text) = False Then Al.Text = Now.Date ' *** reimposta data Odierna se non indicata ***
+                If Al.Text = "" Then If IsDateCris(Al.Text) = False Then Al.Text = Now.Date ' *** reimposta data Odierna se non indicata ***
                 Al.Focus()
         End Select
         Dim keyAscii As Integer = Convert.ToInt32(e.KeyChar)

@@ -258,7 +258,7 @@ errExcel:
         ' Leaving the field normalises the text and clears it if it is not a valid date. This
         ' handler does not call Aggiorna.
         Dal.Text = ConvertiInData(Dal.Text)
-        If IsDateBratevia(Dal.Text) = False Then
+        If IsDateCris(Dal.Text) = False Then
             Dal.Text = ""
         End If
 
@@ -301,7 +301,7 @@ errExcel:
         End If
 
         Al.Text = ConvertiInData(Al.Text)
-        If IsDateBratevia(Al.Text) = False Then
+        If IsDateCris(Al.Text) = False Then
             Al.Text = ""
         End If
 

@@ -15,7 +15,7 @@ Partial Public Class F_TelririoStatistiche
         ' The hint label is set before the conversion, so a value that fails the check and is
         ' cleared here leaves the label hidden until TextChanged runs.
         Dal.Text = ConvertiInData(Dal.Text)
-        If IsDateBratevia(Dal.Text) = False Then
+        If IsDateCris(Dal.Text) = False Then
             Dal.Text = ""
         End If
 
@@ -64,7 +64,7 @@ Partial Public Class F_TelririoStatistiche
         End If
 
         Al.Text = ConvertiInData(Al.Text)
-        If IsDateBratevia(Al.Text) = False Then
+        If IsDateCris(Al.Text) = False Then
             Al.Text = ""
         End If
 

@@ -226,7 +226,7 @@ Errore:
 
     Public Function ConvertiInDataSenzaMsgbox(ByVal DataDaConvertire As String) As String
         ConvertiInDataSenzaMsgbox = ""
-        If Not IsDateBratevia(DataDaConvertire) Then
+        If Not IsDateCris(DataDaConvertire) Then
             ' Six or eight characters with no separators get slashes after the 2nd and 4th
             ' characters, so "010324" becomes "01/03/24" and "01032024" becomes "01/03/2024".
             If Len(DataDaConvertire) = 6 Then ' date senza / nè simboli
@@ -238,7 +238,7 @@ Errore:
             End If
         End If
 
-        If IsDateBratevia(DataDaConvertire) Then
+        If IsDateCris(DataDaConvertire) Then
             ' DateValue parses with the current regional settings. Assigning the result back to a
             ' String gives the short date text with no time part.
             DataDaConvertire = DateValue(DataDaConvertire)
@@ -253,7 +253,7 @@ Errore:
     Public Function ConvertiInData(ByVal DataDaConvertire As String) As String
         ConvertiInData = ""
 
-        If IsDateBratevia(DataDaConvertire) = False Then
+        If IsDateCris(DataDaConvertire) = False Then
             If Len(DataDaConvertire) = 6 Then ' date senza / nè simboli
                 DataDaConvertire = Left(DataDaConvertire, 2) & "/" & Mid(DataDaConvertire, 3, 2) & "/" & Right(DataDaConvertire, 2)
             Else
@@ -263,7 +263,7 @@ Errore:
             End If
         End If
 
-        If IsDateBratevia(DataDaConvertire) = False Then
+        If IsDateCris(DataDaConvertire) = False Then
             ' Empty input passes through silently. Other invalid input shows the message and
             ' returns the text as it stands (slashes possibly added), not "".
             If DataDaConvertire <> "" Then

@@ -61,6 +61,13 @@ Namespace My
                 Return CType(Me("Sollerix_com_welretec_testfppa_FatturaPassivaPA"), String)
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("203.0.113.10")> _
+        Public ReadOnly Property IPServerCloud() As String
+            Get
+                Return CType(Me("IPServerCloud"), String)
+            End Get
+        End Property
     End Class
 End Namespace
 

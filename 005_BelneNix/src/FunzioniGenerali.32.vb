@@ -1,0 +1,161 @@
+Imports MySql.Data.MySqlClient
+
+Partial Module FunzioniGenerali
+
+#Region "LOG OPERAZIONI"
+
+    ''' <summary>
+    ''' Scrive una riga nel log locale (TabellaLog del database locale DBL, per il database in uso).
+    ''' Le righe passano nella TabellaLog del database MySql con ScriviLogSuDatabase; con
+    ''' ScriviSubitoSuDatabase = True il passaggio avviene subito (es. al termine della sessione).
+    ''' </summary>
+    Public Sub ScriviLog(ByVal Utente As String, ByVal NomeComputer As String, ByVal DataEdOra As Date, ByVal Descrizione As String, Optional ByVal ScriviSubitoSuDatabase As Boolean = False)
+
+        On Error Resume Next
+
+        Dim g_ComandoSqlL As New OleDb.OleDbCommand
+
+        If ConnessioneDBL.State = ConnectionState.Closed Then
+            ConnessioneDBL.Open()
+        End If
+
+        g_Comando = "INSERT INTO TabellaLog (NomeDatabase, Utente, NomeComputer, DataEdOra, Descrizione, [Release]) VALUES (?, ?, ?, ?, ?, ?)"
+        g_ComandoSqlL.CommandText = g_Comando
+        g_ComandoSqlL.Parameters.AddWithValue("@NomeDatabase", g_NomeDatabase)
+        g_ComandoSqlL.Parameters.AddWithValue("@Utente", Utente)
+        g_ComandoSqlL.Parameters.AddWithValue("@NomeComputer", NomeComputer)
+        g_ComandoSqlL.Parameters.AddWithValue("@DataEdOra", DataEdOra)
+        g_ComandoSqlL.Parameters.AddWithValue("@Descrizione", Left(Descrizione, 255))
+        g_ComandoSqlL.Parameters.AddWithValue("@Release", g_Versione)
+        g_ComandoSqlL.Connection = ConnessioneDBL
+        g_ComandoSqlL.ExecuteNonQuery()
+        g_ComandoSqlL.Dispose()
+
+        ConnessioneDBL.Close()
+
+        On Error GoTo 0
+
+        If ScriviSubitoSuDatabase Then
+            ScriviLogSuDatabase()
+            PulisciLog()
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Copia nella TabellaLog del database MySql le righe del log locale del database in uso.
+    ''' Le righe locali si cancellano poi con PulisciLog.
+    ''' </summary>
+    Public Sub ScriviLogSuDatabase()
+
+        On Error Resume Next
+
+        Dim ComandoL As New OleDb.OleDbCommand
+        Dim RigaL As OleDb.OleDbDataReader
+        Dim ComandoMySql As New MySqlCommand
+
+        If ConnessioneDBL.State = ConnectionState.Closed Then
+            ConnessioneDBL.Open()
+        End If
+
+        ComandoL.CommandText = "SELECT * FROM TabellaLog WHERE NomeDatabase = ? ORDER BY Indice"
+        ComandoL.Parameters.AddWithValue("@NomeDatabase", g_NomeDatabase)
+        ComandoL.Connection = ConnessioneDBL
+        RigaL = ComandoL.ExecuteReader()
+
+        ComandoMySql.CommandText = "INSERT INTO TabellaLog (Utente, NomeComputer, DataEdOra, Descrizione, ReleaseSoftware) VALUES (@Utente, @NomeComputer, @DataEdOra, @Descrizione, @ReleaseSoftware)"
+        ComandoMySql.Connection = ConnessioneDB
+
+        Do While RigaL.Read
+            ComandoMySql.Parameters.Clear()
+            ComandoMySql.Parameters.AddWithValue("@Utente", RigaL.Item("Utente"))
+            ComandoMySql.Parameters.AddWithValue("@NomeComputer", RigaL.Item("NomeComputer"))
+            ComandoMySql.Parameters.AddWithValue("@DataEdOra", RigaL.Item("DataEdOra"))
+            ComandoMySql.Parameters.AddWithValue("@Descrizione", RigaL.Item("Descrizione"))
+            ComandoMySql.Parameters.AddWithValue("@ReleaseSoftware", RigaL.Item("Release"))
+            ComandoMySql.ExecuteNonQuery()
+        Loop
+
+        RigaL.Close()
+        ComandoL.Dispose()
+        ComandoMySql.Dispose()
+
+        ConnessioneDBL.Close()
+
+        On Error GoTo 0
+
+    End Sub
+
+    ''' <summary>
+    ''' Cancella dalla TabellaLog del database MySql le righe più vecchie di un anno.
+    ''' </summary>
+    Public Sub CancellareRecordVecchiLog()
+
+        On Error Resume Next
+
+        Dim Comando As New MySqlCommand
+
+        g_Comando = "DELETE FROM TabellaLog WHERE DataEdOra < @DataLimite"
+        Comando.CommandText = g_Comando
+        Comando.Parameters.AddWithValue("@DataLimite", DateAdd(DateInterval.Year, -1, Date.Today))
+        Comando.Connection = ConnessioneDB
+        Comando.ExecuteNonQuery()
+        Comando.Dispose()
+
+        On Error GoTo 0
+
+    End Sub
+
+#End Region
+
+#Region "DIMENSIONI FORM"
+
+    ''' <summary>
+    ''' Salva in ResizeForm.ini (sezione = nome del form) lo stato del form, letto poi all'apertura:
+    ''' Full = Si se massimizzato, altrimenti Full = No con Width e Height.
+    ''' </summary>
+    Public Sub SalvaDimensioniDelForm(ByVal NomeForm As String, ByVal Larghezza As String, ByVal Altezza As String, ByVal Stato As FormWindowState)
+
+        If Stato = FormWindowState.Maximized Then
+            ScriviSuIni(g_CartellaCondivisa & "\ResizeForm.ini", NomeForm, "Full", "Si", False)
+        ElseIf Stato = FormWindowState.Normal Then
+            ScriviSuIni(g_CartellaCondivisa & "\ResizeForm.ini", NomeForm, "Full", "No", False)
+            ScriviSuIni(g_CartellaCondivisa & "\ResizeForm.ini", NomeForm, "Width", Larghezza, False)
+            ScriviSuIni(g_CartellaCondivisa & "\ResizeForm.ini", NomeForm, "Height", Altezza, False)
+        End If
+
+    End Sub
+
+#End Region
+
+    ''' <summary>
+    ''' Valori 1/0 (o True/False) letti da griglie e tabelle: True solo per 1 o True.
+    ''' </summary>
+    Public Function ConvertiInBoolean(ByVal Valore As Object) As Boolean
+        If IsDBNull(Valore) OrElse Valore Is Nothing Then Return False
+        If IsNumeric(Valore) Then Return Val(Valore) = 1
+        Return UCase(Trim(Valore.ToString)) = "TRUE"
+    End Function
+
+    ''' <summary>
+    ''' Domenica di Pasqua dell'anno indicato (calendario gregoriano, algoritmo di Meeus/Jones/Butcher).
+    ''' </summary>
+    Public Function GiornoDiPasqua(ByVal Anno As Integer) As Date
+        Dim a As Integer = Anno Mod 19
+        Dim b As Integer = Anno \ 100
+        Dim c As Integer = Anno Mod 100
+        Dim d As Integer = b \ 4
+        Dim e As Integer = b Mod 4
+        Dim f As Integer = (b + 8) \ 25
+        Dim g As Integer = (b - f + 1) \ 3
+        Dim h As Integer = (19 * a + b - d - g + 15) Mod 30
+        Dim i As Integer = c \ 4
+        Dim k As Integer = c Mod 4
+        Dim l As Integer = (32 + 2 * e + 2 * i - h - k) Mod 7
+        Dim m As Integer = (a + 11 * h + 22 * l) \ 451
+        Dim Mese As Integer = (h + l - 7 * m + 114) \ 31
+        Dim Giorno As Integer = ((h + l - 7 * m + 114) Mod 31) + 1
+        Return New Date(Anno, Mese, Giorno)
+    End Function
+
+End Module
