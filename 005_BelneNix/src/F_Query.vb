@@ -146,17 +146,12 @@ Public Class F_Query
         End If
 
         StringaConnessione = New MySqlConnection(g_StringaConnessioneDB)
-        Try
-            ComandoAdapter = New MySqlDataAdapter(ComandoTmp, StringaConnessione)
-            ComandoAdapter.SelectCommand.Parameters.AddRange(Parametri.ToArray())
-            ' Fill opens the connection if it is closed and closes it again when done.
-            ComandoAdapter.Fill(Dt)
-            Griglia.DataSource = Dt
-        Finally
-            If StringaConnessione IsNot Nothing Then
-                StringaConnessione.Dispose()
-            End If
-        End Try
+        ComandoAdapter = New MySqlDataAdapter(ComandoTmp, StringaConnessione)
+        ComandoAdapter.SelectCommand.Parameters.AddRange(Parametri.ToArray())
+        ' Fill opens the connection if it is closed and closes it again when done.
+        ComandoAdapter.Fill(Dt)
+        StringaConnessione.Dispose()
+        Griglia.DataSource = Dt
         ' AllowUserToAddRows is False, so RowCount counts data rows only.
         LabelNumeroRecord.Text = "N° Record: " & Griglia.RowCount
 

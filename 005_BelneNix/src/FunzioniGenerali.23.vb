@@ -68,10 +68,10 @@ Partial Module FunzioniGenerali
             Case "Inizio"
                 ' Month and day are padded to two digits, so month 3 becomes "03".
                 TrasformaDataPerFE2CSol = Year(DataTMP) & "-" & Format(Month(DataTMP), "00") & "-" _
-                                            & Format(Day(DataTMP), "00") & "T00:00:00"
+                                            & Format(DateAndTime.Day(DataTMP), "00") & "T00:00:00"
             Case "Fine"
                 TrasformaDataPerFE2CSol = Year(DataTMP) & "-" & Format(Month(DataTMP), "00") & "-" _
-                                            & Format(Day(DataTMP), "00") & "T23:59:59"
+                                            & Format(DateAndTime.Day(DataTMP), "00") & "T23:59:59"
             Case Else
                 TrasformaDataPerFE2CSol = DataTMP
         End Select

@@ -238,7 +238,7 @@ Partial Module FunzioniGenerali
         On Error Resume Next
         ' Parts are not zero-padded, so day 5 of month 3 gives "5", Simbolo, "3", Simbolo, then
         ' the year.
-        FormattaData = Day(Data) & Simbolo & Month(Data) & Simbolo & Year(Data)
+        FormattaData = DateAndTime.Day(Data) & Simbolo & Month(Data) & Simbolo & Year(Data)
         On Error GoTo 0
     End Function
 
