@@ -238,10 +238,10 @@ Partial Public Class F_CreazioneAggiornamentoDBMySql
         chkProg.ExecuteNonQuery()
         chkProg.Dispose()
 
-        g_Comando = "ALTER TABLE TabellaTemp ADD INDEX CampoTEXT1 (CampoTEXT1);"
-        g_Comando = g_Comando & "ALTER TABLE TabellaTemp ADD INDEX CampoTEXT2 (CampoTEXT2);"
-        g_Comando = g_Comando & "ALTER TABLE TabellaTemp ADD INDEX CampoTEXT3 (CampoTEXT3);"
-        g_Comando = g_Comando & "ALTER TABLE TabellaTemp ADD INDEX CampoTEXT4 (CampoTEXT4);"
+        g_Comando = "ALTER TABLE TabellaTEMP ADD INDEX CampoTEXT1 (CampoTEXT1);"
+        g_Comando = g_Comando & "ALTER TABLE TabellaTEMP ADD INDEX CampoTEXT2 (CampoTEXT2);"
+        g_Comando = g_Comando & "ALTER TABLE TabellaTEMP ADD INDEX CampoTEXT3 (CampoTEXT3);"
+        g_Comando = g_Comando & "ALTER TABLE TabellaTEMP ADD INDEX CampoTEXT4 (CampoTEXT4);"
 
         chkProg.CommandText = g_Comando
         chkProg.Connection = ConnessioneDB
