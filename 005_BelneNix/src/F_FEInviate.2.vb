@@ -129,7 +129,7 @@ Partial Public Class F_FEInviate
                 ' The connection string is only assigned while the connection is closed, because
                 ' changing it on an open OleDbConnection throws.
                 ConnessioneDBFE.ConnectionString = _
-                                   "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & g_PercorsoDBFE & ";Jet OLEDB:Database Password=" & "DB_PASSWORD_PLACEHOLDER" & ""
+                                   "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & g_PercorsoDBFE & ";Jet OLEDB:Database Password=" & "ARCHIVE_PASSWORD_PLACEHOLDER" & ""
                 ConnessioneDBFE.Open()
             End If
             '----------------------'

@@ -117,7 +117,7 @@ Partial Public Class F_FERicevute
         Me.EsportaMetaDati.Checked = Converti10(LeggiVarInteger("F_FERicevute_EsportaMetaDati"))
         Me.EsportaFatturaFirmata.Checked = Converti10(LeggiVarInteger("F_FERicevute_EsportaFatturaFirmata"))
         If ConnessioneDBFE.State = ConnectionState.Closed Then
-            ConnessioneDBFE.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & g_PercorsoDBFE & ";Jet OLEDB:Database Password=<DB_PASSWORD>"
+            ConnessioneDBFE.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & g_PercorsoDBFE & ";Jet OLEDB:Database Password=ARCHIVE_PASSWORD_PLACEHOLDER"
             ConnessioneDBFE.Open()
         End If
         Dim InformazioniAutorizzazione As New com.welretec.testfppa.Autorizzazione

@@ -283,7 +283,7 @@ Partial Public Class F_FERicevute
         Rename(g_PercorsoDBFE, NomeDBTemp)
         gDAE = New Guid("DE88C160-FF2C-11d1-BB6F-00C04FAE22DA")
         Db2 = New JRO.JetEngine
-        Db2.CompactDatabase("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & NomeDBTemp & ";Jet OLEDB:Database Password=" & "DB_PASSWORD_PLACEHOLDER", "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & g_PercorsoDBFE & ";Jet OLEDB:Database Password=" & "DB_PASSWORD_PLACEHOLDER")
+        Db2.CompactDatabase("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & NomeDBTemp & ";Jet OLEDB:Database Password=" & "ARCHIVE_PASSWORD_PLACEHOLDER", "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & g_PercorsoDBFE & ";Jet OLEDB:Database Password=" & "ARCHIVE_PASSWORD_PLACEHOLDER")
         On Error GoTo 0
 
     End Sub

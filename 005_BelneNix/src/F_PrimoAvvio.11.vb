@@ -479,7 +479,7 @@ Partial Public Class F_PrimoAvvio
 
         If Connessione_DB_NotificheFE.State = ConnectionState.Closed Then
             ' The Jet 4.0 OLE DB provider is available only to 32-bit processes.
-            Connessione_DB_NotificheFE.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & g_PercorsoDBFE & ";Jet OLEDB:Database Password=<DB_PASSWORD>"
+            Connessione_DB_NotificheFE.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & g_PercorsoDBFE & ";Jet OLEDB:Database Password=ARCHIVE_PASSWORD_PLACEHOLDER"
             Connessione_DB_NotificheFE.Open()
         End If
 

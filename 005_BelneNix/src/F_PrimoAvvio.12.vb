@@ -33,7 +33,7 @@ Partial Public Class F_PrimoAvvio
         Dim Conteggio As Integer = 0
 
         If Connessione.State = ConnectionState.Closed Then
-            Connessione.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & g_PercorsoDBNSO & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD"
+            Connessione.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & g_PercorsoDBNSO & ";Jet OLEDB:Database Password=PASSWORD_ARCHIVIO"
             Connessione.Open()
         End If
 

@@ -460,7 +460,7 @@ Errore:
 
         NumeroOrdiniNSO = 0
 
-        ConnessioneNSO.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & g_PercorsoDBNSO & ";Jet OLEDB:Database Password=<DB_PASSWORD>"
+        ConnessioneNSO.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & g_PercorsoDBNSO & ";Jet OLEDB:Database Password=PASSWORD_ARCHIVIO"
         ConnessioneNSO.Open()
 
         ' OLE DB ignores parameter names and binds by position. The AddWithValue calls below must

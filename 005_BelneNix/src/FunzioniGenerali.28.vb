@@ -61,7 +61,7 @@ Partial Module FunzioniGenerali
         SommaRecord = 0
 
         ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & g_PercorsoDBFE & _
-                            ";Jet OLEDB:Database Password=" & "<DB_PASSWORD>"
+                            ";Jet OLEDB:Database Password=" & "ARCHIVE_PASSWORD_PLACEHOLDER"
 
         ConnessioneDBF.ConnectionString = ConnectionString
         ConnessioneDBF.Open()
