@@ -872,6 +872,8 @@ Module DichiarazioniGenerali
     Public g_DimensioneMaxMBAllegatiUtente As Double
     Public g_DimensioneMaxMBAllegatoUtente As Double
     Public g_BloccoFE As Boolean
+    'Nome della cartella dell'applicazione in AppData (archivi temporanei)
+    Public g_ApplicationNameWC As String = g_NomeSoftware
     'Immagine del banner della versione demo (F_BannerDemo)
     Public g_BannerDemo As System.Drawing.Image
 #End Region

@@ -1,4 +1,5 @@
 Imports MySql.Data.MySqlClient
+Imports Ionic.Zip
 
 Partial Module FunzioniGenerali
 
@@ -124,6 +125,27 @@ Partial Module FunzioniGenerali
             ScriviSuIni(g_CartellaCondivisa & "\ResizeForm.ini", NomeForm, "Height", Altezza, False)
         End If
 
+    End Sub
+
+#End Region
+
+#Region "COMPRESSIONE FILE"
+
+    ''' <summary>
+    ''' Comprime i file della cartella nel file zip indicato (metodo "Zip - DLL").
+    ''' </summary>
+    Public Sub ASZip(ByVal Cartella As String, ByVal FileZip As String)
+        Using ArchivioZip As New ZipFile()
+            ArchivioZip.AddDirectory(Cartella)
+            ArchivioZip.Save(FileZip)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Metodo "Zip - Windows" (cartella compressa della shell): stesso archivio, fatto con la stessa libreria.
+    ''' </summary>
+    Public Sub Zip(ByVal Cartella As String, ByVal FileZip As String)
+        ASZip(Cartella, FileZip)
     End Sub
 
 #End Region
