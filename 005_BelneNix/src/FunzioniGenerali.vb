@@ -15,7 +15,7 @@ Partial Module FunzioniGenerali
     Private Declare Auto Function GetPrivateProfileString Lib "kernel32.dll" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As String, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
     Private Declare Auto Function WritePrivateProfileString Lib "kernel32.dll" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Integer
 
-    Private shObj As Object = Activator.CreateInstance(Type.GetTypeFromProgID("Shell.Application"))
+    Private shObj As Object = CreateObject("Shell.Application")
 
     Public Sub ControlloConfigurazioniWindowsErrate()
         ' Any runtime error from here on, including from opening the help page, is skipped without
