@@ -37,7 +37,7 @@ Partial Module FunzioniGenerali
 
         '**** PARAMETRI CONFIGURAZIONE
         'Carico i campi della TabellaConfigurazioni
-        myQuery = "SELECT * FROM TabellaConfigurazioni WHERE Codice = 1"
+        myQuery = "SELECT * FROM TabellaConfigurazioni WHERE Indice = 1"
         cmd.CommandText = myQuery
         cmd.Connection = Conn
         RsLettura = cmd.ExecuteReader
