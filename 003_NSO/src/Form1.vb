@@ -10,7 +10,6 @@ Imports System.Data.OleDb
 Imports System.Runtime.InteropServices.Marshal
 Imports System.Runtime.InteropServices
 Imports System.Security
-Imports System.Text.Encoding
 Imports Microsoft.Win32
 
 Public Class Form1
@@ -371,7 +370,7 @@ Public Class Form1
             g_URLWebService = "https://testapinso.welretec.com"
 
         Else
-            g_URLWebService = "https://apinso.welretec.com"
+            g_URLWebService = My.Settings.URLWebService
 
         End If
         If g_CodiceClientezalvoVo = "" Then End
