@@ -1630,7 +1630,7 @@ LabelEliminaNumeroDocumento:
                 Case Is = "Corrispettivi (Vendite) +"
 
                     InserisciMovimentoLiquidazioneIva(Val(Indice.Text) _
-                                                  , "Vendita" _
+                                                  , "Corrispettivo" _
                                                   , "" _
                                             , ConvertiInStringa(TipoDocumento.Text) _
                                                   , ConvertiInStringa(NumeroDocumento.Text), ConvertiInStringa(SerieDocumento.Text), DateValue(DataDocumento.Text), ConvertiInStringa(RagioneSocialeLiquidazione) _
@@ -1640,7 +1640,7 @@ LabelEliminaNumeroDocumento:
 
                 Case Is = "Corrispettivi (Vendite) -"
                     InserisciMovimentoLiquidazioneIva(Val(Indice.Text) _
-                                                  , "Vendita" _
+                                                  , "Corrispettivo" _
                                                   , "" _
                                              , ConvertiInStringa(TipoDocumento.Text) _
                                                   , ConvertiInStringa(NumeroDocumento.Text), ConvertiInStringa(SerieDocumento.Text), DateValue(DataDocumento.Text), ConvertiInStringa(RagioneSocialeLiquidazione) _

@@ -144,11 +144,11 @@ Partial Public Class F_Documenti
                 ' Register names are mapped from plural to singular. Any other register passes an
                 ' empty string.
                 Select Case Me.RegistroIva.Text
-                    Case "Acquisti"
+                    Case "Acquisti +", "Acquisti -"
                         RegIva = "Acquisto"
-                    Case "Vendite"
+                    Case "Vendite +", "Vendite -"
                         RegIva = "Vendita"
-                    Case "Corrispettivi"
+                    Case "Corrispettivi (Vendite) +", "Corrispettivi (Vendite) -"
                         RegIva = "Corrispettivo"
                     Case Else
                         RegIva = ""
