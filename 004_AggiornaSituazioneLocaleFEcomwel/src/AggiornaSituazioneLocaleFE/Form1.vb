@@ -141,9 +141,9 @@ Public Class Form1
         ' Any code containing 'test' in any letter case goes to the test endpoint. The same proxy
         ' class serves both endpoints, and only Url changes.
         If UCase(g_CodiceClientezalvoVo).Contains(UCase("Test")) Then
-            LanvaNix_Hub1.Url = "https://testfe.welretec.com/lanvanix_hub.asmx"
+            LanvaNix_Hub1.Url = My.Settings.UrlHubFETest
         Else
-            LanvaNix_Hub1.Url = "https://hubfe.welretec.com/lanvanix_hub.asmx"
+            LanvaNix_Hub1.Url = My.Settings.UrlHubFE
         End If
 
         ' Any answer other than "0" ends the run here.
@@ -158,9 +158,9 @@ Public Class Form1
         Dim LocalAutorizzazione As New com.welretec.testfppa.Autorizzazione
 
         If UCase(g_CodiceClientezalvoVo).Contains(UCase("Test")) Then
-            FatturaPassivaPA1.Url = "https://testfppa.welretec.com/CustomerTest/FatturaPassivaPA.svc?wsdl"
+            FatturaPassivaPA1.Url = My.Settings.UrlFatturaPassivaPATest
         Else
-            FatturaPassivaPA1.Url = "https://fppa.welretec.com/FatturaPassivaPA.svc?wsdl"
+            FatturaPassivaPA1.Url = My.Settings.UrlFatturaPassivaPA
         End If
 
         LocalAutorizzazione = FatturaPassivaPA1.GetAutorizzazioni(g_CodiceClientezalvoVo, System.Text.Encoding.ASCII.GetBytes(g_PasswordCifratazalvoVo))
