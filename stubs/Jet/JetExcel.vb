@@ -1,10 +1,9 @@
 ' Stand-in for Jet's Excel ISAM ("Extended Properties=Excel 8.0"): the workbook is read through NPOI
 ' (.xls, also .xlsx) into an in-memory SQLite database with one table per sheet, named as Jet names
-' it ("Foglio1$"), so that "SELECT * FROM [Foglio1$]" and the TABLES schema rowset work. As Jet: the
-' first row gives the column names unless HDR=No (then F1, F2...), the rows of the sheet's used range
-' come back (empty rows as rows of Nulls), a column's type is the type most of its first 8 values
-' have (number, date, Yes/No, text) and a value of another type is Null, unless IMEX=1 (then a
-' column of mixed types is text).
+' it ("Foglio1$"), so that "SELECT * FROM [Foglio1$]" and the TABLES schema rowset work. As Jet with
+' "Excel 8.0" alone: the first row gives the column names (F1, F2... where empty), the rows of the
+' sheet's used range come back (empty rows as rows of Nulls), a column's type is the type most of
+' its first 8 values have (number, date, Yes/No, text) and a value of another type is Null.
 Option Strict On
 Option Explicit On
 
@@ -26,9 +25,6 @@ Namespace Global.StubJet
 
         Friend Shared Function Apri(s As JetStringa) As SqliteConnection
             If s.Percorso = "" OrElse Not File.Exists(s.Percorso) Then Throw New OleDbException("Could not find file '" & s.Origine & "'.")
-            Dim proprieta = s.ProprietaEstese.ToUpperInvariant().Replace(" ", "")
-            Dim intestazione = Not proprieta.Contains("HDR=NO")
-            Dim misti = proprieta.Contains("IMEX=1")
             Dim libro As IWorkbook
             Try
                 Using f As New FileStream(s.Percorso, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
@@ -41,7 +37,7 @@ Namespace Global.StubJet
             c.Open()
             Try
                 For n = 0 To libro.NumberOfSheets - 1
-                    CaricaFoglio(c, libro.GetSheetAt(n), intestazione, misti)
+                    CaricaFoglio(c, libro.GetSheetAt(n))
                 Next
             Catch
                 c.Dispose()
@@ -87,7 +83,7 @@ Namespace Global.StubJet
             End Select
         End Function
 
-        Private Shared Sub CaricaFoglio(c As SqliteConnection, foglio As ISheet, intestazione As Boolean, misti As Boolean)
+        Private Shared Sub CaricaFoglio(c As SqliteConnection, foglio As ISheet)
             Dim tabella = foglio.SheetName & "$"
             Dim righe As New List(Of IRow)
             For r = foglio.FirstRowNum To foglio.LastRowNum
@@ -105,23 +101,19 @@ Namespace Global.StubJet
             Dim nomi As New List(Of String)
             For i = 0 To colonne - 1
                 Dim nome = ""
-                If intestazione Then
-                    Dim h = cella(righe(0), i)
-                    Dim th = Tipo(h)
-                    If th <> TipoCella.Vuota Then nome = Testo(h, th).Trim().Replace(".", "#")
-                End If
+                Dim h = cella(righe(0), i)
+                Dim th = Tipo(h)
+                If th <> TipoCella.Vuota Then nome = Testo(h, th).Trim().Replace(".", "#")
                 If nome = "" OrElse nomi.Contains(nome, StringComparer.OrdinalIgnoreCase) Then nome = "F" & (i + 1).ToString(CultureInfo.InvariantCulture)
                 nomi.Add(nome)
             Next
-            Dim dati = If(intestazione, righe.Skip(1).ToList(), righe)
+            Dim dati = righe.Skip(1).ToList()
 
             Dim tipi(colonne - 1) As TipoCella
             For i = 0 To colonne - 1
                 Dim colonna = i
                 Dim visti = dati.Take(RigheDiProva).Select(Function(riga) Tipo(cella(riga, colonna))).Where(Function(t) t <> TipoCella.Vuota).ToList()
                 If visti.Count = 0 Then
-                    tipi(i) = TipoCella.Testo
-                ElseIf misti AndAlso visti.Distinct().Count() > 1 Then
                     tipi(i) = TipoCella.Testo
                 Else
                     tipi(i) = visti.GroupBy(Function(t) t).OrderByDescending(Function(g) g.Count()).ThenBy(Function(g) If(g.Key = TipoCella.Testo, 1, 0)).First().Key
@@ -149,7 +141,7 @@ Namespace Global.StubJet
         Private Shared Function Valore(cella As ICell, colonna As TipoCella) As Object
             Dim t = Tipo(cella)
             If t = TipoCella.Vuota Then Return DBNull.Value
-            If colonna = TipoCella.Testo Then Return Testo(cella, t)
+            If t = TipoCella.Testo AndAlso colonna = TipoCella.Testo Then Return cella.StringCellValue
             If t <> colonna Then Return DBNull.Value
             Select Case t
                 Case TipoCella.Numero

@@ -47,8 +47,7 @@ Namespace Global.StubJet
 
         Friend ReadOnly Property IsJet As Boolean
             Get
-                Return Provider.StartsWith("Microsoft.Jet.OLEDB", StringComparison.OrdinalIgnoreCase) OrElse
-                       Provider.StartsWith("Microsoft.ACE.OLEDB", StringComparison.OrdinalIgnoreCase)
+                Return Provider.StartsWith("Microsoft.Jet.OLEDB", StringComparison.OrdinalIgnoreCase)
             End Get
         End Property
 
@@ -66,6 +65,13 @@ Namespace Global.StubJet
 
         Shared Sub New()
             JetFunzioni.Registra()
+            AddHandler AppDomain.CurrentDomain.ProcessExit, AddressOf FineProcesso
+        End Sub
+
+        ''' <summary>At the end of the process (also by End) the open databases are closed.</summary>
+        Private Shared Sub FineProcesso(sender As Object, e As EventArgs)
+            OleDbConnection.ChiudiTutte()
+            JetBlocco.RilasciaTutti()
         End Sub
 
         Private Sub New()
@@ -172,9 +178,7 @@ Namespace Global.StubJet
 
         Private Shared Function Prepara(comando As OleDbCommand, metodo As String, ByRef tipiAggregati As Dictionary(Of String, String)) As SqliteCommand
             Dim c = ConnessioneAperta(comando, metodo)
-            Dim testo = comando.CommandText
-            If comando.CommandType = CommandType.TableDirect Then testo = "SELECT * FROM [" & testo & "]"
-            Dim t = JetSql.Traduci(c, testo, comando.Parameters)
+            Dim t = JetSql.Traduci(c, comando.CommandText, comando.Parameters)
             tipiAggregati = t.TipiAggregati
             Dim k As New SqliteCommand(t.Testo, c)
             k.CommandTimeout = comando.CommandTimeout
@@ -203,8 +207,7 @@ Namespace Global.StubJet
             Try
                 ' Closing the connection with the reader is done here, on the OleDb connection.
                 Dim lettore = k.ExecuteReader(comportamento And Not CommandBehavior.CloseConnection)
-                Dim daChiudere = If((comportamento And CommandBehavior.CloseConnection) <> 0, comando.Connection, Nothing)
-                Return New OleDbDataReader(lettore, k, daChiudere, tipiAggregati)
+                Return New OleDbDataReader(lettore, k, comando.Connection, (comportamento And CommandBehavior.CloseConnection) <> 0, tipiAggregati)
             Catch ex As SqliteException
                 k.Dispose()
                 Throw ErroreJet(ex)
@@ -271,7 +274,6 @@ Namespace Global.StubJet
     ''' compacting).</summary>
     Friend NotInheritable Class JetBlocco
         Private Shared ReadOnly Aperti As New Dictionary(Of String, Integer)
-        Private Shared Registrato As Boolean
 
         Private Sub New()
         End Sub
@@ -283,10 +285,6 @@ Namespace Global.StubJet
         Friend Shared Sub Prendi(percorsoDb As String)
             Dim ldb = FileLdb(percorsoDb)
             SyncLock Aperti
-                If Not Registrato Then
-                    AddHandler AppDomain.CurrentDomain.ProcessExit, AddressOf RilasciaTutti
-                    Registrato = True
-                End If
                 Dim n As Integer
                 Aperti.TryGetValue(ldb, n)
                 If n = 0 Then AggiornaLdb(ldb, True)
@@ -309,7 +307,7 @@ Namespace Global.StubJet
             End SyncLock
         End Sub
 
-        Private Shared Sub RilasciaTutti(sender As Object, e As EventArgs)
+        Friend Shared Sub RilasciaTutti()
             SyncLock Aperti
                 For Each ldb In Aperti.Keys.ToList()
                     AggiornaLdb(ldb, False)

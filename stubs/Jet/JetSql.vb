@@ -1,11 +1,11 @@
 ' Stand-in for the Jet SQL dialect (part of the Jet engine stand-in, see JetMotore.vb): turns the
 ' Jet statements the programs send into SQLite ones. Done only for the Jet forms that the programs'
-' statements use: #date# literals, "text" strings, True/False, & concatenation, ? and @name
-' parameters bound by position, the Jet functions SQLite lacks (JetFunzioni.vb; Left/Right/IsNull
-' are SQLite keywords and get renamed), the value a column of a Jet type receives (a text given to
-' a date or number column is converted as Jet converts it), and the DDL: CREATE TABLE with no columns,
-' ALTER TABLE ... ADD COLUMN (also COUNTER PRIMARY KEY, which SQLite cannot add in place), the Jet
-' column types (COUNTER, MEMO, TEXT(n), LONGBINARY, DATETIME, YESNO...). Text comparisons ignore
+' statements use: ? parameters bound by position, the Jet functions SQLite lacks (JetFunzioni.vb;
+' IsNull is an SQLite keyword and gets renamed), First(column) typed as its column, the value a
+' column of a Jet type receives (a text compared with or given to a date or number column is
+' converted as Jet converts it: '15/03/2024' in a DATE column), and the DDL: CREATE TABLE with no
+' columns, ALTER TABLE ... ADD COLUMN (also COUNTER PRIMARY KEY, which SQLite cannot add in place),
+' the Jet column types (COUNTER, MEMO, TEXT(n), LONGBINARY, DATETIME...). Text comparisons ignore
 ' case, as in Jet.
 Option Strict On
 Option Explicit On
@@ -57,7 +57,7 @@ Namespace Global.StubJet
     Friend NotInheritable Class SqlTradotto
         Friend Testo As String
         Friend ReadOnly Valori As New List(Of Object)
-        ''' <summary>Declared type of the columns that are FIRST/LAST/MIN/MAX of a table column.</summary>
+        ''' <summary>Declared type of the columns that are First() of a table column.</summary>
         Friend ReadOnly TipiAggregati As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
     End Class
 
@@ -70,8 +70,7 @@ Namespace Global.StubJet
         Private Sub New()
         End Sub
 
-        ''' <summary>Splits a Jet statement into tokens; #date# literals and "text" strings come out as
-        ''' SQLite strings.</summary>
+        ''' <summary>Splits a Jet statement into tokens ("text" strings come out as SQLite strings).</summary>
         Friend Shared Function Dividi(sql As String) As List(Of TokenJet)
             Dim l As New List(Of TokenJet)
             Dim i = 0
@@ -99,13 +98,8 @@ Namespace Global.StubJet
                         j += 1
                     End While
                     l.Add(Stringa(contenuto.ToString()))
-                ElseIf c = "#"c AndAlso sql.IndexOf("#"c, i + 1) > i Then
-                    j = sql.IndexOf("#"c, i + 1) + 1
-                    Dim d As DateTime
-                    If Not DataJet(sql.Substring(i + 1, j - i - 2), d) Then Throw New OleDbException("Syntax error in date in query expression '" & sql.Substring(i, j - i) & "'.")
-                    l.Add(Stringa(JetValori.TestoData(d)))
-                ElseIf c = "["c OrElse c = "`"c Then
-                    Dim fine = sql.IndexOf(If(c = "["c, "]"c, "`"c), i + 1)
+                ElseIf c = "["c Then
+                    Dim fine = sql.IndexOf("]"c, i + 1)
                     If fine < 0 Then fine = sql.Length - 1
                     j = fine + 1
                     Dim nome = sql.Substring(i + 1, Math.Max(0, fine - i - 1))
@@ -130,12 +124,6 @@ Namespace Global.StubJet
                     l.Add(New TokenJet(GenereToken.Numero, numero, numero))
                 ElseIf c = "?"c Then
                     l.Add(New TokenJet(GenereToken.Parametro, "?", "?"))
-                ElseIf c = "@"c AndAlso j < sql.Length AndAlso (Char.IsLetter(sql(j)) OrElse sql(j) = "_"c) Then
-                    ' Jet takes a name it does not know as a parameter, bound by position like '?'.
-                    While j < sql.Length AndAlso (Char.IsLetterOrDigit(sql(j)) OrElse sql(j) = "_"c)
-                        j += 1
-                    End While
-                    l.Add(New TokenJet(GenereToken.Parametro, "?", sql.Substring(i, j - i)))
                 Else
                     Dim due = If(j < sql.Length, sql.Substring(i, 2), "")
                     If due = "<>" OrElse due = "<=" OrElse due = ">=" OrElse due = "!=" OrElse due = "||" Then j += 1
@@ -149,15 +137,6 @@ Namespace Global.StubJet
 
         Private Shared Function Stringa(contenuto As String) As TokenJet
             Return New TokenJet(GenereToken.Stringa, "'" & contenuto.Replace("'", "''") & "'", contenuto)
-        End Function
-
-        ''' <summary>A Jet #date# literal: month/day/year as Jet reads it, else the day/month order of
-        ''' the current culture.</summary>
-        Private Shared Function DataJet(testo As String, ByRef d As DateTime) As Boolean
-            Dim formati = {"M/d/yyyy", "M/d/yyyy H:m:s", "M/d/yyyy H:m", "M/d/yyyy h:m:s tt", "M/d/yyyy h:m tt",
-                           "yyyy-M-d", "yyyy-M-d H:m:s", "yyyy/M/d", "yyyy/M/d H:m:s", "M-d-yyyy", "M/d/yy"}
-            If DateTime.TryParseExact(testo.Trim(), formati, CultureInfo.InvariantCulture, DateTimeStyles.AllowWhiteSpaces, d) Then Return True
-            Return DateTime.TryParse(testo.Trim(), CultureInfo.CurrentCulture, DateTimeStyles.AllowWhiteSpaces, d)
         End Function
 
         Private Shared Function Significativi(t As List(Of TokenJet)) As List(Of TokenJet)
@@ -182,44 +161,18 @@ Namespace Global.StubJet
 
             For i = 0 To s.Count - 1
                 Dim k = s(i)
-                Dim seguente = If(i + 1 < s.Count, s(i + 1), Nothing)
-                Dim precedente = If(i > 0, s(i - 1), Nothing)
-                Dim chiamata = seguente IsNot Nothing AndAlso seguente.E("(")
-                Dim qualificato = precedente IsNot Nothing AndAlso precedente.E(".")
-                If k.Genere = GenereToken.Parola AndAlso Not qualificato Then
-                    Select Case k.Valore.ToUpperInvariant()
-                        Case "TRUE"
-                            If Not chiamata Then k.Testo = "-1"
-                        Case "FALSE"
-                            If Not chiamata Then k.Testo = "0"
-                        Case "LEFT", "RIGHT", "ISNULL"
-                            ' SQLite keywords: the Jet functions are registered as JetLeft/JetRight/JetIsNull.
-                            If chiamata Then k.Testo = "Jet" & k.Valore
-                        Case "DISTINCTROW"
-                            k.Testo = "DISTINCT"
-                        Case "FIRST", "LAST", "MIN", "MAX"
-                            ' The type of the aggregate is the type of its column.
-                            If chiamata AndAlso i + 3 < s.Count AndAlso s(i + 3).E(")") AndAlso s(i + 2).Identificatore AndAlso colonne.ContainsKey(s(i + 2).Valore) Then
-                                Dim nome = k.Valore & "(" & s(i + 2).Valore & ")"
-                                If i + 5 < s.Count AndAlso s(i + 4).E("AS") AndAlso s(i + 5).Identificatore Then nome = s(i + 5).Valore
-                                r.TipiAggregati(nome) = colonne(s(i + 2).Valore)
-                            End If
-                    End Select
-                ElseIf k.Genere = GenereToken.Simbolo AndAlso k.Valore = "&" Then
-                    k.Testo = "||"
+                Dim chiamata = i + 1 < s.Count AndAlso s(i + 1).E("(")
+                If k.Genere <> GenereToken.Parola OrElse Not chiamata OrElse (i > 0 AndAlso s(i - 1).E(".")) Then Continue For
+                If k.E("ISNULL") Then
+                    ' An SQLite keyword: Jet's IsNull() is registered as JetIsNull.
+                    k.Testo = "JetIsNull"
+                ElseIf k.E("FIRST") AndAlso i + 3 < s.Count AndAlso s(i + 3).E(")") AndAlso s(i + 2).Identificatore AndAlso colonne.ContainsKey(s(i + 2).Valore) Then
+                    ' The type of First(column) is the type of the column.
+                    Dim nome = k.Valore & "(" & s(i + 2).Valore & ")"
+                    If i + 5 < s.Count AndAlso s(i + 4).E("AS") AndAlso s(i + 5).Identificatore Then nome = s(i + 5).Valore
+                    r.TipiAggregati(nome) = colonne(s(i + 2).Valore)
                 End If
             Next
-
-            ' Jet's TOP n becomes SQLite's LIMIT n at the end of the statement.
-            Dim limite As String = Nothing
-            If s.Count > 2 AndAlso s(0).E("SELECT") Then
-                Dim p = If(s(1).E("DISTINCT") OrElse s(1).E("DISTINCTROW"), 2, 1)
-                If p + 1 < s.Count AndAlso s(p).E("TOP") AndAlso s(p + 1).Genere = GenereToken.Numero Then
-                    limite = s(p + 1).Valore
-                    s(p).Testo = ""
-                    s(p + 1).Testo = ""
-                End If
-            End If
 
             If numero > parametri.Count Then Throw New OleDbException("No value given for one or more required parameters.")
             For i = 0 To numero - 1
@@ -228,8 +181,7 @@ Namespace Global.StubJet
                 If dichiarato Is Nothing AndAlso p.TipoImpostato Then dichiarato = JetValori.DichiaratoDa(p.OleDbType)
                 r.Valori.Add(JetValori.VersoSqlite(p.Value, dichiarato))
             Next
-            r.Testo = String.Concat(t.Select(Function(k) k.Testo)).TrimEnd().TrimEnd(";"c)
-            If limite IsNot Nothing Then r.Testo &= " LIMIT " & limite
+            r.Testo = String.Concat(t.Select(Function(k) k.Testo))
             Return r
         End Function
 
@@ -288,27 +240,10 @@ Namespace Global.StubJet
                     If sinistra IsNot Nothing Then Assegna(s(i + 1), sinistra, destinazioni)
                     Dim destra = tipoDi(s(i + 1))
                     If destra IsNot Nothing AndAlso Not (i + 2 < s.Count AndAlso s(i + 2).E("(")) Then Assegna(s(i - 1), destra, destinazioni)
-                ElseIf k.E("BETWEEN") AndAlso i > 0 AndAlso i + 3 < s.Count AndAlso s(i + 2).E("AND") Then
-                    Dim tipo = tipoDi(s(i - 1))
-                    If tipo IsNot Nothing Then
-                        Assegna(s(i + 1), tipo, destinazioni)
-                        Assegna(s(i + 3), tipo, destinazioni)
-                    End If
-                ElseIf k.E("IN") AndAlso i > 0 AndAlso i + 1 < s.Count AndAlso s(i + 1).E("(") Then
-                    Dim tipo = tipoDi(s(i - 1))
-                    If tipo IsNot Nothing Then
-                        Dim j = i + 2
-                        While j < s.Count AndAlso Not s(j).E(")")
-                            If s(j - 1).E("(") OrElse s(j - 1).E(",") Then
-                                If j + 1 < s.Count AndAlso (s(j + 1).E(",") OrElse s(j + 1).E(")")) Then Assegna(s(j), tipo, destinazioni)
-                            End If
-                            j += 1
-                        End While
-                    End If
                 End If
             Next
 
-            ' INSERT INTO t [(columns)] VALUES (values): each value to its column.
+            ' INSERT INTO t (columns) VALUES (values): each value to its column.
             If s.Count > 4 AndAlso s(0).E("INSERT") AndAlso s(1).E("INTO") AndAlso s(2).Identificatore Then
                 Dim nomiColonne As New List(Of String)
                 Dim i = 3
@@ -319,8 +254,6 @@ Namespace Global.StubJet
                         i += 1
                     End While
                     i += 1
-                Else
-                    nomiColonne.AddRange(ColonneTabella(c, s(2).Valore).Select(Function(p) p.Key))
                 End If
                 If i + 1 < s.Count AndAlso s(i).E("VALUES") AndAlso s(i + 1).E("(") Then
                     Dim valori = Elenchi(s, i + 1)

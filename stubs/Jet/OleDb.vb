@@ -21,6 +21,11 @@ Namespace Global.System.Data.OleDb
         Private _stringa As String = ""
         Private _interna As SqliteConnection
         Private _blocco As String = ""
+        Private _inChiusura As Boolean
+        Private ReadOnly _lettori As New List(Of OleDbDataReader)
+        ''' <summary>The connections open in this process: closed at its end (also by End), so each
+        ''' database file is left whole and its lock file removed, as when the program closes them.</summary>
+        Private Shared ReadOnly Aperte As New List(Of OleDbConnection)
 
         Public Sub New()
         End Sub
@@ -51,12 +56,6 @@ Namespace Global.System.Data.OleDb
             End Get
         End Property
 
-        Public ReadOnly Property Provider As String
-            Get
-                Return New JetStringa(_stringa).Provider
-            End Get
-        End Property
-
         Public Overrides ReadOnly Property ServerVersion As String
             Get
                 If _interna Is Nothing Then Throw New InvalidOperationException("Invalid operation. The connection is closed.")
@@ -79,16 +78,50 @@ Namespace Global.System.Data.OleDb
         Public Overrides Sub Open()
             If _interna IsNot Nothing Then Throw New InvalidOperationException("The connection was not closed. The connection's current state is open.")
             _interna = JetMotore.Apri(New JetStringa(_stringa), _blocco)
+            SyncLock Aperte
+                Aperte.Add(Me)
+            End SyncLock
             OnStateChange(New StateChangeEventArgs(ConnectionState.Closed, ConnectionState.Open))
         End Sub
 
+        ''' <summary>Closes the connection and the readers still open on it.</summary>
         Public Overrides Sub Close()
-            If _interna Is Nothing Then Return
-            _interna.Dispose()
-            _interna = Nothing
-            JetBlocco.Rilascia(_blocco)
-            _blocco = ""
+            If _interna Is Nothing OrElse _inChiusura Then Return
+            _inChiusura = True
+            Try
+                For Each lettore In _lettori.ToArray()
+                    lettore.Close()
+                Next
+                _lettori.Clear()
+                _interna.Dispose()
+                _interna = Nothing
+                JetBlocco.Rilascia(_blocco)
+                _blocco = ""
+                SyncLock Aperte
+                    Aperte.Remove(Me)
+                End SyncLock
+            Finally
+                _inChiusura = False
+            End Try
             OnStateChange(New StateChangeEventArgs(ConnectionState.Open, ConnectionState.Closed))
+        End Sub
+
+        Friend Shared Sub ChiudiTutte()
+            Dim tutte As OleDbConnection()
+            SyncLock Aperte
+                tutte = Aperte.ToArray()
+            End SyncLock
+            For Each c In tutte
+                c.Close()
+            Next
+        End Sub
+
+        Friend Sub LettoreAperto(lettore As OleDbDataReader)
+            _lettori.Add(lettore)
+        End Sub
+
+        Friend Sub LettoreChiuso(lettore As OleDbDataReader)
+            _lettori.Remove(lettore)
         End Sub
 
         Public Overrides Sub ChangeDatabase(value As String)
@@ -277,17 +310,20 @@ Namespace Global.System.Data.OleDb
 
         Private ReadOnly _lettore As SqliteDataReader
         Private ReadOnly _comando As SqliteCommand
-        Private ReadOnly _daChiudere As OleDbConnection
+        Private ReadOnly _connessione As OleDbConnection
+        Private ReadOnly _chiudiConnessione As Boolean
         Private ReadOnly _tipiAggregati As Dictionary(Of String, String)
         Private _tipi As Type()
         Private _chiuso As Boolean
 
-        Friend Sub New(lettore As SqliteDataReader, comando As SqliteCommand, daChiudere As OleDbConnection, tipiAggregati As Dictionary(Of String, String))
+        Friend Sub New(lettore As SqliteDataReader, comando As SqliteCommand, connessione As OleDbConnection, chiudiConnessione As Boolean, tipiAggregati As Dictionary(Of String, String))
             _lettore = lettore
             _comando = comando
-            _daChiudere = daChiudere
+            _connessione = connessione
+            _chiudiConnessione = chiudiConnessione
             _tipiAggregati = tipiAggregati
             LeggiTipi()
+            connessione.LettoreAperto(Me)
         End Sub
 
         Private Sub LeggiTipi()
@@ -358,7 +394,8 @@ Namespace Global.System.Data.OleDb
             _chiuso = True
             _lettore.Dispose()
             _comando.Dispose()
-            If _daChiudere IsNot Nothing Then _daChiudere.Close()
+            _connessione.LettoreChiuso(Me)
+            If _chiudiConnessione Then _connessione.Close()
         End Sub
 
         Protected Overrides Sub Dispose(disposing As Boolean)
@@ -530,16 +567,6 @@ Namespace Global.System.Data.OleDb
             OleDbType = dataType
         End Sub
 
-        Public Sub New(name As String, dataType As OleDbType, size As Integer)
-            Me.New(name, dataType)
-            _dimensione = size
-        End Sub
-
-        Public Sub New(name As String, dataType As OleDbType, size As Integer, srcColumn As String)
-            Me.New(name, dataType, size)
-            _colonna = If(srcColumn, "")
-        End Sub
-
         Public Property OleDbType As OleDbType
             Get
                 If Not _tipoImpostato AndAlso _valore IsNot Nothing AndAlso Not TypeOf _valore Is DBNull Then Return JetValori.TipoOleDb(_valore.GetType())
@@ -669,14 +696,6 @@ Namespace Global.System.Data.OleDb
             Return Add(New OleDbParameter(parameterName, oleDbType))
         End Function
 
-        Public Overloads Function Add(parameterName As String, oleDbType As OleDbType, size As Integer) As OleDbParameter
-            Return Add(New OleDbParameter(parameterName, oleDbType, size))
-        End Function
-
-        Public Overloads Function Add(parameterName As String, oleDbType As OleDbType, size As Integer, sourceColumn As String) As OleDbParameter
-            Return Add(New OleDbParameter(parameterName, oleDbType, size, sourceColumn))
-        End Function
-
         Public Overloads Overrides Function Add(value As Object) As Integer
             Add(DirectCast(value, OleDbParameter))
             Return _lista.Count - 1
@@ -689,12 +708,6 @@ Namespace Global.System.Data.OleDb
         Public Overloads Overrides Sub AddRange(values As Array)
             For Each v In values
                 Add(DirectCast(v, OleDbParameter))
-            Next
-        End Sub
-
-        Public Overloads Sub AddRange(values As OleDbParameter())
-            For Each v In values
-                Add(v)
             Next
         End Sub
 
@@ -840,33 +853,6 @@ Namespace Global.System.Data.OleDb
             End Set
         End Property
 
-        Public Shadows Property InsertCommand As OleDbCommand
-            Get
-                Return DirectCast(MyBase.InsertCommand, OleDbCommand)
-            End Get
-            Set(value As OleDbCommand)
-                MyBase.InsertCommand = value
-            End Set
-        End Property
-
-        Public Shadows Property UpdateCommand As OleDbCommand
-            Get
-                Return DirectCast(MyBase.UpdateCommand, OleDbCommand)
-            End Get
-            Set(value As OleDbCommand)
-                MyBase.UpdateCommand = value
-            End Set
-        End Property
-
-        Public Shadows Property DeleteCommand As OleDbCommand
-            Get
-                Return DirectCast(MyBase.DeleteCommand, OleDbCommand)
-            End Get
-            Set(value As OleDbCommand)
-                MyBase.DeleteCommand = value
-            End Set
-        End Property
-
         Protected Overrides Sub OnRowUpdating(value As RowUpdatingEventArgs)
             RaiseEvent RowUpdating(Me, value)
         End Sub
@@ -886,15 +872,6 @@ Namespace Global.System.Data.OleDb
             Me.New()
             DataAdapter = adapter
         End Sub
-
-        Public Shadows Property DataAdapter As OleDbDataAdapter
-            Get
-                Return DirectCast(MyBase.DataAdapter, OleDbDataAdapter)
-            End Get
-            Set(value As OleDbDataAdapter)
-                MyBase.DataAdapter = value
-            End Set
-        End Property
 
         Protected Overrides Sub ApplyParameterInfo(parameter As DbParameter, datarow As DataRow, statementType As StatementType, whereClause As Boolean)
             Dim tipo = TryCast(datarow(SchemaTableColumn.DataType), Type)
