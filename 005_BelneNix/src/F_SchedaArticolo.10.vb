@@ -212,7 +212,7 @@ Partial Public Class F_SchedaArticolo
 
     End Sub
 
-    Private Sub NumeroLotto_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub NumeroLotto_KeyPress(sender As Object, e As KeyPressEventArgs) Handles NumeroLotto.KeyPress
         Dim tasto As Short
         tasto = Asc(e.KeyChar)
         If tasto = 13 Then
@@ -229,7 +229,7 @@ Partial Public Class F_SchedaArticolo
         e.Handled = (KeyCode = Keys.Enter)
     End Sub
 
-    Private Sub ScadenzaLotto_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub ScadenzaLotto_KeyPress(sender As Object, e As KeyPressEventArgs) Handles ScadenzaLotto.KeyPress
         Dim tasto As Short
         tasto = Asc(e.KeyChar)
         If tasto = 13 Then
@@ -246,7 +246,7 @@ Partial Public Class F_SchedaArticolo
         e.Handled = (KeyCode = Keys.Enter)
     End Sub
 
-    Private Sub ScadenzaLotto_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub ScadenzaLotto_DoubleClick(sender As Object, e As EventArgs) Handles ScadenzaLotto.DoubleClick
         On Error Resume Next
         g_DataSelezionata = ScadenzaLotto.Text
         F_Calendario.ShowDialog()
@@ -259,7 +259,7 @@ Partial Public Class F_SchedaArticolo
 
     End Sub
 
-    Private Sub ScadenzaLotto_LostFocus(sender As Object, e As EventArgs)
+    Private Sub ScadenzaLotto_LostFocus(sender As Object, e As EventArgs) Handles ScadenzaLotto.LostFocus
         ScadenzaLotto.Text = ConvertiInDataSenzaMsgbox(ScadenzaLotto.Text)
         ' An unreadable date is cleared, so saving stores NULL as the expiry.
         If Not IsDateCris(ScadenzaLotto.Text) Then
@@ -290,7 +290,7 @@ Partial Public Class F_SchedaArticolo
 
     End Function
 
-    Private Sub InserisciLotto_Click(sender As Object, e As EventArgs)
+    Private Sub InserisciLotto_Click(sender As Object, e As EventArgs) Handles InserisciLotto.Click
         Dim CMD As New MySqlCommand
         Dim RecordSet As MySqlDataReader
 
@@ -381,7 +381,7 @@ Partial Public Class F_SchedaArticolo
         On Error GoTo 0
     End Sub
 
-    Private Sub GrigliaLotti_Click(sender As Object, e As EventArgs)
+    Private Sub GrigliaLotti_Click(sender As Object, e As EventArgs) Handles GrigliaLotti.Click
         On Error Resume Next
         If NoGrigliaClick Then
             GrigliaLotti.ClearSelection()
@@ -430,11 +430,11 @@ Partial Public Class F_SchedaArticolo
 
     End Sub
 
-    Private Sub GrigliaLotti_CellMouseLeave(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub GrigliaLotti_CellMouseLeave(sender As Object, e As DataGridViewCellEventArgs) Handles GrigliaLotti.CellMouseLeave
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub GrigliaLotti_CellMouseMove(sender As Object, e As DataGridViewCellMouseEventArgs)
+    Private Sub GrigliaLotti_CellMouseMove(sender As Object, e As DataGridViewCellMouseEventArgs) Handles GrigliaLotti.CellMouseMove
         If e.ColumnIndex = 6 Then
             ' The hand cursor marks the delete column as clickable.
             Me.Cursor = Cursors.Hand
@@ -443,11 +443,11 @@ Partial Public Class F_SchedaArticolo
         End If
     End Sub
 
-    Private Sub GrigliaLotti_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub GrigliaLotti_MouseDown(sender As Object, e As MouseEventArgs) Handles GrigliaLotti.MouseDown
         NoGrigliaClick = False
     End Sub
 
-    Private Sub GrigliaLotti_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub GrigliaLotti_KeyPress(sender As Object, e As KeyPressEventArgs) Handles GrigliaLotti.KeyPress
         Dim tasto As Short
         tasto = Asc(e.KeyChar)
         If tasto = 27 Then
@@ -455,7 +455,7 @@ Partial Public Class F_SchedaArticolo
         End If
     End Sub
 
-    Private Sub GrigliaLotti_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub GrigliaLotti_KeyDown(sender As Object, e As KeyEventArgs) Handles GrigliaLotti.KeyDown
         If e.KeyCode = Keys.Enter Then
             ' Enter is swallowed so the grid does not move to the next row.
             e.SuppressKeyPress = True
@@ -467,7 +467,7 @@ Partial Public Class F_SchedaArticolo
         End If
     End Sub
 
-    Private Sub GrigliaLotti_ColumnHeaderMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs)
+    Private Sub GrigliaLotti_ColumnHeaderMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles GrigliaLotti.ColumnHeaderMouseClick
         PulisciCampiLotti()
     End Sub
 
@@ -475,11 +475,11 @@ Partial Public Class F_SchedaArticolo
 
 #Region "UltimoPrezzoAcq"
 
-    Private Sub UltimoPrezzoImponibile_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub UltimoPrezzoImponibile_CheckedChanged(sender As Object, e As EventArgs) Handles UltimoPrezzoImponibile.CheckedChanged
         CaricaUltimoPrezzo()
     End Sub
 
-    Private Sub UltimoPrezzoIvaInclusa_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub UltimoPrezzoIvaInclusa_CheckedChanged(sender As Object, e As EventArgs) Handles UltimoPrezzoIvaInclusa.CheckedChanged
         CaricaUltimoPrezzo()
     End Sub
 
@@ -497,7 +497,7 @@ Partial Public Class F_SchedaArticolo
         bmpResizedInMemory.Save(pathFinale, System.Drawing.Imaging.ImageFormat.Jpeg) 'salvo bmp con estensione richiesta
     End Sub
 
-    Private Sub EscludiDaStampaListino_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub EscludiDaStampaListino_MouseUp(sender As Object, e As MouseEventArgs) Handles EscludiDaStampaListino.MouseUp
         Modificato = True
     End Sub
 
@@ -553,7 +553,7 @@ Partial Public Class F_SchedaArticolo
 
     End Function
 
-    Private Sub AllegatiToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub AllegatiToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles Allegati.Click
         If g_TipoLicenza = "SollerixRead" Then
             MsgBox("Funzione non disponibile in versione ""Read""!", vbExclamation)
             Exit Sub
@@ -571,7 +571,7 @@ Partial Public Class F_SchedaArticolo
 
 #Region "Aggiornamento dei suoi saldi calcolati dal DB"
 
-    Private Sub ModificaQuantitaManualmente_Click(sender As Object, e As EventArgs)
+    Private Sub ModificaQuantitaManualmente_Click(sender As Object, e As EventArgs) Handles ModificaQuantitaManualmente.Click
         ' Disposing first makes ShowDialog open a new default instance instead of one that still
         ' holds earlier values.
         F_ImpostaGiacenzaArticolo.Dispose()
@@ -586,11 +586,11 @@ Partial Public Class F_SchedaArticolo
 
 #Region "Gestione Codice A Barre"
 
-    Private Sub NonMovimentaMagazzino_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub NonMovimentaMagazzino_CheckedChanged(sender As Object, e As EventArgs) Handles NonMovimentaMagazzino.CheckedChanged
 
     End Sub
 
-    Private Sub GeneraBarCode_Click(sender As Object, e As EventArgs)
+    Private Sub GeneraBarCode_Click(sender As Object, e As EventArgs) Handles GeneraBarCode.Click
 
         ' No is the default button, so pressing Enter does not assign a barcode.
         If MsgBox("Associare all'articolo un codice a barre EAN 13?", vbQuestion + vbYesNo + vbDefaultButton2) = vbNo Then
@@ -615,19 +615,19 @@ Partial Public Class F_SchedaArticolo
 
 #Region "Gestione Prezzo d'acquisto"
 
-    Private Sub LabelListinoAcquistoImponibile_Click(sender As Object, e As EventArgs)
+    Private Sub LabelListinoAcquistoImponibile_Click(sender As Object, e As EventArgs) Handles LabelListinoAcquistoImponibile.Click
         LabelListinoAcquistoImponibile.Visible = False
         PrezzoAcquisto.Focus()
     End Sub
 
-    Private Sub PrezzoAcquisto_GotFocus(sender As Object, e As EventArgs)
+    Private Sub PrezzoAcquisto_GotFocus(sender As Object, e As EventArgs) Handles PrezzoAcquisto.GotFocus
         LabelListinoAcquistoImponibile.Visible = False
         If PrezzoAcquisto.Text <> "" Then
             PrezzoAcquisto.SelectAll()
         End If
     End Sub
 
-    Private Sub PrezzoAcquisto_LostFocus(sender As Object, e As EventArgs)
+    Private Sub PrezzoAcquisto_LostFocus(sender As Object, e As EventArgs) Handles PrezzoAcquisto.LostFocus
         If PrezzoAcquisto.Text = "" Then
             LabelListinoAcquistoImponibile.Visible = True
         Else
@@ -635,7 +635,7 @@ Partial Public Class F_SchedaArticolo
         End If
     End Sub
 
-    Private Sub PrezzoAcquisto_TextChanged(sender As Object, e As EventArgs)
+    Private Sub PrezzoAcquisto_TextChanged(sender As Object, e As EventArgs) Handles PrezzoAcquisto.TextChanged
         ' The label acts as a placeholder over the empty price box. It shows only when the box is
         ' empty and has no focus.
         If PrezzoAcquisto.Text = "" And PrezzoAcquisto.Focused = False Then
@@ -653,19 +653,19 @@ Partial Public Class F_SchedaArticolo
 
 #Region "Gestione Prezzo Vendita 1"
 
-    Private Sub LabelListinoVendita1Imponibile_Click(sender As Object, e As EventArgs)
+    Private Sub LabelListinoVendita1Imponibile_Click(sender As Object, e As EventArgs) Handles LabelListinoVendita1Imponibile.Click
         LabelListinoVendita1Imponibile.Visible = False
         PrezzoVendita1.Focus()
     End Sub
 
-    Private Sub PrezzoVendita1_GotFocus(sender As Object, e As EventArgs)
+    Private Sub PrezzoVendita1_GotFocus(sender As Object, e As EventArgs) Handles PrezzoVendita1.GotFocus
         LabelListinoVendita1Imponibile.Visible = False
         If PrezzoVendita1.Text <> "" Then
             PrezzoVendita1.SelectAll()
         End If
     End Sub
 
-    Private Sub PrezzoVendita1_LostFocus(sender As Object, e As EventArgs)
+    Private Sub PrezzoVendita1_LostFocus(sender As Object, e As EventArgs) Handles PrezzoVendita1.LostFocus
         If PrezzoVendita1.Text = "" Then
             LabelListinoVendita1Imponibile.Visible = True
         Else

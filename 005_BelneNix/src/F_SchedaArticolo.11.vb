@@ -8,7 +8,7 @@ Partial Public Class F_SchedaArticolo
 #Region "Eventi controlli"
 
     'VENDITA 1 LABEL TEXT CHANGED
-    Private Sub PrezzoVendita1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PrezzoVendita1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrezzoVendita1.TextChanged
         'Richiesta del cliente
         If PrezzoVendita1.Text = "" And PrezzoVendita1.Focused = False Then
             ' The hint shows only when the box is empty and not focused. Clearing the box while
@@ -24,7 +24,7 @@ Partial Public Class F_SchedaArticolo
     End Sub
 
     'VENDITA 2 LABEL AL CLICK
-    Private Sub LabelListinoVendita2Imponibile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LabelListinoVendita2Imponibile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelListinoVendita2Imponibile.Click
         ' The hint is hidden here as well as in GotFocus because Focus raises no GotFocus when the
         ' box cannot take focus, for example when it is disabled or hidden.
         LabelListinoVendita2Imponibile.Visible = False
@@ -62,7 +62,7 @@ Partial Public Class F_SchedaArticolo
     End Sub
 
     'VENDITA 3 LABEL AL CLICK
-    Private Sub LabelListinoVendita3Imponibile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LabelListinoVendita3Imponibile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelListinoVendita3Imponibile.Click
         ' Hidden here too, because Focus raises no GotFocus when the box cannot take focus.
         LabelListinoVendita3Imponibile.Visible = False
         PrezzoVendita3.Focus()
@@ -95,7 +95,7 @@ Partial Public Class F_SchedaArticolo
     End Sub
 
     'VENDITA 4 LABEL AL CLICK
-    Private Sub LabelListinoVendita4Imponibile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LabelListinoVendita4Imponibile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelListinoVendita4Imponibile.Click
         LabelListinoVendita4Imponibile.Visible = False
         PrezzoVendita4.Focus()
     End Sub
@@ -127,19 +127,19 @@ Partial Public Class F_SchedaArticolo
     End Sub
 
     'VENDITA 5 LABEL AL CLICK
-    Private Sub LabelListinoVendita5Imponibile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LabelListinoVendita5Imponibile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelListinoVendita5Imponibile.Click
         LabelListinoVendita5Imponibile.Visible = False
         PrezzoVendita5.Focus()
     End Sub
 
     'VENDITA 5 LABEL GOT FOCUS
-    Private Sub PrezzoVendita5_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub PrezzoVendita5_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles PrezzoVendita5.GotFocus
         LabelListinoVendita5Imponibile.Visible = False
         If PrezzoVendita5.Text <> "" Then PrezzoVendita5.SelectAll()
     End Sub
 
     'VENDITA 5 LABEL LOST FOCUS
-    Private Sub PrezzoVendita5_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub PrezzoVendita5_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles PrezzoVendita5.LostFocus
         If PrezzoVendita5.Text = "" Then
             LabelListinoVendita5Imponibile.Visible = True
         Else
@@ -148,7 +148,7 @@ Partial Public Class F_SchedaArticolo
     End Sub
 
     'VENDITA 5 LABEL TEXT CHANGED
-    Private Sub PrezzoVendita5_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PrezzoVendita5_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrezzoVendita5.TextChanged
         'Richiesta del cliente
         If PrezzoVendita5.Text = "" And PrezzoVendita5.Focused = False Then
             LabelListinoVendita5Imponibile.Visible = True
@@ -159,7 +159,7 @@ Partial Public Class F_SchedaArticolo
     End Sub
 
     'ACQUISTO LABEL AL CLICK
-    Private Sub LabelListinoAcquistoIvato_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LabelListinoAcquistoIvato_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelListinoAcquistoIvato.Click
         LabelListinoAcquistoIvato.Visible = False
         ' Hidden first so the hint is gone even if the box cannot take focus.
         PrezzoAcquistoIvaInclusa.Focus()
@@ -197,7 +197,7 @@ Partial Public Class F_SchedaArticolo
     End Sub
 
     'VENDITA 1 LABEL AL CLICK
-    Private Sub LabelListinoVendita1Ivato_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LabelListinoVendita1Ivato_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelListinoVendita1Ivato.Click
         LabelListinoVendita1Ivato.Visible = False
         PrezzoVendita1IvaInclusa.Focus()
     End Sub
@@ -230,7 +230,7 @@ Partial Public Class F_SchedaArticolo
     End Sub
 
     'VENDITA 2 LABEL AL CLICK
-    Private Sub LabelListinoVendita2Ivato_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LabelListinoVendita2Ivato_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelListinoVendita2Ivato.Click
         LabelListinoVendita2Ivato.Visible = False
         PrezzoVendita2IvaInclusa.Focus()
     End Sub
@@ -262,7 +262,7 @@ Partial Public Class F_SchedaArticolo
     End Sub
 
     'VENDITA 3 LABEL AL CLICK
-    Private Sub LabelListinoVendita3Ivato_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LabelListinoVendita3Ivato_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelListinoVendita3Ivato.Click
         LabelListinoVendita3Ivato.Visible = False
         PrezzoVendita3IvaInclusa.Focus()
     End Sub
@@ -294,7 +294,7 @@ Partial Public Class F_SchedaArticolo
     End Sub
 
     'VENDITA 4 LABEL AL CLICK
-    Private Sub LabelListinoVendita4Ivato_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LabelListinoVendita4Ivato_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelListinoVendita4Ivato.Click
         LabelListinoVendita4Ivato.Visible = False
         PrezzoVendita4IvaInclusa.Focus()
     End Sub
@@ -326,7 +326,7 @@ Partial Public Class F_SchedaArticolo
     End Sub
 
     'VENDITA 5 LABEL AL CLICK
-    Private Sub LabelListinoVendita5Ivato_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LabelListinoVendita5Ivato_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelListinoVendita5Ivato.Click
         LabelListinoVendita5Ivato.Visible = False
         PrezzoVendita5IvaInclusa.Focus()
     End Sub
@@ -405,7 +405,7 @@ Partial Public Class F_SchedaArticolo
         End If
     End Sub
 
-    Private Sub InfoCodiciCarburanti_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs)
+    Private Sub InfoCodiciCarburanti_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles InfoCodiciCarburanti.LinkClicked
         ' Lists the same four codes that CodiceFatturaPA_TextChanged adds. Change both together.
         MsgBox("Codici carburanti:" & vbNewLine & """27101245"" (Benzina senza piombo ottani => 95 e < 98)" & vbNewLine & """27101249"" (Benzina senza piombo ottani => 98)" & vbNewLine & """27101943"" (Olii da gas aventi tenore, in peso, di zolfo inferiore o uguale a 0,001%)" & vbNewLine & """27102011"" (Olio da gas denaturato tenore in peso di zolfo nell'olio da gas =< 0,001%)", MsgBoxStyle.Information)
     End Sub
@@ -435,7 +435,7 @@ Partial Public Class F_SchedaArticolo
     ''' For example, UM "KG" enables the group and shows "KG 1 =" before the conversion value. An
     ''' empty unit disables the group and blanks the caption.
     ''' </summary>
-    Private Sub UM_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub UM_SelectedIndexChanged(sender As Object, e As EventArgs) Handles UM.SelectedIndexChanged
         If UM.Text <> "" Then
             GroupBoxCampoCalcolato.Enabled = True
             ' The caption is rebuilt from UM on every selection, so changing the unit relabels the
@@ -448,7 +448,7 @@ Partial Public Class F_SchedaArticolo
         End If
     End Sub
 
-    Private Sub ValoreCampoCalcolato_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub ValoreCampoCalcolato_KeyPress(sender As Object, e As KeyPressEventArgs) Handles ValoreCampoCalcolato.KeyPress
         ' 46 is the point and 44 the comma. A typed point becomes a comma so decimals use the
         ' comma separator.
         Dim c As Int16 = Asc(e.KeyChar)
@@ -457,7 +457,7 @@ Partial Public Class F_SchedaArticolo
         If c = 13 Then e.Handled = True 'invio...non suona il beep
     End Sub
 
-    Private Sub Etichette_Click(sender As Object, e As EventArgs)
+    Private Sub Etichette_Click(sender As Object, e As EventArgs) Handles Etichette.Click
         ' Set before the dialog opens, so code in the dialog can read which screen opened it.
         g_ChiChiamaStampaEtichetteNEW = Name
         ' F_StampaEtichetteNEW is the default form instance. Disposing it first makes the next
@@ -469,19 +469,19 @@ Partial Public Class F_SchedaArticolo
 
 #Region "Eventi controlli sconti"
 
-    Private Sub LabelListinoAcquistoScontoTEXT_Click(sender As Object, e As EventArgs)
+    Private Sub LabelListinoAcquistoScontoTEXT_Click(sender As Object, e As EventArgs) Handles LabelListinoAcquistoScontoTEXT.Click
         ' Hidden here too, because Focus raises no GotFocus when the box cannot take focus.
         LabelListinoAcquistoScontoTEXT.Visible = False
         ScontoAcquistoTEXT.Focus()
     End Sub
 
-    Private Sub ScontoAcquistoTEXT_GotFocus(sender As Object, e As EventArgs)
+    Private Sub ScontoAcquistoTEXT_GotFocus(sender As Object, e As EventArgs) Handles ScontoAcquistoTEXT.GotFocus
         LabelListinoAcquistoScontoTEXT.Visible = False
         ' Lets a new discount overwrite the old one in a single keystroke.
         If ScontoAcquistoTEXT.Text <> "" Then ScontoAcquistoTEXT.SelectAll()
     End Sub
 
-    Private Sub ScontoAcquistoTEXT_LostFocus(sender As Object, e As EventArgs)
+    Private Sub ScontoAcquistoTEXT_LostFocus(sender As Object, e As EventArgs) Handles ScontoAcquistoTEXT.LostFocus
         ' The hint is shown or hidden from the text as typed, before the cleaning below.
         If ScontoAcquistoTEXT.Text = "" Then
             LabelListinoAcquistoScontoTEXT.Visible = True
@@ -502,7 +502,7 @@ Partial Public Class F_SchedaArticolo
 
     End Sub
 
-    Private Sub ScontoAcquistoTEXT_TextChanged(sender As Object, e As EventArgs)
+    Private Sub ScontoAcquistoTEXT_TextChanged(sender As Object, e As EventArgs) Handles ScontoAcquistoTEXT.TextChanged
         ' Same rule as the price boxes: the hint shows only when the box is empty and unfocused.
         If ScontoAcquistoTEXT.Text = "" And ScontoAcquistoTEXT.Focused = False Then
             LabelListinoAcquistoScontoTEXT.Visible = True
@@ -514,17 +514,17 @@ Partial Public Class F_SchedaArticolo
         Modificato = True
     End Sub
 
-    Private Sub LabelListinoVendita1ScontoTEXT_Click(sender As Object, e As EventArgs)
+    Private Sub LabelListinoVendita1ScontoTEXT_Click(sender As Object, e As EventArgs) Handles LabelListinoVendita1ScontoTEXT.Click
         LabelListinoVendita1ScontoTEXT.Visible = False
         ScontoVendita1TEXT.Focus()
     End Sub
 
-    Private Sub ScontoVendita1TEXT_GotFocus(sender As Object, e As EventArgs)
+    Private Sub ScontoVendita1TEXT_GotFocus(sender As Object, e As EventArgs) Handles ScontoVendita1TEXT.GotFocus
         LabelListinoVendita1ScontoTEXT.Visible = False
         If ScontoVendita1TEXT.Text <> "" Then ScontoVendita1TEXT.SelectAll()
     End Sub
 
-    Private Sub ScontoVendita1TEXT_LostFocus(sender As Object, e As EventArgs)
+    Private Sub ScontoVendita1TEXT_LostFocus(sender As Object, e As EventArgs) Handles ScontoVendita1TEXT.LostFocus
         If ScontoVendita1TEXT.Text = "" Then
             LabelListinoVendita1ScontoTEXT.Visible = True
         Else
@@ -541,7 +541,7 @@ Partial Public Class F_SchedaArticolo
 
     End Sub
 
-    Private Sub ScontoVendita1TEXT_TextChanged(sender As Object, e As EventArgs)
+    Private Sub ScontoVendita1TEXT_TextChanged(sender As Object, e As EventArgs) Handles ScontoVendita1TEXT.TextChanged
         If ScontoVendita1TEXT.Text = "" And ScontoVendita1TEXT.Focused = False Then
             LabelListinoVendita1ScontoTEXT.Visible = True
         Else
@@ -550,17 +550,17 @@ Partial Public Class F_SchedaArticolo
         Modificato = True
     End Sub
 
-    Private Sub LabelListinoVendita2ScontoTEXT_Click(sender As Object, e As EventArgs)
+    Private Sub LabelListinoVendita2ScontoTEXT_Click(sender As Object, e As EventArgs) Handles LabelListinoVendita2ScontoTEXT.Click
         LabelListinoVendita2ScontoTEXT.Visible = False
         ScontoVendita2TEXT.Focus()
     End Sub
 
-    Private Sub ScontoVendita2TEXT_GotFocus(sender As Object, e As EventArgs)
+    Private Sub ScontoVendita2TEXT_GotFocus(sender As Object, e As EventArgs) Handles ScontoVendita2TEXT.GotFocus
         LabelListinoVendita2ScontoTEXT.Visible = False
         If ScontoVendita2TEXT.Text <> "" Then ScontoVendita2TEXT.SelectAll()
     End Sub
 
-    Private Sub ScontoVendita2TEXT_LostFocus(sender As Object, e As EventArgs)
+    Private Sub ScontoVendita2TEXT_LostFocus(sender As Object, e As EventArgs) Handles ScontoVendita2TEXT.LostFocus
         If ScontoVendita2TEXT.Text = "" Then
             LabelListinoVendita2ScontoTEXT.Visible = True
         Else
@@ -576,7 +576,7 @@ Partial Public Class F_SchedaArticolo
         End If
     End Sub
 
-    Private Sub ScontoVendita2TEXT_TextChanged(sender As Object, e As EventArgs)
+    Private Sub ScontoVendita2TEXT_TextChanged(sender As Object, e As EventArgs) Handles ScontoVendita2TEXT.TextChanged
         If ScontoVendita2TEXT.Text = "" And ScontoVendita2TEXT.Focused = False Then
             LabelListinoVendita2ScontoTEXT.Visible = True
         Else
@@ -585,17 +585,17 @@ Partial Public Class F_SchedaArticolo
         Modificato = True
     End Sub
 
-    Private Sub LabelListinoVendita3ScontoTEXT_Click(sender As Object, e As EventArgs)
+    Private Sub LabelListinoVendita3ScontoTEXT_Click(sender As Object, e As EventArgs) Handles LabelListinoVendita3ScontoTEXT.Click
         LabelListinoVendita3ScontoTEXT.Visible = False
         ScontoVendita3TEXT.Focus()
     End Sub
 
-    Private Sub ScontoVendita3TEXT_GotFocus(sender As Object, e As EventArgs)
+    Private Sub ScontoVendita3TEXT_GotFocus(sender As Object, e As EventArgs) Handles ScontoVendita3TEXT.GotFocus
         LabelListinoVendita3ScontoTEXT.Visible = False
         If ScontoVendita3TEXT.Text <> "" Then ScontoVendita3TEXT.SelectAll()
     End Sub
 
-    Private Sub ScontoVendita3TEXT_LostFocus(sender As Object, e As EventArgs)
+    Private Sub ScontoVendita3TEXT_LostFocus(sender As Object, e As EventArgs) Handles ScontoVendita3TEXT.LostFocus
         If ScontoVendita3TEXT.Text = "" Then
             LabelListinoVendita3ScontoTEXT.Visible = True
         Else
@@ -611,7 +611,7 @@ Partial Public Class F_SchedaArticolo
         End If
     End Sub
 
-    Private Sub ScontoVendita3TEXT_TextChanged(sender As Object, e As EventArgs)
+    Private Sub ScontoVendita3TEXT_TextChanged(sender As Object, e As EventArgs) Handles ScontoVendita3TEXT.TextChanged
         If ScontoVendita3TEXT.Text = "" And ScontoVendita3TEXT.Focused = False Then
             LabelListinoVendita3ScontoTEXT.Visible = True
         Else
@@ -620,17 +620,17 @@ Partial Public Class F_SchedaArticolo
         Modificato = True
     End Sub
 
-    Private Sub LabelListinoVendita4ScontoTEXT_Click(sender As Object, e As EventArgs)
+    Private Sub LabelListinoVendita4ScontoTEXT_Click(sender As Object, e As EventArgs) Handles LabelListinoVendita4ScontoTEXT.Click
         LabelListinoVendita4ScontoTEXT.Visible = False
         ScontoVendita4TEXT.Focus()
     End Sub
 
-    Private Sub ScontoVendita4TEXT_GotFocus(sender As Object, e As EventArgs)
+    Private Sub ScontoVendita4TEXT_GotFocus(sender As Object, e As EventArgs) Handles ScontoVendita4TEXT.GotFocus
         LabelListinoVendita4ScontoTEXT.Visible = False
         If ScontoVendita4TEXT.Text <> "" Then ScontoVendita4TEXT.SelectAll()
     End Sub
 
-    Private Sub ScontoVendita4TEXT_LostFocus(sender As Object, e As EventArgs)
+    Private Sub ScontoVendita4TEXT_LostFocus(sender As Object, e As EventArgs) Handles ScontoVendita4TEXT.LostFocus
         If ScontoVendita4TEXT.Text = "" Then
             LabelListinoVendita4ScontoTEXT.Visible = True
         Else
@@ -646,7 +646,7 @@ Partial Public Class F_SchedaArticolo
         End If
     End Sub
 
-    Private Sub ScontoVendita4TEXT_TextChanged(sender As Object, e As EventArgs)
+    Private Sub ScontoVendita4TEXT_TextChanged(sender As Object, e As EventArgs) Handles ScontoVendita4TEXT.TextChanged
         If ScontoVendita4TEXT.Text = "" And ScontoVendita4TEXT.Focused = False Then
             LabelListinoVendita4ScontoTEXT.Visible = True
         Else
@@ -655,17 +655,17 @@ Partial Public Class F_SchedaArticolo
         Modificato = True
     End Sub
 
-    Private Sub LabelListinoVendita5ScontoTEXT_Click(sender As Object, e As EventArgs)
+    Private Sub LabelListinoVendita5ScontoTEXT_Click(sender As Object, e As EventArgs) Handles LabelListinoVendita5ScontoTEXT.Click
         LabelListinoVendita5ScontoTEXT.Visible = False
         ScontoVendita5TEXT.Focus()
     End Sub
 
-    Private Sub ScontoVendita5TEXT_GotFocus(sender As Object, e As EventArgs)
+    Private Sub ScontoVendita5TEXT_GotFocus(sender As Object, e As EventArgs) Handles ScontoVendita5TEXT.GotFocus
         LabelListinoVendita5ScontoTEXT.Visible = False
         If ScontoVendita5TEXT.Text <> "" Then ScontoVendita5TEXT.SelectAll()
     End Sub
 
-    Private Sub ScontoVendita5TEXT_LostFocus(sender As Object, e As EventArgs)
+    Private Sub ScontoVendita5TEXT_LostFocus(sender As Object, e As EventArgs) Handles ScontoVendita5TEXT.LostFocus
         If ScontoVendita5TEXT.Text = "" Then
             LabelListinoVendita5ScontoTEXT.Visible = True
         Else
@@ -681,7 +681,7 @@ Partial Public Class F_SchedaArticolo
         End If
     End Sub
 
-    Private Sub ScontoVendita5TEXT_TextChanged(sender As Object, e As EventArgs)
+    Private Sub ScontoVendita5TEXT_TextChanged(sender As Object, e As EventArgs) Handles ScontoVendita5TEXT.TextChanged
         If ScontoVendita5TEXT.Text = "" And ScontoVendita5TEXT.Focused = False Then
             LabelListinoVendita5ScontoTEXT.Visible = True
         Else
@@ -690,7 +690,7 @@ Partial Public Class F_SchedaArticolo
         Modificato = True
     End Sub
 
-    Private Sub ScontoAcquistoTEXT_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub ScontoAcquistoTEXT_KeyPress(sender As Object, e As KeyPressEventArgs) Handles ScontoAcquistoTEXT.KeyPress
         Dim c As Int16 = Asc(e.KeyChar)
         ' Same mapping as the conversion box: a typed point arrives in the text as a comma.
         If c = 46 Then e.KeyChar = Chr(44) ' punto --> virgola ...
@@ -700,7 +700,7 @@ Partial Public Class F_SchedaArticolo
         End If
     End Sub
 
-    Private Sub ScontoVendita1TEXT_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub ScontoVendita1TEXT_KeyPress(sender As Object, e As KeyPressEventArgs) Handles ScontoVendita1TEXT.KeyPress
         Dim c As Int16 = Asc(e.KeyChar)
         If c = 46 Then e.KeyChar = Chr(44) ' punto --> virgola ...
         If c = 13 Then e.Handled = True 'invio...non suona il beep
@@ -709,7 +709,7 @@ Partial Public Class F_SchedaArticolo
         End If
     End Sub
 
-    Private Sub ScontoVendita2TEXT_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub ScontoVendita2TEXT_KeyPress(sender As Object, e As KeyPressEventArgs) Handles ScontoVendita2TEXT.KeyPress
         Dim c As Int16 = Asc(e.KeyChar)
         If c = 46 Then e.KeyChar = Chr(44) ' punto --> virgola ...
         If c = 13 Then e.Handled = True 'invio...non suona il beep
@@ -718,7 +718,7 @@ Partial Public Class F_SchedaArticolo
         End If
     End Sub
 
-    Private Sub ScontoVendita3TEXT_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub ScontoVendita3TEXT_KeyPress(sender As Object, e As KeyPressEventArgs) Handles ScontoVendita3TEXT.KeyPress
         Dim c As Int16 = Asc(e.KeyChar)
         If c = 46 Then e.KeyChar = Chr(44) ' punto --> virgola ...
         If c = 13 Then e.Handled = True 'invio...non suona il beep
@@ -727,7 +727,7 @@ Partial Public Class F_SchedaArticolo
         End If
     End Sub
 
-    Private Sub ScontoVendita4TEXT_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub ScontoVendita4TEXT_KeyPress(sender As Object, e As KeyPressEventArgs) Handles ScontoVendita4TEXT.KeyPress
         Dim c As Int16 = Asc(e.KeyChar)
         If c = 46 Then e.KeyChar = Chr(44) ' punto --> virgola ...
         If c = 13 Then e.Handled = True 'invio...non suona il beep

@@ -6,7 +6,7 @@ Partial Public Class F_SchedaArticolo
 
     Dim AggiornaCombo As Boolean
 
-    Private Sub ScontoVendita5TEXT_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub ScontoVendita5TEXT_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ScontoVendita5TEXT.KeyPress
         ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
         ' se preme il punto lo trasforma in virgola
         ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
@@ -80,7 +80,7 @@ Partial Public Class F_SchedaArticolo
         MyDataReader.Close()
     End Sub
 
-    Private Sub ConfiguraCampo1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ConfiguraCampo1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ConfiguraCampo1.Click
         On Error Resume Next
         ' Disposing the default instance makes the next use create a new dialog. On Error Resume
         ' Next ignores a failure here.
@@ -95,7 +95,7 @@ Partial Public Class F_SchedaArticolo
         g_RiferimentoCombo = ""
     End Sub
 
-    Private Sub ConfiguraCampo2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ConfiguraCampo2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ConfiguraCampo2.Click
         On Error Resume Next
         F_DatiCombo.Dispose()
         On Error GoTo 0
@@ -106,7 +106,7 @@ Partial Public Class F_SchedaArticolo
         g_RiferimentoCombo = ""
     End Sub
 
-    Private Sub ConfiguraCampo3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ConfiguraCampo3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ConfiguraCampo3.Click
         On Error Resume Next
         F_DatiCombo.Dispose()
         On Error GoTo 0
@@ -117,7 +117,7 @@ Partial Public Class F_SchedaArticolo
         g_RiferimentoCombo = ""
     End Sub
 
-    Private Sub ConfiguraCampo4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ConfiguraCampo4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ConfiguraCampo4.Click
         On Error Resume Next
         F_DatiCombo.Dispose()
         On Error GoTo 0
@@ -128,7 +128,7 @@ Partial Public Class F_SchedaArticolo
         g_RiferimentoCombo = ""
     End Sub
 
-    Private Sub ConfiguraCampo5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ConfiguraCampo5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ConfiguraCampo5.Click
         On Error Resume Next
         F_DatiCombo.Dispose()
         On Error GoTo 0
@@ -139,7 +139,7 @@ Partial Public Class F_SchedaArticolo
         g_RiferimentoCombo = ""
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Button2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button2.Click
 
     End Sub
 End Class

@@ -11,6 +11,12 @@ Partial Public Class F_SchedaArticolo
     Inherits System.Windows.Forms.Form
 
     Dim Modificato As Boolean
+    Dim RegistrazioneCompletata As Boolean
+    Dim NoMSGConfermaOperazione As Boolean
+    Dim ArticoloCreato As Boolean
+    Dim ArticoloModificato As Boolean
+    Dim ArticoloCancellato As Boolean
+    Public MovimentiArticoloModificati As Boolean
 
     Friend WithEvents UM As System.Windows.Forms.ComboBox
     Friend WithEvents CodiceIva As System.Windows.Forms.ComboBox
@@ -198,7 +204,7 @@ Partial Public Class F_SchedaArticolo
 
     End Sub
 
-    Private Sub NuovoArticolo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NuovoArticolo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NuovoArticolo.Click
         If Modificato = True Then
             If Not VerificaModificato() Then Exit Sub
         End If
@@ -279,7 +285,7 @@ Partial Public Class F_SchedaArticolo
 
     End Sub
 
-    Private Sub CodiceIva_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CodiceIva_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CodiceIva.SelectedIndexChanged
 
         On Error Resume Next
         Dim Ciclo As Integer
@@ -378,13 +384,13 @@ Partial Public Class F_SchedaArticolo
         e.Handled = (Codice2 = 13)
     End Sub
 
-    Private Sub CodiceIva_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub CodiceIva_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CodiceIva.KeyDown
         If e.KeyCode <> Keys.Down And e.KeyCode <> Keys.Up Then
             e.Handled = True
         End If
     End Sub
 
-    Private Sub CodiceIva_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub CodiceIva_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles CodiceIva.KeyPress
         e.Handled = True
 
     End Sub

@@ -363,7 +363,7 @@ Partial Public Class F_SchedaArticolo
 
     End Sub
 
-    Private Sub ScontoFornitoreTEXT_LostFocus(sender As Object, e As EventArgs)
+    Private Sub ScontoFornitoreTEXT_LostFocus(sender As Object, e As EventArgs) Handles ScontoFornitoreTEXT.LostFocus
 
         ScontoFornitoreTEXT.Text = PulisciStringaCampoScontoTEXT(ScontoFornitoreTEXT.Text)
 

@@ -199,7 +199,7 @@ Partial Public Class F_SchedaArticolo
         End If
         e.Handled = Convert.ToInt32(e.KeyChar) = Keys.Enter
     End Sub
-    Private Sub ScontoFornitoreTEXT_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub ScontoFornitoreTEXT_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ScontoFornitoreTEXT.KeyPress
         If Asc(e.KeyChar) = 13 Then
             e.Handled = True
             ' Enter here saves the link directly, with an empty sender.

@@ -5,7 +5,7 @@ Partial Public Class F_SchedaArticolo
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub CancellaArticolo_Click(sender As Object, e As EventArgs)
+    Private Sub CancellaArticolo_Click(sender As Object, e As EventArgs) Handles CancellaArticolo.Click
 
 
         ' --------------------------------
@@ -162,7 +162,7 @@ Partial Public Class F_SchedaArticolo
 
     End Sub
 
-    Private Sub PrezzoAcquisto_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub PrezzoAcquisto_KeyPress(sender As Object, e As KeyPressEventArgs) Handles PrezzoAcquisto.KeyPress
 
         Dim MyAscii As Short
 
@@ -177,7 +177,7 @@ Partial Public Class F_SchedaArticolo
 
     End Sub
 
-    Private Sub PrezzoVendita1_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub PrezzoVendita1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles PrezzoVendita1.KeyPress
 
         Dim MyAscii As Short
 
@@ -225,7 +225,7 @@ Partial Public Class F_SchedaArticolo
 
     End Sub
 
-    Private Sub PrezzoVendita5_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub PrezzoVendita5_KeyPress(sender As Object, e As KeyPressEventArgs) Handles PrezzoVendita5.KeyPress
 
         Dim MyAscii As Short
 
@@ -297,7 +297,7 @@ Partial Public Class F_SchedaArticolo
 
     End Sub
 
-    Private Sub RicaricoVendita5_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub RicaricoVendita5_KeyPress(sender As Object, e As KeyPressEventArgs) Handles RicaricoVendita5.KeyPress
 
         Dim MyAscii As Short
 
@@ -309,7 +309,7 @@ Partial Public Class F_SchedaArticolo
 
     End Sub
 
-    Private Sub CodiceIva_TextChanged(sender As Object, e As EventArgs)
+    Private Sub CodiceIva_TextChanged(sender As Object, e As EventArgs) Handles CodiceIva.TextChanged
 
         ' ----------------------------------------------------------------
         ' Controllo delle variazioni sui campi/caselle di testo/liste ecc.
@@ -318,7 +318,7 @@ Partial Public Class F_SchedaArticolo
 
     End Sub
 
-    Private Sub ValoreIva_TextChanged(sender As Object, e As EventArgs)
+    Private Sub ValoreIva_TextChanged(sender As Object, e As EventArgs) Handles ValoreIva.TextChanged
 
         ' ----------------------------------------------------------------
         ' Controllo delle variazioni sui campi/caselle di testo/liste ecc.
@@ -327,7 +327,7 @@ Partial Public Class F_SchedaArticolo
 
     End Sub
 
-    Private Sub UM_TextChanged(sender As Object, e As EventArgs)
+    Private Sub UM_TextChanged(sender As Object, e As EventArgs) Handles UM.TextChanged
 
         ' ----------------------------------------------------------------
         ' Controllo delle variazioni sui campi/caselle di testo/liste ecc.
@@ -336,7 +336,7 @@ Partial Public Class F_SchedaArticolo
 
     End Sub
 
-    Private Sub Note_TextChanged(sender As Object, e As EventArgs)
+    Private Sub Note_TextChanged(sender As Object, e As EventArgs) Handles Note.TextChanged
 
         ' ----------------------------------------------------------------
         ' Controllo delle variazioni sui campi/caselle di testo/liste ecc.
@@ -345,7 +345,7 @@ Partial Public Class F_SchedaArticolo
 
     End Sub
 
-    Private Sub DuplicaArticolo_Click(sender As Object, e As EventArgs)
+    Private Sub DuplicaArticolo_Click(sender As Object, e As EventArgs) Handles DuplicaArticolo.Click
 
         ' -----------------------------------------------------
         ' sposta i dati dal record corrente al record
@@ -678,7 +678,7 @@ Partial Public Class F_SchedaArticolo
 
     End Sub
 
-    Private Sub LabelCampo4_Click(sender As Object, e As EventArgs)
+    Private Sub LabelCampo4_Click(sender As Object, e As EventArgs) Handles LabelCampo4.Click
 
         On Error Resume Next
         ' --------------------------
@@ -831,7 +831,7 @@ Partial Public Class F_SchedaArticolo
 
     End Sub
 
-    Private Sub Campo4_TextChanged(sender As Object, e As EventArgs)
+    Private Sub Campo4_TextChanged(sender As Object, e As EventArgs) Handles Campo4.TextChanged
 
         ' ----------------------------------------------------------------
         ' Controllo delle variazioni sui campi/caselle di testo ecc.
@@ -840,7 +840,7 @@ Partial Public Class F_SchedaArticolo
 
     End Sub
 
-    Private Sub Campo5_TextChanged(sender As Object, e As EventArgs)
+    Private Sub Campo5_TextChanged(sender As Object, e As EventArgs) Handles Campo5.TextChanged
 
         ' ----------------------------------------------------------------
         ' Controllo delle variazioni sui campi/caselle di testo ecc.

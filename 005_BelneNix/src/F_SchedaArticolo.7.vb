@@ -72,7 +72,7 @@ Partial Public Class F_SchedaArticolo
 
     End Sub
 
-    Private Sub ApplicaRicaricoVendita5_Click(sender As Object, e As EventArgs)
+    Private Sub ApplicaRicaricoVendita5_Click(sender As Object, e As EventArgs) Handles ApplicaRicaricoVendita5.Click
 
 
         If ConvertiInNumero(RicaricoVendita5.Text) = 0 Then Exit Sub
@@ -161,7 +161,7 @@ Partial Public Class F_SchedaArticolo
 
     End Sub
 
-    Private Sub RicaricoVendita5_TextChanged(sender As Object, e As EventArgs)
+    Private Sub RicaricoVendita5_TextChanged(sender As Object, e As EventArgs) Handles RicaricoVendita5.TextChanged
 
         Dim myToolTip As ToolTip = New ToolTip()
         myToolTip.SetToolTip(ApplicaRicaricoVendita5, "Calcola il prezzo di vendita 5 ricaricando il prezzo d'acquisto del " & RicaricoVendita5.Text & " %")
@@ -175,7 +175,7 @@ Partial Public Class F_SchedaArticolo
 
     End Sub
 
-    Private Sub Sconto1Acquisto_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub Sconto1Acquisto_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Sconto1Acquisto.KeyPress
 
         ' A typed "." becomes ",", so the keypad dot enters the comma decimal separator the price
         ' fields are read with.
@@ -186,7 +186,7 @@ Partial Public Class F_SchedaArticolo
 
     End Sub
 
-    Private Sub Sconto1Vendita1_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub Sconto1Vendita1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Sconto1Vendita1.KeyPress
 
         Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
         If KeyAscii = 46 Then
@@ -195,35 +195,7 @@ Partial Public Class F_SchedaArticolo
 
     End Sub
 
-    Private Sub Sconto1Vendita2_KeyPress(sender As Object, e As KeyPressEventArgs)
-
-        Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
-        If KeyAscii = 46 Then
-            e.KeyChar = Chr(44)
-        End If
-
-
-    End Sub
-
-    Private Sub Sconto1Vendita3_KeyPress(sender As Object, e As KeyPressEventArgs)
-
-        Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
-        If KeyAscii = 46 Then
-            e.KeyChar = Chr(44)
-        End If
-
-    End Sub
-
-    Private Sub Sconto1Vendita4_KeyPress(sender As Object, e As KeyPressEventArgs)
-
-        Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
-        If KeyAscii = 46 Then
-            e.KeyChar = Chr(44)
-        End If
-
-    End Sub
-
-    Private Sub Sconto1Vendita5_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub Sconto1Vendita2_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Sconto1Vendita2.KeyPress
 
         Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
         If KeyAscii = 46 Then
@@ -233,7 +205,7 @@ Partial Public Class F_SchedaArticolo
 
     End Sub
 
-    Private Sub Sconto2Acquisto_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub Sconto1Vendita3_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Sconto1Vendita3.KeyPress
 
         Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
         If KeyAscii = 46 Then
@@ -242,17 +214,7 @@ Partial Public Class F_SchedaArticolo
 
     End Sub
 
-    Private Sub Sconto2Vendita1_KeyPress(sender As Object, e As KeyPressEventArgs)
-
-        Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
-        If KeyAscii = 46 Then
-            e.KeyChar = Chr(44)
-        End If
-
-
-    End Sub
-
-    Private Sub Sconto2Vendita2_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub Sconto1Vendita4_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Sconto1Vendita4.KeyPress
 
         Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
         If KeyAscii = 46 Then
@@ -261,7 +223,7 @@ Partial Public Class F_SchedaArticolo
 
     End Sub
 
-    Private Sub Sconto2Vendita3_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub Sconto1Vendita5_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Sconto1Vendita5.KeyPress
 
         Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
         If KeyAscii = 46 Then
@@ -271,7 +233,16 @@ Partial Public Class F_SchedaArticolo
 
     End Sub
 
-    Private Sub Sconto2Vendita4_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub Sconto2Acquisto_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Sconto2Acquisto.KeyPress
+
+        Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
+        If KeyAscii = 46 Then
+            e.KeyChar = Chr(44)
+        End If
+
+    End Sub
+
+    Private Sub Sconto2Vendita1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Sconto2Vendita1.KeyPress
 
         Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
         If KeyAscii = 46 Then
@@ -281,7 +252,36 @@ Partial Public Class F_SchedaArticolo
 
     End Sub
 
-    Private Sub Sconto2Vendita5_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub Sconto2Vendita2_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Sconto2Vendita2.KeyPress
+
+        Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
+        If KeyAscii = 46 Then
+            e.KeyChar = Chr(44)
+        End If
+
+    End Sub
+
+    Private Sub Sconto2Vendita3_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Sconto2Vendita3.KeyPress
+
+        Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
+        If KeyAscii = 46 Then
+            e.KeyChar = Chr(44)
+        End If
+
+
+    End Sub
+
+    Private Sub Sconto2Vendita4_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Sconto2Vendita4.KeyPress
+
+        Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
+        If KeyAscii = 46 Then
+            e.KeyChar = Chr(44)
+        End If
+
+
+    End Sub
+
+    Private Sub Sconto2Vendita5_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Sconto2Vendita5.KeyPress
 
         Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
         If KeyAscii = 46 Then
@@ -471,7 +471,7 @@ Partial Public Class F_SchedaArticolo
     End Function
 
 
-    Private Sub Ricerca_Click(sender As Object, e As EventArgs)
+    Private Sub Ricerca_Click(sender As Object, e As EventArgs) Handles Ricerca.Click
 
         ' Errors while bringing the warehouse form forward are ignored, so a failure to focus its
         ' code field does not interrupt the user.
@@ -491,7 +491,7 @@ Partial Public Class F_SchedaArticolo
         Modificato = True
 
     End Sub
-    Private Sub NonMovimentaMagazzino_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub NonMovimentaMagazzino_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles NonMovimentaMagazzino.MouseUp
 
         Modificato = True
 

@@ -131,11 +131,11 @@ Partial Public Class F_SchedaArticolo
         If KeyAscii = 46 Then e.KeyChar = ","c
     End Sub
 
-    Private Sub PrezzoAcquisto_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub PrezzoAcquisto_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PrezzoAcquisto.KeyUp
         CalcolaPrezzoAcquisto()
     End Sub
 
-    Private Sub PrezzoVendita1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub PrezzoVendita1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PrezzoVendita1.KeyUp
         CalcolaPrezzoVendita1()
     End Sub
 
@@ -151,7 +151,7 @@ Partial Public Class F_SchedaArticolo
         CalcolaPrezzoVendita4()
     End Sub
 
-    Private Sub PrezzoVendita5_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub PrezzoVendita5_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PrezzoVendita5.KeyUp
         CalcolaPrezzoVendita5()
     End Sub
 

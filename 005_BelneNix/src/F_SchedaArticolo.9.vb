@@ -176,7 +176,7 @@ Partial Public Class F_SchedaArticolo
         CodiceFornitore.Text = CodiceFornitore.Items(Fornitore.SelectedIndex)
         On Error GoTo 0
     End Sub
-    Private Sub Movimenti_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Movimenti_Click(sender As System.Object, e As System.EventArgs) Handles Movimenti.Click
         ' Disposing the default instance first makes ShowDialog open a newly created form rather
         ' than reuse an earlier one.
         F_MovimentiArticolo.Dispose()
@@ -488,13 +488,13 @@ Partial Public Class F_SchedaArticolo
         ' index selects the matching entry in both.
         CodiceMagazzinoPartenza.Text = CodiceMagazzinoPartenza.Items(MagazzinoPartenza.SelectedIndex)
     End Sub
-    Private Sub CodiceMagazzinoPartenza_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub CodiceMagazzinoPartenza_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles CodiceMagazzinoPartenza.SelectedIndexChanged
         MagazzinoPartenza.Text = MagazzinoPartenza.Items(CodiceMagazzinoPartenza.SelectedIndex)
     End Sub
     Private Sub MagazzinoArrivo_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles MagazzinoArrivo.SelectedIndexChanged
         CodiceMagazzinoArrivo.Text = CodiceMagazzinoArrivo.Items(MagazzinoArrivo.SelectedIndex)
     End Sub
-    Private Sub CodiceMagazzinoArrivo_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub CodiceMagazzinoArrivo_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles CodiceMagazzinoArrivo.SelectedIndexChanged
         MagazzinoArrivo.Text = MagazzinoArrivo.Items(CodiceMagazzinoArrivo.SelectedIndex)
     End Sub
 

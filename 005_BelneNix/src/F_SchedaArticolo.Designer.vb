@@ -1,5 +1,21 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class F_SchedaArticolo
     Inherits System.Windows.Forms.Form
+
+    'Form esegue l'override del metodo Dispose per pulire l'elenco dei componenti.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Richiesto da Progettazione Windows Form
+    Private components As System.ComponentModel.IContainer
 
     'NOTA: la procedura che segue è richiesta da Progettazione Windows Form
     'Può essere modificata in Progettazione Windows Form.  
@@ -963,4 +979,127 @@ Partial Class F_SchedaArticolo
         InitializeComponentPart4()
         InitializeComponentPart5()
     End Sub
+
+    Friend WithEvents GeneraBarCode As System.Windows.Forms.Label
+    Friend WithEvents LabelCodiceDescrizione As System.Windows.Forms.Label
+    Friend WithEvents EscludiDaStampaListino As System.Windows.Forms.CheckBox
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents LabelSerialiDisponibili As System.Windows.Forms.Label
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents GiacenzaFisica As System.Windows.Forms.TextBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Impegnati As System.Windows.Forms.TextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents OrdinatiPerCliente As System.Windows.Forms.TextBox
+    Friend WithEvents OrdinatiAFornitore As System.Windows.Forms.TextBox
+    Friend WithEvents LabelCampo4 As System.Windows.Forms.Label
+    Friend WithEvents LabelListinoVendita5ScontoTEXT As System.Windows.Forms.Label
+    Friend WithEvents ScontoVendita5TEXT As System.Windows.Forms.TextBox
+    Friend WithEvents LabelListinoVendita4ScontoTEXT As System.Windows.Forms.Label
+    Friend WithEvents ScontoVendita4TEXT As System.Windows.Forms.TextBox
+    Friend WithEvents LabelListinoVendita3ScontoTEXT As System.Windows.Forms.Label
+    Friend WithEvents ScontoVendita3TEXT As System.Windows.Forms.TextBox
+    Friend WithEvents LabelListinoVendita2ScontoTEXT As System.Windows.Forms.Label
+    Friend WithEvents ScontoVendita2TEXT As System.Windows.Forms.TextBox
+    Friend WithEvents LabelListinoVendita1ScontoTEXT As System.Windows.Forms.Label
+    Friend WithEvents ScontoVendita1TEXT As System.Windows.Forms.TextBox
+    Friend WithEvents LabelListinoAcquistoScontoTEXT As System.Windows.Forms.Label
+    Friend WithEvents ScontoAcquistoTEXT As System.Windows.Forms.TextBox
+    Friend WithEvents LabelListinoVendita5Ivato As System.Windows.Forms.Label
+    Friend WithEvents LabelListinoVendita4Ivato As System.Windows.Forms.Label
+    Friend WithEvents LabelListinoVendita3Ivato As System.Windows.Forms.Label
+    Friend WithEvents LabelListinoVendita2Ivato As System.Windows.Forms.Label
+    Friend WithEvents LabelListinoVendita1Ivato As System.Windows.Forms.Label
+    Friend WithEvents LabelListinoAcquistoIvato As System.Windows.Forms.Label
+    Friend WithEvents LabelListinoVendita5Imponibile As System.Windows.Forms.Label
+    Friend WithEvents LabelListinoVendita4Imponibile As System.Windows.Forms.Label
+    Friend WithEvents LabelListinoVendita3Imponibile As System.Windows.Forms.Label
+    Friend WithEvents LabelListinoVendita2Imponibile As System.Windows.Forms.Label
+    Friend WithEvents LabelListinoVendita1Imponibile As System.Windows.Forms.Label
+    Friend WithEvents LabelListinoAcquistoImponibile As System.Windows.Forms.Label
+    Friend WithEvents PrezzoVendita5 As System.Windows.Forms.TextBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents ApplicaRicaricoVendita5 As System.Windows.Forms.Button
+    Friend WithEvents RicaricoVendita5 As System.Windows.Forms.TextBox
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents PrezzoVendita1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents PrezzoAcquisto As System.Windows.Forms.TextBox
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents Sconto2Vendita5 As System.Windows.Forms.TextBox
+    Friend WithEvents Sconto2Vendita4 As System.Windows.Forms.TextBox
+    Friend WithEvents Sconto2Vendita3 As System.Windows.Forms.TextBox
+    Friend WithEvents Sconto2Vendita2 As System.Windows.Forms.TextBox
+    Friend WithEvents Sconto2Vendita1 As System.Windows.Forms.TextBox
+    Friend WithEvents Sconto2Acquisto As System.Windows.Forms.TextBox
+    Friend WithEvents Sconto1Vendita5 As System.Windows.Forms.TextBox
+    Friend WithEvents Sconto1Vendita4 As System.Windows.Forms.TextBox
+    Friend WithEvents Sconto1Vendita3 As System.Windows.Forms.TextBox
+    Friend WithEvents Sconto1Vendita2 As System.Windows.Forms.TextBox
+    Friend WithEvents Sconto1Vendita1 As System.Windows.Forms.TextBox
+    Friend WithEvents Sconto1Acquisto As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents PercorsoImmagine As System.Windows.Forms.TextBox
+    Friend WithEvents ImmagineArticolo As System.Windows.Forms.PictureBox
+    Friend WithEvents CancellaImmagineArticolo As System.Windows.Forms.Button
+    Friend WithEvents SelezionaImmagineArticolo As System.Windows.Forms.Button
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents Note As System.Windows.Forms.TextBox
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents InfoCodiciCarburanti As System.Windows.Forms.LinkLabel
+    Friend WithEvents ConfiguraCampo5 As System.Windows.Forms.Button
+    Friend WithEvents ConfiguraCampo4 As System.Windows.Forms.Button
+    Friend WithEvents ConfiguraCampo3 As System.Windows.Forms.Button
+    Friend WithEvents ConfiguraCampo2 As System.Windows.Forms.Button
+    Friend WithEvents ConfiguraCampo1 As System.Windows.Forms.Button
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents CodiceMagazzinoArrivo As System.Windows.Forms.ComboBox
+    Friend WithEvents CodiceMagazzinoPartenza As System.Windows.Forms.ComboBox
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents IndiceSelezione As System.Windows.Forms.TextBox
+    Friend WithEvents InserisciLotto As System.Windows.Forms.Button
+    Friend WithEvents LottoAttivo As System.Windows.Forms.CheckBox
+    Friend WithEvents GrigliaLotti As System.Windows.Forms.DataGridView
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents UltimoPrezzoIvaInclusa As System.Windows.Forms.RadioButton
+    Friend WithEvents MenuStrip2 As System.Windows.Forms.MenuStrip
+    Friend WithEvents Chiudi As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NuovoArticolo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Ricerca As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Etichette As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImmagineAllegati1 As System.Windows.Forms.PictureBox
+    Friend WithEvents ImmagineAllegati As System.Windows.Forms.PictureBox
+    Friend WithEvents LabelMenuTitolo As System.Windows.Forms.Label
+    Friend WithEvents ProgressBarMenu As System.Windows.Forms.ProgressBar
+    Friend WithEvents GroupBoxOpzioni As System.Windows.Forms.GroupBox
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents GroupBoxUltimiPrezzi As System.Windows.Forms.GroupBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox12 As System.Windows.Forms.GroupBox
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents TabControl3 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBoxSpostamentoArticolo As System.Windows.Forms.GroupBox
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox14 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBoxImmagine As System.Windows.Forms.GroupBox
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents GroupBoxCampoCalcolato As System.Windows.Forms.GroupBox
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents DicituraAggiuntivaCampoCalcolato As System.Windows.Forms.TextBox
+    Friend WithEvents ValoreCampoCalcolato As System.Windows.Forms.TextBox
+    Friend WithEvents LabelCampoCalcolato As System.Windows.Forms.Label
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox11 As System.Windows.Forms.GroupBox
 End Class

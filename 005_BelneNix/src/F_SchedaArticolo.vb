@@ -8,7 +8,7 @@ Partial Public Class F_SchedaArticolo
     ''' form's Indice already exists and INSERTs it if not. After that it saves the image and the
     ''' warehouse totals, reloads the cached tables and writes the log.
     ''' </summary>
-    Private Sub SalvaArticolo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SalvaArticolo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SalvaArticolo.Click
 
         Dim LastArticleAdded As Integer
         Dim comando As New MySqlCommand

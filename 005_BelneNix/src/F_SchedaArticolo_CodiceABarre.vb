@@ -654,10 +654,7 @@ Partial Public Class F_SchedaArticolo
 
     End Sub
 
-    ''' <summary>
-    ''' This has no Handles clause, so it runs only if attached with AddHandler.
-    ''' </summary>
-    Private Sub ValoreCodiceFatturaPA_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub ValoreCodiceFatturaPA_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ValoreCodiceFatturaPA.KeyPress
 
         Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
 
