@@ -38,7 +38,7 @@ Partial Public Class F_PrimaNota
     Friend WithEvents Tipo As ComboBox
     Friend WithEvents Soggetto As ComboBox
     Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
-    Friend WithEvents TimerProgressBarEsportazione As Timer
+    Friend WithEvents TimerProgressBarEsportazione As System.Windows.Forms.Timer
     Friend WithEvents GroupBox4 As GroupBox
     Friend WithEvents Label3 As Label
     Friend WithEvents GroupBox12 As GroupBox

@@ -231,11 +231,11 @@ Partial Public Class F_RegistroIva
 
                 Griglia.Rows(Griglia.RowCount - 1).Cells(0).Value = ImmagineBianca.Image
                 Griglia.Rows(Griglia.RowCount - 1).Cells(1).Value = ""
-                If Not IsDBNull(Data.Item("Descrizione")) Then
-                    If Data.Item("Descrizione") = "" Then
+                If Not IsDBNull(Data.Item("Descrizione255")) Then
+                    If Data.Item("Descrizione255") = "" Then
                         Griglia.Rows(Griglia.RowCount - 1).Cells(2).Value = Riferimento & " (" & Data.Item("DataPagamento") & " - " & Data.Item("DescrizionePagamento") & ") - " & Data.Item("Anagrafica")
                     Else
-                        Griglia.Rows(Griglia.RowCount - 1).Cells(2).Value = Riferimento & " - " & Data.Item("Descrizione") & " (" & Data.Item("DataPagamento") & " - " & Data.Item("DescrizionePagamento") & ") - " & Data.Item("Anagrafica")
+                        Griglia.Rows(Griglia.RowCount - 1).Cells(2).Value = Riferimento & " - " & Data.Item("Descrizione255") & " (" & Data.Item("DataPagamento") & " - " & Data.Item("DescrizionePagamento") & ") - " & Data.Item("Anagrafica")
                     End If
                 Else
                     Griglia.Rows(Griglia.RowCount - 1).Cells(2).Value = Riferimento & " (" & Data.Item("DataPagamento") & " - " & Data.Item("DescrizionePagamento") & ") - " & Data.Item("Anagrafica")
@@ -351,7 +351,7 @@ Partial Public Class F_RegistroIva
                     DaOmettere = Riferimento
                 End If
 
-                If Data.Item("Descrizione255") = "" Then
+                If IsDBNull(Data.Item("Descrizione255")) OrElse Data.Item("Descrizione255") = "" Then
                     Griglia.Rows(Griglia.RowCount - 1).Cells(2).Value = DaOmettere & " (" & Data.Item("DataPagamento") & " - " & Data.Item("DescrizionePagamento") & ") - " & Data.Item("Anagrafica")
                 Else
                     Griglia.Rows(Griglia.RowCount - 1).Cells(2).Value = DaOmettere & " - " & Data.Item("Descrizione255") & " (" & Data.Item("DataPagamento") & " - " & Data.Item("DescrizionePagamento") & ") - " & Data.Item("Anagrafica")

@@ -258,12 +258,12 @@ Partial Public Class F_RegistroIva
                 Griglia.Rows(Griglia.RowCount - 1).Cells(1).Value = ""
 
                 ' A NULL or empty Descrizione is left out of the row text.
-                If IsDBNull(MyDataReader.Item("Descrizione")) = False Then
+                If IsDBNull(MyDataReader.Item("Descrizione255")) = False Then
 
-                    If MyDataReader.Item("Descrizione") = "" Then
+                    If MyDataReader.Item("Descrizione255") = "" Then
                         Griglia.Rows(Griglia.RowCount - 1).Cells(2).Value = RiferimentoDocumento & " (" & MyDataReader.Item("DataPagamento") & " - " & MyDataReader.Item("DescrizionePagamento") & ") - " & MyDataReader.Item("Anagrafica")
                     Else
-                        Griglia.Rows(Griglia.RowCount - 1).Cells(2).Value = RiferimentoDocumento & " - " & MyDataReader.Item("Descrizione") & " (" & MyDataReader.Item("DataPagamento") & " - " & MyDataReader.Item("DescrizionePagamento") & ") - " & MyDataReader.Item("Anagrafica")
+                        Griglia.Rows(Griglia.RowCount - 1).Cells(2).Value = RiferimentoDocumento & " - " & MyDataReader.Item("Descrizione255") & " (" & MyDataReader.Item("DataPagamento") & " - " & MyDataReader.Item("DescrizionePagamento") & ") - " & MyDataReader.Item("Anagrafica")
                     End If
 
                 Else

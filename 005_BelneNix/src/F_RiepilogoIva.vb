@@ -1,4 +1,3 @@
-Imports System.Windows
 Imports MySql
 Imports MySql.Data.MySqlClient
 
@@ -110,8 +109,9 @@ Public Class F_RiepilogoIva
             Col7.HeaderText = "Magg."
             Col7.Name = "Maggiorazione"
             Col7.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-            ' The % specifier multiplies by 100, so a stored 0.05 shows as 5.0 %.
-            Col7.DefaultCellStyle.Format = "#0.0 %"
+            ' Stored as a whole percent (1 = 1 %); the escaped % is shown without multiplying by
+            ' 100, and Griglia_Click reads "1,0 %" back as 1.
+            Col7.DefaultCellStyle.Format = "#0.0 \%"
             Col7.DefaultCellStyle.Font = New System.Drawing.Font("Arial", 9, FontStyle.Bold)
             Col7.Width = Maggiorazione.Width + 1
 

@@ -374,6 +374,7 @@ Public Class F_SituazioneCompletaPagamentiAnagrafiche
     ''' Residuo, 9 Pagato, 10 document index.
     ''' </summary>
     Public Sub DimensionaGriglia()
+        Dim x As Integer
         Dim Colonna1 As DataGridViewTextBoxColumn
         Dim Colonna2 As DataGridViewTextBoxColumn
         Dim Colonna3 As DataGridViewTextBoxColumn
@@ -534,6 +535,7 @@ Public Class F_SituazioneCompletaPagamentiAnagrafiche
         Dim TotaleDareSaldato As Double
         Dim AggiungiTotali As Boolean
         Dim TotaleImportoPagato As Double
+        Dim x As Integer
 
         ProgressBarMenu.Maximum = GrigliaTemp.RowCount
         ProgressBarMenu.Value = 0
