@@ -294,7 +294,7 @@ Partial Public Class F_DistintaBase
 
     End Sub
 
-    Private Sub GrigliaArticoli_CellMouseLeave(ByVal sender As System.Object, ByVal e As DataGridViewCellEventArgs)
+    Private Sub GrigliaArticoli_CellMouseLeave(ByVal sender As System.Object, ByVal e As DataGridViewCellEventArgs) Handles GrigliaArticoli.CellMouseLeave
 
         ' Restores the normal cursor when the pointer leaves a cell, undoing the hand set over the
         ' button column.
@@ -307,7 +307,7 @@ Partial Public Class F_DistintaBase
     ''' is appended after them at index 21. Adding or removing a table column moves the button and
     ''' breaks this check.
     ''' </summary>
-    Private Sub GrigliaArticoli_CellMouseMove(sender As Object, e As DataGridViewCellMouseEventArgs)
+    Private Sub GrigliaArticoli_CellMouseMove(sender As Object, e As DataGridViewCellMouseEventArgs) Handles GrigliaArticoli.CellMouseMove
 
         'aggiunto ColumnIndex = 21 altrimenti su F9-6 appariva la mano sugli articoli
         If e.ColumnIndex = 21 Then
@@ -318,7 +318,7 @@ Partial Public Class F_DistintaBase
 
     End Sub
 
-    Private Sub GrigliaArticoli_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub GrigliaArticoli_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GrigliaArticoli.Click
 
     End Sub
 

@@ -7,7 +7,7 @@ Partial Public Class F_DistintaBase
     ''' the component grid, or raises the quantity of the rows that already hold it, priced from the
     ''' chosen price list.
     ''' </summary>
-    Private Sub GrigliaArticoli_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub GrigliaArticoli_MouseUp(sender As Object, e As MouseEventArgs) Handles GrigliaArticoli.MouseUp
         Dim Codice, Descrizione As String
         Dim Articolo As String = ""
         Dim Trovato As Boolean = False
@@ -330,11 +330,11 @@ Partial Public Class F_DistintaBase
         GrigliaComponenti.ClearSelection()
     End Sub
 
-    Private Sub GrigliaComponenti_CellMouseLeave(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub GrigliaComponenti_CellMouseLeave(sender As Object, e As DataGridViewCellEventArgs) Handles GrigliaComponenti.CellMouseLeave
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub GrigliaComponenti_CellMouseMove(sender As Object, e As DataGridViewCellMouseEventArgs)
+    Private Sub GrigliaComponenti_CellMouseMove(sender As Object, e As DataGridViewCellMouseEventArgs) Handles GrigliaComponenti.CellMouseMove
         ' These are the action columns: quantity edit 6, price edit 9, add 10, delete 11, image
         ' 12, move up 13 and move down 14. The cursor is set on the form, which is why leaving a
         ' cell resets it.
@@ -347,7 +347,7 @@ Partial Public Class F_DistintaBase
 
 
 
-    Private Sub GrigliaComponenti_Click(sender As Object, e As EventArgs)
+    Private Sub GrigliaComponenti_Click(sender As Object, e As EventArgs) Handles GrigliaComponenti.Click
 
     End Sub
 

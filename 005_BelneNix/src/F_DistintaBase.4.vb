@@ -3,7 +3,7 @@ Imports MySql.Data.MySqlClient
 Partial Public Class F_DistintaBase
     Inherits System.Windows.Forms.Form
 
-    Private Sub GrigliaComponenti_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub GrigliaComponenti_MouseUp(sender As Object, e As MouseEventArgs) Handles GrigliaComponenti.MouseUp
         Dim IndiceTMP, CodiceTMP, DescrizioneTMP, UMTMP, QtaTMP, CostoTMP, SpeseTMP, PrezzoTMP, ListinoTMP As String
 
         ' Columns 6 and 9 to 14 act as buttons, and the clicked column picks the action: 12
@@ -262,7 +262,7 @@ Partial Public Class F_DistintaBase
         ReadCombo.Close()
 
     End Sub
-    Private Sub Campo1_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Campo1_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Campo1.KeyDown
         ' The combos accept no typing. Only Backspace or Delete clears the filter and reloads the
         ' article grid; every other key and character is swallowed.
         If e.KeyCode = Keys.Back Or e.KeyCode = Keys.Delete Then
@@ -273,10 +273,10 @@ Partial Public Class F_DistintaBase
         End If
     End Sub
 
-    Private Sub Campo1_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub Campo1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Campo1.KeyPress
         e.Handled = True
     End Sub
-    Private Sub Campo2_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Campo2_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Campo2.KeyDown
         If e.KeyCode = Keys.Back Or e.KeyCode = Keys.Delete Then
             Campo2.Text = ""
             AggiornaGrigliaArticoli()
@@ -285,10 +285,10 @@ Partial Public Class F_DistintaBase
         End If
     End Sub
 
-    Private Sub Campo2_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub Campo2_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Campo2.KeyPress
         e.Handled = True
     End Sub
-    Private Sub Campo3_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Campo3_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Campo3.KeyDown
         If e.KeyCode = Keys.Back Or e.KeyCode = Keys.Delete Then
             Campo3.Text = ""
             AggiornaGrigliaArticoli()
@@ -297,10 +297,10 @@ Partial Public Class F_DistintaBase
         End If
     End Sub
 
-    Private Sub Campo3_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub Campo3_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Campo3.KeyPress
         e.Handled = True
     End Sub
-    Private Sub Campo4_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Campo4_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Campo4.KeyDown
         If e.KeyCode = Keys.Back Or e.KeyCode = Keys.Delete Then
             Campo4.Text = ""
             AggiornaGrigliaArticoli()
@@ -309,47 +309,47 @@ Partial Public Class F_DistintaBase
         End If
     End Sub
 
-    Private Sub Campo4_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub Campo4_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Campo4.KeyPress
         e.Handled = True
     End Sub
-    Private Sub Campo1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub Campo1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles Campo1.SelectedIndexChanged
         CercaInGriglia()
     End Sub
 
-    Private Sub Campo2_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub Campo2_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles Campo2.SelectedIndexChanged
         CercaInGriglia()
     End Sub
 
-    Private Sub Campo3_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub Campo3_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles Campo3.SelectedIndexChanged
         CercaInGriglia()
     End Sub
 
-    Private Sub Campo4_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub Campo4_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles Campo4.SelectedIndexChanged
         CercaInGriglia()
     End Sub
 
-    Private Sub ResetCampi_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub ResetCampi_Click(sender As System.Object, e As System.EventArgs) Handles ResetCampi.Click
         CodiceRic.Text = ""
         DescrizioneRic.Text = ""
         CercaInGriglia()
     End Sub
 
-    Private Sub CodiceRic_KeyUp(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub CodiceRic_KeyUp(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles CodiceRic.KeyUp
         CercaInGriglia()
     End Sub
 
-    Private Sub DescrizioneRic_KeyUp(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub DescrizioneRic_KeyUp(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles DescrizioneRic.KeyUp
         CercaInGriglia()
     End Sub
 
-    Private Sub CercaIniziali_MouseUp(sender As System.Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub CercaIniziali_MouseUp(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles CercaIniziali.MouseUp
         CercaInGriglia()
     End Sub
 
-    Private Sub CercaInQualunqueParte_MouseUp(sender As System.Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub CercaInQualunqueParte_MouseUp(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles CercaInQualunqueParte.MouseUp
         CercaInGriglia()
     End Sub
-    Private Sub Ordinamento_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub Ordinamento_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles Ordinamento.SelectedIndexChanged
         ' The choice is saved before the article grid is reloaded, and the search filter is
         ' applied again afterwards.
         ScriviVarString("F_DistintaBase_Ordinamento", Ordinamento.Text)
@@ -369,7 +369,7 @@ Partial Public Class F_DistintaBase
         ComandoSQL.Dispose()
 
     End Sub
-    Private Sub CancellaDistinta_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub CancellaDistinta_Click(sender As System.Object, e As System.EventArgs) Handles CancellaDistinta.Click
 
         ' The "SollerixRead" licence is refused before the user is asked to confirm.
         If g_TipoLicenza = "SollerixRead" Then
@@ -392,9 +392,11 @@ Partial Public Class F_DistintaBase
         F_MsgBox.ShowDialog()
     End Sub
 
-    Private Sub Salva_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Salva_Click(sender As System.Object, e As System.EventArgs) Handles SalvaDistinta.Click
         Dim ComandoSQL As New MySqlCommand
         Dim I As Integer
+
+        RegistrazioneCompletata = False
 
         If g_TipoLicenza = "SollerixRead" Then
             MsgBox("Funzione non disponibile in versione ""Read""!", MsgBoxStyle.Exclamation) : Exit Sub
@@ -489,6 +491,7 @@ Partial Public Class F_DistintaBase
         CaricaDatasetGenericoDiAppoggio("TabellaDistintaBase")
 
         Modificato = False
+        RegistrazioneCompletata = True
 
         F_MsgBox.ShowDialog()
     End Sub

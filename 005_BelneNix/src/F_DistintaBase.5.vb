@@ -4,7 +4,7 @@ Partial Public Class F_DistintaBase
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub ImpostaPrezzo_Click(sender As Object, e As EventArgs)
+    Private Sub ImpostaPrezzo_Click(sender As Object, e As EventArgs) Handles ImpostaPrezzo.Click
         Dim Comando As New MySqlCommand
 
         ' Nothing is written unless the user confirms with Yes.
@@ -188,7 +188,7 @@ Partial Public Class F_DistintaBase
 
 
 
-    Private Sub ListinoVisualizzato_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ListinoVisualizzato_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListinoVisualizzato.SelectedIndexChanged
         ' While this flag is set, a selection change does not reload the article grid.
         If NonFareAggiornaGrigliaArticoli Then
             Exit Sub
@@ -196,12 +196,12 @@ Partial Public Class F_DistintaBase
         AggiornaGrigliaArticoli()
     End Sub
 
-    Private Sub AggiornaPrezzo_Click(sender As Object, e As EventArgs)
+    Private Sub AggiornaPrezzo_Click(sender As Object, e As EventArgs) Handles AggiornaPrezzo.Click
         CalcolaTotaleArticoloComposto()
     End Sub
 
 
-    Private Sub AggiornaAnnulla_Click(sender As Object, e As EventArgs)
+    Private Sub AggiornaAnnulla_Click(sender As Object, e As EventArgs) Handles AggiornaAnnulla.Click
         ' With unsaved changes, the reload goes ahead only if VerificaModificato returns True.
         ' Reloading the grid discards the edits, so the flag is reset afterwards.
         If Modificato Then
@@ -219,11 +219,11 @@ Partial Public Class F_DistintaBase
     ''' Changing this option only marks the bill as modified. Nothing is saved until the usual save
     ''' path runs.
     ''' </summary>
-    Private Sub NascondiCodiceEDescrizioneKIT_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub NascondiCodiceEDescrizioneKIT_MouseUp(sender As Object, e As MouseEventArgs) Handles NascondiCodiceEDescrizioneKIT.MouseUp
         Modificato = True
     End Sub
 
-    Private Sub TipologiaPrezziDistinta_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub TipologiaPrezziDistinta_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TipologiaPrezziDistinta.SelectedIndexChanged
         ' Only articles that are not kits get the list selector, so a kit's total cannot be
         ' written into a price list from here. The group box is moved and resized so the layout
         ' has no gap where the selector was.
@@ -268,7 +268,7 @@ Partial Public Class F_DistintaBase
     ''' <summary>
     ''' Choosing a target list counts as an unsaved change.
     ''' </summary>
-    Private Sub ListinoDaAggiornare_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ListinoDaAggiornare_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListinoDaAggiornare.SelectedIndexChanged
         Modificato = True
     End Sub
 
@@ -276,18 +276,18 @@ Partial Public Class F_DistintaBase
     ''' The label sits over the empty field as a hint. A click on it hides it and hands focus to the
     ''' field beneath.
     ''' </summary>
-    Private Sub LabelCampo1_Click(sender As Object, e As EventArgs)
+    Private Sub LabelCampo1_Click(sender As Object, e As EventArgs) Handles LabelCampo1.Click
         LabelCampo1.Visible = False
         Campo1.Focus()
     End Sub
 
-    Private Sub Campo1_GotFocus(sender As Object, e As EventArgs)
+    Private Sub Campo1_GotFocus(sender As Object, e As EventArgs) Handles Campo1.GotFocus
         LabelCampo1.Visible = False
         ' Existing text is selected on entry so that typing replaces it.
         If Campo1.Text <> "" Then Campo1.SelectAll()
     End Sub
 
-    Private Sub Campo1_LostFocus(sender As Object, e As EventArgs)
+    Private Sub Campo1_LostFocus(sender As Object, e As EventArgs) Handles Campo1.LostFocus
         If Campo1.Text = "" Then
             LabelCampo1.Visible = True
         Else
@@ -299,7 +299,7 @@ Partial Public Class F_DistintaBase
         ScriviVarString("F_DistintaBase_Campo1", Campo1.Text)
     End Sub
 
-    Private Sub Campo1_TextChanged(sender As Object, e As EventArgs)
+    Private Sub Campo1_TextChanged(sender As Object, e As EventArgs) Handles Campo1.TextChanged
         ' The hint label reappears only when the field is empty and has no focus. Text cleared
         ' while the user is typing does not cover the field.
         If Campo1.Text = "" And Not Campo1.Focused Then
@@ -310,17 +310,17 @@ Partial Public Class F_DistintaBase
 
     End Sub
 
-    Private Sub LabelCampo2_Click(sender As Object, e As EventArgs)
+    Private Sub LabelCampo2_Click(sender As Object, e As EventArgs) Handles LabelCampo2.Click
         LabelCampo2.Visible = False
         Campo2.Focus()
     End Sub
 
-    Private Sub Campo2_GotFocus(sender As Object, e As EventArgs)
+    Private Sub Campo2_GotFocus(sender As Object, e As EventArgs) Handles Campo2.GotFocus
         LabelCampo2.Visible = False
         If Campo2.Text <> "" Then Campo2.SelectAll()
     End Sub
 
-    Private Sub Campo2_LostFocus(sender As Object, e As EventArgs)
+    Private Sub Campo2_LostFocus(sender As Object, e As EventArgs) Handles Campo2.LostFocus
         If Campo2.Text = "" Then
             LabelCampo2.Visible = True
         Else
@@ -330,7 +330,7 @@ Partial Public Class F_DistintaBase
         ScriviVarString("F_DistintaBase_Campo2", Campo2.Text)
     End Sub
 
-    Private Sub Campo2_TextChanged(sender As Object, e As EventArgs)
+    Private Sub Campo2_TextChanged(sender As Object, e As EventArgs) Handles Campo2.TextChanged
         If Campo2.Text = "" And Not Campo2.Focused Then
             LabelCampo2.Visible = True
         Else
@@ -339,17 +339,17 @@ Partial Public Class F_DistintaBase
 
     End Sub
 
-    Private Sub LabelCampo3_Click(sender As Object, e As EventArgs)
+    Private Sub LabelCampo3_Click(sender As Object, e As EventArgs) Handles LabelCampo3.Click
         LabelCampo3.Visible = False
         Campo3.Focus()
     End Sub
 
-    Private Sub Campo3_GotFocus(sender As Object, e As EventArgs)
+    Private Sub Campo3_GotFocus(sender As Object, e As EventArgs) Handles Campo3.GotFocus
         LabelCampo3.Visible = False
         If Campo3.Text <> "" Then Campo3.SelectAll()
     End Sub
 
-    Private Sub Campo3_LostFocus(sender As Object, e As EventArgs)
+    Private Sub Campo3_LostFocus(sender As Object, e As EventArgs) Handles Campo3.LostFocus
         If Campo3.Text = "" Then
             LabelCampo3.Visible = True
         Else
@@ -359,7 +359,7 @@ Partial Public Class F_DistintaBase
         ScriviVarString("F_DistintaBase_Campo3", Campo3.Text)
     End Sub
 
-    Private Sub Campo3_TextChanged(sender As Object, e As EventArgs)
+    Private Sub Campo3_TextChanged(sender As Object, e As EventArgs) Handles Campo3.TextChanged
         If Campo3.Text = "" And Not Campo3.Focused Then
             LabelCampo3.Visible = True
         Else
@@ -368,17 +368,17 @@ Partial Public Class F_DistintaBase
 
     End Sub
 
-    Private Sub LabelCampo4_Click(sender As Object, e As EventArgs)
+    Private Sub LabelCampo4_Click(sender As Object, e As EventArgs) Handles LabelCampo4.Click
         LabelCampo4.Visible = False
         Campo4.Focus()
     End Sub
 
-    Private Sub Campo4_GotFocus(sender As Object, e As EventArgs)
+    Private Sub Campo4_GotFocus(sender As Object, e As EventArgs) Handles Campo4.GotFocus
         LabelCampo4.Visible = False
         If Campo4.Text <> "" Then Campo4.SelectAll()
     End Sub
 
-    Private Sub Campo4_LostFocus(sender As Object, e As EventArgs)
+    Private Sub Campo4_LostFocus(sender As Object, e As EventArgs) Handles Campo4.LostFocus
         If Campo4.Text = "" Then
             LabelCampo4.Visible = True
         Else
@@ -388,7 +388,7 @@ Partial Public Class F_DistintaBase
         ScriviVarString("F_DistintaBase_Campo4", Campo4.Text)
     End Sub
 
-    Private Sub Campo4_TextChanged(sender As Object, e As EventArgs)
+    Private Sub Campo4_TextChanged(sender As Object, e As EventArgs) Handles Campo4.TextChanged
         If Campo4.Text = "" And Not Campo4.Focused Then
             LabelCampo4.Visible = True
         Else
@@ -397,12 +397,12 @@ Partial Public Class F_DistintaBase
 
     End Sub
 
-    Private Sub LabelCodice_Click(sender As Object, e As EventArgs)
+    Private Sub LabelCodice_Click(sender As Object, e As EventArgs) Handles LabelCodice.Click
         LabelCodice.Visible = False
         CodiceRic.Focus()
     End Sub
 
-    Private Sub CodiceRic_GotFocus(sender As Object, e As EventArgs)
+    Private Sub CodiceRic_GotFocus(sender As Object, e As EventArgs) Handles CodiceRic.GotFocus
         LabelCodice.Visible = False
         If CodiceRic.Text <> "" Then CodiceRic.SelectAll()
     End Sub
@@ -411,7 +411,7 @@ Partial Public Class F_DistintaBase
     ''' Unlike Campo1–4, the code and description search fields do not store their value when they
     ''' lose focus.
     ''' </summary>
-    Private Sub CodiceRic_LostFocus(sender As Object, e As EventArgs)
+    Private Sub CodiceRic_LostFocus(sender As Object, e As EventArgs) Handles CodiceRic.LostFocus
         If CodiceRic.Text = "" Then
             LabelCodice.Visible = True
         Else
@@ -421,7 +421,7 @@ Partial Public Class F_DistintaBase
 
     End Sub
 
-    Private Sub CodiceRic_TextChanged(sender As Object, e As EventArgs)
+    Private Sub CodiceRic_TextChanged(sender As Object, e As EventArgs) Handles CodiceRic.TextChanged
         If CodiceRic.Text = "" And Not CodiceRic.Focused Then
             LabelCodice.Visible = True
         Else
@@ -430,17 +430,17 @@ Partial Public Class F_DistintaBase
 
     End Sub
 
-    Private Sub LabelDescrizione_Click(sender As Object, e As EventArgs)
+    Private Sub LabelDescrizione_Click(sender As Object, e As EventArgs) Handles LabelDescrizione.Click
         LabelDescrizione.Visible = False
         DescrizioneRic.Focus()
     End Sub
 
-    Private Sub DescrizioneRic_GotFocus(sender As Object, e As EventArgs)
+    Private Sub DescrizioneRic_GotFocus(sender As Object, e As EventArgs) Handles DescrizioneRic.GotFocus
         LabelDescrizione.Visible = False
         If DescrizioneRic.Text <> "" Then DescrizioneRic.SelectAll()
     End Sub
 
-    Private Sub DescrizioneRic_LostFocus(sender As Object, e As EventArgs)
+    Private Sub DescrizioneRic_LostFocus(sender As Object, e As EventArgs) Handles DescrizioneRic.LostFocus
         If DescrizioneRic.Text = "" Then
             LabelDescrizione.Visible = True
         Else
@@ -450,7 +450,7 @@ Partial Public Class F_DistintaBase
 
     End Sub
 
-    Private Sub DescrizioneRic_TextChanged(sender As Object, e As EventArgs)
+    Private Sub DescrizioneRic_TextChanged(sender As Object, e As EventArgs) Handles DescrizioneRic.TextChanged
         If DescrizioneRic.Text = "" And Not DescrizioneRic.Focused Then
             LabelDescrizione.Visible = True
         Else
@@ -459,7 +459,7 @@ Partial Public Class F_DistintaBase
 
     End Sub
 
-    Private Sub AggiornaPrezziComponentiDaListino_Click(sender As Object, e As EventArgs)
+    Private Sub AggiornaPrezziComponentiDaListino_Click(sender As Object, e As EventArgs) Handles AggiornaPrezziComponentiDaListino.Click
         ' No is the default button, because confirming overwrites every component price in the
         ' grid.
         If MsgBox("Attenzione, aggiornare i prezzi degli articoli inseriti in base a quelli attuali in magazzino (listino " & ListinoDaAggiornare.Text & ")?", vbYesNo + vbQuestion + vbDefaultButton2) = vbNo Then

@@ -27,7 +27,7 @@ Partial Public Class F_DistintaBase
         Return StringaListino
     End Function
 
-    Private Sub GrigliaArticoli_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub GrigliaArticoli_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles GrigliaArticoli.SelectionChanged
         ' Clears every selection as soon as one is made, so no row in this grid is ever left
         ' highlighted.
         GrigliaArticoli.ClearSelection()

@@ -421,6 +421,7 @@ Public Class F_ElencoSchedeProduzione
 
         Dim CampoLetterale As String
         Dim PercorsoESalvaFile As String
+        Dim x As Integer
 
         ' AllowUserToAddRows is off, so RowCount counts only data rows.
         If Griglia.RowCount = 0 Then
@@ -571,6 +572,7 @@ L0:
     Public Sub EsportaTXT()
 
         Dim PercorsoESalvaFile As String
+        Dim x As Integer
 
         ' SALVA ***************************************************
         SaveFileDialog1.Filter = "File TXT|*.txt"

@@ -234,11 +234,11 @@ Partial Public Class F_ProvvigioniAgenti
         Griglia.ClearSelection()
     End Sub
 
-    Private Sub Griglia_CellMouseLeave(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub Griglia_CellMouseLeave(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Griglia.CellMouseLeave
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub Griglia_CellMouseMove(sender As Object, e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+    Private Sub Griglia_CellMouseMove(sender As Object, e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles Griglia.CellMouseMove
         If e.ColumnIndex = 7 Then
             Me.Cursor = Cursors.Hand
         Else
@@ -247,7 +247,7 @@ Partial Public Class F_ProvvigioniAgenti
 
     End Sub
 
-    Private Sub Griglia_Click(sender As Object, e As System.EventArgs)
+    Private Sub Griglia_Click(sender As Object, e As System.EventArgs) Handles Griglia.Click
         On Error Resume Next
 
         If Griglia.SelectedRows.Count = 0 Or Griglia.ColumnCount <= 1 Then Exit Sub

@@ -3,7 +3,7 @@ Imports MySql.Data.MySqlClient
 Partial Public Class F_ProvvigioniAgenti
     Inherits System.Windows.Forms.Form
 
-    Private Sub Griglia_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Griglia_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Griglia.SelectionChanged
 
         On Error Resume Next
         If NonAggiornareDettaglio Then Exit Sub
@@ -19,11 +19,11 @@ Partial Public Class F_ProvvigioniAgenti
 
     End Sub
 
-    Private Sub Griglia_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Griglia_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Griglia.KeyDown
         If e.KeyCode = Keys.Enter Then e.SuppressKeyPress = True
     End Sub
 
-    Private Sub Griglia_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub Griglia_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Griglia.KeyPress
         Select Case Asc(e.KeyChar)
             Case 27 ' - Esc
                 IndiceDocumento.Text = ""
@@ -32,7 +32,7 @@ Partial Public Class F_ProvvigioniAgenti
         End Select
     End Sub
 
-    Private Sub Agente_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Agente_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Agente.SelectedIndexChanged
         Me.Cursor = Cursors.WaitCursor
         CodiceAgente.SelectedIndex = Agente.SelectedIndex
         CaricaDatiAgente()
@@ -50,7 +50,7 @@ Partial Public Class F_ProvvigioniAgenti
         End If
     End Sub
 
-    Private Sub CodiceAgente_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CodiceAgente_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CodiceAgente.SelectedIndexChanged
         Agente.SelectedIndex = CodiceAgente.SelectedIndex
         CaricaDatiAgente()
         AggiornaGriglia()
@@ -77,7 +77,7 @@ Partial Public Class F_ProvvigioniAgenti
         On Error GoTo 0
     End Sub
 
-    Private Sub Dal_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Dal_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Dal.DoubleClick
         On Error Resume Next
         g_DataSelezionata = Dal.Text
         F_Calendario.ShowDialog()
@@ -88,13 +88,13 @@ Partial Public Class F_ProvvigioniAgenti
         On Error GoTo 0
     End Sub
 
-    Private Sub Dal_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Dal_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Dal.KeyUp
         If IsDateCris(Dal.Text) Or Dal.Text = "" Then
             AggiornaGriglia()
         End If
     End Sub
 
-    Private Sub Al_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Al_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Al.DoubleClick
         On Error Resume Next
         g_DataSelezionata = Al.Text
         F_Calendario.ShowDialog()
@@ -105,7 +105,7 @@ Partial Public Class F_ProvvigioniAgenti
         On Error GoTo 0
     End Sub
 
-    Private Sub Al_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Al_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Al.KeyUp
         If IsDateCris(Al.Text) Or Al.Text = "" Then
             AggiornaGriglia()
         End If
@@ -150,7 +150,7 @@ Partial Public Class F_ProvvigioniAgenti
         On Error GoTo 0
     End Sub
 
-    Private Sub CodiceDocumento_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CodiceDocumento_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CodiceDocumento.SelectedIndexChanged
         Doc.SelectedIndex = CodiceDocumento.SelectedIndex
         CaricaTipoDocumento()
         AggiornaGriglia()
@@ -175,13 +175,20 @@ Partial Public Class F_ProvvigioniAgenti
         ReaderTipo.Close()
     End Sub
 
-    Private Sub Doc_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Doc_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Doc.SelectedIndexChanged
         CodiceDocumento.SelectedIndex = Doc.SelectedIndex
     End Sub
 
-    Private Sub ResetDate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ResetDate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResetDate.Click
         Dal.Text = ""
         Al.Text = ""
+        AggiornaGriglia()
+    End Sub
+
+    Private Sub ResetDocumenti_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResetDocumenti.Click
+        CodiceDocumento.Text = ""
+        Doc.Text = ""
+        TipoDocumento.Text = ""
         AggiornaGriglia()
     End Sub
 
@@ -265,7 +272,7 @@ Partial Public Class F_ProvvigioniAgenti
         End If
     End Sub
 
-    Private Sub CodiceFiscale_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub CodiceFiscale_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CodiceFiscale.KeyUp
         If CodiceFiscale.Text <> "" Then
             If CercaAnagraficaDa("CodiceFiscale") Then CaricaDatiAnagrafica("CodiceFiscale")
         End If
@@ -286,17 +293,17 @@ Partial Public Class F_ProvvigioniAgenti
         End Select
     End Function
 
-    Private Sub ResetCampiComuneProvincia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ResetCampiComuneProvincia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResetCampiComuneProvincia.Click
         Comune.Text = ""
         Provincia.Text = ""
         AggiornaGriglia()
     End Sub
 
-    Private Sub Comune_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Comune_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Comune.KeyUp
         AggiornaGriglia()
     End Sub
 
-    Private Sub Provincia_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Provincia_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Provincia.KeyUp
         AggiornaGriglia()
     End Sub
 
@@ -421,11 +428,11 @@ Partial Public Class F_ProvvigioniAgenti
 
     End Sub
 
-    Private Sub NascondiProvvigioniPagate_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub NascondiProvvigioniPagate_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles NascondiProvvigioniPagate.MouseUp
         AggiornaGriglia()
     End Sub
 
-    Private Sub IndiceDocumento_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub IndiceDocumento_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IndiceDocumento.TextChanged
         If DocumentiPrezziIvaInclusa(Val(IndiceDocumento.Text)) = False Then
             AggiornaGrigliaDettaglio()
         Else

@@ -263,7 +263,7 @@ USCITA:
         GrigliaDettaglio.ClearSelection()
     End Sub
 
-    Private Sub GrigliaDettaglio_Click(sender As Object, e As EventArgs)
+    Private Sub GrigliaDettaglio_Click(sender As Object, e As EventArgs) Handles GrigliaDettaglio.Click
         GrigliaDettaglio.ClearSelection()
     End Sub
 

@@ -212,7 +212,7 @@ errore:
     ''' <summary>
     ''' Stopping here makes the reset run once per export.
     ''' </summary>
-    Private Sub TimerProgressBarEsportazione_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TimerProgressBarEsportazione_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerProgressBarEsportazione.Tick
         ProgressBarMenu.Value = 0
         TimerProgressBarEsportazione.Stop()
         TimerProgressBarEsportazione.Enabled = False
@@ -281,7 +281,7 @@ errore:
 
 
     ' Apre il calendario e al click restituisce in pagina la data selezionata
-    Private Sub LabelDal_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub LabelDal_Click(sender As System.Object, e As System.EventArgs) Handles LabelDal.Click
 
         ' Errors from the calendar or the grid refresh are ignored.
         On Error Resume Next
@@ -309,7 +309,7 @@ errore:
     ''' <summary>
     ''' LabelDal works as a placeholder and is hidden while the field has focus.
     ''' </summary>
-    Private Sub Dal_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Dal_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Dal.GotFocus
         Me.LabelDal.Visible = False
         If Dal.Text <> "" Then
             Dal.SelectAll()
@@ -317,7 +317,7 @@ errore:
 
     End Sub
 
-    Private Sub Dal_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Dal_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Dal.LostFocus
 
         If Dal.Text = "" Then
             Me.LabelDal.Visible = True
@@ -332,7 +332,7 @@ errore:
 
     End Sub
 
-    Private Sub Dal_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Dal_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Dal.TextChanged
         ' The placeholder shows only when the field is empty and not focused.
         If Dal.Text = "" And Dal.Focused = False Then
             Me.LabelDal.Visible = True
@@ -342,7 +342,7 @@ errore:
     End Sub
 
     ' Apre il calendario e al click restituisce in pagina la data selezionata
-    Private Sub LabelAl_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub LabelAl_Click(sender As System.Object, e As System.EventArgs) Handles LabelAl.Click
 
         ' Same flow as LabelDal_Click, applied to the end date.
         On Error Resume Next

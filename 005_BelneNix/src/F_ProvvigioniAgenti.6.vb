@@ -5,14 +5,14 @@ Partial Public Class F_ProvvigioniAgenti
     ''' Each search field pairs with a Label used as a placeholder. It is hidden while the field has
     ''' focus or text, and shown again when the field is left empty.
     ''' </summary>
-    Private Sub Al_GotFocus(sender As Object, e As System.EventArgs)
+    Private Sub Al_GotFocus(sender As Object, e As System.EventArgs) Handles Al.GotFocus
         LabelAl.Visible = False
         ' Selecting all lets a new value replace the old one as soon as the user types.
         If Al.Text <> "" Then
             Al.SelectAll()
         End If
     End Sub
-    Private Sub Al_LostFocus(sender As Object, e As System.EventArgs)
+    Private Sub Al_LostFocus(sender As Object, e As System.EventArgs) Handles Al.LostFocus
         If Al.Text = "" Then LabelAl.Visible = True Else LabelAl.Visible = False
 
         ' The text is first normalised by ConvertiInData, then cleared if IsDateCris rejects it,
@@ -21,7 +21,7 @@ Partial Public Class F_ProvvigioniAgenti
 
         If Not IsDateCris(Al.Text) Then Al.Text = ""
     End Sub
-    Private Sub Al_TextChanged(sender As Object, e As System.EventArgs)
+    Private Sub Al_TextChanged(sender As Object, e As System.EventArgs) Handles Al.TextChanged
         ' Checking Focused keeps the placeholder hidden while the user deletes the text inside the
         ' field.
         If Al.Text = "" And Not Al.Focused Then LabelAl.Visible = True Else LabelAl.Visible = False
@@ -29,7 +29,7 @@ Partial Public Class F_ProvvigioniAgenti
     ''' <summary>
     ''' Clicking the placeholder hides it and moves focus to the field underneath.
     ''' </summary>
-    Private Sub LabelCodice_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub LabelCodice_Click(sender As System.Object, e As System.EventArgs) Handles LabelCodice.Click
         LabelCodice.Visible = False
         CodiceAnagrafica.Focus()
     End Sub
@@ -46,7 +46,7 @@ Partial Public Class F_ProvvigioniAgenti
         If CodiceAnagrafica.Text = "" And Not CodiceAnagrafica.Focused Then LabelCodice.Visible = True Else LabelCodice.Visible = False
     End Sub
 
-    Private Sub LabelRagioneSociale_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub LabelRagioneSociale_Click(sender As System.Object, e As System.EventArgs) Handles LabelRagioneSociale.Click
         LabelRagioneSociale.Visible = False
         RagioneSociale.Focus()
     End Sub
@@ -63,7 +63,7 @@ Partial Public Class F_ProvvigioniAgenti
         If RagioneSociale.Text = "" And Not RagioneSociale.Focused Then LabelRagioneSociale.Visible = True Else LabelRagioneSociale.Visible = False
     End Sub
 
-    Private Sub LabelPartitaIva_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub LabelPartitaIva_Click(sender As System.Object, e As System.EventArgs) Handles LabelPartitaIva.Click
         LabelPartitaIva.Visible = False
         PartitaIva.Focus()
     End Sub
@@ -80,20 +80,20 @@ Partial Public Class F_ProvvigioniAgenti
         If PartitaIva.Text = "" And Not PartitaIva.Focused Then LabelPartitaIva.Visible = True Else LabelPartitaIva.Visible = False
     End Sub
 
-    Private Sub LabelCodiceFiscale_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub LabelCodiceFiscale_Click(sender As System.Object, e As System.EventArgs) Handles LabelCodiceFiscale.Click
         LabelCodiceFiscale.Visible = False
         CodiceFiscale.Focus()
     End Sub
-    Private Sub CodiceFiscale_GotFocus(sender As System.Object, e As System.EventArgs)
+    Private Sub CodiceFiscale_GotFocus(sender As System.Object, e As System.EventArgs) Handles CodiceFiscale.GotFocus
         LabelCodiceFiscale.Visible = False
         If CodiceFiscale.Text <> "" Then
             CodiceFiscale.SelectAll()
         End If
     End Sub
-    Private Sub CodiceFiscale_LostFocus(sender As System.Object, e As System.EventArgs)
+    Private Sub CodiceFiscale_LostFocus(sender As System.Object, e As System.EventArgs) Handles CodiceFiscale.LostFocus
         If CodiceFiscale.Text = "" Then LabelCodiceFiscale.Visible = True Else LabelCodiceFiscale.Visible = False
     End Sub
-    Private Sub CodiceFiscale_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub CodiceFiscale_TextChanged(sender As System.Object, e As System.EventArgs) Handles CodiceFiscale.TextChanged
         If CodiceFiscale.Text = "" And Not CodiceFiscale.Focused Then LabelCodiceFiscale.Visible = True Else LabelCodiceFiscale.Visible = False
     End Sub
 
@@ -102,16 +102,16 @@ Partial Public Class F_ProvvigioniAgenti
         LabelComune.Visible = False
         Comune.Focus()
     End Sub
-    Private Sub Comune_GotFocus(sender As System.Object, e As System.EventArgs)
+    Private Sub Comune_GotFocus(sender As System.Object, e As System.EventArgs) Handles Comune.GotFocus
         LabelComune.Visible = False
         If Comune.Text <> "" Then
             Comune.SelectAll()
         End If
     End Sub
-    Private Sub Comune_LostFocus(sender As System.Object, e As System.EventArgs)
+    Private Sub Comune_LostFocus(sender As System.Object, e As System.EventArgs) Handles Comune.LostFocus
         If Comune.Text = "" Then LabelComune.Visible = True Else LabelComune.Visible = False
     End Sub
-    Private Sub Comune_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub Comune_TextChanged(sender As System.Object, e As System.EventArgs) Handles Comune.TextChanged
         If Comune.Text = "" And Not Comune.Focused Then LabelComune.Visible = True Else LabelComune.Visible = False
     End Sub
 
@@ -120,16 +120,16 @@ Partial Public Class F_ProvvigioniAgenti
         LabelProvincia.Visible = False
         Provincia.Focus()
     End Sub
-    Private Sub Provincia_GotFocus(sender As System.Object, e As System.EventArgs)
+    Private Sub Provincia_GotFocus(sender As System.Object, e As System.EventArgs) Handles Provincia.GotFocus
         LabelProvincia.Visible = False
         If Provincia.Text <> "" Then
             Provincia.SelectAll()
         End If
     End Sub
-    Private Sub Provincia_LostFocus(sender As System.Object, e As System.EventArgs)
+    Private Sub Provincia_LostFocus(sender As System.Object, e As System.EventArgs) Handles Provincia.LostFocus
         If Provincia.Text = "" Then LabelProvincia.Visible = True Else LabelProvincia.Visible = False
     End Sub
-    Private Sub Provincia_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub Provincia_TextChanged(sender As System.Object, e As System.EventArgs) Handles Provincia.TextChanged
         If Provincia.Text = "" And Not Provincia.Focused Then LabelProvincia.Visible = True Else LabelProvincia.Visible = False
     End Sub
 
@@ -190,12 +190,12 @@ Partial Public Class F_ProvvigioniAgenti
         End If
 
     End Sub
-    Private Sub GrigliaDettaglio_MouseUp(sender As System.Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub GrigliaDettaglio_MouseUp(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles GrigliaDettaglio.MouseUp
         ' Clearing the selection on both mouse-up and every selection change keeps the detail grid
         ' without a highlighted row.
         GrigliaDettaglio.ClearSelection()
     End Sub
-    Private Sub GrigliaDettaglio_SelectionChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub GrigliaDettaglio_SelectionChanged(sender As System.Object, e As System.EventArgs) Handles GrigliaDettaglio.SelectionChanged
         GrigliaDettaglio.ClearSelection()
     End Sub
 

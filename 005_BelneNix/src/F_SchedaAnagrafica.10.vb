@@ -371,13 +371,6 @@ Partial Public Class F_SchedaAnagrafica
 
 #End Region
 
-#Region "Note"
-    Private Sub Note_TextChanged(sender As Object, e As System.EventArgs)
-        Modificato = True
-    End Sub
-
-#End Region
-
 #Region "Tipologia"
     Public Sub CaricaGrigliaTipologieAnagrafiche()
 

@@ -307,6 +307,53 @@ Partial Public Class F_SchedaAnagrafica
 
     End Function
 
+    Public Function StringaCampiDestinazione(ByVal Campo As String) As String
+
+        ' The columns CodiceDestinazione ... ZonaDestinazione of TabellaAnagrafiche hold the named
+        ' field of every destination in the grid, one after the other, so that the contacts list
+        ' can search a contact by its destinations.
+        Dim Colonna As Integer
+        Dim Valore As String
+        Dim StringaTMP As String = ""
+
+        Select Case Campo
+            Case "CodiceDestinazione"
+                Colonna = 0
+            Case "RagioneSocialeDestinazione"
+                Colonna = 1
+            Case "IndirizzoDestinazione"
+                Colonna = 2
+            Case "CapDestinazione"
+                Colonna = 3
+            Case "ComuneDestinazione"
+                Colonna = 4
+            Case "ProvinciaDestinazione"
+                Colonna = 5
+            Case "StatoDestinazione"
+                Colonna = 6
+            Case "TelefonoDestinazione"
+                Colonna = 7
+            Case "ZonaDestinazione"
+                Colonna = 11
+        End Select
+
+        For Riga = 0 To (Griglia.RowCount - 1)
+
+            Valore = Trim(Convert.ToString(Griglia.Rows(Riga).Cells(Colonna).FormattedValue))
+
+            If Valore <> "" Then
+                If StringaTMP <> "" Then
+                    StringaTMP = StringaTMP & " - "
+                End If
+                StringaTMP = StringaTMP & Valore
+            End If
+
+        Next
+
+        Return StringaTMP
+
+    End Function
+
     Public Sub TogliAltrePredefinite()
 
         For Riga = 0 To (Griglia.RowCount - 1)
