@@ -278,7 +278,7 @@ Public Class StampaAccettazione
             If ((readerParFatt("RagioneSocialeInCorsivo") = 0) And (readerParFatt("RagioneSocialeGrassetto") = 0)) Then Intestazione1_1.Font = New Font(readerParFatt("FontRagioneSociale").ToString(), CSng(readerParFatt("DimensioneCarattereRagioneSocialeInStampa")), FontStyle.Regular)
             If ((readerParFatt("RagioneSocialeInCorsivo") = 1) And (readerParFatt("RagioneSocialeGrassetto") = 0)) Then Intestazione1_1.Font = New Font(readerParFatt("FontRagioneSociale").ToString(), CSng(readerParFatt("DimensioneCarattereRagioneSocialeInStampa")), FontStyle.Italic)
             If ((readerParFatt("RagioneSocialeInCorsivo") = 0) And (readerParFatt("RagioneSocialeGrassetto") = 1)) Then Intestazione1_1.Font = New Font(readerParFatt("FontRagioneSociale").ToString(), CSng(readerParFatt("DimensioneCarattereRagioneSocialeInStampa")), FontStyle.Bold)
-            If ((readerParFatt("RagioneSocialeInCorsivo") = 1) And (readerParFatt("RagioneSocialeGrassetto") = 1)) Then Intestazione1_1.Font = New Font(readerParFatt("FontRagioneSociale").ToString(), CSng(readerParFatt("DimensioneCarattereRagioneSocialeInStampa")), FontStyle.Italic + FontStyle.Bold)
+            If ((readerParFatt("RagioneSocialeInCorsivo") = 1) And (readerParFatt("RagioneSocialeGrassetto") = 1)) Then Intestazione1_1.Font = New Font(readerParFatt("FontRagioneSociale").ToString(), CSng(readerParFatt("DimensioneCarattereRagioneSocialeInStampa")), FontStyle.Italic Or FontStyle.Bold)
             ' Color.FromArgb raises an ArgumentException if a stored component lies outside 0
             ' to 255.
             Intestazione1_1.ForeColor = Color.FromArgb(CInt(readerParFatt("ColoreRagioneSocialeR")), CInt(readerParFatt("ColoreRagioneSocialeG")), CInt(readerParFatt("ColoreRagioneSocialeB")))
@@ -286,7 +286,7 @@ Public Class StampaAccettazione
             If ((readerParFatt("RagioneSocialeInCorsivo") = 0) And (readerParFatt("RagioneSocialeGrassetto") = 0)) Then Intestazione2_1.Font = New Font(readerParFatt("FontRagioneSociale").ToString(), CSng(readerParFatt("DimensioneCarattereRagioneSocialeInStampa")), FontStyle.Regular)
             If ((readerParFatt("RagioneSocialeInCorsivo") = 1) And (readerParFatt("RagioneSocialeGrassetto") = 0)) Then Intestazione2_1.Font = New Font(readerParFatt("FontRagioneSociale").ToString(), CSng(readerParFatt("DimensioneCarattereRagioneSocialeInStampa")), FontStyle.Italic)
             If ((readerParFatt("RagioneSocialeInCorsivo") = 0) And (readerParFatt("RagioneSocialeGrassetto") = 1)) Then Intestazione2_1.Font = New Font(readerParFatt("FontRagioneSociale").ToString(), CSng(readerParFatt("DimensioneCarattereRagioneSocialeInStampa")), FontStyle.Bold)
-            If ((readerParFatt("RagioneSocialeInCorsivo") = 1) And (readerParFatt("RagioneSocialeGrassetto") = 1)) Then Intestazione2_1.Font = New Font(readerParFatt("FontRagioneSociale").ToString(), CSng(readerParFatt("DimensioneCarattereRagioneSocialeInStampa")), FontStyle.Italic + FontStyle.Bold)
+            If ((readerParFatt("RagioneSocialeInCorsivo") = 1) And (readerParFatt("RagioneSocialeGrassetto") = 1)) Then Intestazione2_1.Font = New Font(readerParFatt("FontRagioneSociale").ToString(), CSng(readerParFatt("DimensioneCarattereRagioneSocialeInStampa")), FontStyle.Italic Or FontStyle.Bold)
             Intestazione2_1.ForeColor = Color.FromArgb(CInt(readerParFatt("ColoreRagioneSocialeR")), CInt(readerParFatt("ColoreRagioneSocialeG")), CInt(readerParFatt("ColoreRagioneSocialeB")))
 
             ' The other six heading lines start as Regular, so flag values other than 0 or 1
@@ -351,18 +351,18 @@ Public Class StampaAccettazione
             End If
 
             If ((readerParFatt("RigheInCorsivo") = 1) And (readerParFatt("RigheGrassetto") = 1)) Then
-                Intestazione1_2.Font = New Font(readerParFatt("FontRighe").ToString(), CSng(readerParFatt("DimensioneCarattereRigheInStampa")), FontStyle.Bold + FontStyle.Italic)
-                Intestazione1_3.Font = New Font(readerParFatt("FontRighe").ToString(), CSng(readerParFatt("DimensioneCarattereRigheInStampa")), FontStyle.Bold + FontStyle.Italic)
-                Intestazione1_4.Font = New Font(readerParFatt("FontRighe").ToString(), CSng(readerParFatt("DimensioneCarattereRigheInStampa")), FontStyle.Bold + FontStyle.Italic)
-                Intestazione1_5.Font = New Font(readerParFatt("FontRighe").ToString(), CSng(readerParFatt("DimensioneCarattereRigheInStampa")), FontStyle.Bold + FontStyle.Italic)
-                Intestazione1_6.Font = New Font(readerParFatt("FontRighe").ToString(), CSng(readerParFatt("DimensioneCarattereRigheInStampa")), FontStyle.Bold + FontStyle.Italic)
-                Intestazione1_7.Font = New Font(readerParFatt("FontRighe").ToString(), CSng(readerParFatt("DimensioneCarattereRigheInStampa")), FontStyle.Bold + FontStyle.Italic)
-                Intestazione2_2.Font = New Font(readerParFatt("FontRighe").ToString(), CSng(readerParFatt("DimensioneCarattereRigheInStampa")), FontStyle.Bold + FontStyle.Italic)
-                Intestazione2_3.Font = New Font(readerParFatt("FontRighe").ToString(), CSng(readerParFatt("DimensioneCarattereRigheInStampa")), FontStyle.Bold + FontStyle.Italic)
-                Intestazione2_4.Font = New Font(readerParFatt("FontRighe").ToString(), CSng(readerParFatt("DimensioneCarattereRigheInStampa")), FontStyle.Bold + FontStyle.Italic)
-                Intestazione2_5.Font = New Font(readerParFatt("FontRighe").ToString(), CSng(readerParFatt("DimensioneCarattereRigheInStampa")), FontStyle.Bold + FontStyle.Italic)
-                Intestazione2_6.Font = New Font(readerParFatt("FontRighe").ToString(), CSng(readerParFatt("DimensioneCarattereRigheInStampa")), FontStyle.Bold + FontStyle.Italic)
-                Intestazione2_7.Font = New Font(readerParFatt("FontRighe").ToString(), CSng(readerParFatt("DimensioneCarattereRigheInStampa")), FontStyle.Bold + FontStyle.Italic)
+                Intestazione1_2.Font = New Font(readerParFatt("FontRighe").ToString(), CSng(readerParFatt("DimensioneCarattereRigheInStampa")), FontStyle.Bold Or FontStyle.Italic)
+                Intestazione1_3.Font = New Font(readerParFatt("FontRighe").ToString(), CSng(readerParFatt("DimensioneCarattereRigheInStampa")), FontStyle.Bold Or FontStyle.Italic)
+                Intestazione1_4.Font = New Font(readerParFatt("FontRighe").ToString(), CSng(readerParFatt("DimensioneCarattereRigheInStampa")), FontStyle.Bold Or FontStyle.Italic)
+                Intestazione1_5.Font = New Font(readerParFatt("FontRighe").ToString(), CSng(readerParFatt("DimensioneCarattereRigheInStampa")), FontStyle.Bold Or FontStyle.Italic)
+                Intestazione1_6.Font = New Font(readerParFatt("FontRighe").ToString(), CSng(readerParFatt("DimensioneCarattereRigheInStampa")), FontStyle.Bold Or FontStyle.Italic)
+                Intestazione1_7.Font = New Font(readerParFatt("FontRighe").ToString(), CSng(readerParFatt("DimensioneCarattereRigheInStampa")), FontStyle.Bold Or FontStyle.Italic)
+                Intestazione2_2.Font = New Font(readerParFatt("FontRighe").ToString(), CSng(readerParFatt("DimensioneCarattereRigheInStampa")), FontStyle.Bold Or FontStyle.Italic)
+                Intestazione2_3.Font = New Font(readerParFatt("FontRighe").ToString(), CSng(readerParFatt("DimensioneCarattereRigheInStampa")), FontStyle.Bold Or FontStyle.Italic)
+                Intestazione2_4.Font = New Font(readerParFatt("FontRighe").ToString(), CSng(readerParFatt("DimensioneCarattereRigheInStampa")), FontStyle.Bold Or FontStyle.Italic)
+                Intestazione2_5.Font = New Font(readerParFatt("FontRighe").ToString(), CSng(readerParFatt("DimensioneCarattereRigheInStampa")), FontStyle.Bold Or FontStyle.Italic)
+                Intestazione2_6.Font = New Font(readerParFatt("FontRighe").ToString(), CSng(readerParFatt("DimensioneCarattereRigheInStampa")), FontStyle.Bold Or FontStyle.Italic)
+                Intestazione2_7.Font = New Font(readerParFatt("FontRighe").ToString(), CSng(readerParFatt("DimensioneCarattereRigheInStampa")), FontStyle.Bold Or FontStyle.Italic)
             End If
 
             Intestazione1_2.ForeColor = Color.FromArgb(CInt(readerParFatt("ColoreRigheR")), CInt(readerParFatt("ColoreRigheG")), CInt(readerParFatt("ColoreRigheB")))

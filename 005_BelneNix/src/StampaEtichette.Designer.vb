@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Public Class StampaEtichette
+Partial Public Class StampaEtichette
 
     Inherits DataDynamics.ActiveReports.ActiveReport
 

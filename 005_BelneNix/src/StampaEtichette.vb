@@ -113,9 +113,9 @@ Public Class StampaEtichette
                         ARBarcode.Text = F_StampaEtichette.GrigliaStampaEtichette.Rows(I).Cells(7).FormattedValue
 
                         If F_StampaEtichette.GBarcodeNumerico.Checked = True Then
-                            ARBarcode.Font = New Drawing.Font("Courier New", Val(F_StampaEtichette.DBarcode.Text), Drawing.FontStyle.Bold)
+                            ARBarcode.Font = New Drawing.Font("Courier New", CSng(Val(F_StampaEtichette.DBarcode.Text)), Drawing.FontStyle.Bold)
                         Else
-                            ARBarcode.Font = New Drawing.Font("Courier New", Val(F_StampaEtichette.DBarcode.Text), Drawing.FontStyle.Regular)
+                            ARBarcode.Font = New Drawing.Font("Courier New", CSng(Val(F_StampaEtichette.DBarcode.Text)), Drawing.FontStyle.Regular)
                         End If
 
                         ' mm becomes cm, then inches, which is the unit ActiveReports uses for
@@ -141,9 +141,9 @@ Public Class StampaEtichette
                         TB.Text = Trim((Mid(F_StampaEtichette.GrigliaStampaEtichette.Rows(I).Cells(2).FormattedValue, 1, (Val(Val(F_StampaEtichette.CCodiceArticolo.Text))))))
 
                         If F_StampaEtichette.GCodiceArticolo.Checked = True Then
-                            TB.Font = New Drawing.Font("Courier New", Val(F_StampaEtichette.DCodiceArticolo.Text), Drawing.FontStyle.Bold)
+                            TB.Font = New Drawing.Font("Courier New", CSng(Val(F_StampaEtichette.DCodiceArticolo.Text)), Drawing.FontStyle.Bold)
                         Else
-                            TB.Font = New Drawing.Font("Courier New", Val(F_StampaEtichette.DCodiceArticolo.Text), Drawing.FontStyle.Regular)
+                            TB.Font = New Drawing.Font("Courier New", CSng(Val(F_StampaEtichette.DCodiceArticolo.Text)), Drawing.FontStyle.Regular)
                         End If
 
                         TB.MultiLine = False
@@ -165,9 +165,9 @@ Public Class StampaEtichette
 
 
                         If F_StampaEtichette.GDescrizioneArticolo.Checked = True Then
-                            TB.Font = New Drawing.Font("Courier New", Val(F_StampaEtichette.DDescrizioneArticolo.Text), Drawing.FontStyle.Bold)
+                            TB.Font = New Drawing.Font("Courier New", CSng(Val(F_StampaEtichette.DDescrizioneArticolo.Text)), Drawing.FontStyle.Bold)
                         Else
-                            TB.Font = New Drawing.Font("Courier New", Val(F_StampaEtichette.DDescrizioneArticolo.Text), Drawing.FontStyle.Regular)
+                            TB.Font = New Drawing.Font("Courier New", CSng(Val(F_StampaEtichette.DDescrizioneArticolo.Text)), Drawing.FontStyle.Regular)
                         End If
                         TB.MultiLine = False
                         TB.Alignment = DataDynamics.ActiveReports.TextAlignment.Center
@@ -186,9 +186,9 @@ Public Class StampaEtichette
 
 
                         If F_StampaEtichette.GDescrizioneLibera.Checked = True Then
-                            TB.Font = New Drawing.Font("Courier New", Val(F_StampaEtichette.DDescrizioneLibera.Text), Drawing.FontStyle.Bold)
+                            TB.Font = New Drawing.Font("Courier New", CSng(Val(F_StampaEtichette.DDescrizioneLibera.Text)), Drawing.FontStyle.Bold)
                         Else
-                            TB.Font = New Drawing.Font("Courier New", Val(F_StampaEtichette.DDescrizioneLibera.Text), Drawing.FontStyle.Regular)
+                            TB.Font = New Drawing.Font("Courier New", CSng(Val(F_StampaEtichette.DDescrizioneLibera.Text)), Drawing.FontStyle.Regular)
                         End If
                         TB.MultiLine = False
                         TB.Alignment = DataDynamics.ActiveReports.TextAlignment.Center
@@ -207,9 +207,9 @@ Public Class StampaEtichette
                         TB.Text = Trim((Mid(F_StampaEtichette.GrigliaStampaEtichette.Rows(I).Cells(5).FormattedValue, 1, (Val(Val(F_StampaEtichette.CPrezzo.Text)))) + " €"))
 
                         If F_StampaEtichette.GPrezzo.Checked = True Then
-                            TB.Font = New Drawing.Font("Courier New", Val(F_StampaEtichette.DPrezzo.Text), Drawing.FontStyle.Bold)
+                            TB.Font = New Drawing.Font("Courier New", CSng(Val(F_StampaEtichette.DPrezzo.Text)), Drawing.FontStyle.Bold)
                         Else
-                            TB.Font = New Drawing.Font("Courier New", Val(F_StampaEtichette.DPrezzo.Text), Drawing.FontStyle.Regular)
+                            TB.Font = New Drawing.Font("Courier New", CSng(Val(F_StampaEtichette.DPrezzo.Text)), Drawing.FontStyle.Regular)
                         End If
                         TB.MultiLine = False
                         TB.Alignment = DataDynamics.ActiveReports.TextAlignment.Center

@@ -158,7 +158,7 @@ Public Class StampaListinoPrezzi
             Intestazione_RagioneSociale.Font = New Drawing.Font(row("FontRagioneSociale").ToString, row("DimensioneCarattereRagioneSocialeInStampa"), FontStyle.Bold)
         End If
         If row("RagioneSocialeInCorsivo") = 1 And row("RagioneSocialeGrassetto") = 1 Then
-            Intestazione_RagioneSociale.Font = New Drawing.Font(row("FontRagioneSociale").ToString, row("DimensioneCarattereRagioneSocialeInStampa"), FontStyle.Italic + FontStyle.Bold)
+            Intestazione_RagioneSociale.Font = New Drawing.Font(row("FontRagioneSociale").ToString, row("DimensioneCarattereRagioneSocialeInStampa"), FontStyle.Italic Or FontStyle.Bold)
         End If
         Intestazione_RagioneSociale.ForeColor = Drawing.Color.FromArgb(row("ColoreRagioneSocialeR"), row("ColoreRagioneSocialeG"), row("ColoreRagioneSocialeB"))
         ' Regular is the default here. Flag values other than 0 or 1 keep it.
@@ -189,11 +189,11 @@ Public Class StampaListinoPrezzi
             Intestazione_Riga5.Font = New Drawing.Font(row("FontRighe").ToString, row("DimensioneCarattereRigheInStampa"), FontStyle.Bold)
         End If
         If row("RigheInCorsivo") = 1 And row("RigheGrassetto") = 1 Then
-            Intestazione_Riga1.Font = New Drawing.Font(row("FontRighe").ToString, row("DimensioneCarattereRigheInStampa"), FontStyle.Bold + FontStyle.Italic)
-            Intestazione_Riga2.Font = New Drawing.Font(row("FontRighe").ToString, row("DimensioneCarattereRigheInStampa"), FontStyle.Bold + FontStyle.Italic)
-            Intestazione_Riga3.Font = New Drawing.Font(row("FontRighe").ToString, row("DimensioneCarattereRigheInStampa"), FontStyle.Bold + FontStyle.Italic)
-            Intestazione_Riga4.Font = New Drawing.Font(row("FontRighe").ToString, row("DimensioneCarattereRigheInStampa"), FontStyle.Bold + FontStyle.Italic)
-            Intestazione_Riga5.Font = New Drawing.Font(row("FontRighe").ToString, row("DimensioneCarattereRigheInStampa"), FontStyle.Bold + FontStyle.Italic)
+            Intestazione_Riga1.Font = New Drawing.Font(row("FontRighe").ToString, row("DimensioneCarattereRigheInStampa"), FontStyle.Bold Or FontStyle.Italic)
+            Intestazione_Riga2.Font = New Drawing.Font(row("FontRighe").ToString, row("DimensioneCarattereRigheInStampa"), FontStyle.Bold Or FontStyle.Italic)
+            Intestazione_Riga3.Font = New Drawing.Font(row("FontRighe").ToString, row("DimensioneCarattereRigheInStampa"), FontStyle.Bold Or FontStyle.Italic)
+            Intestazione_Riga4.Font = New Drawing.Font(row("FontRighe").ToString, row("DimensioneCarattereRigheInStampa"), FontStyle.Bold Or FontStyle.Italic)
+            Intestazione_Riga5.Font = New Drawing.Font(row("FontRighe").ToString, row("DimensioneCarattereRigheInStampa"), FontStyle.Bold Or FontStyle.Italic)
         End If
         Intestazione_Riga1.ForeColor = Drawing.Color.FromArgb(row("ColoreRigheR"), row("ColoreRigheG"), row("ColoreRigheB"))
         Intestazione_Riga2.ForeColor = Drawing.Color.FromArgb(row("ColoreRigheR"), row("ColoreRigheG"), row("ColoreRigheB"))

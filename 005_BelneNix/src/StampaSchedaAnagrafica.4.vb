@@ -109,7 +109,7 @@ Partial Public Class StampaSchedaAnagrafica
         If ReadStampaSql.Item("RagioneSocialeInCorsivo") = 1 And ReadStampaSql.Item("RagioneSocialeGrassetto") = 1 Then
             ' Bold (1) + Italic (2) gives 3, the same as combining the two flags with Or, because
             ' the values are separate bits.
-            Intestazione_RagioneSociale.Font = New Font(ReadStampaSql.Item("FontRagioneSociale").ToString, ReadStampaSql.Item("DimensioneCarattereRagioneSocialeInStampa"), FontStyle.Bold + FontStyle.Italic)
+            Intestazione_RagioneSociale.Font = New Font(ReadStampaSql.Item("FontRagioneSociale").ToString, ReadStampaSql.Item("DimensioneCarattereRagioneSocialeInStampa"), FontStyle.Bold Or FontStyle.Italic)
         End If
         ' Color.FromArgb throws if any component is outside 0-255, so the stored R, G and B values
         ' must stay in that range.
@@ -146,11 +146,11 @@ Partial Public Class StampaSchedaAnagrafica
             Intestazione_Riga5.Font = New Font(ReadStampaSql.Item("FontRighe").ToString, ReadStampaSql.Item("DimensioneCarattereRigheInStampa"), FontStyle.Bold)
         End If
         If ReadStampaSql.Item("RigheInCorsivo") = 1 And ReadStampaSql.Item("RigheGrassetto") = 1 Then
-            Intestazione_Riga1.Font = New Font(ReadStampaSql.Item("FontRighe").ToString, ReadStampaSql.Item("DimensioneCarattereRigheInStampa"), FontStyle.Bold + FontStyle.Italic)
-            Intestazione_Riga2.Font = New Font(ReadStampaSql.Item("FontRighe").ToString, ReadStampaSql.Item("DimensioneCarattereRigheInStampa"), FontStyle.Bold + FontStyle.Italic)
-            Intestazione_Riga3.Font = New Font(ReadStampaSql.Item("FontRighe").ToString, ReadStampaSql.Item("DimensioneCarattereRigheInStampa"), FontStyle.Bold + FontStyle.Italic)
-            Intestazione_Riga4.Font = New Font(ReadStampaSql.Item("FontRighe").ToString, ReadStampaSql.Item("DimensioneCarattereRigheInStampa"), FontStyle.Bold + FontStyle.Italic)
-            Intestazione_Riga5.Font = New Font(ReadStampaSql.Item("FontRighe").ToString, ReadStampaSql.Item("DimensioneCarattereRigheInStampa"), FontStyle.Bold + FontStyle.Italic)
+            Intestazione_Riga1.Font = New Font(ReadStampaSql.Item("FontRighe").ToString, ReadStampaSql.Item("DimensioneCarattereRigheInStampa"), FontStyle.Bold Or FontStyle.Italic)
+            Intestazione_Riga2.Font = New Font(ReadStampaSql.Item("FontRighe").ToString, ReadStampaSql.Item("DimensioneCarattereRigheInStampa"), FontStyle.Bold Or FontStyle.Italic)
+            Intestazione_Riga3.Font = New Font(ReadStampaSql.Item("FontRighe").ToString, ReadStampaSql.Item("DimensioneCarattereRigheInStampa"), FontStyle.Bold Or FontStyle.Italic)
+            Intestazione_Riga4.Font = New Font(ReadStampaSql.Item("FontRighe").ToString, ReadStampaSql.Item("DimensioneCarattereRigheInStampa"), FontStyle.Bold Or FontStyle.Italic)
+            Intestazione_Riga5.Font = New Font(ReadStampaSql.Item("FontRighe").ToString, ReadStampaSql.Item("DimensioneCarattereRigheInStampa"), FontStyle.Bold Or FontStyle.Italic)
         End If
         ' All five header lines share one colour.
         Intestazione_Riga1.ForeColor = Color.FromArgb(ReadStampaSql.Item("ColoreRigheR"), ReadStampaSql.Item("ColoreRigheG"), ReadStampaSql.Item("ColoreRigheB"))

@@ -169,7 +169,7 @@ Public Class StampaSchedaProduzione
             Intestazione_RagioneSociale.Font = New Font(reader("FontRagioneSociale").ToString, reader("DimensioneCarattereRagioneSocialeInStampa"), FontStyle.Bold)
         End If
         If reader("RagioneSocialeInCorsivo") = 1 And reader("RagioneSocialeGrassetto") = 1 Then
-            Intestazione_RagioneSociale.Font = New Font(reader("FontRagioneSociale").ToString, reader("DimensioneCarattereRagioneSocialeInStampa"), FontStyle.Bold + FontStyle.Italic)
+            Intestazione_RagioneSociale.Font = New Font(reader("FontRagioneSociale").ToString, reader("DimensioneCarattereRagioneSocialeInStampa"), FontStyle.Bold Or FontStyle.Italic)
         End If
         Intestazione_RagioneSociale.ForeColor = Color.FromArgb(reader("ColoreRagioneSocialeR"), reader("ColoreRagioneSocialeG"), reader("ColoreRagioneSocialeB"))
 
@@ -203,11 +203,11 @@ Public Class StampaSchedaProduzione
 
         End If
         If reader("RigheInCorsivo") = 1 And reader("RigheGrassetto") = 1 Then
-            Intestazione_Riga1.Font = New Font(reader("FontRighe").ToString, reader("DimensioneCarattereRigheInStampa"), FontStyle.Bold + FontStyle.Italic)
-            Intestazione_Riga2.Font = New Font(reader("FontRighe").ToString, reader("DimensioneCarattereRigheInStampa"), FontStyle.Bold + FontStyle.Italic)
-            Intestazione_Riga3.Font = New Font(reader("FontRighe").ToString, reader("DimensioneCarattereRigheInStampa"), FontStyle.Bold + FontStyle.Italic)
-            Intestazione_Riga4.Font = New Font(reader("FontRighe").ToString, reader("DimensioneCarattereRigheInStampa"), FontStyle.Bold + FontStyle.Italic)
-            Intestazione_Riga5.Font = New Font(reader("FontRighe").ToString, reader("DimensioneCarattereRigheInStampa"), FontStyle.Bold + FontStyle.Italic)
+            Intestazione_Riga1.Font = New Font(reader("FontRighe").ToString, reader("DimensioneCarattereRigheInStampa"), FontStyle.Bold Or FontStyle.Italic)
+            Intestazione_Riga2.Font = New Font(reader("FontRighe").ToString, reader("DimensioneCarattereRigheInStampa"), FontStyle.Bold Or FontStyle.Italic)
+            Intestazione_Riga3.Font = New Font(reader("FontRighe").ToString, reader("DimensioneCarattereRigheInStampa"), FontStyle.Bold Or FontStyle.Italic)
+            Intestazione_Riga4.Font = New Font(reader("FontRighe").ToString, reader("DimensioneCarattereRigheInStampa"), FontStyle.Bold Or FontStyle.Italic)
+            Intestazione_Riga5.Font = New Font(reader("FontRighe").ToString, reader("DimensioneCarattereRigheInStampa"), FontStyle.Bold Or FontStyle.Italic)
         End If
         Intestazione_Riga1.ForeColor = Color.FromArgb(reader("ColoreRigheR"), reader("ColoreRigheG"), reader("ColoreRigheB"))
         Intestazione_Riga2.ForeColor = Color.FromArgb(reader("ColoreRigheR"), reader("ColoreRigheG"), reader("ColoreRigheB"))

@@ -1328,7 +1328,7 @@ Public Class StampaSchedaRiparazione
         If ReaderDatiIntestazione("RagioneSocialeInCorsivo") = 1 And ReaderDatiIntestazione("RagioneSocialeGrassetto") = 1 Then
             ' FontStyle values are distinct bit flags (Bold 1, Italic 2), so adding them gives 3,
             ' the same as combining them with Or.
-            Intestazione_RagioneSociale.Font = New Font(ReaderDatiIntestazione("FontRagioneSociale").ToString, ReaderDatiIntestazione("DimensioneCarattereRagioneSocialeInStampa"), FontStyle.Italic + FontStyle.Bold)
+            Intestazione_RagioneSociale.Font = New Font(ReaderDatiIntestazione("FontRagioneSociale").ToString, ReaderDatiIntestazione("DimensioneCarattereRagioneSocialeInStampa"), FontStyle.Italic Or FontStyle.Bold)
         End If
         Intestazione_RagioneSociale.ForeColor = System.Drawing.Color.FromArgb(ReaderDatiIntestazione("ColoreRagioneSocialeR"), ReaderDatiIntestazione("ColoreRagioneSocialeG"), ReaderDatiIntestazione("ColoreRagioneSocialeB"))
 
@@ -1365,11 +1365,11 @@ Public Class StampaSchedaRiparazione
         End If
 
         If ReaderDatiIntestazione("RigheInCorsivo") = 1 And ReaderDatiIntestazione("RigheGrassetto") = 1 Then
-            Intestazione_Riga1.Font = New Font(ReaderDatiIntestazione("FontRighe").ToString, ReaderDatiIntestazione("DimensioneCarattereRigheInStampa"), FontStyle.Bold + FontStyle.Italic)
-            Intestazione_Riga2.Font = New Font(ReaderDatiIntestazione("FontRighe").ToString, ReaderDatiIntestazione("DimensioneCarattereRigheInStampa"), FontStyle.Bold + FontStyle.Italic)
-            Intestazione_Riga3.Font = New Font(ReaderDatiIntestazione("FontRighe").ToString, ReaderDatiIntestazione("DimensioneCarattereRigheInStampa"), FontStyle.Bold + FontStyle.Italic)
-            Intestazione_Riga4.Font = New Font(ReaderDatiIntestazione("FontRighe").ToString, ReaderDatiIntestazione("DimensioneCarattereRigheInStampa"), FontStyle.Bold + FontStyle.Italic)
-            Intestazione_Riga5.Font = New Font(ReaderDatiIntestazione("FontRighe").ToString, ReaderDatiIntestazione("DimensioneCarattereRigheInStampa"), FontStyle.Bold + FontStyle.Italic)
+            Intestazione_Riga1.Font = New Font(ReaderDatiIntestazione("FontRighe").ToString, ReaderDatiIntestazione("DimensioneCarattereRigheInStampa"), FontStyle.Bold Or FontStyle.Italic)
+            Intestazione_Riga2.Font = New Font(ReaderDatiIntestazione("FontRighe").ToString, ReaderDatiIntestazione("DimensioneCarattereRigheInStampa"), FontStyle.Bold Or FontStyle.Italic)
+            Intestazione_Riga3.Font = New Font(ReaderDatiIntestazione("FontRighe").ToString, ReaderDatiIntestazione("DimensioneCarattereRigheInStampa"), FontStyle.Bold Or FontStyle.Italic)
+            Intestazione_Riga4.Font = New Font(ReaderDatiIntestazione("FontRighe").ToString, ReaderDatiIntestazione("DimensioneCarattereRigheInStampa"), FontStyle.Bold Or FontStyle.Italic)
+            Intestazione_Riga5.Font = New Font(ReaderDatiIntestazione("FontRighe").ToString, ReaderDatiIntestazione("DimensioneCarattereRigheInStampa"), FontStyle.Bold Or FontStyle.Italic)
         End If
 
         Intestazione_Riga1.ForeColor = System.Drawing.Color.FromArgb(ReaderDatiIntestazione("ColoreRigheR"), ReaderDatiIntestazione("ColoreRigheG"), ReaderDatiIntestazione("ColoreRigheB"))

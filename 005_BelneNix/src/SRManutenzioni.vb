@@ -1,0 +1,45 @@
+Imports DataDynamics.ActiveReports
+
+''' <summary>
+''' Sub-report of StampaSchedaAutomezzo: the maintenance entries (everything but insurance and road
+''' tax) of the vehicle open in F_SchedaAutomezzo, the rows of its Griglia grid, and their total.
+''' </summary>
+Partial Public Class SRManutenzioni
+  Dim sqlString As String
+  Dim reader As MySql.Data.MySqlClient.MySqlDataReader
+  Dim ConnessioneDBTMP As New MySql.Data.MySqlClient.MySqlConnection
+  Dim Totale As Double
+
+  Private Sub SRManutenzioni_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportEnd
+    ConnessioneDBTMP.Close()
+  End Sub
+
+  Private Sub SRManutenzioni_ReportStart(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    ConnessioneDBTMP.ConnectionString = g_StringaConnessioneDB
+    ConnessioneDBTMP.Open()
+    ' The same selection as F_SchedaAutomezzo.AggiornaGriglia, year filter included.
+    sqlString = "Select * From TabellaRigheAutomezziAziendali Where " &
+                "IndiceAutomezzo = " & Val(F_SchedaAutomezzo.Indice.Text) & " and TipoManutenzione <> 'Bollo' and TipoManutenzione <> 'Assicurazione' "
+    If Val(F_SchedaAutomezzo.AnnoDiRiferimento.Text) > 1990 And Val(F_SchedaAutomezzo.AnnoDiRiferimento.Text) < 2050 Then
+      sqlString = sqlString & " and Year(Data) = " & Val(F_SchedaAutomezzo.AnnoDiRiferimento.Text) & " "
+    End If
+    sqlString = sqlString & " ORDER BY Data "
+    Dim Comando As New MySql.Data.MySqlClient.MySqlCommand(sqlString, ConnessioneDBTMP)
+    reader = Comando.ExecuteReader()
+    Me.DataSource = reader
+    Totale = 0
+    ' The vehicle counts kilometres or hours, as its card says.
+    Label6.Text = F_SchedaAutomezzo.LabelKmOre.Text
+  End Sub
+
+  Private Sub Detail1_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail1.Format
+    If IsDateCris(Data.Text) Then Data.Text = FormatDateTime(DateValue(Data.Text), DateFormat.ShortDate)
+    If Km.Text <> "" Then Km.Text = FormatNumber(ConvertiInNumero(Km.Text), 0)
+    Totale = Totale + ConvertiInNumero(Imponibile.Text)
+    Imponibile.Text = FormatNumber(ConvertiInNumero(Imponibile.Text), g_DecimaliValuta)
+  End Sub
+
+  Private Sub GroupFooter1_Format(sender As Object, e As EventArgs) Handles GroupFooter1.Format
+    TotaleImponibile.Text = FormatNumber(Totale, g_DecimaliValuta)
+  End Sub
+End Class
