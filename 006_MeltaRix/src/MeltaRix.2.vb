@@ -317,8 +317,8 @@ Hell:
         CodiciArticoloDuplicatiTrovati = 0
 
         'Imposto le connessioni ai database MySql di destinazione
-        ConnessioneDBMySql_Dati.ConnectionString = "Server=203.0.113.10; Database=" + g_NomeDatabase + ";User Id=" + g_UtenteDatabase + ";Password=" + Password.Text + ";Port=3306;"
-        ConnessioneDBMySql_File.ConnectionString = "Server=203.0.113.10; Database=" + g_NomeDatabase.Replace("dati", "file") + ";User Id=" + g_UtenteDatabase + ";Password=" + Password.Text + ";Port=3306;"
+        ConnessioneDBMySql_Dati.ConnectionString = "Server=" + My.Settings.IPServerMySQL + "; Database=" + g_NomeDatabase + ";User Id=" + g_UtenteDatabase + ";Password=" + Password.Text + ";Port=3306;"
+        ConnessioneDBMySql_File.ConnectionString = "Server=" + My.Settings.IPServerMySQL + "; Database=" + g_NomeDatabase.Replace("dati", "file") + ";User Id=" + g_UtenteDatabase + ";Password=" + Password.Text + ";Port=3306;"
 
         TotaleMagazziniInDatabaseDaImportare = TrovaTotaleMagazziniInArchivio()
         If TotaleMagazziniInDatabaseDaImportare > 20 Then

@@ -54,7 +54,7 @@ Partial Public Class MeltaRix
 
         myQuery_Insert = "DELETE from TabellaRiparazioni where PartitaIva = @PartitaIva;"
 
-        ConnessioneSqlServer.ConnectionString() = "provider=sqloledb;Data Source=203.0.113.10;Initial Catalog=DBGestioneInterventi;User Id=USER_PLACEHOLDER;Password=PASSWORD_PLACEHOLDER;"
+        ConnessioneSqlServer.ConnectionString() = "provider=sqloledb;Data Source=" + IPServerPrincipaleSQL + ";Initial Catalog=DBGestioneInterventi;User Id=USER_PLACEHOLDER;Password=PASSWORD_PLACEHOLDER;"
         ConnessioneSqlServer.Open()
 
         g_Comando = "Select * FROM TabellaRiparazioni where PartitaIva = ?"
@@ -102,7 +102,7 @@ Partial Public Class MeltaRix
 
         ConnessioneSqlServer.Close()
 
-        ConnessioneMySql.ConnectionString() = "Server=203.0.113.11; Database=DB_GestioneInterventi;User Id=USER_PLACEHOLDER;Password=PASSWORD_PLACEHOLDER;Port=3306;"
+        ConnessioneMySql.ConnectionString() = "Server=" + My.Settings.IPServerMySQLGestioneInterventi + "; Database=DB_GestioneInterventi;User Id=USER_PLACEHOLDER;Password=PASSWORD_PLACEHOLDER;Port=3306;"
         ConnessioneMySql.Open()
 
         If Not myQuery_Insert = "" Then
@@ -380,7 +380,7 @@ Partial Public Class MeltaRix
 
                                 Me.Text = "MeltaRix  -  v1 " & DataReader.Item("IndiceAssociato") & "/" & DataReader.Item("Nome")
 
-                                ContenutoBASE64ALLEGATO = ScaricaETrasformaAllegatoInBase64("ftp://203.0.113.10/WFLG_" & CloudCode.Text & "/" & DataReader.Item("Tipo") & "/" & DataReader.Item("IndiceAssociato") & "/" & DataReader.Item("Nome"))
+                                ContenutoBASE64ALLEGATO = ScaricaETrasformaAllegatoInBase64("ftp://" & My.Settings.IPServerFTP & "/WFLG_" & CloudCode.Text & "/" & DataReader.Item("Tipo") & "/" & DataReader.Item("IndiceAssociato") & "/" & DataReader.Item("Nome"))
                                 If Not ContenutoBASE64ALLEGATO = "" Then
 
                                     myQuery_Insert = "INSERT INTO TabellaAllegati (Data, IndiceAssociato, Tipo, Nome, Estensione, Dimensione, AllegatoBase64) "

@@ -343,14 +343,15 @@ Errore:
     End Function
 
     ''' <summary>
-    ''' Loads all barcodes into memory. Columns are added here, so the table must already exist with
-    ''' no columns. A second call on the same table raises a duplicate column error.
+    ''' Loads all barcodes into memory. The table is emptied of rows and columns first, so a second
+    ''' import in the same session loads them again.
     ''' </summary>
     Public Sub CaricaDataTableCodiciABarre()
         Dim ComandoOLE As New OleDb.OleDbCommand()
         Dim DatiLetti As OleDb.OleDbDataReader
         Dim StringaSql As String
 
+        DataTableTabellaCodiciABarre.Reset()
         DataTableTabellaCodiciABarre.TableName = "TabellaCodiciABarre"
 
         DataTableTabellaCodiciABarre.Columns.Add("IndiceArticoloAssociato", Type.GetType("System.Int64"))

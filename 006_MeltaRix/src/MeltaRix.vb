@@ -43,7 +43,7 @@ Partial Public Class MeltaRix
     Dim g_PartitaIvaDBCliente As String
     Dim g_PartitaIvaAccountCliente As String
     Dim g_PasswordArchivio As String = "<password-archivio>"
-    Dim IPServerPrincipaleSQL As String = "203.0.113.10"
+    Dim IPServerPrincipaleSQL As String = My.Settings.IPServerPrincipaleSQL
     Dim g_CloudCodeScaduto As Boolean
     Dim g_CloudCodeNonCorretto As Boolean
     Dim g_ScadenzaAccessoCloud As String
