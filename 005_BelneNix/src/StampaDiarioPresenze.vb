@@ -213,9 +213,9 @@ Public Class StampaDiarioPresenze
     End Sub
 
     Private Sub Detail1_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail1.Format
-        ' The hidden employee code passes the sub-report its filter before the sub-report
-        ' prints for this row.
-        SottoReportDiarioPresenze.Parameters(0).Value = CodiceDipendente.Text
+        ' The hidden employee index passes the sub-report its filter (IndiceDipendente) before
+        ' the sub-report prints for this row.
+        SottoReportDiarioPresenze.Parameters(0).Value = IndiceDipendente.Text
         ' The prefix is added only when a tax code exists, so a blank code prints nothing.
         If CodiceFiscaleDipendente.Text <> "" Then
             CodiceFiscaleDipendente.Text = "C.F. " & CodiceFiscaleDipendente.Text
