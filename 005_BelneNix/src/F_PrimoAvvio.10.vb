@@ -46,6 +46,14 @@ Partial Public Class F_PrimoAvvio
         On Error GoTo 0
     End Sub
 
+    Private Sub DettaglioDistinta_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DettaglioDistinta.Click
+        Me.Cursor = Cursors.WaitCursor
+        F_ATDettaglioDistinta.Show()
+        F_ATDettaglioDistinta.WindowState = FormWindowState.Normal
+        F_ATDettaglioDistinta.CodiceArticolo.Focus()
+        Me.Cursor = Cursors.Default
+    End Sub
+
 
     Private Sub Configurazioni_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Configurazioni.Click
         On Error Resume Next

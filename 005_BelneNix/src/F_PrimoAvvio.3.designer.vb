@@ -545,7 +545,7 @@ Partial Class F_PrimoAvvio
         '
         'Produzione
         '
-        Me.Produzione.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NuovaSchedaProduzione, Me.ElencoSchedeProduzione})
+        Me.Produzione.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NuovaSchedaProduzione, Me.ElencoSchedeProduzione, Me.DettaglioDistinta})
         Me.Produzione.Font = New System.Drawing.Font("Arial", 9.0!)
         Me.Produzione.Name = "Produzione"
         Me.Produzione.Size = New System.Drawing.Size(213, 22)
@@ -562,6 +562,12 @@ Partial Class F_PrimoAvvio
         Me.ElencoSchedeProduzione.Name = "ElencoSchedeProduzione"
         Me.ElencoSchedeProduzione.Size = New System.Drawing.Size(174, 22)
         Me.ElencoSchedeProduzione.Text = "Elenco"
+        '
+        'DettaglioDistinta
+        '
+        Me.DettaglioDistinta.Name = "DettaglioDistinta"
+        Me.DettaglioDistinta.Size = New System.Drawing.Size(174, 22)
+        Me.DettaglioDistinta.Text = "Dettaglio Distinta"
         '
         'Inventario
         '

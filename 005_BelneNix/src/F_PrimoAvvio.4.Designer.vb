@@ -19,6 +19,7 @@ Partial Class F_PrimoAvvio
     Friend WithEvents ApriNuovoDocumentoSelezionato As System.Windows.Forms.Button
     Friend WithEvents NuovaSchedaProduzione As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ElencoSchedeProduzione As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DettaglioDistinta As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents NuovoInventario As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ElencoInventari As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Opzioni As System.Windows.Forms.ToolStripMenuItem

@@ -177,6 +177,7 @@ Partial Class F_PrimoAvvio
         Me.Produzione = New System.Windows.Forms.ToolStripMenuItem()
         Me.NuovaSchedaProduzione = New System.Windows.Forms.ToolStripMenuItem()
         Me.ElencoSchedeProduzione = New System.Windows.Forms.ToolStripMenuItem()
+        Me.DettaglioDistinta = New System.Windows.Forms.ToolStripMenuItem()
         Me.Inventario = New System.Windows.Forms.ToolStripMenuItem()
         Me.NuovoInventario = New System.Windows.Forms.ToolStripMenuItem()
         Me.ElencoInventari = New System.Windows.Forms.ToolStripMenuItem()

@@ -352,7 +352,7 @@ Partial Module FunzioniGenerali
         '-- cripto la Chiave della Partita Iva del Cliente
         IstanzaCrittoPartitaIvaInseritaInConfigurazioni = CriptaPartitaIvaFE(ChiavePartitaIvaInseritaInConfigurazioni)
 
-        RichiestaHttp = CType(System.Net.WebRequest.Create("http://data.fatturab2b.it/getsearch/" & IstanzaCrittoPartitaIvaInseritaInConfigurazioni & "/" & IstanzaCritto), Net.HttpWebRequest)
+        RichiestaHttp = CType(System.Net.WebRequest.Create(My.Settings.URLDatiAziendaliWebService & "/getsearch/" & IstanzaCrittoPartitaIvaInseritaInConfigurazioni & "/" & IstanzaCritto), Net.HttpWebRequest)
 
         Dim rispostaHttp As System.Net.HttpWebResponse = CType(RichiestaHttp.GetResponse(), Net.HttpWebResponse)
 

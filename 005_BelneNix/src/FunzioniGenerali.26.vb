@@ -66,7 +66,7 @@ Partial Module FunzioniGenerali
 
         ' Both the configured VAT number and the searched one are passed through
         ' CriptaPartitaIvaFE and sent as path segments.
-        myReq = WebRequest.Create("http://data.fatturab2b.it/getreport/" & PartitaIvaConfigurazioneCriptataTMP & "/" + ComunicazioneCriptataTMP)
+        myReq = WebRequest.Create(My.Settings.URLDatiAziendaliWebService & "/getreport/" & PartitaIvaConfigurazioneCriptataTMP & "/" + ComunicazioneCriptataTMP)
 
 
         ' GetResponse throws on error statuses, and those go to Errore. The Else branch only sees

@@ -68,6 +68,13 @@ Namespace My
                 Return CType(Me("IPServerCloud"), String)
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("http://data.fatturab2b.it")> _
+        Public ReadOnly Property URLDatiAziendaliWebService() As String
+            Get
+                Return CType(Me("URLDatiAziendaliWebService"), String)
+            End Get
+        End Property
     End Class
 End Namespace
 
