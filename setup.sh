@@ -3,13 +3,20 @@
 # Mono and Xvfb, the local MariaDB on loopback with the user the programs and tests use.
 set -euo pipefail
 export DEBIAN_FRONTEND=noninteractive
-pacchetti="mono-complete xvfb mariadb-server libsqlite3-0 sqlite3 gcc python3"
+pacchetti="mono-complete xvfb mariadb-server libsqlite3-0 sqlite3 gcc python3 cups printer-driver-cups-pdf"
 mancanti=""
 for p in $pacchetti; do dpkg -s "$p" >/dev/null 2>&1 || mancanti="$mancanti $p"; done
 if [ -n "$mancanti" ]; then
   apt-get update -qq
   apt-get install -y -qq $mancanti >/dev/null
 fi
+# The printers' stand-in (BelneNix's labels): CUPS on localhost with the default PDF printer (jobs land in ~/PDF)
+if ! lpstat -r 2>/dev/null | grep -q "^scheduler is running"; then
+  (service cups start || /usr/sbin/cupsd) >/dev/null 2>&1 || true
+  for i in $(seq 1 30); do lpstat -r 2>/dev/null | grep -q "^scheduler is running" && break; sleep 1; done
+fi
+lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -v cups-pdf:/ -E -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd 2>/dev/null
+lpadmin -d PDF
 # MariaDB on 127.0.0.1 only
 if ! mysqladmin ping >/dev/null 2>&1; then
   mkdir -p /etc/mysql/mariadb.conf.d
