@@ -382,6 +382,32 @@ Partial Public Class F_PrimoAvvio
 
     End Sub
 
+    Private Sub IlPortaleDelCommercialista_Click(sender As System.Object, e As System.EventArgs) Handles IlPortaleDelCommercialista.Click
+
+        On Error Resume Next
+
+        If g_BloccoFE = True Then
+            MsgBox("Attenzione servizio di fatturazione elettronica non attivo!", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
+
+        If g_WebServiceInManutenzione = True Then
+            MsgBox(g_DicituraManutenzioneWebService, MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
+
+        ' As ConservaDocumentiXML_Click: the send form logs in to the service and then opens
+        ' F_IlPortaleDelCommercialista.
+        g_ChiChiamaFormInvio = "IlPortaleDelCommercialista"
+        Me.Cursor = Cursors.WaitCursor
+        F_InviaFatturaXMLzalvoVo.Close()
+        F_InviaFatturaXMLzalvoVo.Show()
+        Me.Cursor = Cursors.Default
+
+        On Error GoTo 0
+
+    End Sub
+
     Private Sub EstrattoContoClientiFornitori_Click(sender As System.Object, e As System.EventArgs) Handles EstrattoContoClientiFornitori.Click
 
         On Error Resume Next
