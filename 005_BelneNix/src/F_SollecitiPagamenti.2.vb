@@ -228,6 +228,15 @@ Partial Public Class F_SollecitiPagamenti
                     ImpostaScadenzeComeInviate()
                 End If
 
+                ' StampaSollecitoPagamento prints the letter in the group header of the rows it reads
+                ' from the MySQL TabellaStampa, so one row is written there for this letter.
+                Dim ComandoStampa As New MySqlCommand
+                ComandoStampa.CommandText = "DELETE from TabellaStampa; INSERT INTO TabellaStampa (Descrizione, Grassetto) VALUES (@Descrizione, 0)"
+                ComandoStampa.Parameters.AddWithValue("@Descrizione", RagioneSociale.Text)
+                ComandoStampa.Connection = ConnessioneDB
+                ComandoStampa.ExecuteNonQuery()
+                ComandoStampa.Dispose()
+
                 ' The report name is set before Show so the preview form knows which report to
                 ' load.
                 g_ReportStampa = "StampaSollecitoPagamento"

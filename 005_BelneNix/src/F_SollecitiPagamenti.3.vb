@@ -51,7 +51,9 @@ Partial Public Class F_SollecitiPagamenti
             ScriviSuIni(g_CartellaCondivisa + "\Email.ini", "Configurazioni", "Email", DestinatarioMail, False)
             ScriviSuIni(g_CartellaCondivisa + "\Email.ini", "Configurazioni", "OggettoEmail", Trim(Mittente), False)
             ScriviSuIni(g_CartellaCondivisa + "\Email.ini", "Configurazioni", "PercorsoFile", "", False)
-            ScriviSuIni(g_CartellaCondivisa + "\Email.ini", "Configurazioni", "CorpoEmail", EliminaSpazi(SostituisciLettereAccentate(Trim(CorpoDaInviare.Text))), False)
+            ' Email.exe turns only "%0D" back into a line break (Form1.InserisciInvio) and takes the rest
+            ' as written, so the body is not %XX-encoded here as it is for the command lines below.
+            ScriviSuIni(g_CartellaCondivisa + "\Email.ini", "Configurazioni", "CorpoEmail", Replace(Replace(Replace(SostituisciLettereAccentate(Trim(CorpoDaInviare.Text)), vbCrLf, "%0D"), vbCr, "%0D"), vbLf, "%0D"), False)
 
             'Lancio email.exe
             If File.Exists(My.Application.Info.DirectoryPath + "\Email.exe") = True Then
