@@ -15,7 +15,7 @@ if ! lpstat -r 2>/dev/null | grep -q "^scheduler is running"; then
   (service cups start || /usr/sbin/cupsd) >/dev/null 2>&1 || true
   for i in $(seq 1 30); do lpstat -r 2>/dev/null | grep -q "^scheduler is running" && break; sleep 1; done
 fi
-lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -v cups-pdf:/ -E -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd 2>/dev/null
+lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -v cups-pdf:/ -E -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd 2>/dev/null || true
 lpadmin -d PDF 2>/dev/null || true
 # MariaDB on 127.0.0.1 only
 if ! mysqladmin ping >/dev/null 2>&1; then
