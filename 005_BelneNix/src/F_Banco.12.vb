@@ -127,8 +127,7 @@ Partial Public Class F_Banco
                 SerialPort1.RtsEnable = True
                 Me.Cursor = Cursors.WaitCursor
                 If SerialPort1.IsOpen Then
-                    ' Over serial only the two-character prefix is written. The TCP branch below
-                    ' sends the whole description.
+                    ' Only the two-character code (1F, 2F, 3F...) is written, here and over TCP.
                     SerialPort1.Write(Mid$(g_Descrizione1Ricercata, 1, 2))
                     SerialPort1.Close()
                 End If
@@ -139,10 +138,10 @@ Partial Public Class F_Banco
                 ' The port text is converted to Integer implicitly. A non-numeric value, like any
                 ' connection failure, jumps to Errore.
                 ClienteNetwork = New System.Net.Sockets.TcpClient(Trim(IP.Text), Trim(PortaTCPIP.Text))
-                AreaDati = System.Text.Encoding.ASCII.GetBytes(g_Descrizione1Ricercata)
+                AreaDati = System.Text.Encoding.ASCII.GetBytes(Mid$(g_Descrizione1Ricercata, 1, 2))
                 FlussoTCP = ClienteNetwork.GetStream()
                 FlussoTCP.Write(AreaDati, 0, AreaDati.Length)
-                StringaInviataAlMisuratore.Text = "(W):" & g_Descrizione1Ricercata
+                StringaInviataAlMisuratore.Text = "(W):" & Mid$(g_Descrizione1Ricercata, 1, 2)
                 FlussoTCP.Close()
                 ClienteNetwork.Close()
             End If

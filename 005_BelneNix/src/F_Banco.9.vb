@@ -189,6 +189,8 @@ Partial Public Class F_Banco
         If CodiceCliente.Text <> "" Then
             g_CodiceClienteSelezionatoBanco = CodiceCliente.Text
             g_IndiceClienteSelezionatoBanco = CLng(Val(IndiceCliente.Text))
+            ' The sub-total shows this customer's VAT number / tax code.
+            CaricaVariabiliDatiCliente(CodiceCliente.Text)
         Else
             g_CodiceClienteSelezionatoBanco = ""
             g_IndiceClienteSelezionatoBanco = 0

@@ -109,6 +109,18 @@ Partial Public Class F_Banco
     Dim LunghezzaAttuale As Double
     Dim RapportoAltezza As Double
     Dim RapportoLunghezza As Double
+
+    ''' <summary>
+    ''' Column indexes of RigheScontrino, as built by DimensionaGrigliaScontrino.
+    ''' </summary>
+    Const Colonna_Scontrino_Codice As Integer = 0
+    Const Colonna_Scontrino_Descrizione As Integer = 1
+    Const Colonna_Scontrino_Quantita As Integer = 2
+    Const Colonna_Scontrino_PrezzoVenduto As Integer = 3
+    Const Colonna_Scontrino_PrezzoNettoVenduto As Integer = 4
+    Const Colonna_Scontrino_NomeReparto As Integer = 6
+    Const Colonna_Scontrino_IvaInResoContoDEposito As Integer = 8
+    Const Colonna_Scontrino_TipoRiga As Integer = 9
     ''' <summary>
     ''' Starts False until set.
     ''' </summary>
@@ -176,5 +188,25 @@ Partial Public Class F_Banco
     ''' Starts as Nothing. Code that sends it must treat Nothing and "" as "no message".
     ''' </summary>
     Dim Parametro_MessaggioFineScontrinoEpson As String
+
+    ''' <summary>
+    ''' Stretches the touch screen over the working area of the monitor. The Coeff factors are the
+    ''' form's own font autoscaling, the Rapporto factors the stretch to the screen; a button drawn
+    ''' 70 wide in the designer is 70 * CoeffLunghezza * RapportoLunghezza wide on screen.
+    ''' </summary>
+    Public Sub Ridimensiona()
+        CoeffLunghezza = Me.CurrentAutoScaleDimensions.Width / Me.AutoScaleDimensions.Width
+        CoeffAltezza = Me.CurrentAutoScaleDimensions.Height / Me.AutoScaleDimensions.Height
+
+        LunghezzaOriginale = Me.Width
+        AltezzaOriginale = Me.Height
+        LunghezzaAttuale = Screen.FromControl(Me).WorkingArea.Width
+        AltezzaAttuale = Screen.FromControl(Me).WorkingArea.Height
+
+        RapportoLunghezza = LunghezzaAttuale / LunghezzaOriginale
+        RapportoAltezza = AltezzaAttuale / AltezzaOriginale
+
+        Me.Scale(New SizeF(RapportoLunghezza, RapportoAltezza))
+    End Sub
 
 End Class

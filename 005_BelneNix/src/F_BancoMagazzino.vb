@@ -472,7 +472,7 @@ Public Class F_BancoMagazzino
                     e.SuppressKeyPress = True
 
                     If CodiceArticolo.Text = "" Then
-                        CodiceDaInserire = GrigliaArticoli.Rows(1).Cells(1).FormattedValue
+                        CodiceDaInserire = GrigliaArticoli.Rows(0).Cells(1).FormattedValue
                     Else
                         CodiceDaInserire = CodiceArticolo.Text
                     End If

@@ -44,6 +44,8 @@ Partial Public Class F_Banco_MF
         End If
 
         Dim Riga As Integer
+        Dim NumeroRiga As Integer = 0
+        Dim ScontoSuTotale As Double = 0
         Dim Ritorno As Boolean
         Dim Prezzo As Double
         Dim IVA As Double
@@ -58,6 +60,9 @@ Partial Public Class F_Banco_MF
             ' 24.40. Discount rows are summed here too.
             TotaleScontrino += (Prezzo * SottraiIva(ConvertiInNumero(Griglia.Rows.Item(Riga).Cells(3).FormattedValue), ConvertiInNumero(Griglia.Rows.Item(Riga).Cells(7).FormattedValue)))
             TotaleIva += (Prezzo * (ConvertiInNumero(Griglia.Rows.Item(Riga).Cells(3).FormattedValue) - SottraiIva(ConvertiInNumero(Griglia.Rows.Item(Riga).Cells(3).FormattedValue), ConvertiInNumero(Griglia.Rows.Item(Riga).Cells(7).FormattedValue))))
+            ' "Sconto Totale" and "Abbuono Totale" rows go to the printer as one discount on the
+            ' subtotal.
+            If Griglia.Rows.Item(Riga).Cells(8).FormattedValue.ToString.EndsWith("Totale") Then ScontoSuTotale += Math.Abs(ConvertiInNumero(Griglia.Rows.Item(Riga).Cells(3).FormattedValue))
         Next
 
         ScriviSuIni(g_PercorsoFileScontrino_Epson, "Parametri", "DataCreazione", Now, False)
@@ -71,53 +76,54 @@ Partial Public Class F_Banco_MF
         ' TotaleScontrino comes from the grid instead.
         ScriviSuIni(g_PercorsoFileScontrino_Epson, "Parametri", "ImportoRicevuto", FormatNumber(ConvertiInNumero(F_Banco_SubTotale.Importo.Text), 2), False)
         ScriviSuIni(g_PercorsoFileScontrino_Epson, "Parametri", "TotaleScontrino", FormatNumber(TotaleScontrino + TotaleIva, 2), False)
-        ScriviSuIni(g_PercorsoFileScontrino_Epson, "Parametri", "ScontoSuTotale", "", False)
+        ScriviSuIni(g_PercorsoFileScontrino_Epson, "Parametri", "ScontoSuTotale", IIf(ScontoSuTotale = 0, "", FormatNumber(ScontoSuTotale, 2)), False)
         ScriviSuIni(g_PercorsoFileScontrino_Epson, "Parametri", "MessaggioFineScontrino", Parametro_MessaggioFineScontrinoEpson, False)
-        ScriviSuIni(g_PercorsoFileScontrino_Epson, "Parametri", "CodiceFiscale", "", False)
-        ScriviSuIni(g_PercorsoFileScontrino_Epson, "Parametri", "CodiceLotteria", "", False)
+        ScriviSuIni(g_PercorsoFileScontrino_Epson, "Parametri", "CodiceFiscale", Trim(F_Banco_SubTotale.PartitaIvaCodiceFiscale.Text), False)
+        ScriviSuIni(g_PercorsoFileScontrino_Epson, "Parametri", "CodiceLotteria", Trim(F_Banco_SubTotale.CodiceLotteria.Text), False)
 
         For Riga = 0 To Griglia.RowCount - 1
-            ' Rows whose column 8 mentions Abbuono or Sconto are not written as items; they only
-            ' show up as the Sconto of the item just above them. Sections are named from the grid
-            ' index, so the numbers skip over those rows. For example, items at rows 0 and 2 with
-            ' a discount at row 1 give sections Riga1 and Riga3.
+            ' Rows whose column 8 mentions Abbuono or Sconto are not written as items; an item
+            ' discount shows up as the Sconto of the item just above it. Sections are numbered
+            ' without gaps (Riga1, Riga2...), because FP_Epson stops reading at the first missing
+            ' section.
             If Not Griglia.Rows.Item(Riga).Cells(8).FormattedValue.ToString.Contains("Abbuono") And Not Griglia.Rows.Item(Riga).Cells(8).FormattedValue.ToString.Contains("Sconto") Then
-                ScriviSuIni(g_PercorsoFileScontrino_Epson, "Riga" & Riga + 1, "Tipo", "Articolo", False)
-                ScriviSuIni(g_PercorsoFileScontrino_Epson, "Riga" & Riga + 1, "Testo", Griglia.Rows.Item(Riga).Cells(1).FormattedValue, False)
-                ScriviSuIni(g_PercorsoFileScontrino_Epson, "Riga" & Riga + 1, "Qta", Griglia.Rows.Item(Riga).Cells(2).FormattedValue, False)
-                ScriviSuIni(g_PercorsoFileScontrino_Epson, "Riga" & Riga + 1, "Prezzo", FormatNumber(ConvertiInNumero(Griglia.Rows.Item(Riga).Cells(3).FormattedValue), 2), False)
+                NumeroRiga = NumeroRiga + 1
+                ScriviSuIni(g_PercorsoFileScontrino_Epson, "Riga" & NumeroRiga, "Tipo", "Articolo", False)
+                ScriviSuIni(g_PercorsoFileScontrino_Epson, "Riga" & NumeroRiga, "Testo", Griglia.Rows.Item(Riga).Cells(1).FormattedValue, False)
+                ScriviSuIni(g_PercorsoFileScontrino_Epson, "Riga" & NumeroRiga, "Qta", Griglia.Rows.Item(Riga).Cells(2).FormattedValue, False)
+                ScriviSuIni(g_PercorsoFileScontrino_Epson, "Riga" & NumeroRiga, "Prezzo", FormatNumber(ConvertiInNumero(Griglia.Rows.Item(Riga).Cells(3).FormattedValue), 2), False)
                 ' This is true only when a next row exists. The last row never reads past the end
                 ' of the grid.
                 If Not (Griglia.RowCount < Riga + 2) Then
-                    If Griglia.Rows.Item(Riga + 1).Cells(8).FormattedValue.ToString.Contains("Abbuono") Or Griglia.Rows.Item(Riga + 1).Cells(8).FormattedValue.ToString.Contains("Sconto") Then
+                    If Griglia.Rows.Item(Riga + 1).Cells(8).FormattedValue = "Abbuono Articolo" Or Griglia.Rows.Item(Riga + 1).Cells(8).FormattedValue = "Sconto Articolo" Then
                         ' Only the row right after the item is checked. Abs makes the discount
                         ' positive whatever sign the grid shows.
-                        ScriviSuIni(g_PercorsoFileScontrino_Epson, "Riga" & Riga + 1, "Sconto", FormatNumber(Math.Abs(ConvertiInNumero(Griglia.Rows.Item(Riga + 1).Cells(3).FormattedValue)), 2), False)
+                        ScriviSuIni(g_PercorsoFileScontrino_Epson, "Riga" & NumeroRiga, "Sconto", FormatNumber(Math.Abs(ConvertiInNumero(Griglia.Rows.Item(Riga + 1).Cells(3).FormattedValue)), 2), False)
                     Else
-                        ScriviSuIni(g_PercorsoFileScontrino_Epson, "Riga" & Riga + 1, "Sconto", "", False)
+                        ScriviSuIni(g_PercorsoFileScontrino_Epson, "Riga" & NumeroRiga, "Sconto", "", False)
                     End If
                 Else
-                    ScriviSuIni(g_PercorsoFileScontrino_Epson, "Riga" & Riga + 1, "Sconto", "", False)
+                    ScriviSuIni(g_PercorsoFileScontrino_Epson, "Riga" & NumeroRiga, "Sconto", "", False)
                 End If
 
-                ScriviSuIni(g_PercorsoFileScontrino_Epson, "Riga" & Riga + 1, "CodIVA", Griglia.Rows.Item(Riga).Cells(5).FormattedValue, False)
+                ScriviSuIni(g_PercorsoFileScontrino_Epson, "Riga" & NumeroRiga, "CodIVA", Griglia.Rows.Item(Riga).Cells(5).FormattedValue, False)
 
                 ' If column 5 matches none of the five VAT parameters, the section gets no Reparto
                 ' key.
                 If Griglia.Rows.Item(Riga).Cells(5).FormattedValue = Parametro_IvaReparto1Epson Then
-                    ScriviSuIni(g_PercorsoFileScontrino_Epson, "Riga" & Riga + 1, "Reparto", "1", False)
+                    ScriviSuIni(g_PercorsoFileScontrino_Epson, "Riga" & NumeroRiga, "Reparto", "1", False)
                 End If
                 If Griglia.Rows.Item(Riga).Cells(5).FormattedValue = Parametro_IvaReparto2Epson Then
-                    ScriviSuIni(g_PercorsoFileScontrino_Epson, "Riga" & Riga + 1, "Reparto", "2", False)
+                    ScriviSuIni(g_PercorsoFileScontrino_Epson, "Riga" & NumeroRiga, "Reparto", "2", False)
                 End If
                 If Griglia.Rows.Item(Riga).Cells(5).FormattedValue = Parametro_IvaReparto3Epson Then
-                    ScriviSuIni(g_PercorsoFileScontrino_Epson, "Riga" & Riga + 1, "Reparto", "3", False)
+                    ScriviSuIni(g_PercorsoFileScontrino_Epson, "Riga" & NumeroRiga, "Reparto", "3", False)
                 End If
                 If Griglia.Rows.Item(Riga).Cells(5).FormattedValue = Parametro_IvaReparto4Epson Then
-                    ScriviSuIni(g_PercorsoFileScontrino_Epson, "Riga" & Riga + 1, "Reparto", "4", False)
+                    ScriviSuIni(g_PercorsoFileScontrino_Epson, "Riga" & NumeroRiga, "Reparto", "4", False)
                 End If
                 If Griglia.Rows.Item(Riga).Cells(5).FormattedValue = Parametro_IvaReparto5Epson Then
-                    ScriviSuIni(g_PercorsoFileScontrino_Epson, "Riga" & Riga + 1, "Reparto", "5", False)
+                    ScriviSuIni(g_PercorsoFileScontrino_Epson, "Riga" & NumeroRiga, "Reparto", "5", False)
                 End If
 
             End If
@@ -148,9 +154,12 @@ Partial Public Class F_Banco_MF
         Loop
         If LeggiSuIni(g_PercorsoFileScontrino_Epson, "Risposta", "Esito", "", False) = "ok" Then
             ScriviLog(g_Utente, My.Computer.Name, DateTime.Now, "Emissione scontrino da banco - Importo: " & FormatNumber(TotaleScontrino + TotaleIva, 2), False)
+            g_EmessoScontrino = True
+        Else
+            ' Any other Esito is the printer's error: the receipt is not issued.
+            MsgBox(LeggiSuIni(g_PercorsoFileScontrino_Epson, "Risposta", "Esito", "", False), MsgBoxStyle.Critical)
+            g_EmessoScontrino = False
         End If
-        ' This is set whatever Esito holds. Only the log entry depends on the value "ok".
-        g_EmessoScontrino = True
 
         Me.Close()
         Me.Cursor = Cursors.Default
