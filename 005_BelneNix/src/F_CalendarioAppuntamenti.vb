@@ -31,6 +31,10 @@ Partial Public Class F_CalendarioAppuntamenti
     'Richiesto da Progettazione Windows Form
     Private components As System.ComponentModel.IContainer
 
+    'Colonne della griglia settimanale azzerate da CaricaAppuntamentiSettimanali
+    Dim ColReset As String
+    Dim ColSelezionate As New Collection
+
     ''' <summary>
     ''' Because these fields are WithEvents, handlers bound with Handles clauses follow the field,
     ''' so assigning a new control here rewires those handlers to it.

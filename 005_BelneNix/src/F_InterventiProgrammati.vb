@@ -15,11 +15,11 @@ Public Class F_InterventiProgrammati
     Dim QueryDaInviarePerCloud As String
     Public AggiornaGrigliaInterventiInActivated As Boolean
 
-    Private Sub F_InterventiProgrammati_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub F_InterventiProgrammati_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         SalvaDimensioniDelForm(Name, CStr(Width), CStr(Height), CInt(WindowState))
     End Sub
 
-    Private Sub F_InterventiProgrammati_Shown(sender As Object, e As System.EventArgs)
+    Private Sub F_InterventiProgrammati_Shown(sender As Object, e As System.EventArgs) Handles Me.Shown
 
         If IO.File.Exists(g_CartellaCondivisa & "\ResizeForm.ini") = True Then
             'RECUPERO DIMENSIONI FORM PRECEDETEMENTE IMPOSTATI PRIMA DI CHIUDERE

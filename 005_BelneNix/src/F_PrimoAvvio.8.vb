@@ -452,6 +452,12 @@ Partial Public Class F_PrimoAvvio
         F_DiarioPresenze.Mese.Focus()
         Me.Cursor = Cursors.Default
     End Sub
+    Private Sub CalendarioAppuntamenti_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CalendarioAppuntamenti.Click
+        Me.Cursor = Cursors.WaitCursor
+        F_CalendarioAppuntamenti.Show()
+        F_CalendarioAppuntamenti.WindowState = FormWindowState.Normal
+        Me.Cursor = Cursors.Default
+    End Sub
     Private Sub SchedaAutomezzo_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SchedaAutomezzo.Click
         Me.Cursor = Cursors.WaitCursor
         F_SchedaAutomezzo.Show()

@@ -295,7 +295,7 @@ Partial Public Class F_SchedaAssistenza
     ''' to 7, a typed dot becomes a comma to match the decimal separator. Every other key marks the
     ''' cell as modified.
     ''' </summary>
-    Private Sub F_SchedaAssistenza_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs)
+    Private Sub F_SchedaAssistenza_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles Me.KeyPress
 
         If RigheAssistenza.CurrentCell Is Nothing Then Exit Sub
         If e.KeyChar = ChrW(Keys.Back) Or e.KeyChar = ChrW(Keys.Cancel) Then Exit Sub
@@ -345,7 +345,7 @@ Partial Public Class F_SchedaAssistenza
     ''' F4 opens or closes the item list in the code and description columns, and removes VAT from
     ''' the price in column 4. F7, F8 and F9 work in any column.
     ''' </summary>
-    Private Sub F_SchedaAssistenza_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub F_SchedaAssistenza_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
 
         Dim Colonna As Integer
         Dim Riga As Integer

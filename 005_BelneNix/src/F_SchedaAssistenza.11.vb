@@ -6,7 +6,7 @@ Partial Public Class F_SchedaAssistenza
     Inherits System.Windows.Forms.Form
 
     Dim NonFareSelectIndexChangedComboPrezziIvaInclusa As Boolean
-    Private Sub F_SchedaAssistenza_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub F_SchedaAssistenza_KeyUp(sender As Object, e As KeyEventArgs) Handles Me.KeyUp
         On Error Resume Next
         ' On every key release the edited cell's text is read before commit, so the line total in
         ' column 9 follows typing. Columns 3, 4, 6 and 7 are parsed as numbers, and column 8 is

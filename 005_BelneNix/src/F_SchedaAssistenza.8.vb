@@ -9,9 +9,6 @@ Partial Public Class F_SchedaAssistenza
     Public CodiceIvaAnagrafica As String
 
 
-    Public Const NumColArticolo As Int32 = 13
-    Public Const NumColCodiceMagazzino As Int32 = 18
-
     Dim NonFareControlloEsistenzaArticoloRipetuto As Boolean
 
     ''' <summary>

@@ -511,7 +511,7 @@ Partial Public Class F_SchedaAutomezzo
 
     End Sub
 
-    Private Sub ImportoAssicurazione_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ImportoAssicurazione_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles ImportoAssicurazione.LostFocus
         ' Reformats the amount to the currency decimals. A zero amount leaves the box empty.
         ImportoAssicurazione.Text = FormatNumber(ConvertiInNumero(ImportoAssicurazione.Text), g_DecimaliValuta)
         If Val(ImportoAssicurazione.Text) = 0 Then ImportoAssicurazione.Text = ""
