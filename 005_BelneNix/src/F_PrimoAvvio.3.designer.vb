@@ -913,14 +913,12 @@ Partial Class F_PrimoAvvio
         '
         Me.ToolStripMenuItem12.Name = "ToolStripMenuItem12"
         Me.ToolStripMenuItem12.Size = New System.Drawing.Size(171, 6)
-        Me.ToolStripMenuItem12.Visible = False
         '
         'StatisticheTelririoToolStripMenuItem
         '
         Me.StatisticheTelririoToolStripMenuItem.Name = "StatisticheTelririoToolStripMenuItem"
         Me.StatisticheTelririoToolStripMenuItem.Size = New System.Drawing.Size(174, 22)
         Me.StatisticheTelririoToolStripMenuItem.Text = "Statistiche Telririo"
-        Me.StatisticheTelririoToolStripMenuItem.Visible = False
         '
         'CalendarioAppuntamenti
         '

@@ -144,7 +144,7 @@ Partial Public Class F_TelririoStatistiche
 
     End Sub
 
-    Private Sub RagioneSocialeDestinazione_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RagioneSocialeDestinazione_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RagioneSocialeDestinazione.SelectedIndexChanged
 
         On Error Resume Next
 
@@ -199,26 +199,26 @@ Partial Public Class F_TelririoStatistiche
 
     End Sub
 
-    Private Sub LabelRagioneSocialeDestinazione_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LabelRagioneSocialeDestinazione_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelRagioneSocialeDestinazione.Click
         Me.LabelRagioneSocialeDestinazione.Visible = False
         Me.RagioneSocialeDestinazione.Focus()
     End Sub
 
-    Private Sub RagioneSocialeDestinazione_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RagioneSocialeDestinazione_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RagioneSocialeDestinazione.GotFocus
         Me.LabelRagioneSocialeDestinazione.Visible = False
         If Me.RagioneSocialeDestinazione.Text <> "" Then
             Me.RagioneSocialeDestinazione.SelectAll()
         End If
     End Sub
 
-    Private Sub RagioneSocialeDestinazione_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub RagioneSocialeDestinazione_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles RagioneSocialeDestinazione.KeyPress
         Dim Lettera As Short
         Lettera = Asc(e.KeyChar)
         ' Enter (character 13) is marked as handled so the combo does not process it.
         e.Handled = (Convert.ToInt32(e.KeyChar) = 13)
     End Sub
 
-    Private Sub RagioneSocialeDestinazione_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RagioneSocialeDestinazione_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RagioneSocialeDestinazione.LostFocus
         If Me.RagioneSocialeDestinazione.Text = "" Then
             Me.LabelRagioneSocialeDestinazione.Visible = True
         Else
@@ -226,7 +226,7 @@ Partial Public Class F_TelririoStatistiche
         End If
     End Sub
 
-    Private Sub RagioneSocialeDestinazione_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RagioneSocialeDestinazione_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RagioneSocialeDestinazione.TextChanged
         If Me.RagioneSocialeDestinazione.Text = "" And Me.RagioneSocialeDestinazione.Focused = False Then
             Me.LabelRagioneSocialeDestinazione.Visible = True
         Else

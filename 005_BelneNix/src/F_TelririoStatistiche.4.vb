@@ -40,7 +40,7 @@ Partial Public Class F_TelririoStatistiche
     End Sub
 
     'RESETTA I CODICI DESTINAZIONE IN BASE ALLA RAGIONE SOCIALE
-    Private Sub ResetCodiciDestinazioni_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)    'RESETTA I CODICI DESTINAZIONE IN BASE ALLA RAGIONE SOCIALE
+    Private Sub ResetCodiciDestinazioni_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResetCodiciDestinazioni.Click    'RESETTA I CODICI DESTINAZIONE IN BASE ALLA RAGIONE SOCIALE
         Dim CmdOrd As New MySqlCommand
         Dim CmdAggiorna As New MySqlCommand
         Dim ProgressivoCodice As Integer
@@ -122,7 +122,7 @@ Partial Public Class F_TelririoStatistiche
     ''' <summary>
     ''' One-shot timer: it empties the progress bar once and then stops.
     ''' </summary>
-    Private Sub TimerProgressBarEsportazione_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TimerProgressBarEsportazione_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerProgressBarEsportazione.Tick
         ProgressBarMenu.Value = 0
         TimerProgressBarEsportazione.Stop()
         TimerProgressBarEsportazione.Enabled = False
