@@ -661,7 +661,7 @@ Module DichiarazioniGenerali
     Public g_IdentificativoAziendaleFatturaElettronica As String
 
     'Indica se su web bisogna utilizzare per 2C Solution il dominio di produzione o di test (giugno 2022)
-    Public g_UtilizzaWebService2CSolProduzione As Boolean
+    Public g_UtilizzaWebService2CSolProduzione As Boolean = True
 
     ''' <summary>
     ''' Integer, 0 until a count is read. By the comment on the constant below, a new purchase may

@@ -183,6 +183,9 @@ Partial Public Class F_EsportazioneInvioXML
         EsportaFileXML(PercorsoFile.Text)
         Me.Cursor = Cursors.Default
 
+        ' An attachment too large stops EsportaXML before the file is written.
+        If ErroreCreazioneXML = True Then Exit Sub
+
         If g_DisabilitaLogOperazioni = False Then
             'Scrittura Log
             ScriviLog(g_Utente, My.Computer.Name, Date.Now, "Esportazione in XML del documento (" & TipoDocumento.Text & " N° " & NumeroDocumento.Text & " " & SerieDocumento.Text & " del " & DataDocumento.Text & ")", False)
@@ -235,8 +238,9 @@ Partial Public Class F_EsportazioneInvioXML
             End If
         End If
 
-        ' Signing, sending and archiving cannot be undone, so No is the default button.
-        If MsgBox("Fattura elettronica: " & Path.GetFileName(g_NomeFileFatturaElettronicaPADaEsportare) & vbCrLf & vbCrLf & _
+        ' Signing, sending and archiving cannot be undone, so No is the default button. The file
+        ' name is made only by EsportaFileXML below, so the document is named here.
+        If MsgBox("Fattura elettronica: " & TipoDocumento.Text & " n° " & NumeroDocumento.Text & SerieDocumento.Text & " del " & DataDocumento.Text & vbCrLf & vbCrLf & _
                   "Attenzione, operazione irreversibile!" & vbCrLf & vbCrLf & _
                   "Eseguire le seguenti operazioni?" & vbCrLf & _
                   "- Firma digitale" & vbCrLf & _
@@ -252,7 +256,7 @@ Partial Public Class F_EsportazioneInvioXML
         EsportaFileXML(g_PercorsoCartella2CSolFileDaInviareTemp)
 
         'Invio del file XML con il servizio 2CSol
-        InviaFatturaAlloSdi(g_NomeFileFatturaElettronicaPADaEsportare)
+        If ErroreCreazioneXML = False Then InviaFatturaAlloSdi(g_NomeFileFatturaElettronicaPADaEsportare)
 
         Me.Cursor = Cursors.Default
 

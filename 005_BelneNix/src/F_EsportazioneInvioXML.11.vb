@@ -41,9 +41,9 @@ Partial Public Class F_EsportazioneInvioXML
         ' Both conditions must hold to use the test hub. Any other start folder uses the
         ' production URL, even with the test credentials set above.
         If LCase(Application.StartupPath) = LCase("F:\SVILUPPO\BelneNix\Progetto\bin\Debug") And g_UtilizzaWebService2CSolProduzione = False Then 'solo per prove tecniche di sollerix
-            LanvaNix_Hub1.Url = "https://testfe.welretec.com/lanvanix_hub.asmx" 'Sito di test/test
+            LanvaNix_Hub1.Url = My.Settings.UrlHubFETest 'Sito di test/test
         Else
-            LanvaNix_Hub1.Url = "https://hubfe.welretec.com/lanvanix_hub.asmx" 'Sito di produzione
+            LanvaNix_Hub1.Url = My.Settings.UrlHubFE 'Sito di produzione
         End If
         ''---------------------------------------------------------------------------------------
         ''VERIFICO SE IL WEB SERVICE SI SIA INIZIALIZZATO, SE SI PROSEGUO ALTRIMENTI STOP MSG E FUNZIONE
@@ -165,7 +165,7 @@ Partial Public Class F_EsportazioneInvioXML
                 strPartitaIva = PartitaIva.Text
                 strCodiceFiscale = CodiceFiscale.Text
             Else
-                strRagioneSoc = Cognome.Text & " " & Cognome.Text
+                strRagioneSoc = Cognome.Text & " " & Nome.Text
                 strPartitaIva = PartitaIva.Text
                 strCodiceFiscale = CodiceFiscale.Text
             End If
@@ -203,13 +203,13 @@ Partial Public Class F_EsportazioneInvioXML
 
         On Error GoTo 0
         Exit Sub
-' On the "Invio" path the error is logged to the text file. Otherwise it is shown in a message
-' box.
+' As in the branches above: on the "Invio" path the error is shown in a message box, in the
+' multiple send it is logged to the text file.
 ErrHandler:
         If TipoDiPulsanteCliccato = "Invio" Then
-            ScriviErroreInTXT(g_DescrizionwFatturaDaEsportareInviare, Err.Description)
-        Else
             MsgBox(Err.Description, MsgBoxStyle.Critical)
+        Else
+            ScriviErroreInTXT(g_DescrizionwFatturaDaEsportareInviare, Err.Description)
         End If
     End Sub
 

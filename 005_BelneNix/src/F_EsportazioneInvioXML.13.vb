@@ -387,7 +387,7 @@ Partial Public Class F_EsportazioneInvioXML
         SW.WriteElementString("Divisa", "EUR") ' sempre fisso in EUR
 
         ' Month and day are padded to two digits, e.g. month 3 and day 5 give "-03-05".
-        SW.WriteElementString("Data", DataValue(DataDocumento.Text).Year & "-" & Format(DataValue(DataDocumento.Text).Month, "00") & "-" & Format(DataValue(DataDocumento.Text).Day, "00"))
+        SW.WriteElementString("Data", DateValue(DataDocumento.Text).Year & "-" & Format(DateValue(DataDocumento.Text).Month, "00") & "-" & Format(DateValue(DataDocumento.Text).Day, "00"))
 
         ' numero documeno
         If SerieDocumento.Text <> "" Then

@@ -104,9 +104,8 @@ Partial Public Class F_EsportazioneInvioXML
     Dim ProgressivoPrecedente As String
     Dim TipoDiPulsanteCliccato As String
     ''' <summary>
-    ''' This field has no initializer, so it stays Nothing until code assigns it, and any member
-    ''' access before then throws NullReferenceException. It is not WithEvents, so no Handles clause
-    ''' can bind to it.
+    ''' Created with the form, as in F_FEInviate and F_InviaFatturaXMLzalvoVo, so the send can fill
+    ''' in the credentials. It is not WithEvents, so no Handles clause can bind to it.
     ''' </summary>
-    Dim Autentificazione As com.welretec.Auth
+    Dim Autentificazione As New com.welretec.Auth
 End Class

@@ -100,11 +100,11 @@ Partial Public Class F_FEInviate
         ' off. LCase makes the path comparison case-insensitive.
         If LCase(Application.StartupPath) = LCase("F:\SVILUPPO\BelneNix\Progetto\bin\Debug") And g_UtilizzaWebService2CSolProduzione = False Then
             'Imposto il WebService di TEST di zalvoVo con il certificato HTTPS per la comunicazione 
-            LanvaNix_Hub1.Url = "https://testfe.welretec.com/lanvanix_hub.asmx"
+            LanvaNix_Hub1.Url = My.Settings.UrlHubFETest
             '----------------------------------------------------------------------------------------'
         Else
             'Imposto il WebService di produzione di zalvoVo con il certificato HTTPS per la comunicazione 
-            LanvaNix_Hub1.Url = "https://hubfe.welretec.com/lanvanix_hub.asmx"
+            LanvaNix_Hub1.Url = My.Settings.UrlHubFE
             '------------------------------------------------------------------------------------------'
         End If
 

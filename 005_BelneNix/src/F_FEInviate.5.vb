@@ -50,7 +50,7 @@ Partial Public Class F_FEInviate
 
         Dim NomeFileSenzaEstensione As String
         Dim myID As New Guid("DE88C160-FF2C-11D1-BB6F-00C04FAE22DA")
-        jetEngine = CType(Activator.CreateInstance(Type.GetTypeFromCLSID(myID)), JRO.JetEngine)
+        jetEngine = New JRO.JetEngine
 
         NomeFileSenzaEstensione = Path.GetFileNameWithoutExtension(PercorsoDBComune)
 
@@ -68,7 +68,7 @@ Partial Public Class F_FEInviate
         Rename(PercorsoDBComune, PercorsoFileComune)
 
         myID = New Guid("DE88C160-FF2C-11D1-BB6F-00C04FAE22DA")
-        jetEngine = CType(Activator.CreateInstance(Type.GetTypeFromCLSID(myID)), JRO.JetEngine)
+        jetEngine = New JRO.JetEngine
         jetEngine.CompactDatabase("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & PercorsoFileComune & ";Jet OLEDB:Database Password=ARCHIVE_PASSWORD_PLACEHOLDER", "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & g_PercorsoDBFE & ";Jet OLEDB:Database Password=ARCHIVE_PASSWORD_PLACEHOLDER")
         On Error GoTo 0
 

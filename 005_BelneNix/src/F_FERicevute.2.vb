@@ -124,9 +124,9 @@ Partial Public Class F_FERicevute
         ' The test endpoint is used only when running from the development build folder with the
         ' production flag off.
         If LCase(Application.StartupPath) = LCase("F:\SVILUPPO\BelneNix\Progetto\bin\Debug") And g_UtilizzaWebService2CSolProduzione = False Then
-            FatturaPassivaPA1.Url = ("https://testfppa.welretec.com/CustomerTest/FatturaPassivaPA.svc?wsdl")
+            FatturaPassivaPA1.Url = (My.Settings.UrlFatturaPassivaPATest)
         Else
-            FatturaPassivaPA1.Url = ("https://fppa.welretec.com/FatturaPassivaPA.svc?wsdl")
+            FatturaPassivaPA1.Url = (My.Settings.UrlFatturaPassivaPA)
         End If
         ' The stored password is passed as its ASCII bytes.
         InformazioniAutorizzazione = FatturaPassivaPA1.GetAutorizzazioni(g_CodiceClientezalvoVo, System.Text.Encoding.ASCII.GetBytes(g_PasswordCifratazalvoVo))

@@ -200,25 +200,25 @@ errori:
 
     Private Sub SelezionaTutte_Click(sender As Object, e As EventArgs) Handles SelezionaTutte.Click
         ' Column 14 is the tick column. An empty grid leaves the loop without running it.
-        For X = 0 To Griglia.RowCount - 1
+        For X As Integer = 0 To Griglia.RowCount - 1
             Griglia.Rows(X).Cells(14).Value = True
         Next
     End Sub
 
     Private Sub DeselezionaTutte_Click(sender As Object, e As EventArgs) Handles DeselezionaTutte.Click
-        For X = 0 To Griglia.RowCount - 1
+        For X As Integer = 0 To Griglia.RowCount - 1
             Griglia.Rows(X).Cells(14).Value = False
         Next
     End Sub
 
     Private Sub SelezionaTutte2_Click(sender As Object, e As EventArgs) Handles SelezionaTutte2.Click
-        For X = 0 To Griglia2.RowCount - 1
+        For X As Integer = 0 To Griglia2.RowCount - 1
             Griglia2.Rows(X).Cells(14).Value = True
         Next
     End Sub
 
     Private Sub DeselezionaTutte2_Click(sender As Object, e As EventArgs) Handles DeselezionaTutte2.Click
-        For X = 0 To Griglia2.RowCount - 1
+        For X As Integer = 0 To Griglia2.RowCount - 1
             Griglia2.Rows(X).Cells(14).Value = False
         Next
     End Sub

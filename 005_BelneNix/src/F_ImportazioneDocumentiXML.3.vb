@@ -414,10 +414,10 @@ Partial Public Class F_ImportazioneDocumentiXML
         Dim xmlDoc As Xml.XmlDocument
         Dim signedCms As System.Security.Cryptography.Pkcs.SignedCms
 
-        ' For a .p7m file, SignedCms.Decode parses the CMS envelope and ContentInfo.Content holds
-        ' the embedded invoice XML bytes, which are written out as the temp file; plain XML is
-        ' copied as is.
-        If Path.GetExtension(OpenFileDialog1.FileName) = ".p7m" Then
+        ' For a .p7m file (the one in PercorsoFile, chosen or preset), SignedCms.Decode parses the
+        ' CMS envelope and ContentInfo.Content holds the embedded invoice XML bytes, which are
+        ' written out as the temp file; plain XML is copied as is.
+        If Path.GetExtension(PercorsoFile.Text) = ".p7m" Then
             signedCms = New System.Security.Cryptography.Pkcs.SignedCms()
             If System.IO.File.Exists(PercorsoFile.Text) = True Then
                 signedCms.Decode(System.IO.File.ReadAllBytes(PercorsoFile.Text))

@@ -112,11 +112,11 @@ Public Class F_InviaFatturaXMLzalvoVo
         ' test URL.
         If LCase(System.Windows.Forms.Application.StartupPath) = LCase("F:\SVILUPPO\BelneNix\Progetto\bin\Debug") And g_UtilizzaWebService2CSolProduzione = False Then
 
-            LanvaNix_Hub1.Url = "https://testfe.welretec.com/lanvanix_hub.asmx"
+            LanvaNix_Hub1.Url = My.Settings.UrlHubFETest
 
         Else
 
-            LanvaNix_Hub1.Url = "https://hubfe.welretec.com/lanvanix_hub.asmx"
+            LanvaNix_Hub1.Url = My.Settings.UrlHubFE
 
         End If
 

@@ -77,6 +77,7 @@ Public Class F_SelezioneDatabase
         IO.Directory.CreateDirectory(g_PercorsoCartella2CSol)
         IO.Directory.CreateDirectory(g_PercorsoCartella2CSolFileDaInviareTemp)
         IO.Directory.CreateDirectory(g_PercorsoCartella2CSolFileDaCaricareTemp)
+        IO.Directory.CreateDirectory(g_CartellaCondivisa & "\ArchiviTMP")
     End Sub
 
     ''' <summary>

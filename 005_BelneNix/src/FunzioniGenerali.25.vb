@@ -497,7 +497,8 @@ Errore:
 
         ProcessoEsempaio = System.Diagnostics.Process.GetProcesses()
         For Each Processo In ProcessoEsempaio
-            If LCase(Processo.ProcessName).Contains(LCase(NomeEXE)) Then
+            ' ProcessName has no extension ("AggiornaSituazioneLocaleFE"), so the name is compared without it.
+            If LCase(Processo.ProcessName).Contains(LCase(System.IO.Path.GetFileNameWithoutExtension(NomeEXE))) Then
                 EseguibileInEsecuzione = True
                 Exit Function
             End If

@@ -517,7 +517,7 @@ Errore:
 
         System.Net.ServicePointManager.SecurityProtocol = Net.SecurityProtocolType.Tls12
 
-        Dim myReq As WebRequest = WebRequest.Create("https://fatturab2b.it/xmltopdf/" & FormatoTMP)
+        Dim myReq As WebRequest = WebRequest.Create(My.Settings.UrlXmlToPdf & FormatoTMP)
 
         Dim corpo As String
         Dim corpoArray As Array

@@ -221,7 +221,7 @@ Fine:
         ServicePointManager.Expect100Continue = True
         ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls12
 
-        Dim Richiesta As HttpWebRequest = WebRequest.Create(CStr("https://api.fatturab2b.net/v1/emails"))
+        Dim Richiesta As HttpWebRequest = WebRequest.Create(CStr(My.Settings.UrlEmailFE))
         Dim DatiJson As String = "{" & Chr(34) & "IdSdiFattura" & Chr(34) & ": " & Chr(34) & IDFattura & Chr(34) & "," &
                                         Chr(34) & "RagioneSocialeMittente" & Chr(34) & ": " & Chr(34) & PulisciStringaPerWeb(RagioneSocialeMittente) & Chr(34) & "," &
                                         Chr(34) & "PartitaIvaMittente" & Chr(34) & ": " & Chr(34) & PartitaIvaMittente & Chr(34) & "," &

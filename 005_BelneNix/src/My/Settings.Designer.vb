@@ -69,6 +69,48 @@ Namespace My
             End Get
         End Property
 
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl), Global.System.Configuration.DefaultSettingValueAttribute("https://hubfe.welretec.com/lanvanix_hub.asmx")> _
+        Public ReadOnly Property UrlHubFE() As String
+            Get
+                Return CType(Me("UrlHubFE"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl), Global.System.Configuration.DefaultSettingValueAttribute("https://testfe.welretec.com/lanvanix_hub.asmx")> _
+        Public ReadOnly Property UrlHubFETest() As String
+            Get
+                Return CType(Me("UrlHubFETest"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl), Global.System.Configuration.DefaultSettingValueAttribute("https://fppa.welretec.com/FatturaPassivaPA.svc?wsdl")> _
+        Public ReadOnly Property UrlFatturaPassivaPA() As String
+            Get
+                Return CType(Me("UrlFatturaPassivaPA"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl), Global.System.Configuration.DefaultSettingValueAttribute("https://testfppa.welretec.com/CustomerTest/FatturaPassivaPA.svc?wsdl")> _
+        Public ReadOnly Property UrlFatturaPassivaPATest() As String
+            Get
+                Return CType(Me("UrlFatturaPassivaPATest"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl), Global.System.Configuration.DefaultSettingValueAttribute("https://fatturab2b.it/xmltopdf/")> _
+        Public ReadOnly Property UrlXmlToPdf() As String
+            Get
+                Return CType(Me("UrlXmlToPdf"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl), Global.System.Configuration.DefaultSettingValueAttribute("https://api.fatturab2b.net/v1/emails")> _
+        Public ReadOnly Property UrlEmailFE() As String
+            Get
+                Return CType(Me("UrlEmailFE"), String)
+            End Get
+        End Property
+
         <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("http://data.fatturab2b.it")> _
         Public ReadOnly Property URLDatiAziendaliWebService() As String
             Get
