@@ -411,9 +411,9 @@ Partial Public Class F_Inventario
         PrimaRigaVisualizzata = Griglia.FirstDisplayedScrollingRowIndex()
         RigaSelezionata = Griglia.CurrentRow.Index
 
-        ' A click on column 17 deletes the row and reloads the grid, but only when
-        ' UltimoInventarioFatto returns True.
-        If Griglia.CurrentCellAddress.X = 17 And UltimoInventarioFatto() = True Then
+        ' A click on column 18 (the delete image) deletes the row and reloads the grid, but only
+        ' when UltimoInventarioFatto returns True.
+        If Griglia.CurrentCellAddress.X = 18 And UltimoInventarioFatto() = True Then
             CancellaRiga()
             AggiornaGriglia()
         End If
@@ -502,8 +502,8 @@ Partial Public Class F_Inventario
 
     Private Sub Griglia_CellMouseMove(sender As System.Object, e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles Griglia.CellMouseMove
 
-        ' The hand cursor marks columns 8, 16 and 17, which act on click.
-        If e.ColumnIndex = 8 Or e.ColumnIndex = 16 Or e.ColumnIndex = 17 Then
+        ' The hand cursor marks columns 8, 16 and 18, which act on click.
+        If e.ColumnIndex = 8 Or e.ColumnIndex = 16 Or e.ColumnIndex = 18 Then
             Me.Cursor = Cursors.Hand
         Else
             Me.Cursor = Cursors.Default
