@@ -331,14 +331,14 @@ Partial Public Class F_SpostamentoArticoli
     End Sub
 
 #Region "Modificato"
-    Private Sub NumeroSpostamentoArticoli_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NumeroSpostamentoArticoli_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumeroSpostamentoArticoli.TextChanged
         ' Marks the form as holding unsaved changes, which NuovoSpostamentoArticoli_Click checks.
         Modificato = True
     End Sub
-    Private Sub DataSpostamentoArticoli_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DataSpostamentoArticoli_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataSpostamentoArticoli.TextChanged
         Modificato = True
     End Sub
-    Private Sub DataRiferimentoSpostamentoArticoli_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DataRiferimentoSpostamentoArticoli_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataRiferimentoSpostamentoArticoli.TextChanged
         Modificato = True
     End Sub
     Private Sub Annotazioni_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Annotazioni.TextChanged
