@@ -64,37 +64,37 @@ Partial Public Class F_Magazzino
             If g_DisabilitaLogOperazioni = False Then ScriviLog(g_Utente, My.Computer.Name, Date.Now, "Avvio procedura di cancellazione multipla degli articoli di magazzino non utilizzati ...", False)
             ComandoMySql.Parameters.Clear()
             For Contatore = 0 To Griglia.RowCount - 1
-                ' Only rows whose tenth column is blank become candidates. The NOT EXISTS guard
-                ' built below is what each statement carries to check for real use in documents,
+                ' Only rows with no stock (column 10, Q.tà, blank) become candidates. The NOT
+                ' EXISTS conditions added to each DELETE below check for real use in documents,
                 ' movements, inventories, bills of materials, production sheets and transfers.
-                If Trim(Griglia.Rows(Contatore).Cells(9).FormattedValue) = "" Then
+                If Trim(Griglia.Rows(Contatore).Cells(10).FormattedValue) = "" Then
                     ' Parameter names carry the row index, so they stay unique within a batch that
                     ' holds up to 50 articles.
                     ParametroCodice = "@Codice" & Contatore
                     ComandoMySql.Parameters.AddWithValue(ParametroCodice, ConvertiInStringa(Griglia.Rows(Contatore).Cells(1).FormattedValue))
-                    ' The same guard is put in front of every statement for this code, so the
-                    ' article and each of its linked records are handled under one condition.
-                    StringaFiltroWhereIN = "IF NOT EXISTS (Select * FROM TabellaRighe where Codice = " & ParametroCodice & ") AND " & _
+                    ' The same conditions close every statement for this code, so the article and
+                    ' each of its linked records are handled under one condition.
+                    StringaFiltroWhereIN = " AND NOT EXISTS (Select * FROM TabellaRighe where Codice = " & ParametroCodice & ") AND " & _
                     " NOT EXISTS (Select * FROM TabellaMovimentiArticoli where Codice = " & ParametroCodice & ") AND " & _
                     "NOT EXISTS (Select * FROM TabellaRigheInventario where Codice = " & ParametroCodice & ") AND " & _
                     "NOT EXISTS (Select * FROM TabellaDistintaBase where CodiceArticolo = " & ParametroCodice & ") AND " & _
                     "NOT EXISTS (Select * FROM TabellaSchedaProduzione where CodiceArticoloDaProdurre = " & ParametroCodice & ") AND " & _
                     "NOT EXISTS (Select * FROM TabellaAssociataSchedaProduzione where CodiceArticolo = " & ParametroCodice & ") AND " & _
                     "NOT EXISTS (Select * FROM TabellaRigheSpostamentoArticoli where Codice = " & ParametroCodice & ") "
-                    g_Comando = StringaFiltroWhereIN & "DELETE FROM TabellaArticoli WHERE Codice = " & ParametroCodice
+                    g_Comando = "DELETE FROM TabellaArticoli WHERE Codice = " & ParametroCodice & StringaFiltroWhereIN
                     StringaComandoSQL = StringaComandoSQL & g_Comando & ";"
-                    g_Comando = StringaFiltroWhereIN & "DELETE FROM TabellaCodiciFatturaPA WHERE CodiceArticoloAssociato = " & ParametroCodice
+                    g_Comando = "DELETE FROM TabellaCodiciFatturaPA WHERE CodiceArticoloAssociato = " & ParametroCodice & StringaFiltroWhereIN
                     StringaComandoSQL = StringaComandoSQL & g_Comando & ";"
-                    g_Comando = StringaFiltroWhereIN & "DELETE FROM TabellaMovimentiArticoli WHERE Codice = " & ParametroCodice
+                    g_Comando = "DELETE FROM TabellaMovimentiArticoli WHERE Codice = " & ParametroCodice & StringaFiltroWhereIN
                     StringaComandoSQL = StringaComandoSQL & g_Comando & ";"
                     ' The article is removed from bills of materials both as a component and as a
                     ' composite.
-                    g_Comando = StringaFiltroWhereIN & "DELETE FROM TabellaDistintaBase WHERE CodiceArticolo = " & ParametroCodice & " or CodiceArticoloComposto = " & _
-                                                        ParametroCodice
+                    g_Comando = "DELETE FROM TabellaDistintaBase WHERE (CodiceArticolo = " & ParametroCodice & " or CodiceArticoloComposto = " & _
+                                                        ParametroCodice & ")" & StringaFiltroWhereIN
                     StringaComandoSQL = StringaComandoSQL & g_Comando & ";"
-                    g_Comando = StringaFiltroWhereIN & "DELETE FROM TabellaFornitoriArticoli WHERE CodiceArticoloAssociato = " & ParametroCodice
+                    g_Comando = "DELETE FROM TabellaFornitoriArticoli WHERE CodiceArticoloAssociato = " & ParametroCodice & StringaFiltroWhereIN
                     StringaComandoSQL = StringaComandoSQL & g_Comando & ";"
-                    g_Comando = StringaFiltroWhereIN & "DELETE FROM TabellaLotti WHERE CodiceArticoloAssociato = " & ParametroCodice
+                    g_Comando = "DELETE FROM TabellaLotti WHERE CodiceArticoloAssociato = " & ParametroCodice & StringaFiltroWhereIN
                     StringaComandoSQL = StringaComandoSQL & g_Comando & ";"
                     ContSalvataggio = ContSalvataggio + 1
                     MassimoPerSalvataggio = MassimoPerSalvataggio + 1
@@ -141,21 +141,15 @@ Partial Public Class F_Magazzino
             ComandoMySql.Parameters.Clear()
             StringaComandoSQL = ""
             ' The second pass removes images through ConnessioneDB_FILE instead of ConnessioneDB.
-            ' The same guard is placed in front of each image statement.
+            ' An article picture goes when the first pass deleted its article.
             For Contatore = 0 To Griglia.RowCount - 1
-                If Trim(Griglia.Rows(Contatore).Cells(9).FormattedValue) = "" Then
+                If Trim(Griglia.Rows(Contatore).Cells(10).FormattedValue) = "" Then
                     ParametroCodice = "@Codice" & Contatore
                     ComandoMySql.Parameters.AddWithValue(ParametroCodice, ConvertiInStringa(Griglia.Rows(Contatore).Cells(1).FormattedValue))
-                    StringaFiltroWhereIN = "IF NOT EXISTS (Select * FROM TabellaRighe where Codice = " & ParametroCodice & ") AND " & _
-                    " NOT EXISTS (Select * FROM TabellaMovimentiArticoli where Codice = " & ParametroCodice & ") AND " & _
-                    "NOT EXISTS (Select * FROM TabellaRigheInventario where Codice = " & ParametroCodice & ") AND " & _
-                    "NOT EXISTS (Select * FROM TabellaDistintaBase where CodiceArticolo = " & ParametroCodice & ") AND " & _
-                    "NOT EXISTS (Select * FROM TabellaSchedaProduzione where CodiceArticoloDaProdurre = " & ParametroCodice & ") AND " & _
-                    "NOT EXISTS (Select * FROM TabellaAssociataSchedaProduzione where CodiceArticolo = " & ParametroCodice & ") AND " & _
-                    "NOT EXISTS (Select * FROM TabellaRigheSpostamentoArticoli where Codice = " & ParametroCodice & ") "
+                    StringaFiltroWhereIN = " AND Tipo = 'ImmagineArticolo' AND NOT EXISTS (Select * FROM `" & ConnessioneDB.Database & "`.TabellaArticoli where Codice = " & ParametroCodice & ") "
                     ' The image index is written into the text as a number, not a parameter. Val
                     ' turns a blank or non-numeric cell into 0.
-                    g_Comando = StringaFiltroWhereIN & "DELETE FROM TabellaImmagini WHERE IndiceAssociato = " & Val(Griglia.Rows(Contatore).Cells(0).FormattedValue) & ""
+                    g_Comando = "DELETE FROM TabellaImmagini WHERE IndiceAssociato = " & Val(Griglia.Rows(Contatore).Cells(0).FormattedValue) & StringaFiltroWhereIN
                     StringaComandoSQL = StringaComandoSQL & g_Comando & ";"
                     ' ContSalvataggio and MassimoPerSalvataggio are not reset after the first
                     ' pass, so the 50-article boundaries here are counted on the running total.
@@ -305,7 +299,7 @@ Partial Public Class F_Magazzino
             ComandoMySql.Parameters.Clear()
             StringaComandoSQL = ""
             For Contatore = 0 To Griglia.RowCount - 1
-                g_Comando = "DELETE FROM TabellaImmagini WHERE IndiceAssociato = " & Val(Griglia.Rows(Contatore).Cells(0).FormattedValue) & ""
+                g_Comando = "DELETE FROM TabellaImmagini WHERE IndiceAssociato = " & Val(Griglia.Rows(Contatore).Cells(0).FormattedValue) & " and Tipo = 'ImmagineArticolo'"
                 StringaComandoSQL = StringaComandoSQL & g_Comando & ";"
                 ' The counters carry over from the first pass, so batch boundaries here fall on
                 ' the combined count.

@@ -162,28 +162,30 @@ Partial Public Class F_TabellaMagazzini
             Sql += "UPDATE TabellaArticoli SET " & ColonnaMagazzino(CodiceMagazzino20.Text) & " = 1 WHERE " _
             & ColonnaMagazzino(CodiceMagazzino20.Text) & " IS NULL; "
         End If
-        Sql += "UPDATE TabellaArticoli SET Qta = QtaMagazzino01 "
-        If AttivoMagazzino02.Checked Then Sql += "+ QtaMagazzino02 "
-        If AttivoMagazzino03.Checked Then Sql += "+ QtaMagazzino03 "
-        If AttivoMagazzino04.Checked Then Sql += "+ QtaMagazzino04 "
-        If AttivoMagazzino05.Checked Then Sql += "+ QtaMagazzino05 "
-        If AttivoMagazzino06.Checked Then Sql += "+ QtaMagazzino06 "
-        If AttivoMagazzino07.Checked Then Sql += "+ QtaMagazzino07 "
-        If AttivoMagazzino08.Checked Then Sql += "+ QtaMagazzino08 "
-        If AttivoMagazzino09.Checked Then Sql += "+ QtaMagazzino09 "
-        If AttivoMagazzino10.Checked Then Sql += "+ QtaMagazzino10 "
-        If AttivoMagazzino11.Checked Then Sql += "+ QtaMagazzino11 "
-        If AttivoMagazzino12.Checked Then Sql += "+ QtaMagazzino12 "
-        If AttivoMagazzino13.Checked Then Sql += "+ QtaMagazzino13 "
-        If AttivoMagazzino14.Checked Then Sql += "+ QtaMagazzino14 "
-        If AttivoMagazzino15.Checked Then Sql += "+ QtaMagazzino15 "
-        If AttivoMagazzino16.Checked Then Sql += "+ QtaMagazzino16 "
-        If AttivoMagazzino17.Checked Then Sql += "+ QtaMagazzino17 "
-        If AttivoMagazzino18.Checked Then Sql += "+ QtaMagazzino18 "
-        If AttivoMagazzino19.Checked Then Sql += "+ QtaMagazzino19 "
-        If AttivoMagazzino20.Checked Then Sql += "+ QtaMagazzino20 "
+        ' A warehouse with no stock holds NULL, so each term counts as 0 and a zero total is stored as
+        ' NULL, as AggiornaSaldoArticolo does.
+        Sql += "UPDATE TabellaArticoli SET Qta = NULLIF(IFNULL(QtaMagazzino01, 0) "
+        If AttivoMagazzino02.Checked Then Sql += "+ IFNULL(QtaMagazzino02, 0) "
+        If AttivoMagazzino03.Checked Then Sql += "+ IFNULL(QtaMagazzino03, 0) "
+        If AttivoMagazzino04.Checked Then Sql += "+ IFNULL(QtaMagazzino04, 0) "
+        If AttivoMagazzino05.Checked Then Sql += "+ IFNULL(QtaMagazzino05, 0) "
+        If AttivoMagazzino06.Checked Then Sql += "+ IFNULL(QtaMagazzino06, 0) "
+        If AttivoMagazzino07.Checked Then Sql += "+ IFNULL(QtaMagazzino07, 0) "
+        If AttivoMagazzino08.Checked Then Sql += "+ IFNULL(QtaMagazzino08, 0) "
+        If AttivoMagazzino09.Checked Then Sql += "+ IFNULL(QtaMagazzino09, 0) "
+        If AttivoMagazzino10.Checked Then Sql += "+ IFNULL(QtaMagazzino10, 0) "
+        If AttivoMagazzino11.Checked Then Sql += "+ IFNULL(QtaMagazzino11, 0) "
+        If AttivoMagazzino12.Checked Then Sql += "+ IFNULL(QtaMagazzino12, 0) "
+        If AttivoMagazzino13.Checked Then Sql += "+ IFNULL(QtaMagazzino13, 0) "
+        If AttivoMagazzino14.Checked Then Sql += "+ IFNULL(QtaMagazzino14, 0) "
+        If AttivoMagazzino15.Checked Then Sql += "+ IFNULL(QtaMagazzino15, 0) "
+        If AttivoMagazzino16.Checked Then Sql += "+ IFNULL(QtaMagazzino16, 0) "
+        If AttivoMagazzino17.Checked Then Sql += "+ IFNULL(QtaMagazzino17, 0) "
+        If AttivoMagazzino18.Checked Then Sql += "+ IFNULL(QtaMagazzino18, 0) "
+        If AttivoMagazzino19.Checked Then Sql += "+ IFNULL(QtaMagazzino19, 0) "
+        If AttivoMagazzino20.Checked Then Sql += "+ IFNULL(QtaMagazzino20, 0) "
 
-        Comando.CommandText = Sql & ";" & StringaScriviValoreAggiornamentoDB("Articoli", False) _
+        Comando.CommandText = Sql & ", 0);" & StringaScriviValoreAggiornamentoDB("Articoli", False) _
             & StringaScriviValoreAggiornamentoDB("Configurazioni", False)
         Comando.Connection = ConnessioneDB
         Comando.ExecuteNonQuery()
