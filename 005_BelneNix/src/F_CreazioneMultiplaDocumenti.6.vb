@@ -5,13 +5,6 @@ Partial Public Class F_CreazioneMultiplaDocumenti
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Columns 14, 15 and 17 are named; column 16 holds the tax, and column 9 holds the displayed
-    ''' line total.
-    ''' </summary>
-    Public Const NumColScarica As Int32 = 14
-    Public Const NumColImponibile As Int32 = 15
-    Public Const NumColIvato As Int32 = 17
-    ''' <summary>
     ''' Recomputes the taxable amount, total and tax of one row from quantity (3), price (4), the
     ''' two percentages (6, 7) and the tax code (8).
     ''' </summary>

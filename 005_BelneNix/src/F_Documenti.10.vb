@@ -219,11 +219,11 @@ Partial Public Class F_Documenti
 
 #Region "Ricerca campi documento"
 
-    Private Sub CodiceDocumento_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub CodiceDocumento_TextChanged(sender As System.Object, e As System.EventArgs) Handles CodiceDocumento.TextChanged
         Modificato = True
     End Sub
 
-    Private Sub TipoDocumento_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub TipoDocumento_TextChanged(sender As System.Object, e As System.EventArgs) Handles TipoDocumento.TextChanged
         Modificato = True
     End Sub
 
@@ -235,7 +235,7 @@ Partial Public Class F_Documenti
 
     ' Serie documento
 
-    Private Sub SerieDocumento_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub SerieDocumento_TextChanged(sender As System.Object, e As System.EventArgs) Handles SerieDocumento.TextChanged
         Modificato = True
     End Sub
 

@@ -16,7 +16,7 @@ Partial Public Class F_Documenti
     ''' flag set here then makes FormClosing skip saving the dimensions, so the stored size is not
     ''' overwritten by a layout chosen by another window.
     ''' </summary>
-    Private Sub F_Documenti_Shown(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub F_Documenti_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
 
         NonSalvareDimensioniFormInChiusura = False
 
@@ -61,7 +61,7 @@ Partial Public Class F_Documenti
 
     End Sub
 
-    Private Sub F_Documenti_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub F_Documenti_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
 
         PosizionaComboTipoPrezzi()
 
@@ -82,7 +82,7 @@ Partial Public Class F_Documenti
     ''' Each refresh flag is cleared right after its reload, so every reload happens once per
     ''' request.
     ''' </summary>
-    Private Sub F_Documenti_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub F_Documenti_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
 
         ' Set again on every activation to keep both scheduling options out of the tab order.
         ScadenzeManuali.TabStop = False
@@ -216,7 +216,7 @@ Partial Public Class F_Documenti
 
     End Sub
 
-    Private Sub F_Documenti_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub F_Documenti_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         ' Every step below still runs if an earlier one fails, so the preferences are saved even
         ' when closing another window raises an error. Error handling is restored at the end.
@@ -259,7 +259,7 @@ Partial Public Class F_Documenti
 
     End Sub
 
-    Private Sub F_Documenti_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub F_Documenti_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         '####################################################################
         'Loghi Versione di PROVA

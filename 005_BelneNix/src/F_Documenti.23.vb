@@ -260,7 +260,7 @@ Partial Public Class F_Documenti
         Cursor = Cursors.Default
     End Sub
 
-    Private Sub F_Documenti_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub F_Documenti_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         If Righe.CurrentCell Is Nothing Then Exit Sub
         ' Backspace and Ctrl+C return before CellaModificata is set, so they never mark the cell
         ' as changed.

@@ -86,7 +86,7 @@ Partial Public Class F_Documenti
 
     End Sub
 
-    Private Sub F_Documenti_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub F_Documenti_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
         Dim prezzo As Double
         Dim aliquota As Double
@@ -255,7 +255,7 @@ Partial Public Class F_Documenti
 
     End Sub
 
-    Private Sub F_Documenti_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub F_Documenti_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         ' Errors are ignored here. A blank or non-numeric cell fails CDbl and would otherwise
         ' raise.
         On Error Resume Next

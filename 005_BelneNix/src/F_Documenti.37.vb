@@ -454,7 +454,7 @@ Errore:
 
     End Sub
 
-    Private Sub RigaOFT_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RigaOFT_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RigaOFT.TextChanged
         InserisciRigaInvettoreOFT(ScrollBarRigheOFT.Value)
     End Sub
 

@@ -169,10 +169,10 @@ Partial Public Class F_Documenti
     Private NonFareCellEndEdit As Boolean
     Private CliccatoTrasformaDocumentoIn As Boolean
     ''' <summary>
-    ''' Holds a column object and starts as Nothing. Reading its members before it is assigned
-    ''' throws NullReferenceException.
+    ''' One column object for the whole life of the form: PulisciGrigliaRighe detaches it with the
+    ''' other columns and inserts the same instance again.
     ''' </summary>
-    Private ColumnPrezzoTotale As Windows.Forms.DataGridViewTextBoxColumn
+    Private ColumnPrezzoTotale As New Windows.Forms.DataGridViewTextBoxColumn
     Private CliccatoPulsanteSalva As Boolean
     Private NonCambiareTabPagamento As Boolean
     Private DocumentoCreatoTMP As Boolean
@@ -184,9 +184,10 @@ Partial Public Class F_Documenti
     Private NonAggiornareMenu As Boolean
     Private NonFareSelectIndexChangedComboPrezziIvaInclusa As Boolean
     ''' <summary>
-    ''' Like ColumnPrezzoTotale, this is Nothing until a column object is assigned.
+    ''' Like ColumnPrezzoTotale, one column object that DimensionaGrigliaRiferimenti inserts again;
+    ''' Resize widens it, also before the grid is first built.
     ''' </summary>
-    Private ColumnRiferimentoDocumento As Windows.Forms.DataGridViewTextBoxColumn
+    Private ColumnRiferimentoDocumento As New Windows.Forms.DataGridViewTextBoxColumn
     ''' <summary>
     ''' Both counts start at 0 until a value is assigned.
     ''' </summary>

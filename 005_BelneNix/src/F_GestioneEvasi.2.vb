@@ -168,8 +168,8 @@ Partial Public Class F_GestioneEvasi
             End If
         End If
 
-        TotaleOC.Text = FormatNumber(TotaleGeneraleOF, g_DecimaliQta)
-        TotaleOF.Text = FormatNumber(TotaleGeneraleOC, g_DecimaliQta)
+        TotaleOC.Text = FormatNumber(TotaleGeneraleOC, g_DecimaliQta)
+        TotaleOF.Text = FormatNumber(TotaleGeneraleOF, g_DecimaliQta)
 
         TimerProgressBar.Start()
         ' Turning this off removes the placeholder row once filling is done.
