@@ -220,6 +220,8 @@ L0:
 
         TabellaRigheInventario()
 
+        TabellaArticoliTemp()
+
         F_SelezioneDatabase.ProgressBarAggiornamento.Value += 1
 
         TabellaRiba()

@@ -59,6 +59,7 @@ Partial Class F_Inventario
         Me.RiallineaMagazzino = New System.Windows.Forms.ToolStripMenuItem()
         Me.RiallineaPrezzi = New System.Windows.Forms.ToolStripMenuItem()
         Me.ImportaGiacenzeDaExcel = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ArticoliAPP = New System.Windows.Forms.ToolStripMenuItem()
         Me.ProgressBarMenu = New System.Windows.Forms.ProgressBar()
         Me.LabelMenuTitolo = New System.Windows.Forms.Label()
         Me.GroupBox7 = New System.Windows.Forms.GroupBox()
@@ -592,7 +593,7 @@ Partial Class F_Inventario
         Me.MenuStrip1.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
         Me.MenuStrip1.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.MenuStrip1.ImeMode = System.Windows.Forms.ImeMode.NoControl
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Chiudi, Me.Indietro, Me.Avanti, Me.Esporta, Me.SalvaInventario, Me.CancellaInventario, Me.NuovoInventario, Me.RiallineaMagazzino, Me.RiallineaPrezzi, Me.ImportaGiacenzeDaExcel})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Chiudi, Me.Indietro, Me.Avanti, Me.Esporta, Me.SalvaInventario, Me.CancellaInventario, Me.NuovoInventario, Me.RiallineaMagazzino, Me.RiallineaPrezzi, Me.ImportaGiacenzeDaExcel, Me.ArticoliAPP})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(1264, 50)
@@ -754,6 +755,20 @@ Partial Class F_Inventario
         Me.ImportaGiacenzeDaExcel.Text = "Importa da Excel"
         Me.ImportaGiacenzeDaExcel.TextAlign = System.Drawing.ContentAlignment.BottomCenter
         Me.ImportaGiacenzeDaExcel.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
+        '
+        'ArticoliAPP
+        '
+        Me.ArticoliAPP.AutoSize = False
+        Me.ArticoliAPP.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ArticoliAPP.ForeColor = System.Drawing.Color.Black
+        Me.ArticoliAPP.Image = CType(resources.GetObject("ArticoliAPP.Image"), System.Drawing.Image)
+        Me.ArticoliAPP.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.ArticoliAPP.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.ArticoliAPP.Name = "ArticoliAPP"
+        Me.ArticoliAPP.Size = New System.Drawing.Size(90, 50)
+        Me.ArticoliAPP.Text = "Articoli APP"
+        Me.ArticoliAPP.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.ArticoliAPP.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         '
         'ProgressBarMenu
         '

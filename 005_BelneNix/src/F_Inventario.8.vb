@@ -330,6 +330,17 @@ Partial Public Class F_Inventario
         F_MsgBox.Show()
     End Sub
 
+    ''' <summary>
+    ''' Opens the articles read by the mobile APP for inventories; their quantities go into the
+    ''' counted column of this inventory through "Importa" there, and are stored with Salva.
+    ''' </summary>
+    Private Sub ArticoliAPP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ArticoliAPP.Click
+        F_ArticoliAPP.Dispose()
+        F_ArticoliAPP.TipoArticoli.Text = "Inventario"
+        F_ArticoliAPP.Show()
+        F_ArticoliAPP.CaricaArticoli()
+    End Sub
+
     Private Sub Avanti_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Avanti.Click
         If Modificato = True Then
             If VerificaModificato() = False Then Exit Sub

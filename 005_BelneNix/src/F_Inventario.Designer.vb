@@ -90,6 +90,7 @@ Partial Class F_Inventario
     Friend WithEvents Campo1 As System.Windows.Forms.ComboBox
     Friend WithEvents Esporta As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ImportaGiacenzeDaExcel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ArticoliAPP As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
     Friend WithEvents GrigliaGiacenzeDaImportare As DataGridView
     Friend WithEvents InExcelToolStripMenuItem As ToolStripMenuItem

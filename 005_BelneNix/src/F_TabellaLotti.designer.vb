@@ -55,6 +55,7 @@ Partial Class F_TabellaLotti
         Me.GrigliaMovimentiLotto = New System.Windows.Forms.DataGridView()
         Me.MenuStrip2 = New System.Windows.Forms.MenuStrip()
         Me.Chiudi = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Stampa = New System.Windows.Forms.ToolStripMenuItem()
         Me.LabelMenuTitolo = New System.Windows.Forms.Label()
         Me.ProgressBarMenu = New System.Windows.Forms.ProgressBar()
         Me.TimerStampa = New System.Windows.Forms.Timer(Me.components)
@@ -457,7 +458,7 @@ Partial Class F_TabellaLotti
         Me.MenuStrip2.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
         Me.MenuStrip2.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.MenuStrip2.ImeMode = System.Windows.Forms.ImeMode.NoControl
-        Me.MenuStrip2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Chiudi})
+        Me.MenuStrip2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Chiudi, Me.Stampa})
         Me.MenuStrip2.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip2.Name = "MenuStrip2"
         Me.MenuStrip2.Size = New System.Drawing.Size(1018, 50)
@@ -478,6 +479,20 @@ Partial Class F_TabellaLotti
         Me.Chiudi.Text = "Chiudi"
         Me.Chiudi.TextAlign = System.Drawing.ContentAlignment.BottomCenter
         Me.Chiudi.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
+        '
+        'Stampa
+        '
+        Me.Stampa.AutoSize = False
+        Me.Stampa.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Stampa.ForeColor = System.Drawing.Color.Black
+        Me.Stampa.Image = CType(resources.GetObject("Stampa.Image"), System.Drawing.Image)
+        Me.Stampa.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.Stampa.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.Stampa.Name = "Stampa"
+        Me.Stampa.Size = New System.Drawing.Size(60, 50)
+        Me.Stampa.Text = "Stampa"
+        Me.Stampa.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.Stampa.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         '
         'LabelMenuTitolo
         '
@@ -565,6 +580,7 @@ Partial Class F_TabellaLotti
     Friend WithEvents InScadenza As System.Windows.Forms.CheckBox
     Friend WithEvents MenuStrip2 As System.Windows.Forms.MenuStrip
     Friend WithEvents Chiudi As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Stampa As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents LabelMenuTitolo As System.Windows.Forms.Label
     Friend WithEvents ProgressBarMenu As System.Windows.Forms.ProgressBar
     Friend WithEvents Label14 As System.Windows.Forms.Label

@@ -1099,6 +1099,82 @@ Public Class F_TabellaLotti
     End Sub
 
     ''' <summary>
+    ''' Prints the movements of the lots shown in the grid (StampaDettaglioLotti). TabellaStampa
+    ''' gets one row per movement, lot by lot: Descrizione1 lot, 2 document, 3 company name, 4
+    ''' unloaded, 5 loaded; the last row, without lot, holds the totals.
+    ''' </summary>
+    Private Sub Stampa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Stampa.Click
+        Dim Rs As New System.Data.OleDb.OleDbCommand
+        Dim Cmd As New MySql.Data.MySqlClient.MySqlCommand
+        Dim Movimenti As MySql.Data.MySqlClient.MySqlDataReader
+        Dim Lotto As String
+        Dim Documento As String
+        Dim Scaricati, Caricati, TotaleScaricati, TotaleCaricati As Double
+
+        If Griglia.RowCount = 0 Or Griglia.ColumnCount <= 3 Then
+            MsgBox("Nessun lotto da stampare!", MsgBoxStyle.Critical)
+            Exit Sub
+        End If
+
+        Me.Cursor = Cursors.WaitCursor
+        If ConnessioneDBL.State = ConnectionState.Closed Then ConnessioneDBL.Open()
+
+        Rs.CommandText = "DELETE from TabellaStampa "
+        Rs.Connection = ConnessioneDBL
+        Rs.ExecuteNonQuery()
+
+        ProgressBarMenu.Maximum = Griglia.RowCount
+        ProgressBarMenu.Value = 0
+        TotaleScaricati = 0
+        TotaleCaricati = 0
+
+        For i As Integer = 0 To Griglia.RowCount - 1
+            Lotto = Griglia.Rows(i).Cells(3).FormattedValue
+            Cmd.CommandText = "Select * From TabellaMovimentiArticoli Where NumeroLotto <> '' and NumeroLotto = @NumeroLotto ORDER BY DataRiferimentoMovimentoArticoli DESC "
+            Cmd.Parameters.Clear()
+            Cmd.Parameters.AddWithValue("@NumeroLotto", Trim(Lotto))
+            Cmd.Connection = ConnessioneDB
+            Movimenti = Cmd.ExecuteReader
+            Do While Movimenti.Read()
+                ' Same reference text as the movements grid of the form.
+                Documento = Movimenti("CodiceDocumento").ToString & " - " & Movimenti("TipoDocumento").ToString & " n° " & Movimenti("NumeroDocumento").ToString & Movimenti("SerieDocumento").ToString & " del " & IIf(IsDBNull(Movimenti("DataDocumento")), "", FormatDateTime(Movimenti("DataDocumento"), DateFormat.ShortDate))
+                Scaricati = IIf(IsDBNull(Movimenti("Scarica")), 0, Movimenti("Scarica"))
+                Caricati = IIf(IsDBNull(Movimenti("Carica")), 0, Movimenti("Carica"))
+                TotaleScaricati = TotaleScaricati + Scaricati
+                TotaleCaricati = TotaleCaricati + Caricati
+
+                g_Comando = "INSERT INTO TabellaStampa (Descrizione1, Descrizione2, Descrizione3, Descrizione4, Descrizione5) VALUES ("
+                g_Comando = g_Comando & "'" & ConvertiInStringa(Lotto) & "', "
+                g_Comando = g_Comando & "'" & ConvertiInStringa(Documento) & "', "
+                g_Comando = g_Comando & "'" & ConvertiInStringa(Movimenti("RagioneSociale").ToString) & "', "
+                g_Comando = g_Comando & "'" & IIf(Scaricati <> 0, FormatNumber(Scaricati, g_DecimaliQta), "") & "', "
+                g_Comando = g_Comando & "'" & IIf(Caricati <> 0, FormatNumber(Caricati, g_DecimaliQta), "") & "')"
+                Rs.CommandText = g_Comando
+                Rs.ExecuteNonQuery()
+            Loop
+            Movimenti.Close()
+
+            ProgressBarMenu.Value = ProgressBarMenu.Value + 1
+            Application.DoEvents()
+        Next
+        Cmd.Dispose()
+
+        g_Comando = "INSERT INTO TabellaStampa (Descrizione1, Descrizione2, Descrizione3, Descrizione4, Descrizione5) VALUES ("
+        g_Comando = g_Comando & "'', 'Totale', '', "
+        g_Comando = g_Comando & "'" & FormatNumber(TotaleScaricati, g_DecimaliQta) & "', "
+        g_Comando = g_Comando & "'" & FormatNumber(TotaleCaricati, g_DecimaliQta) & "')"
+        Rs.CommandText = g_Comando
+        Rs.ExecuteNonQuery()
+        Rs.Dispose()
+
+        g_ReportStampa = "StampaDettaglioLotti"
+        F_AnteprimaDiStampa.Show()
+
+        ' The tick closes ConnessioneDBL once the preview has read the rows.
+        TimerStampa.Start()
+    End Sub
+
+    ''' <summary>
     ''' The timer stops itself, so each start gives one tick after 1000 ms that closes
     ''' ConnessioneDBL and resets the progress bar.
     ''' </summary>
