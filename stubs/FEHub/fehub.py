@@ -20,15 +20,20 @@ folder (--cartella, default: archivio/ beside this script):
                               placed here as SdI delivers them; their own notifications sit beside
                               them as <name>_<TIPO>_<n>.xml. The SdI id of each is kept in .idsdi.json,
                               its SdI date is the file's time.
+  <codice>/conservazione/     documents uploaded for legal storage with SetUploadImport: one folder
+                              per upload with its files and stato.json (each file is imported when it
+                              is a readable FatturaPA, discarded otherwise); limits per upload from
+                              clienti.ini ConservazioneMaxFile= / ConservazioneMaxKB= (default 500 / 20480)
 
 Operations: hub CheckClienteFatturaPA, GetNomeFileZipFatturaPA, UploadFileFatturaPA,
 SendElectronicInvoice, GetElectronicInvoices, GetFileElectronicInvoice, GetFileElectronicInvoiceOutcome;
-FPPA GetAutorizzazioni, GetFattureParam, GetFattura, GetFatturaDisinbustata, GetEsito.
+FPPA GetAutorizzazioni, GetFattureParam, GetFattura, GetFatturaDisinbustata, GetEsito, GetUploadLimits,
+SetUploadImport, GetStateImport.
 A wrong customer code or password: CheckClienteFatturaPA answers with the reason instead of "0",
 the Auth operations with ResultCode Failure, the others with a SOAP fault.
 Start: python3 stubs/FEHub/fehub.py --porta 8765 [--cartella DIR]
 """
-import argparse, base64, configparser, datetime, json, os, re, subprocess, threading, uuid, zipfile
+import argparse, base64, configparser, datetime, io, json, os, re, subprocess, threading, uuid, zipfile
 import xml.etree.ElementTree as ET
 from http.server import BaseHTTPRequestHandler, ThreadingHTTPServer
 from xml.sax.saxutils import escape
@@ -38,6 +43,7 @@ HUB = "http://tempuri.org/"
 FPPA = "http://www.zalvovo.it/FatturaPassivaPA/V1.0"
 DTO = "http://zalvovo.it/FatturaPassivaPA/DTO/V1.0"
 ARRAYS = "http://schemas.microsoft.com/2003/10/Serialization/Arrays"
+WCFDTO = "http://schemas.datacontract.org/2004/07/FPPA.Wcf.DTO"
 BLOCCO = threading.Lock()
 
 # SdI notification (root element) -> SdiTipoNotificaAR and the message of the hub
@@ -245,8 +251,8 @@ def risposta_hub(operazione, risultato):
 
 
 def risposta_fppa(operazione, risultato):
-    return busta('<%sResponse xmlns="%s"><%sResult xmlns:a="%s" xmlns:b="%s">%s</%sResult></%sResponse>'
-                 % (operazione, FPPA, operazione, DTO, ARRAYS, risultato, operazione, operazione))
+    return busta('<%sResponse xmlns="%s"><%sResult xmlns:a="%s" xmlns:b="%s" xmlns:c="%s">%s</%sResult></%sResponse>'
+                 % (operazione, FPPA, operazione, DTO, ARRAYS, WCFDTO, risultato, operazione, operazione))
 
 
 def fallito(messaggio, elenco=False):
@@ -511,11 +517,103 @@ def GetEsito(p):
     return base64.b64encode(leggi(os.path.join(os.path.dirname(r["File"]), nome))).decode("ascii")
 
 
+def limiti_conservazione(codice):
+    ini = clienti()
+    return (ini.getint(codice, "ConservazioneMaxFile", fallback=500),
+            ini.getint(codice, "ConservazioneMaxKB", fallback=20480))
+
+
+def GetUploadLimits(p):
+    massimo_file, massimo_kb = limiti_conservazione(cliente_fppa(p))
+    return el("MaxFilesCount", massimo_file, "c:") + el("MaxZipSizeKB", massimo_kb, "c:")
+
+
+def SetUploadImport(p):
+    """Stores the zip's documents as one upload; each is imported if it is a readable FatturaPA."""
+    codice = cliente_fppa(p)
+    massimo_file, massimo_kb = limiti_conservazione(codice)
+    dati = base64.b64decode(testo_di(p, "zipFile") or "")
+    id_caricamento = uuid.uuid4().hex
+    adesso = datetime.datetime.now().replace(microsecond=0)
+    stato = {"UploadId": id_caricamento, "Errore": "", "File": []}
+    try:
+        z = zipfile.ZipFile(io.BytesIO(dati))
+        nomi = [n for n in z.namelist() if not n.endswith("/")]
+    except zipfile.BadZipFile:
+        z, nomi = None, []
+        stato["Errore"] = "Il file caricato non e' un archivio zip"
+    if z is not None and len(nomi) > massimo_file:
+        stato["Errore"] = "Troppi documenti nel pacchetto (massimo %d)" % massimo_file
+    elif z is not None and len(dati) > massimo_kb * 1024:
+        stato["Errore"] = "Pacchetto troppo grande (massimo %d KB)" % massimo_kb
+    cartella = percorso(codice, "conservazione", id_caricamento)
+    os.makedirs(cartella, exist_ok=True)
+    for nome in ([] if stato["Errore"] else nomi):
+        contenuto = z.read(nome)
+        nome = os.path.basename(nome)
+        with open(os.path.join(cartella, nome), "wb") as f:
+            f.write(contenuto)
+        voce = {"Nome": nome, "Caricato": data_xml(adesso), "Importato": None, "Esito": "Scartato", "Errore": ""}
+        try:
+            letta = leggi_fattura(contenuto)
+            corpo = letta["Corpi"][0] if letta["Corpi"] else {}
+            voce.update(Esito="Importato", Importato=data_xml(adesso),
+                        Descrizione="%s n. %s del %s" % (corpo.get("TipoDocumento", ""), corpo.get("Numero", ""), corpo.get("Data", "")))
+        except (Errore, ET.ParseError) as e:
+            voce["Errore"] = "Documento non valido: %s" % e
+        stato["File"].append(voce)
+    with open(os.path.join(cartella, "stato.json"), "w", encoding="utf-8") as f:
+        json.dump(stato, f, indent=1)
+    return caricamento(stato)
+
+
+def esito_caricamento(stato):
+    """An upload is Scartato when none of its documents was imported."""
+    importati = sum(1 for v in stato["File"] if v["Esito"] == "Importato")
+    return importati, ("Importato" if importati and not stato["Errore"] else "Scartato")
+
+
+def caricamento(stato, prefisso="c:"):
+    """A PassiveInvoiceUploadResponse."""
+    importati, esito = esito_caricamento(stato)
+    documenti = "".join("<c:PassiveInvoiceUploadDto>%s</c:PassiveInvoiceUploadDto>" % "".join(
+        [el("EndImportDate", v["Importato"], "c:"), el("ErrorMessage", v["Errore"] or None, "c:"),
+         el("InvoiceFileName", v["Nome"], "c:"), el("OutCome", v["Esito"], "c:"),
+         el("OutComeDescription", v.get("Descrizione"), "c:"), el("StartUploadDate", v["Caricato"], "c:")])
+        for v in stato["File"])
+    return "".join([el("ErrorMessage", stato["Errore"] or None, prefisso), "<c:FileData>%s</c:FileData>" % documenti,
+                    el("OutCome", esito, prefisso),
+                    el("OutComeDescription", "%d di %d documenti importati" % (importati, len(stato["File"])), prefisso),
+                    el("UploadId", stato["UploadId"], prefisso)])
+
+
+def GetStateImport(p):
+    codice, password = testo_di(p, "customerCode"), base64.b64decode(testo_di(p, "servicePassword") or "").decode("latin-1")
+    motivo = verifica(codice, password)
+    if motivo:
+        raise Errore(motivo)
+    id_caricamento = testo_di(p, "uploadId")
+    stati = [(f.text or "").strip() for f in (p.get("statesToInclude") or [])]
+    cartella = percorso(codice, "conservazione")
+    elenco = []
+    for nome in os.listdir(cartella) if os.path.isdir(cartella) else []:
+        file = os.path.join(cartella, nome, "stato.json")
+        if os.path.isfile(file) and (not id_caricamento or nome == id_caricamento):
+            elenco.append((os.path.getmtime(file), json.load(open(file, encoding="utf-8"))))
+    righe = []
+    for _, stato in sorted(elenco, key=lambda x: x[0], reverse=True):
+        if stati and esito_caricamento(stato)[1] not in stati:
+            continue
+        righe.append("<c:PassiveInvoiceUploadResponse>%s</c:PassiveInvoiceUploadResponse>" % caricamento(stato))
+    return "".join(righe)
+
+
 OPERAZIONI_HUB = {f.__name__: f for f in (CheckClienteFatturaPA, GetNomeFileZipFatturaPA, UploadFileFatturaPA,
                                           SendElectronicInvoice, GetElectronicInvoices, GetFileElectronicInvoice,
                                           GetFileElectronicInvoiceOutcome)}
 SOLO_TESTO = ("CheckClienteFatturaPA", "GetNomeFileZipFatturaPA", "UploadFileFatturaPA")   # they return a string
-OPERAZIONI_FPPA = {f.__name__: f for f in (GetAutorizzazioni, GetFattureParam, GetFattura, GetFatturaDisinbustata, GetEsito)}
+OPERAZIONI_FPPA = {f.__name__: f for f in (GetAutorizzazioni, GetFattureParam, GetFattura, GetFatturaDisinbustata, GetEsito,
+                                            GetUploadLimits, SetUploadImport, GetStateImport)}
 
 
 class Servizio(BaseHTTPRequestHandler):
