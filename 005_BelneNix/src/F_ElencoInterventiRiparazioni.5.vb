@@ -67,13 +67,13 @@ Partial Public Class F_ElencoInterventiRiparazioni
         On Error GoTo 0
     End Sub
 
-    Private Sub TimerProgressBarEsportazione_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TimerProgressBarEsportazione_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerProgressBarEsportazione.Tick
         ProgressBarMenu.Value = 0
         TimerProgressBarEsportazione.Stop()
         TimerProgressBarEsportazione.Enabled = False
     End Sub
 
-    Private Sub CercaAnagrafica_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub CercaAnagrafica_Click(sender As System.Object, e As System.EventArgs) Handles CercaAnagrafica.Click
         ' Zero means no customer was picked, which the check after the dialog relies on.
         g_IndiceRicercato = 0
         g_Descrizione1Ricercata = ""

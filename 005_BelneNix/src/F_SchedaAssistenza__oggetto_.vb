@@ -21,12 +21,12 @@ Partial Public Class F_SchedaAssistenza
     Dim RegistrazioneCompletata As Boolean
     Dim FareSelectionChangeTipoDocumento As Boolean
 
-    Dim ConnessioneDBCOMUNI As OleDbConnection
+    Dim ConnessioneDBCOMUNI As New OleDbConnection
     ''' <summary>
     ''' Declared with no As clause, so the field is typed Object and every use of it is late-bound.
-    ''' It starts as Nothing.
+    ''' The towns archive path is read when the form is constructed (as in F_SchedaAnagrafica).
     ''' </summary>
-    Dim g_StringaConnessioneDBCOMUNI
+    Dim g_StringaConnessioneDBCOMUNI = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & g_PercorsoArchivioComuni & ";Jet OLEDB:Database Password="
 
     Public DicituraIvaAnagrafica As String
     Dim FidoAnagrafica As Double
