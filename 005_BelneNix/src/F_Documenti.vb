@@ -27,16 +27,15 @@ Partial Public Class F_Documenti
     Dim RegistrazioneCompletata As Boolean
     Dim NoMSGConfermaOperazione As Boolean
     ''' <summary>
-    ''' An OleDbConnection keeps its underlying connection open until Close or Dispose is called.
-    ''' The field starts as Nothing, so any member call before an instance is assigned throws
-    ''' NullReferenceException.
+    ''' The towns archive (Comuni.mdb), as in F_SchedaAnagrafica: each look-up from CAP, town or
+    ''' province opens and closes the connection.
     ''' </summary>
-    Dim ConnessioneDBCOMUNI As OleDbConnection
+    Dim ConnessioneDBCOMUNI As New OleDbConnection
     ''' <summary>
-    ''' Declared with no As clause, so this field is typed Object and calls on it are late bound. It
-    ''' starts as Nothing until something is assigned.
+    ''' The path is read when the form is constructed, so g_PercorsoArchivioComuni must be set
+    ''' before creating the form.
     ''' </summary>
-    Dim g_StringaConnessioneDBCOMUNI
+    Dim g_StringaConnessioneDBCOMUNI = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & g_PercorsoArchivioComuni & ";Jet OLEDB:Database Password="
 
     Dim NoGrigliaScadenzeClick As Boolean
     Dim NonAggiornarePagamento As Boolean

@@ -49,7 +49,7 @@ Partial Public Class F_ElencoDocumenti
 
     End Sub
 
-    Private Sub Griglia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Griglia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Griglia.Click
 
         'SCRIVO L'INDICE DELLA GRIGLIA NELLA CASELLA DI TESTO 'INDICE'
 
@@ -65,7 +65,7 @@ Partial Public Class F_ElencoDocumenti
 
     End Sub
 
-    Private Sub Griglia_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Griglia_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Griglia.DoubleClick
 
         ' While a document is already open, double-clicks are ignored so the open document is not
         ' replaced.
@@ -95,7 +95,7 @@ Partial Public Class F_ElencoDocumenti
 
     End Sub
 
-    Private Sub Griglia_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub Griglia_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Griglia.KeyPress
 
         '27 = Esc
 
@@ -105,7 +105,7 @@ Partial Public Class F_ElencoDocumenti
 
     End Sub
 
-    Private Sub Griglia_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub Griglia_KeyDown(sender As Object, e As KeyEventArgs) Handles Griglia.KeyDown
 
         ' Enter would normally move the grid to the next row. Here it is suppressed so the current
         ' row stays selected.
@@ -115,7 +115,7 @@ Partial Public Class F_ElencoDocumenti
 
     End Sub
 
-    Private Sub Griglia_SelectionChanged(sender As Object, e As EventArgs)
+    Private Sub Griglia_SelectionChanged(sender As Object, e As EventArgs) Handles Griglia.SelectionChanged
 
         If Griglia.SelectedRows.Count > 0 Then
             ' Griglia_Click does not use its arguments, so any values can be passed.
@@ -126,7 +126,7 @@ Partial Public Class F_ElencoDocumenti
 
     End Sub
 
-    Private Sub Griglia_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+    Private Sub Griglia_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles Griglia.ColumnHeaderMouseClick
 
         PulisciCampiGriglia()
 
@@ -134,7 +134,7 @@ Partial Public Class F_ElencoDocumenti
 
     End Sub
 
-    Private Sub Indice_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Indice_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Indice.TextChanged
 
         On Error Resume Next
 
@@ -355,7 +355,7 @@ Partial Public Class F_ElencoDocumenti
 
     End Sub
 
-    Private Sub ResetRagioneSociale_Click(sender As Object, e As EventArgs)
+    Private Sub ResetRagioneSociale_Click(sender As Object, e As EventArgs) Handles ResetRagioneSociale.Click
 
         PulisciCampiRagioneSociale()
 
@@ -389,7 +389,7 @@ Partial Public Class F_ElencoDocumenti
 
     End Function
 
-    Private Sub ResetDate_Click(sender As Object, e As EventArgs)
+    Private Sub ResetDate_Click(sender As Object, e As EventArgs) Handles ResetDate.Click
 
         PulisciCampiDate()
 
@@ -399,7 +399,7 @@ Partial Public Class F_ElencoDocumenti
 
     End Sub
 
-    Private Sub Dal_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub Dal_DoubleClick(sender As Object, e As EventArgs) Handles Dal.DoubleClick
 
         On Error Resume Next
 
@@ -417,7 +417,7 @@ Partial Public Class F_ElencoDocumenti
 
     End Sub
 
-    Private Sub Dal_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub Dal_KeyUp(sender As Object, e As KeyEventArgs) Handles Dal.KeyUp
 
         ' While the date is only partly typed the grid is not reloaded. It reloads only when
         ' IsDateCris accepts the text, or when the field is emptied.
@@ -425,7 +425,7 @@ Partial Public Class F_ElencoDocumenti
 
     End Sub
 
-    Private Sub Al_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub Al_DoubleClick(sender As Object, e As EventArgs) Handles Al.DoubleClick
 
         On Error Resume Next
 
@@ -441,13 +441,13 @@ Partial Public Class F_ElencoDocumenti
 
     End Sub
 
-    Private Sub Al_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub Al_KeyUp(sender As Object, e As KeyEventArgs) Handles Al.KeyUp
 
         If IsDateCris(Al.Text) Or Al.Text = "" Then AggiornaGriglia()
 
     End Sub
 
-    Private Sub NumeroDocumento_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub NumeroDocumento_KeyUp(sender As Object, e As KeyEventArgs) Handles NumeroDocumento.KeyUp
 
         AggiornaGriglia()
 
@@ -529,7 +529,7 @@ Partial Public Class F_ElencoDocumenti
 
     End Sub
 
-    Private Sub CodiceDocumento_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CodiceDocumento_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CodiceDocumento.SelectedIndexChanged
 
         If NonFareSelectChangeCodiceDocumento = True Then Exit Sub
 
@@ -541,7 +541,7 @@ Partial Public Class F_ElencoDocumenti
 
     End Sub
 
-    Private Sub Doc_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Doc_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Doc.SelectedIndexChanged
 
         ' When CodiceDocumento's index actually changes, its own handler runs and reloads the
         ' grid.
@@ -584,7 +584,7 @@ Partial Public Class F_ElencoDocumenti
 
     End Sub
 
-    Private Sub ResetRiferimento_Click(sender As Object, e As EventArgs)
+    Private Sub ResetRiferimento_Click(sender As Object, e As EventArgs) Handles ResetRiferimento.Click
 
         Riferimento.Text = ""
         NumeroRiferimento.Text = ""
@@ -595,13 +595,13 @@ Partial Public Class F_ElencoDocumenti
 
     End Sub
 
-    Private Sub Riferimento_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub Riferimento_KeyUp(sender As Object, e As KeyEventArgs) Handles Riferimento.KeyUp
     End Sub
 
-    Private Sub NumeroRiferimento_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub NumeroRiferimento_KeyUp(sender As Object, e As KeyEventArgs) Handles NumeroRiferimento.KeyUp
     End Sub
 
-    Private Sub DalRiferimento_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub DalRiferimento_DoubleClick(sender As Object, e As EventArgs) Handles DalRiferimento.DoubleClick
 
         On Error Resume Next
 
@@ -618,13 +618,13 @@ Partial Public Class F_ElencoDocumenti
 
     End Sub
 
-    Private Sub DalRiferimento_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub DalRiferimento_KeyUp(sender As Object, e As KeyEventArgs) Handles DalRiferimento.KeyUp
 
         If IsDateCris(DalRiferimento.Text) Or DalRiferimento.Text = "" Then AggiornaGriglia()
 
     End Sub
 
-    Private Sub AlRiferimento_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub AlRiferimento_DoubleClick(sender As Object, e As EventArgs) Handles AlRiferimento.DoubleClick
 
         On Error Resume Next
 
@@ -640,31 +640,31 @@ Partial Public Class F_ElencoDocumenti
 
     End Sub
 
-    Private Sub AlRiferimento_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub AlRiferimento_KeyUp(sender As Object, e As KeyEventArgs) Handles AlRiferimento.KeyUp
 
         If IsDateCris(AlRiferimento.Text) Or AlRiferimento.Text = "" Then AggiornaGriglia()
 
     End Sub
 
-    Private Sub Tutti_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub Tutti_MouseUp(sender As Object, e As MouseEventArgs) Handles Tutti.MouseUp
 
         AggiornaGriglia()
 
     End Sub
 
-    Private Sub SoloFatturati_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub SoloFatturati_MouseUp(sender As Object, e As MouseEventArgs) Handles SoloFatturati.MouseUp
 
         AggiornaGriglia()
 
     End Sub
 
-    Private Sub SoloNonFatturati_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub SoloNonFatturati_MouseUp(sender As Object, e As MouseEventArgs) Handles SoloNonFatturati.MouseUp
 
         AggiornaGriglia()
 
     End Sub
 
-    Private Sub EsportazioneStandard_Click(sender As Object, e As EventArgs)
+    Private Sub EsportazioneStandard_Click(sender As Object, e As EventArgs) Handles EsportazioneStandard.Click
 
         EsportaExcelStandard()
 

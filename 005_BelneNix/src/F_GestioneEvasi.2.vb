@@ -276,24 +276,24 @@ Partial Public Class F_GestioneEvasi
 
     End Sub
 
-    Private Sub Doc_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Doc_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Doc.SelectedIndexChanged
         CodiceDocumento.SelectedIndex = Doc.SelectedIndex
     End Sub
 
-    Private Sub GrigliaEvasioneArticoli_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub GrigliaEvasioneArticoli_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles GrigliaEvasioneArticoli.MouseUp
         ' Subtotal rows have an empty column 0, so they cannot stay selected.
         If GrigliaEvasioneArticoli.Rows(GrigliaEvasioneArticoli.CurrentRow.Index).Cells(0).FormattedValue = "" Then
             GrigliaEvasioneArticoli.ClearSelection()
         End If
     End Sub
 
-    Private Sub GrigliaEvasioneArticoli_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub GrigliaEvasioneArticoli_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GrigliaEvasioneArticoli.SelectionChanged
         If GrigliaEvasioneArticoli.Rows(GrigliaEvasioneArticoli.CurrentRow.Index).Cells(0).FormattedValue = "" Then
             GrigliaEvasioneArticoli.ClearSelection()
         End If
     End Sub
 
-    Private Sub GrigliaEvasioneArticoli_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub GrigliaEvasioneArticoli_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GrigliaEvasioneArticoli.Click
         Dim Posizione As Point
 
         ' Nothing opens without a selected row or before the columns are set up.
@@ -320,11 +320,11 @@ Partial Public Class F_GestioneEvasi
 
     End Sub
 
-    Private Sub GrigliaEvasioneArticoli_CellMouseLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub GrigliaEvasioneArticoli_CellMouseLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles GrigliaEvasioneArticoli.CellMouseLeave
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub GrigliaEvasioneArticoli_CellMouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+    Private Sub GrigliaEvasioneArticoli_CellMouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles GrigliaEvasioneArticoli.CellMouseMove
         If GrigliaEvasioneArticoli.Rows(GrigliaEvasioneArticoli.CurrentRow.Index).Cells(0).FormattedValue = "" Then
             Me.Cursor = Cursors.Default
         Else
@@ -339,11 +339,11 @@ Partial Public Class F_GestioneEvasi
         End If
     End Sub
 
-    Private Sub GrigliaEvasioneArticoli_CellEnter(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub GrigliaEvasioneArticoli_CellEnter(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles GrigliaEvasioneArticoli.CellEnter
         Me.KeyPreview = True
     End Sub
 
-    Private Sub GrigliaEvasioneArticoli_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub GrigliaEvasioneArticoli_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles GrigliaEvasioneArticoli.CellEndEdit
         If e.ColumnIndex = 9 Then
             ' The entered quantity must be above 0 and no more than the two remainders together.
             ' For example, with 6 and 2, entering 9 clears the cell and 5 is kept and formatted.
@@ -357,7 +357,7 @@ Partial Public Class F_GestioneEvasi
         Me.KeyPreview = False
     End Sub
 
-    Private Sub GrigliaEvasioneArticoli_CellMouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+    Private Sub GrigliaEvasioneArticoli_CellMouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles GrigliaEvasioneArticoli.CellMouseUp
         If GrigliaEvasioneArticoli.Rows(GrigliaEvasioneArticoli.CurrentRow.Index).Cells(0).FormattedValue = "" Then Exit Sub
         ' A click anywhere on a line moves the current cell to the quantity column 9.
         If e.ColumnIndex <> 9 Then
@@ -365,7 +365,7 @@ Partial Public Class F_GestioneEvasi
         End If
     End Sub
 
-    Private Sub Anno_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Anno_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Anno.SelectedIndexChanged
         Dim testo As String
 
         ' A blank year clears the whole date range.
@@ -426,7 +426,7 @@ Partial Public Class F_GestioneEvasi
         If CliccatoSuResetDate = False Then Aggiorna()
     End Sub
 
-    Private Sub Dal_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Dal_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Dal.DoubleClick
         ' Any error here, including one inside Aggiorna, skips its statement and execution
         ' continues.
         On Error Resume Next
@@ -446,7 +446,7 @@ Partial Public Class F_GestioneEvasi
         On Error GoTo 0
     End Sub
 
-    Private Sub Al_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Al_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Al.DoubleClick
 
         On Error Resume Next
 

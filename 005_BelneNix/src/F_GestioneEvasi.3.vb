@@ -6,7 +6,7 @@ Imports BelneNix.FunzioniGenerali
 Partial Public Class F_GestioneEvasi
     Inherits System.Windows.Forms.Form
 
-    Private Sub Mese_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Mese_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Mese.SelectedIndexChanged
 
         ' With no year, the dates are left as they are.
         If Anno.Text = "" Then Exit Sub
@@ -65,7 +65,7 @@ Partial Public Class F_GestioneEvasi
         End If
 
     End Sub
-    Private Sub MeseCorrente_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MeseCorrente_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MeseCorrente.Click
 
         ' The month is not zero-padded here, e.g. March gives "01/3/" where Mese gives "01/03/".
         Dal.Text = "01/" & Now.Month & "/" & Now.Year
@@ -76,7 +76,7 @@ Partial Public Class F_GestioneEvasi
 
     End Sub
 
-    Private Sub ResetDalAl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ResetDalAl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResetDalAl.Click
         ' Keeps the Mese handler from calling Aggiorna while the fields are cleared, so Aggiorna
         ' runs once at the end.
         CliccatoSuResetDate = True
@@ -87,7 +87,7 @@ Partial Public Class F_GestioneEvasi
         CliccatoSuResetDate = False
         Aggiorna()
     End Sub
-    Private Sub Dal_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub Dal_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Dal.KeyPress
 
         If e.KeyChar = Chr(13) Then
             e.Handled = True
@@ -97,7 +97,7 @@ Partial Public Class F_GestioneEvasi
         ' reach the box.
         e.Handled = CBool(Convert.ToInt32(e.KeyChar) = 13)
     End Sub
-    Private Sub Al_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub Al_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Al.KeyPress
 
         If e.KeyChar = Chr(13) Then
             e.Handled = True
@@ -111,7 +111,7 @@ Partial Public Class F_GestioneEvasi
         RagioneSociale.Text = ""
         PartitaIva.Text = ""
     End Sub
-    Private Sub CodiceAnagrafica_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub CodiceAnagrafica_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles CodiceAnagrafica.KeyPress
         If e.KeyChar = Chr(13) Then
             ' Val of an empty box is 0, so the lookup by code runs only when no record is selected
             ' yet.
@@ -120,20 +120,20 @@ Partial Public Class F_GestioneEvasi
         End If
         e.Handled = CBool(Convert.ToInt32(e.KeyChar) = 13)
     End Sub
-    Private Sub RagioneSociale_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub RagioneSociale_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles RagioneSociale.KeyPress
         If e.KeyChar = Chr(13) Then
             Aggiorna()
         End If
     End Sub
 
-    Private Sub RagioneSociale_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub RagioneSociale_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles RagioneSociale.KeyUp
         ' Arrow keys move through the open list, so rebuilding the list on them is skipped.
         If Not e.KeyCode = Keys.Up And Not e.KeyCode = Keys.Down Then
             CaricaComboRagioneSociale()
         End If
     End Sub
 
-    Private Sub RagioneSociale_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RagioneSociale_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RagioneSociale.SelectedIndexChanged
 
         On Error Resume Next
         ' IndiceAnagrafica is filled in the same order as RagioneSociale, so the same index gives
@@ -211,11 +211,11 @@ Partial Public Class F_GestioneEvasi
         End Select
         Aggiorna()
     End Sub
-    Private Sub ResetRagioneSociale_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ResetRagioneSociale_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResetRagioneSociale.Click
         PulisciCampiRagioneSociale()
         Aggiorna()
     End Sub
-    Private Sub PartitaIva_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub PartitaIva_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles PartitaIva.KeyPress
         If e.KeyChar = Chr(13) Then
             If PartitaIva.Text <> "" Then
                 If CercaAnagraficaDa("PartitaIva") Then CaricaDatiAnagrafica("PartitaIva")
@@ -224,7 +224,7 @@ Partial Public Class F_GestioneEvasi
         End If
         e.Handled = CBool(Convert.ToInt32(e.KeyChar) = 13)
     End Sub
-    Private Sub PartitaIva_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub PartitaIva_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PartitaIva.KeyUp
         If PartitaIva.Text <> "" Then
             If CercaAnagraficaDa("PartitaIva") Then CaricaDatiAnagrafica("PartitaIva")
         End If
@@ -386,7 +386,7 @@ Partial Public Class F_GestioneEvasi
         If g_DisabilitaLogOperazioni = False Then ScriviLog(g_Utente, My.Computer.Name, Date.Now, "Evasione articoli", False)
         Me.Cursor = Cursors.Default
     End Sub
-    Private Sub EvadiArticoli_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EvadiArticoli_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EvadiArticoli.Click
         GrigliaEvasioneArticoli.ClearSelection()
         ' A read-only licence cannot write quantities.
         If g_TipoLicenza = "SollerixRead" Then
@@ -411,7 +411,7 @@ Partial Public Class F_GestioneEvasi
         End If
 
     End Sub
-    Private Sub CreaDocumento_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CreaDocumento_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CreaDocumento.Click
         GrigliaEvasioneArticoli.ClearSelection()
         'controllo se ho almeno una riga evasa di una qta>0
         If AlmenoUnaRigaEvasa() = False Then
@@ -485,7 +485,7 @@ Partial Public Class F_GestioneEvasi
     ''' The date goes to and from F_Calendario through g_DataSelezionata. An empty result leaves Dal
     ''' unchanged, and Aggiorna still runs.
     ''' </summary>
-    Private Sub LabelDal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LabelDal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelDal.Click
         On Error Resume Next
         g_DataSelezionata = Dal.Text
         F_Calendario.ShowDialog()

@@ -564,14 +564,14 @@ Partial Public Class F_GestioneEvasi
     Private Sub Campo5_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Campo5.KeyPress
         e.Handled = True
     End Sub
-    Private Sub Cerca_Click(sender As Object, e As EventArgs)
+    Private Sub Cerca_Click(sender As Object, e As EventArgs) Handles Cerca.Click
         Aggiorna()
     End Sub
     ''' <summary>
     ''' Both article filters are cleared before a single Aggiorna, so the list is refreshed once
     ''' rather than once per field.
     ''' </summary>
-    Private Sub ResetArticolo_Click(sender As Object, e As EventArgs)
+    Private Sub ResetArticolo_Click(sender As Object, e As EventArgs) Handles ResetArticolo.Click
         Codice.Text = ""
         Descrizione.Text = ""
         Aggiorna()
@@ -589,7 +589,7 @@ Partial Public Class F_GestioneEvasi
         TimerStampa.Enabled = False
     End Sub
 
-    Private Sub ComboRiferimentoDocumento_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ComboRiferimentoDocumento_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboRiferimentoDocumento.SelectedIndexChanged
 
         Aggiorna()
 

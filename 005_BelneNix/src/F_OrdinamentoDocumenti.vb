@@ -389,6 +389,23 @@ Public Class F_OrdinamentoDocumenti
 
     End Sub
 
+    ''' <summary>
+    ''' Remembers the pressed row and a drag-size rectangle centred on the pointer; Griglia_MouseMove
+    ''' starts the drag once the pointer leaves it. A press outside the rows clears the rectangle.
+    ''' </summary>
+    Private Sub Griglia_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+
+        fromIndex = Griglia.HitTest(e.X, e.Y).RowIndex
+
+        If fromIndex <> -1 Then
+            Dim dragSize As Size = SystemInformation.DragSize
+            dragRect = New Rectangle(New Point(e.X - (dragSize.Width \ 2), e.Y - (dragSize.Height \ 2)), dragSize)
+        Else
+            dragRect = Rectangle.Empty
+        End If
+
+    End Sub
+
     Private Sub Griglia_MouseMove(ByVal sender As Object, _
         ByVal e As System.Windows.Forms.MouseEventArgs) Handles Griglia.MouseMove
 

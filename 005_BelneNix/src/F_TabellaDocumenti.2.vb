@@ -410,12 +410,12 @@ Partial Public Class F_TabellaDocumenti
             FormatoStampa.Text = ConvertiInStringa(Griglia.Rows(k).Cells(9).FormattedValue)
 
             Select Case Griglia.Rows(k).Cells(10).FormattedValue
-                ' These six register values are never copied into the edit field, which is left
-                ' blank for them. Any other value is copied as it stands.
+                ' Only the six register names of the list are copied into the edit field; any
+                ' other stored value leaves it blank.
                 Case "Vendite +", "Vendite -", "Acquisti +", "Acquisti -", "Corrispettivi (Vendite) +", "Corrispettivi (Vendite) -"
-                    RegistroIva.Text = ""
-                Case Else
                     RegistroIva.Text = ConvertiInStringa(Griglia.Rows(k).Cells(10).FormattedValue)
+                Case Else
+                    RegistroIva.Text = ""
             End Select
 
             TipoDocumentoFatturaElettronica.Text = ConvertiInStringa(Griglia.Rows(k).Cells(11).FormattedValue)
@@ -437,9 +437,9 @@ Partial Public Class F_TabellaDocumenti
 
             Select Case Griglia.Rows(Griglia.CurrentRow.Index).Cells(10).FormattedValue
                 Case "Vendite +", "Vendite -", "Acquisti +", "Acquisti -", "Corrispettivi (Vendite) +", "Corrispettivi (Vendite) -"
-                    RegistroIva.Text = ""
-                Case Else
                     RegistroIva.Text = ConvertiInStringa(Griglia.Rows(Griglia.CurrentRow.Index).Cells(10).FormattedValue)
+                Case Else
+                    RegistroIva.Text = ""
             End Select
 
             TipoDocumentoFatturaElettronica.Text = ConvertiInStringa(Griglia.Rows(Griglia.CurrentRow.Index).Cells(11).FormattedValue)
