@@ -30,7 +30,7 @@ Module DichiarazioniGenerali
     Public g_StringaConnessioneDBUtenti As String
 
     'Riporta la stringa di connessione al database gestione interventi da utilizzare
-    Public g_StringaConnessioneDBGestioneInterventi As String
+    Public g_StringaConnessioneDBGestioneInterventi As String = My.Settings.StringaConnessioneDBGestioneInterventi
 
     Public g_StringaConnessioneDBStatistiche As String
 

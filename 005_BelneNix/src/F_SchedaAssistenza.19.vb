@@ -159,7 +159,7 @@ errore:
             Exit Sub
         End If
 
-        ConnectionPub.ConnectionString = "provider=sqloledb;Data Source=203.0.113.10;Initial Catalog=DBGestioneInterventi;User Id=YOUR_USER_ID;Password=YOUR_PASSWORD;"
+        ConnectionPub.ConnectionString = "provider=sqloledb;Data Source=" & My.Settings.IPServerGestioneInterventi & ";Initial Catalog=DBGestioneInterventi;User Id=YOUR_USER_ID;Password=YOUR_PASSWORD;"
         ConnectionPub.Open()
 
         g_Comando = "Select * FROM TabellaRiparazioni where IndiceSchedaRiparazione = " & Val(Indice.Text) & " and PartitaIva = " & "'" & ConvertiInStringa(g_PartitaIvaInseritaInConfigurazioni) & "'"
@@ -256,7 +256,7 @@ errore:
         ConnectionPub = New OleDb.OleDbConnection
         ComandoPub = New OleDb.OleDbCommand
 
-        ConnectionPub.ConnectionString = "provider=sqloledb;Data Source=203.0.113.10;Initial Catalog=DBGestioneInterventi;User Id=YOUR_USER_ID;Password=YOUR_PASSWORD;"
+        ConnectionPub.ConnectionString = "provider=sqloledb;Data Source=" & My.Settings.IPServerGestioneInterventi & ";Initial Catalog=DBGestioneInterventi;User Id=YOUR_USER_ID;Password=YOUR_PASSWORD;"
         ConnectionPub.Open()
 
         g_Comando = "DELETE from TabellaRiparazioni where IndiceSchedaRiparazione = " & Val(Indice.Text) & " and PartitaIva = " & "'" & ConvertiInStringa(g_PartitaIvaInseritaInConfigurazioni) & "'"

@@ -21,9 +21,9 @@ Partial Public Class F_SchedaAssistenza
             ' An empty result from ChromeInstallato means the URL is passed to the shell, which
             ' opens the default browser.
             If ChromeInstallato() <> "" Then
-                System.Diagnostics.Process.Start(ChromeInstallato(), "https://repair.portal.example/riparazione/" & IdWeb.Text)
+                System.Diagnostics.Process.Start(ChromeInstallato(), My.Settings.URLStatoRiparazione & IdWeb.Text)
             Else
-                System.Diagnostics.Process.Start("https://repair.portal.example/riparazione/" & IdWeb.Text)
+                System.Diagnostics.Process.Start(My.Settings.URLStatoRiparazione & IdWeb.Text)
             End If
 
         End If

@@ -334,7 +334,7 @@ Errore:
         ' ServicePointManager.
         System.Net.ServicePointManager.SecurityProtocol = Net.SecurityProtocolType.Tls12
 
-        Dim myReq As WebRequest = WebRequest.Create("https://api.notifiche.example/v1/notifiche")
+        Dim myReq As WebRequest = WebRequest.Create(My.Settings.URLNotifichePush)
 
         Dim corpo As String
         Dim corpoArray As Array

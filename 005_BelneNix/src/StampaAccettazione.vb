@@ -246,7 +246,7 @@ Public Class StampaAccettazione
 
         ' The QR code encodes exactly this label text, so the label must be set first. An
         ' empty IdWeb yields a link ending in the slash.
-        LinkStatoRiparazione.Text = "as.riparazioni.example/riparazione/" + F_SchedaAssistenza.IdWeb.Text
+        LinkStatoRiparazione.Text = My.Settings.URLStatoRiparazione + F_SchedaAssistenza.IdWeb.Text
         QRCodeStatoRiparazione.Text = LinkStatoRiparazione.Text
 
     End Sub

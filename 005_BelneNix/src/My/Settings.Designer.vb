@@ -117,6 +117,34 @@ Namespace My
                 Return CType(Me("URLDatiAziendaliWebService"), String)
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("https://api.notifiche.example/v1/notifiche")> _
+        Public ReadOnly Property URLNotifichePush() As String
+            Get
+                Return CType(Me("URLNotifichePush"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("Server=203.0.113.10;Database=DBGestioneInterventi;Uid=YOUR_USER_ID;Pwd=YOUR_PASSWORD;")> _
+        Public ReadOnly Property StringaConnessioneDBGestioneInterventi() As String
+            Get
+                Return CType(Me("StringaConnessioneDBGestioneInterventi"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("203.0.113.10")> _
+        Public ReadOnly Property IPServerGestioneInterventi() As String
+            Get
+                Return CType(Me("IPServerGestioneInterventi"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("https://repair.portal.example/riparazione/")> _
+        Public ReadOnly Property URLStatoRiparazione() As String
+            Get
+                Return CType(Me("URLStatoRiparazione"), String)
+            End Get
+        End Property
     End Class
 End Namespace
 
