@@ -123,6 +123,15 @@ Partial Public Class F_PrimoAvvio
     End Sub
 
 
+    Private Sub CondizioniAllegate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CondizioniAllegate.Click
+        On Error Resume Next
+        F_CondizioniAllegate.Show()
+        F_CondizioniAllegate.WindowState = FormWindowState.Normal
+        F_CondizioniAllegate.BringToFront()
+        On Error GoTo 0
+    End Sub
+
+
     Private Sub ElencoClientiFornitori_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ElencoClientiFornitori.Click
         On Error Resume Next
         F_ElencoClientiFornitori.Show()
