@@ -269,7 +269,7 @@ Partial Class F_ProgrammazioneInterventi
         Me.LabelMenuTitolo.BackColor = System.Drawing.Color.FromArgb(CType(CType(252, Byte), Integer), CType(CType(252, Byte), Integer), CType(CType(252, Byte), Integer))
         Me.LabelMenuTitolo.Font = New System.Drawing.Font("Arial", 27.75!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LabelMenuTitolo.ForeColor = System.Drawing.Color.FromArgb(CType(CType(240, Byte), Integer), CType(CType(240, Byte), Integer), CType(CType(240, Byte), Integer))
-        Me.LabelMenuTitolo.Location = New System.Drawing.Point(463, 3)
+        Me.LabelMenuTitolo.Location = New System.Drawing.Point(300, 3)
         Me.LabelMenuTitolo.Name = "LabelMenuTitolo"
         Me.LabelMenuTitolo.Size = New System.Drawing.Size(378, 43)
         Me.LabelMenuTitolo.TabIndex = 302
