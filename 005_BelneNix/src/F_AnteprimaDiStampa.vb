@@ -277,7 +277,7 @@ Public Class F_AnteprimaDiStampa
             If g_ReportStampa = "StampaDocumento" Then
                 ' For this configured VAT value and these document codes, the suggested name
                 ' leaves out the document number. The fields are read from the F_Documenti form.
-                If g_PartitaIvaInseritaInConfigurazioni = "01825450685" And (F_Documenti.CodiceDocumento.Text = "FAPFL" Or F_Documenti.CodiceDocumento.Text = "FAPLOR" Or F_Documenti.CodiceDocumento.Text = "FAPPIA" Or F_Documenti.CodiceDocumento.Text = "FAPCON" Or F_Documenti.CodiceDocumento.Text = "FAPPAG" Or F_Documenti.CodiceDocumento.Text = "FAPEDP") Then
+                If F_Documenti.NumeroEsclusoDalNomeFile() Then
                     ' Takes characters 1–2, 4–5 and 7–10 of the date text, so a dd/mm/yyyy value
                     ' becomes dd-mm-yyyy. Slashes are not allowed in file names.
                     SaveFileDialog.FileName = F_Documenti.TipoDocumento.Text & " del " & Mid(F_Documenti.DataDocumento.Text, 1, 2) & "-" & Mid(F_Documenti.DataDocumento.Text, 4, 2) & "-" & Mid(F_Documenti.DataDocumento.Text, 7, 4)

@@ -40,56 +40,64 @@ Partial Public Class F_Documenti
             PreparaStampaRTF()
         End If
 
-        Select Case FormatoStampa.Text
-            Case "A4 - Completo"
-                If ModelloX.Checked = False Then
-                    ' g_ReportStampa also keys the remembered PDF folder below, so each report
-                    ' layout keeps its own folder even though both A4 layouts use the same report
-                    ' class.
-                    g_ReportStampa = "StampaDocumento"
-                Else
-                    g_ReportStampa = "StampaSemplificato"
-                End If
-                If g_NomeCondizioniDaAllegare <> "" Then
-                    Dim StampaDoc As StampaDocumento
+        If DaTerzi.Checked = True Then
+            ' Incoming documents print with their own layout, as in the preview and the direct print.
+            g_ReportStampa = "StampaDocumentoInEntrata"
+            Dim StampaDocInEntrata As New StampaDocumentoInEntrata
+            StampaDocInEntrata.Run()
+            Viewer1.Document = StampaDocInEntrata.Document
+        Else
+            Select Case FormatoStampa.Text
+                Case "A4 - Completo"
+                    If ModelloX.Checked = False Then
+                        ' g_ReportStampa also keys the remembered PDF folder below, so each report
+                        ' layout keeps its own folder even though both A4 layouts use the same report
+                        ' class.
+                        g_ReportStampa = "StampaDocumento"
+                    Else
+                        g_ReportStampa = "StampaSemplificato"
+                    End If
+                    If g_NomeCondizioniDaAllegare <> "" Then
+                        Dim StampaDoc As StampaDocumento
 
-                    StampaDoc = New StampaDocumento()
+                        StampaDoc = New StampaDocumento()
+                        StampaDoc.Run()
+
+                        Dim StampaCondizioni As StampaCondizioniAllegate
+                        StampaCondizioni = New StampaCondizioniAllegate()
+                        StampaCondizioni.Run()
+
+                        Dim i As Integer
+
+                        ' Pages of the attached conditions are appended after the document's pages, in
+                        ' order.
+                        For i = 0 To StampaCondizioni.Document.Pages.Count - 1
+                            StampaDoc.Document.Pages.Add(StampaCondizioni.Document.Pages(i))
+                        Next i
+                        Viewer1.Document = StampaDoc.Document
+                    Else
+                        Dim StampaDoc As StampaDocumento
+
+                        StampaDoc = New StampaDocumento()
+                        StampaDoc.Run()
+                        Viewer1.Document = StampaDoc.Document
+                    End If
+                Case "A5 - Semplificato doppio"
+                    g_ReportStampa = "StampaDocumentoA5Doppio"
+                    Dim StampaDoc As StampaDocumentoA5Doppio
+
+                    StampaDoc = New StampaDocumentoA5Doppio()
                     StampaDoc.Run()
-
-                    Dim StampaCondizioni As StampaCondizioniAllegate
-                    StampaCondizioni = New StampaCondizioniAllegate()
-                    StampaCondizioni.Run()
-
-                    Dim i As Integer
-
-                    ' Pages of the attached conditions are appended after the document's pages, in
-                    ' order.
-                    For i = 0 To StampaCondizioni.Document.Pages.Count - 1
-                        StampaDoc.Document.Pages.Add(StampaCondizioni.Document.Pages(i))
-                    Next i
                     Viewer1.Document = StampaDoc.Document
-                Else
-                    Dim StampaDoc As StampaDocumento
+                Case "A5 - Semplificato"
+                    g_ReportStampa = "StampaDocumentoA5Singolo"
+                    Dim StampaDoc As StampaDocumentoA5Singolo
 
-                    StampaDoc = New StampaDocumento()
+                    StampaDoc = New StampaDocumentoA5Singolo()
                     StampaDoc.Run()
                     Viewer1.Document = StampaDoc.Document
-                End If
-            Case "A5 - Semplificato doppio"
-                g_ReportStampa = "StampaDocumentoA5Doppio"
-                Dim StampaDoc As StampaDocumentoA5Doppio
-
-                StampaDoc = New StampaDocumentoA5Doppio()
-                StampaDoc.Run()
-                Viewer1.Document = StampaDoc.Document
-            Case "A5 - Semplificato"
-                g_ReportStampa = "StampaDocumentoA5Singolo"
-                Dim StampaDoc As StampaDocumentoA5Singolo
-
-                StampaDoc = New StampaDocumentoA5Singolo()
-                StampaDoc.Run()
-                Viewer1.Document = StampaDoc.Document
-        End Select
+            End Select
+        End If
 
         If ModelloX.Checked = True Then
             ConnessioneDBL.Close()
@@ -109,7 +117,7 @@ Partial Public Class F_Documenti
             FileDialog.CreatePrompt = True
             ' For this configured VAT number and these document codes the file name leaves out
             ' number and series.
-            If g_PartitaIvaInseritaInConfigurazioni = "01234567890" And (CodiceDocumento.Text = "FAPFL" Or CodiceDocumento.Text = "FAPLOR" Or CodiceDocumento.Text = "FAPPIA" Or CodiceDocumento.Text = "FAPCON" Or CodiceDocumento.Text = "FAPPAG" Or CodiceDocumento.Text = "FAPEDP") Then
+            If NumeroEsclusoDalNomeFile() Then
                 FileDialog.FileName = TipoDocumento.Text & " del " & Mid(DataDocumento.Text, 1, 2) & "-" & Mid(DataDocumento.Text, 4, 2) & "-" & Mid(DataDocumento.Text, 7, 4)
             Else
                 ' The date is read by position as dd/mm/yyyy and rebuilt as dd-mm-yyyy, so the

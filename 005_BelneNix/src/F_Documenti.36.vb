@@ -60,7 +60,7 @@ Partial Public Class F_Documenti
         ' For this configured VAT number and these six document codes, the document number is left
         ' out. The same test is repeated for the subject, the ini subject and the Thunderbird
         ' subject, so all four must be kept in step.
-        If g_PartitaIvaInseritaInConfigurazioni = "12345678901" And (CodiceDocumento.Text = "FAPFL" Or CodiceDocumento.Text = "FAPLOR" Or CodiceDocumento.Text = "FAPPIA" Or CodiceDocumento.Text = "FAPCON" Or CodiceDocumento.Text = "FAPPAG" Or CodiceDocumento.Text = "FAPEDP") Then
+        If NumeroEsclusoDalNomeFile() Then
             ' Takes characters 1-2, 4-5 and 7-10 of the date and joins them with dashes, so a
             ' dd/mm/yyyy text gives dd-mm-yyyy. The slashes cannot appear in a file name.
             NomeFile = TipoDocumento.Text & " del " & Mid(DataDocumento.Text, 1, 2) & "-" & Mid(DataDocumento.Text, 4, 2) & "-" & Mid(DataDocumento.Text, 7, 4) & ".pdf"
@@ -72,7 +72,7 @@ Partial Public Class F_Documenti
         BodyTMP = EliminaSpazi(SostituisciLettereAccentate(g_TestoEmail))
         CorpoEmail = EliminaInvio(SostituisciLettereAccentate(g_TestoEmail))
 
-        If g_PartitaIvaInseritaInConfigurazioni = "12345678901" And (CodiceDocumento.Text = "FAPFL" Or CodiceDocumento.Text = "FAPLOR" Or CodiceDocumento.Text = "FAPPIA" Or CodiceDocumento.Text = "FAPCON" Or CodiceDocumento.Text = "FAPPAG" Or CodiceDocumento.Text = "FAPEDP") Then
+        If NumeroEsclusoDalNomeFile() Then
             Oggetto = EliminaSpazi(TipoDocumento.Text & " del " & DataDocumento.Text)
         Else
             Oggetto = EliminaSpazi(TipoDocumento.Text & " n° " & NumeroDocumento.Text & SerieDocumento.Text & " del " & DataDocumento.Text)
@@ -81,50 +81,58 @@ Partial Public Class F_Documenti
         Cursor = Cursors.WaitCursor 'Cursore di attesa
         ' If no case matches, Viewer1.Document is left as it was, and that document is what gets
         ' exported.
-        Select Case FormatoStampa.Text
-            Case "A4 - Completo"
-                'stampa tipo A4
-                '################################## - Creazione Report - ##################################
-                '1 ricevi la modalità se stampare con loghi o meno
-                If ModelloX.Checked = False Then
-                    ' g_ReportStampa is assigned before each report is created and run, in every
-                    ' branch.
-                    g_ReportStampa = "StampaDocumento"
-                Else
-                    g_ReportStampa = "StampaSemplificato"
-                End If
-                If g_NomeCondizioniDaAllegare <> "" Then
-                    Doc = New BelneNix.StampaDocumento
-                    Doc.Run()
-                    '2 - crea file temporaneo condizioni di vendita
-                    StampaDoc = New BelneNix.StampaCondizioniAllegate
-                    StampaDoc.Run()
-                    ' Condition pages are appended after the document pages in order. Zero pages
-                    ' skips the loop.
-                    For i = 0 To StampaDoc.Document.Pages.Count - 1
-                        Doc.Document.Pages.Add(StampaDoc.Document.Pages(i))
-                    Next
-                    Viewer1.Document = Doc.Document
+        If DaTerzi.Checked = True Then
+            ' Incoming documents print with their own layout, as in the preview and the direct print.
+            g_ReportStampa = "StampaDocumentoInEntrata"
+            Dim DocInEntrata As New StampaDocumentoInEntrata
+            DocInEntrata.Run()
+            Viewer1.Document = DocInEntrata.Document
+        Else
+            Select Case FormatoStampa.Text
+                Case "A4 - Completo"
+                    'stampa tipo A4
+                    '################################## - Creazione Report - ##################################
+                    '1 ricevi la modalità se stampare con loghi o meno
+                    If ModelloX.Checked = False Then
+                        ' g_ReportStampa is assigned before each report is created and run, in every
+                        ' branch.
+                        g_ReportStampa = "StampaDocumento"
+                    Else
+                        g_ReportStampa = "StampaSemplificato"
+                    End If
+                    If g_NomeCondizioniDaAllegare <> "" Then
+                        Doc = New BelneNix.StampaDocumento
+                        Doc.Run()
+                        '2 - crea file temporaneo condizioni di vendita
+                        StampaDoc = New BelneNix.StampaCondizioniAllegate
+                        StampaDoc.Run()
+                        ' Condition pages are appended after the document pages in order. Zero pages
+                        ' skips the loop.
+                        For i = 0 To StampaDoc.Document.Pages.Count - 1
+                            Doc.Document.Pages.Add(StampaDoc.Document.Pages(i))
+                        Next
+                        Viewer1.Document = Doc.Document
 
-                Else
-                    '################################## - Creazione Stampa Se non deve allegare condizioni documento
-                    Doc1 = New BelneNix.StampaDocumento
-                    Doc1.Run()
-                    Viewer1.Document = Doc1.Document
+                    Else
+                        '################################## - Creazione Stampa Se non deve allegare condizioni documento
+                        Doc1 = New BelneNix.StampaDocumento
+                        Doc1.Run()
+                        Viewer1.Document = Doc1.Document
 
 
-                End If
-            Case "A5 - Semplificato doppio"
-                g_ReportStampa = "StampaDocumentoA5Doppio"
-                Doc5Double = New BelneNix.StampaDocumentoA5Doppio
-                Doc5Double.Run()
-                Viewer1.Document = Doc5Double.Document
-            Case "A5 - Semplificato"
-                g_ReportStampa = "StampaDocumentoA5Singolo"
-                Doc5 = New BelneNix.StampaDocumentoA5Singolo
-                Doc5.Run()
-                Viewer1.Document = Doc5.Document
-        End Select
+                    End If
+                Case "A5 - Semplificato doppio"
+                    g_ReportStampa = "StampaDocumentoA5Doppio"
+                    Doc5Double = New BelneNix.StampaDocumentoA5Doppio
+                    Doc5Double.Run()
+                    Viewer1.Document = Doc5Double.Document
+                Case "A5 - Semplificato"
+                    g_ReportStampa = "StampaDocumentoA5Singolo"
+                    Doc5 = New BelneNix.StampaDocumentoA5Singolo
+                    Doc5.Run()
+                    Viewer1.Document = Doc5.Document
+            End Select
+        End If
 
         '########################### - Esportazione su PDF - #######################################   
         PdfExport1.Export(Viewer1.Document, g_CartellaCondivisaFileTemporanei & "\" & NomeFile)
@@ -143,7 +151,7 @@ Partial Public Class F_Documenti
             '############ - Memorizzazione indirizzo E-Mail - ##################
             ScriviSuIni(g_CartellaCondivisa & "\Email.ini", "Configurazioni", "Email", EmailTO, False)
             '########### - Oggetto - #############
-            If g_PartitaIvaInseritaInConfigurazioni = "12345678901" And (CodiceDocumento.Text = "FAPFL" Or CodiceDocumento.Text = "FAPLOR" Or CodiceDocumento.Text = "FAPPIA" Or CodiceDocumento.Text = "FAPCON" Or CodiceDocumento.Text = "FAPPAG" Or CodiceDocumento.Text = "FAPEDP") Then
+            If NumeroEsclusoDalNomeFile() Then
                 ScriviSuIni(g_CartellaCondivisa & "\Email.ini", "Configurazioni", "OggettoEmail", TipoDocumento.Text & " del " & DataDocumento.Text, False)
             Else
                 ScriviSuIni(g_CartellaCondivisa & "\Email.ini", "Configurazioni", "OggettoEmail", TipoDocumento.Text & " n° " & NumeroDocumento.Text & SerieDocumento.Text & " del " & DataDocumento.Text, False)
@@ -199,7 +207,7 @@ Partial Public Class F_Documenti
             End If
             If ThunderbirdTrovato = True Then
                 'apre thunderbird
-                If g_PartitaIvaInseritaInConfigurazioni = "12345678901" And (CodiceDocumento.Text = "FAPFL" Or CodiceDocumento.Text = "FAPLOR" Or CodiceDocumento.Text = "FAPPIA" Or CodiceDocumento.Text = "FAPCON" Or CodiceDocumento.Text = "FAPPAG" Or CodiceDocumento.Text = "FAPEDP") Then
+                If NumeroEsclusoDalNomeFile() Then
                     ' Thunderbird -compose takes one argument of comma-separated key='value'
                     ' pairs. It is quoted as a single argument. The body here is the raw
                     ' g_TestoEmail, not an encoded copy.

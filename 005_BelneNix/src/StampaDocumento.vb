@@ -583,8 +583,9 @@ Public Class StampaDocumento
             Reader.Read()
 
             ' When the configured partita IVA equals this literal, these six document codes print
-            ' type and date without a number.
-            If g_PartitaIvaInseritaInConfigurazioni = "01234567890" And (Reader("CodiceDocumento") = "FAPFL" Or Reader("CodiceDocumento") = "FAPLOR" Or Reader("CodiceDocumento") = "FAPPIA" Or Reader("CodiceDocumento") = "FAPCON" Or Reader("CodiceDocumento") = "FAPPAG" Or Reader("CodiceDocumento") = "FAPEDP") Then
+            ' type and date without a number (the same rule as F_Documenti.NumeroEsclusoDalNomeFile
+            ' for the PDF name and the e-mail subject).
+            If g_PartitaIvaInseritaInConfigurazioni = "12345678901" And (Reader("CodiceDocumento") = "FAPFL" Or Reader("CodiceDocumento") = "FAPLOR" Or Reader("CodiceDocumento") = "FAPPIA" Or Reader("CodiceDocumento") = "FAPCON" Or Reader("CodiceDocumento") = "FAPPAG" Or Reader("CodiceDocumento") = "FAPEDP") Then
                 TipoDocumento.Text = Reader("TipoDocumento") & " del " & Reader("DataDocumento")
             Else
                 ' A format other than the three below leaves the TipoDocumento text unchanged. For

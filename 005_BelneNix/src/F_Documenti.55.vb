@@ -1,0 +1,21 @@
+Partial Public Class F_Documenti
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' True for the FAP* document codes of the company with VAT number 12345678901 (the one whose
+    ''' numbering is locked in F_Documenti_Load): their PDF file name and e-mail subject carry the
+    ''' type and the date only, without number and series. The PDF button, the e-mail and the PDF
+    ''' button of the preview window all ask here, so the three agree.
+    ''' </summary>
+    Public Function NumeroEsclusoDalNomeFile() As Boolean
+        If g_PartitaIvaInseritaInConfigurazioni <> "12345678901" Then Return False
+
+        Select Case CodiceDocumento.Text
+            Case "FAPFL", "FAPLOR", "FAPPIA", "FAPCON", "FAPPAG", "FAPEDP"
+                Return True
+        End Select
+
+        Return False
+    End Function
+
+End Class
