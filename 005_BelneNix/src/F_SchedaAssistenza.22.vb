@@ -246,11 +246,13 @@ Partial Public Class F_SchedaAssistenza
 
         ImpostaTipoScheda()
 
-        ' Una scheda nuova prende il primo numero libero del suo tipo.
+        ' Una scheda nuova prende il primo numero libero del suo tipo; cambiare il tipo di una
+        ' scheda salvata è una modifica da salvare.
         If Val(Indice.Text) = 0 Then
             ProponiNumeroSchedaAssistenza()
+        Else
+            Modificato = True
         End If
-        Modificato = True
     End Sub
 
     ''' <summary>
