@@ -26,8 +26,8 @@ Public Class F_AggiornamentoOrdiniNSOInCorso
         ImmagineAnimataNEW2.Visible = True
         Me.BringToFront()
 
-        FunzioniGenerali.ScriviSuIni(g_CartellaCondivisa & "\" & g_FileFEINI, "ParametriNSO", "CodiceClientezalvoVo", g_CodiceClientezalvoVo, False)
-        FunzioniGenerali.ScriviSuIni(g_CartellaCondivisa & "\" & g_FileFEINI, "ParametriNSO", "PasswordCifratazalvoVo", g_PasswordCifratazalvoVo, False)
+        FunzioniGenerali.ScriviSuIni(g_CartellaCondivisa & "\" & g_FileFEINI, "ParametriNSO", "CodiceClientezalvoVo", "" & g_CodiceClientezalvoVo, False)
+        FunzioniGenerali.ScriviSuIni(g_CartellaCondivisa & "\" & g_FileFEINI, "ParametriNSO", "PasswordCifratazalvoVo", "" & g_PasswordCifratazalvoVo, False)
 
         If FunzioniGenerali.EseguibileInEsecuzione("NSO.exe") = False Then
             If File.Exists(My.Application.Info.DirectoryPath & "\NSO.exe") = False Then
@@ -37,7 +37,8 @@ Public Class F_AggiornamentoOrdiniNSOInCorso
             Else
                 ' The state of an earlier run is cleared, so only this run's answer ends the wait.
                 FunzioniGenerali.ScriviSuIni(g_CartellaCondivisa & "\" & g_FileFEINI, "ParametriNSO", "StatoAggiornamento", "", False)
-                ProcessoNSO = Process.Start(My.Application.Info.DirectoryPath & "\NSO.exe", 1)
+                ' Path.Combine: under Mono a path with "\" finds the program but not its .config.
+                ProcessoNSO = Process.Start(Path.Combine(My.Application.Info.DirectoryPath, "NSO.exe"), 1)
             End If
         End If
 

@@ -46,6 +46,9 @@ Public Class F_MovimentiSeriale
         GrigliaMovimentiSeriale.Visible = False
         GrigliaMovimentiSeriale.DataSource = Nothing
         GrigliaMovimentiSeriale.RowCount = 1
+        ' Without a current cell the columns can go (Mono moves the current cell while removing
+        ' a column and fails on the hidden ones).
+        GrigliaMovimentiSeriale.CurrentCell = Nothing
         GrigliaMovimentiSeriale.ColumnCount = 0
         GrigliaMovimentiSeriale.Refresh()
         GrigliaMovimentiSeriale.AutoGenerateColumns = False

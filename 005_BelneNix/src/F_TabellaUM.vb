@@ -48,6 +48,9 @@ Public Class F_TabellaUM
         Griglia.DataSource = Nothing
 
         Griglia.RowCount = 1
+        ' Without a current cell the columns can go (Mono moves the current cell while removing
+        ' a column and fails on the hidden ones).
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
         Griglia.Refresh()
 
