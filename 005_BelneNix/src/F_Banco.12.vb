@@ -60,7 +60,7 @@ Partial Public Class F_Banco
         ScriviSuIni(g_PercorsoFileScontrino_Epson, "Parametri", "Operatore", Parametro_OperatoreEpson, False)
 
         Dim pi As New ProcessStartInfo
-        pi.FileName = My.Application.Info.DirectoryPath & "\FP_Epson.exe"
+        pi.FileName = IO.Path.Combine(My.Application.Info.DirectoryPath, "FP_Epson.exe")
         pi.Arguments = "BelneNix"
         Process.Start(pi)
         ' This gives the external process a head start before the first read of the answer.

@@ -105,7 +105,7 @@ Partial Public Class F_Banco
             ScriviSuIni(g_PercorsoFileScontrino_Epson, "Parametri", "ANumero", NumeroScontrinoDaRistampare, False)
 
             Dim info As New ProcessStartInfo()
-            info.FileName = My.Application.Info.DirectoryPath & "\FP_Epson.exe"
+            info.FileName = IO.Path.Combine(My.Application.Info.DirectoryPath, "FP_Epson.exe")
             info.Arguments = "BelneNix"
 
             Process.Start(info)
@@ -249,7 +249,7 @@ Partial Public Class F_Banco
             ScriviSuIni(g_PercorsoFileScontrino_Epson, "Parametri", "NumeroChiusura", NumeroChiusuraDaRistampare, False)
 
             Dim info As New ProcessStartInfo()
-            info.FileName = My.Application.Info.DirectoryPath & "\FP_Epson.exe"
+            info.FileName = IO.Path.Combine(My.Application.Info.DirectoryPath, "FP_Epson.exe")
             info.Arguments = "BelneNix"
 
             Process.Start(info)

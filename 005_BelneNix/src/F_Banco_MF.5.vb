@@ -142,7 +142,7 @@ Partial Public Class F_Banco_MF
         ScriviSuIni(g_PercorsoFileScontrino_Epson, "Pagamento1", "ImportoPagamento", FormatNumber(ConvertiInNumero(F_Banco_SubTotale.Importo.Text), 2), False)
 
         Dim startInfo As New ProcessStartInfo()
-        startInfo.FileName = My.Application.Info.DirectoryPath & "\FP_Epson.exe"
+        startInfo.FileName = IO.Path.Combine(My.Application.Info.DirectoryPath, "FP_Epson.exe")
         startInfo.Arguments = "BelneNix"
         Process.Start(startInfo)
         Me.Cursor = Cursors.WaitCursor

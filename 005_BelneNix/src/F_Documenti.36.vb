@@ -166,7 +166,7 @@ Partial Public Class F_Documenti
             If IO.File.Exists(My.Application.Info.DirectoryPath & "\Email.exe") = True Then
                 ' The helper is started only if it exists next to the program. Otherwise nothing
                 ' is opened and no message is shown. The 1 is passed as its argument text.
-                Process.Start(My.Application.Info.DirectoryPath & "\Email.exe", 1)
+                Process.Start(IO.Path.Combine(My.Application.Info.DirectoryPath, "Email.exe"), 1)
             End If
 
         End If

@@ -113,7 +113,7 @@ Partial Public Class F_PrimoAvvio
                 EseguibileInEsecuzione = FunzioniGenerali.EseguibileInEsecuzione("NSO.exe")
 
                 If EseguibileInEsecuzione = False Then
-                    Process.Start(My.Application.Info.DirectoryPath & "\NSO.exe", 1)
+                    Process.Start(IO.Path.Combine(My.Application.Info.DirectoryPath, "NSO.exe"), 1)
                 End If
 
             End If

@@ -57,7 +57,7 @@ Partial Public Class F_SollecitiPagamenti
 
             'Lancio email.exe
             If File.Exists(My.Application.Info.DirectoryPath + "\Email.exe") = True Then
-                System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath + "\Email.exe", 1)
+                System.Diagnostics.Process.Start(IO.Path.Combine(My.Application.Info.DirectoryPath, "Email.exe"), 1)
             End If
         End If
 

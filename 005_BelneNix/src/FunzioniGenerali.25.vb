@@ -533,7 +533,7 @@ Errore:
 
         If System.IO.File.Exists(My.Application.Info.DirectoryPath & "\" & "AggiornaSituazioneLocaleFE.exe") = True Then
             If EseguibileInEsecuzione("AggiornaSituazioneLocaleFE.exe") = False Then
-                Call System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "\" & "AggiornaSituazioneLocaleFE.exe", 1)
+                Call System.Diagnostics.Process.Start(IO.Path.Combine(My.Application.Info.DirectoryPath, "AggiornaSituazioneLocaleFE.exe"), 1)
             End If
         End If
 
