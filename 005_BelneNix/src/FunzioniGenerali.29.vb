@@ -312,6 +312,10 @@ Module FunzioniGenerali
         TabellaAnagrafiche.Columns.Add("Campo9", Type.GetType("System.String"))
         ' CreazioneMultiplaDocumenti is Byte while the other flags of this table are String.
         TabellaAnagrafiche.Columns.Add("CreazioneMultiplaDocumenti", Type.GetType("System.Byte"))
+        TabellaAnagrafiche.Columns.Add("TelefonoCasa", Type.GetType("System.String"))
+        TabellaAnagrafiche.Columns.Add("TelefonoUfficio", Type.GetType("System.String"))
+        TabellaAnagrafiche.Columns.Add("CellularePrivato", Type.GetType("System.String"))
+        TabellaAnagrafiche.Columns.Add("CellulareUfficio", Type.GetType("System.String"))
 
 
         Dim TabellaArticoli As New DataTable
