@@ -285,6 +285,8 @@ Public Class F_AltriDatiGestionali
     Public Sub DimensionaGrigliaAltriDati()
         GrigliaAltriDati.DataSource = Nothing
         GrigliaAltriDati.RowCount = 1
+        ' Under Mono removing columns below a current cell fails: the cell is released first.
+        GrigliaAltriDati.CurrentCell = Nothing
         GrigliaAltriDati.ColumnCount = 0
         GrigliaAltriDati.Refresh()
         GrigliaAltriDati.AutoGenerateColumns = False

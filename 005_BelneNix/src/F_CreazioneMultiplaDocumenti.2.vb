@@ -348,6 +348,8 @@ Partial Public Class F_CreazioneMultiplaDocumenti
             .Visible = False
             .DataSource = Nothing
             .RowCount = 1
+            ' Under Mono removing columns below a current cell fails: the cell is released first.
+            .CurrentCell = Nothing
             .ColumnCount = 0
             .Refresh()
             DGC = New DataGridViewTextBoxColumn()

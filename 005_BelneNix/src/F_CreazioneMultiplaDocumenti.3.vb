@@ -104,6 +104,8 @@ Partial Public Class F_CreazioneMultiplaDocumenti
         ' rejects setting them while a DataSource is attached.
         RigheCreazioneMultiplaDocumenti.DataSource = Nothing
         RigheCreazioneMultiplaDocumenti.RowCount = 1
+        ' Under Mono removing columns below a current cell fails: the cell is released first.
+        RigheCreazioneMultiplaDocumenti.CurrentCell = Nothing
         RigheCreazioneMultiplaDocumenti.ColumnCount = 0
 
 

@@ -257,6 +257,8 @@ Partial Public Class F_Documenti
         ' every column before they are rebuilt below.
         Me.GrigliaScadenze.DataSource = Nothing ' Svuoto la griglia
         Me.GrigliaScadenze.RowCount = 0 ' Imposto il numero di righe a 0
+        ' Under Mono removing columns below a current cell fails: the cell is released first.
+        Me.GrigliaScadenze.CurrentCell = Nothing
         Me.GrigliaScadenze.ColumnCount = 0 ' Imposto il numero di colonne a 0
         Me.GrigliaScadenze.Refresh()
         On Error GoTo 0

@@ -5,6 +5,9 @@ Partial Public Class F_Documenti
     Private Sub Righe_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Righe.CellEnter
         ' Lets the form see the F-key shortcuts before the grid handles them.
         Me.KeyPreview = True
+        ' Until PulisciGrigliaRighe has built the columns (the Load clears the fields first) the
+        ' grid holds one placeholder column and there is nothing to fill.
+        If Righe.ColumnCount <= 1 Or Righe.CurrentCell Is Nothing Then Exit Sub
         RigaAttuale = Righe.CurrentCell.RowIndex
 
 

@@ -13,6 +13,8 @@ Partial Public Class F_Documenti
 		Righe.RowCount = 1
 		' Removing every column also detaches ColumnPrezzoTotale, so the same instance can be
 		' inserted again further down.
+		' Under Mono removing columns below a current cell fails: the cell is released first.
+		Righe.CurrentCell = Nothing
 		Righe.ColumnCount = 0
 		Righe.Refresh()
 

@@ -36,9 +36,9 @@ Partial Public Class F_Documenti
 
         For RigaLoop = 0 To Righe.RowCount - 1
             CodiceIva = Righe.Rows(RigaLoop).Cells(9).FormattedValue
-            ' The first line with no VAT code ends the scan. A code that first appears below it
-            ' never gets a summary row.
-            If CodiceIva = "" Then Exit For
+            ' Lines with no VAT code (descriptions, "Rif." lines, the trailing new row) are
+            ' skipped; the codes of the lines below them still get their summary row.
+            If CodiceIva = "" Then Continue For
 
             For ColLoop = 0 To GrigliaIvaDocumento.RowCount - 1
                 If GrigliaIvaDocumento.Rows(ColLoop).Cells(0).Value = CodiceIva Then
@@ -292,6 +292,8 @@ Partial Public Class F_Documenti
         GrigliaIvaDocumento.RowCount = 1
         ' Removing all columns also drops every row, so the columns below start from an empty
         ' grid.
+        ' Under Mono removing columns below a current cell fails: the cell is released first.
+        GrigliaIvaDocumento.CurrentCell = Nothing
         GrigliaIvaDocumento.ColumnCount = 0
         GrigliaIvaDocumento.Refresh()
 

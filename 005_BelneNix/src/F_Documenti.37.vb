@@ -135,6 +135,8 @@ Partial Public Class F_Documenti
 
         GrigliaOFT.RowCount = 0
 
+        ' Under Mono removing columns below a current cell fails: the cell is released first.
+        GrigliaOFT.CurrentCell = Nothing
         GrigliaOFT.ColumnCount = 0
 
         GrigliaOFT.Refresh()

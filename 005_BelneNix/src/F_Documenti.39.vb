@@ -584,6 +584,8 @@ Partial Public Class F_Documenti
         ' ColumnCount = 0 then drops the old columns before two fresh ones are added.
         GrigliaTotaliImporti.DataSource = Nothing
         GrigliaTotaliImporti.RowCount = 1
+        ' Under Mono removing columns below a current cell fails: the cell is released first.
+        GrigliaTotaliImporti.CurrentCell = Nothing
         GrigliaTotaliImporti.ColumnCount = 0
         GrigliaTotaliImporti.Refresh()
 
@@ -618,6 +620,8 @@ Partial Public Class F_Documenti
 
         GrigliaTotaliQuantita.DataSource = Nothing
         GrigliaTotaliQuantita.RowCount = 1
+        ' Under Mono removing columns below a current cell fails: the cell is released first.
+        GrigliaTotaliQuantita.CurrentCell = Nothing
         GrigliaTotaliQuantita.ColumnCount = 0
         GrigliaTotaliQuantita.Refresh()
 

@@ -350,6 +350,8 @@ Partial Public Class F_Documenti
 
         Me.GrigliaAltriDati.DataSource = Nothing
         Me.GrigliaAltriDati.RowCount = 1
+        ' Under Mono removing columns below a current cell fails: the cell is released first.
+        Me.GrigliaAltriDati.CurrentCell = Nothing
         Me.GrigliaAltriDati.ColumnCount = 0
         Me.GrigliaAltriDati.Refresh()
 

@@ -14,6 +14,8 @@ Partial Public Class F_Documenti
         On Error Resume Next
         GrigliaRiferimenti.DataSource = Nothing
         GrigliaRiferimenti.RowCount = 0
+        ' Under Mono removing columns below a current cell fails: the cell is released first.
+        GrigliaRiferimenti.CurrentCell = Nothing
         GrigliaRiferimenti.ColumnCount = 0
         On Error GoTo 0
 

@@ -111,6 +111,8 @@ Partial Public Class F_Documenti
         ' bound DataGridView.
         GrigliaInfo.DataSource = Nothing
         GrigliaInfo.RowCount = 0
+        ' Under Mono removing columns below a current cell fails: the cell is released first.
+        GrigliaInfo.CurrentCell = Nothing
         GrigliaInfo.ColumnCount = 0
         GrigliaInfo.Refresh()
 

@@ -87,6 +87,8 @@ Public Class F_OrdinamentoDocumenti
         Griglia.RowCount = 1
         ' Removing every column also removes the rows. Loading therefore always starts from an
         ' empty grid.
+        ' Under Mono removing columns below a current cell fails: the cell is released first.
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
 
         Griglia.Refresh()

@@ -28,6 +28,8 @@ Partial Public Class F_RaggruppamentoDocumenti
         ' refresh.
         GrigliaDocumenti.DataSource = Nothing
         GrigliaDocumenti.RowCount = 1
+        ' Under Mono removing columns below a current cell fails: the cell is released first.
+        GrigliaDocumenti.CurrentCell = Nothing
         GrigliaDocumenti.ColumnCount = 0
         GrigliaDocumenti.Refresh()
 

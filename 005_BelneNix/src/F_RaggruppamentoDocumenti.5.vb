@@ -9,6 +9,8 @@ Partial Public Class F_RaggruppamentoDocumenti
         GrigliaDocumenti.Visible = False
         GrigliaDocumenti.DataSource = Nothing
         GrigliaDocumenti.RowCount = 1
+        ' Under Mono removing columns below a current cell fails: the cell is released first.
+        GrigliaDocumenti.CurrentCell = Nothing
         GrigliaDocumenti.ColumnCount = 0
         GrigliaDocumenti.Refresh()
         ' Without this, the Select * would add a column for every table field beside the declared
@@ -254,6 +256,8 @@ Partial Public Class F_RaggruppamentoDocumenti
         GrigliaDocumentiDaRaggruppare.RowCount = 1
         ' Setting ColumnCount to 0 removes the old columns and their rows before the new ones are
         ' inserted.
+        ' Under Mono removing columns below a current cell fails: the cell is released first.
+        GrigliaDocumentiDaRaggruppare.CurrentCell = Nothing
         GrigliaDocumentiDaRaggruppare.ColumnCount = 0
         GrigliaDocumentiDaRaggruppare.Refresh()
 

@@ -424,6 +424,8 @@ Partial Public Class F_RaggruppamentoDocumenti
         ' DataGridView.
         GrigliaTEMP.DataSource = Nothing
         GrigliaTEMP.RowCount = 1
+        ' Under Mono removing columns below a current cell fails: the cell is released first.
+        GrigliaTEMP.CurrentCell = Nothing
         GrigliaTEMP.ColumnCount = 0
 
         GrigliaTEMP.Refresh()

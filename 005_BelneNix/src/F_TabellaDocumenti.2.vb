@@ -123,6 +123,8 @@ Partial Public Class F_TabellaDocumenti
         Griglia.DataSource = Nothing
         ' Dropping all columns first lets the Insert calls below start again at position 0.
         Griglia.RowCount = 1
+        ' Under Mono removing columns below a current cell fails: the cell is released first.
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
         Griglia.Refresh()
         ' With auto generation off, only the columns defined here are shown, even though the query
