@@ -25,4 +25,6 @@ GRANT ALL PRIVILEGES ON \`${NOME}_dati\`.* TO '${UTENTE}'@'localhost', '${UTENTE
 GRANT ALL PRIVILEGES ON \`${NOME}_file\`.* TO '${UTENTE}'@'localhost', '${UTENTE}'@'127.0.0.1';
 FLUSH PRIVILEGES;
 SQL
+# The vendor's users database (notices shown by the main window): stand-in on the same MariaDB
+mysql -u root < "$(dirname "$0")/../stubs/MessaggiUtenti/crea-db.sql"
 echo "BelneNix databases ${NOME}_dati and ${NOME}_file ready for user ${UTENTE}"

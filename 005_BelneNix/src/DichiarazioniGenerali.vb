@@ -27,7 +27,7 @@ Module DichiarazioniGenerali
     Public g_StringaConnessioneDB_FILE As String
 
     'Riporta la stringa di connessione al database utenti da utilizzare
-    Public g_StringaConnessioneDBUtenti As String
+    Public g_StringaConnessioneDBUtenti As String = My.Settings.StringaConnessioneDBUtenti
 
     'Riporta la stringa di connessione al database gestione interventi da utilizzare
     Public g_StringaConnessioneDBGestioneInterventi As String = My.Settings.StringaConnessioneDBGestioneInterventi

@@ -824,9 +824,6 @@ Partial Class F_Commessa
         '
         Me.ImageList1.ImageStream = CType(resources.GetObject("ImageList1.ImageStream"), System.Windows.Forms.ImageListStreamer)
         Me.ImageList1.TransparentColor = System.Drawing.Color.Transparent
-        Me.ImageList1.Images.SetKeyName(0, "finanza.png")
-        Me.ImageList1.Images.SetKeyName(1, "prodotti.png")
-        Me.ImageList1.Images.SetKeyName(2, "vendite.png")
         '
         'GrigliaTempArticoli
         '

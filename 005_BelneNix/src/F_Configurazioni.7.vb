@@ -211,7 +211,7 @@ Partial Public Class F_Configurazioni
                 ColumnUtenteNomePassword.DataPropertyName = "PasswordUtente"
                 ColumnUtenteNomePassword.HeaderText = "PasswordUtente"
                 ColumnUtenteNomePassword.Name = "PasswordUtente"
-                ColumnUtenteNomePassword.Width = 0
+                ColumnUtenteNomePassword.Width = ColumnUtenteNomePassword.MinimumWidth
 
                 ColumnUtenteAttivo = New DataGridViewCheckBoxColumn()
                 ColumnUtenteAttivo.DataPropertyName = "Attivo"

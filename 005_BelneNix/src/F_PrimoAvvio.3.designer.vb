@@ -187,7 +187,6 @@ Partial Class F_PrimoAvvio
         '
         Me.ImageList1.ImageStream = CType(resources.GetObject("ImageList1.ImageStream"), System.Windows.Forms.ImageListStreamer)
         Me.ImageList1.TransparentColor = System.Drawing.Color.Transparent
-        Me.ImageList1.Images.SetKeyName(0, "attenzione 16.png")
         '
         'NotificheNSO
         '

@@ -363,7 +363,7 @@ Partial Public Class F_PrimoAvvio
 
         Dim ColonnaIndiceArticolo As New DataGridViewTextBoxColumn
         ColonnaIndiceArticolo.HeaderText = "IndiceArticolo"
-        ColonnaIndiceArticolo.Width = 0
+        ColonnaIndiceArticolo.Width = ColonnaIndiceArticolo.MinimumWidth
 
         Dim ColonnaCodice As New DataGridViewTextBoxColumn
         ColonnaCodice.HeaderText = "Codice"
@@ -453,7 +453,7 @@ Partial Public Class F_PrimoAvvio
 
         Dim ColonnaIndice As New DataGridViewTextBoxColumn
         ColonnaIndice.HeaderText = "Indice"
-        ColonnaIndice.Width = 0
+        ColonnaIndice.Width = ColonnaIndice.MinimumWidth
 
         Dim ColonnaData As New DataGridViewTextBoxColumn
         ColonnaData.DataPropertyName = ("")

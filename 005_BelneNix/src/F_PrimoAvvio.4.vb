@@ -159,7 +159,7 @@ Partial Public Class F_PrimoAvvio
         Dim colonnaHiddenIndiceAutomezzo As New DataGridViewTextBoxColumn
         With colonnaHiddenIndiceAutomezzo
             .HeaderText = "IndiceAutomezzo"
-            .Width = 0
+            .Width = .MinimumWidth
         End With
 
         Dim colonnaScadenzaHidden As New DataGridViewTextBoxColumn

@@ -926,7 +926,6 @@ Partial Class F_SchedaAnagrafica
         '
         Me.ImageList1.ImageStream = CType(resources.GetObject("ImageList1.ImageStream"), System.Windows.Forms.ImageListStreamer)
         Me.ImageList1.TransparentColor = System.Drawing.Color.Transparent
-        Me.ImageList1.Images.SetKeyName(0, "fileXML20-2.png")
         '
         'GroupBox19
         '

@@ -1201,7 +1201,6 @@ Partial Class F_StampaEtichette
         '
         Me.ImageList1.ImageStream = CType(resources.GetObject("ImageList1.ImageStream"), System.Windows.Forms.ImageListStreamer)
         Me.ImageList1.TransparentColor = System.Drawing.Color.Transparent
-        Me.ImageList1.Images.SetKeyName(0, "configurazioni18.png")
         '
         'GroupBox9
         '

@@ -145,6 +145,13 @@ Namespace My
                 Return CType(Me("URLStatoRiparazione"), String)
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("Server=127.0.0.1;Database=DBUtenti;Uid=belnenix;Pwd=belnenix;")> _
+        Public ReadOnly Property StringaConnessioneDBUtenti() As String
+            Get
+                Return CType(Me("StringaConnessioneDBUtenti"), String)
+            End Get
+        End Property
     End Class
 End Namespace
 
