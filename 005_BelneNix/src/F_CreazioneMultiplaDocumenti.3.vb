@@ -349,6 +349,9 @@ Partial Public Class F_CreazioneMultiplaDocumenti
     Private Sub RigheCreazioneMultiplaDocumenti_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles _
       RigheCreazioneMultiplaDocumenti.CellValueChanged
         Modificato = True
+        If MantieniValoreCellaInModifica(RigheCreazioneMultiplaDocumenti, e) Then
+            ValoreCellaRighe = RigheCreazioneMultiplaDocumenti.Rows(e.RowIndex).Cells(e.ColumnIndex).FormattedValue
+        End If
 
     End Sub
 End Class

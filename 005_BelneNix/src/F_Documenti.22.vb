@@ -328,5 +328,8 @@ Partial Public Class F_Documenti
     End Sub
     Private Sub Righe_CellValueChanged(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles Righe.CellValueChanged
         Modificato = True
+        If MantieniValoreCellaInModifica(Righe, e) Then
+            ValoreCellaRighe = Righe.Rows(e.RowIndex).Cells(e.ColumnIndex).FormattedValue
+        End If
     End Sub
 End Class

@@ -376,4 +376,9 @@ Partial Public Class F_GestioneEvasi
         MsgBox("Procedura eseguita correttamente!", MsgBoxStyle.Information)
     End Sub
 
+    Private Sub GrigliaEvasioneArticoli_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles GrigliaEvasioneArticoli.CellValueChanged
+        ' Quantities written by the code (Evadi tutti) stay in the cell being edited.
+        MantieniValoreCellaInModifica(GrigliaEvasioneArticoli, e)
+    End Sub
+
 End Class

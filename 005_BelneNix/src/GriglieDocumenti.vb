@@ -1,0 +1,27 @@
+''' <summary>
+''' Helpers shared by the line grids of the document screens (F_Documenti, F_CreazioneMultiplaDocumenti,
+''' F_GestioneEvasi), whose cells are edited as soon as they are entered (EditOnEnter).
+''' </summary>
+Module GriglieDocumenti
+
+    ''' <summary>
+    ''' Called from CellValueChanged. When the code writes into the cell that is open for editing
+    ''' and the user has typed nothing there, the editor is refreshed with the new value: under Mono
+    ''' leaving the cell commits the editor's old text even when it is not dirty, which would wipe
+    ''' what the code wrote (for example the article code set by InserisciArticoloInRiga). What the
+    ''' user types is still committed as usual. Returns True when the editor was refreshed, so the
+    ''' caller can take the written value as the one the cell had on entry (Mono starts editing the
+    ''' current cell even when the grid has no focus, so the end of that edit must not look like a
+    ''' change typed by the user).
+    ''' </summary>
+    Public Function MantieniValoreCellaInModifica(ByVal Griglia As DataGridView, ByVal e As DataGridViewCellEventArgs) As Boolean
+        If Griglia.CurrentCell Is Nothing Then Return False
+        If e.RowIndex <> Griglia.CurrentCell.RowIndex Or e.ColumnIndex <> Griglia.CurrentCell.ColumnIndex Then Return False
+        If Griglia.IsCurrentCellInEditMode And Not Griglia.IsCurrentCellDirty Then
+            Griglia.RefreshEdit()
+            Return True
+        End If
+        Return False
+    End Function
+
+End Module
