@@ -150,6 +150,14 @@ Partial Public Class F_CreazioneMultiplaDocumenti
     ''' <summary>
     ''' The chosen list is kept for the next opening and the article list follows it.
     ''' </summary>
+    Private Sub RigheCreazioneMultiplaDocumenti_CellBeginEdit(sender As Object, e As DataGridViewCellCancelEventArgs) Handles RigheCreazioneMultiplaDocumenti.CellBeginEdit
+        ModificaSoloConFocus(RigheCreazioneMultiplaDocumenti, e)
+    End Sub
+
+    Private Sub RigheCreazioneMultiplaDocumenti_GotFocus(sender As Object, e As EventArgs) Handles RigheCreazioneMultiplaDocumenti.GotFocus
+        ModificaAllIngresso(RigheCreazioneMultiplaDocumenti)
+    End Sub
+
     Private Sub Listino_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Listino.SelectedIndexChanged
         ScriviVarString("F_CreazioneMultiplaDocumenti_ListinoInUso", Listino.Text)
         If GroupBoxArticoli.Visible Then

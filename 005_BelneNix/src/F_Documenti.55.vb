@@ -18,4 +18,12 @@ Partial Public Class F_Documenti
         Return False
     End Function
 
+    Private Sub Righe_CellBeginEdit(sender As Object, e As DataGridViewCellCancelEventArgs) Handles Righe.CellBeginEdit
+        ModificaSoloConFocus(Righe, e)
+    End Sub
+
+    Private Sub Righe_GotFocus(sender As Object, e As EventArgs) Handles Righe.GotFocus
+        ModificaAllIngresso(Righe)
+    End Sub
+
 End Class

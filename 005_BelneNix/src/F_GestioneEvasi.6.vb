@@ -381,4 +381,12 @@ Partial Public Class F_GestioneEvasi
         MantieniValoreCellaInModifica(GrigliaEvasioneArticoli, e)
     End Sub
 
+    Private Sub GrigliaEvasioneArticoli_CellBeginEdit(sender As Object, e As DataGridViewCellCancelEventArgs) Handles GrigliaEvasioneArticoli.CellBeginEdit
+        ModificaSoloConFocus(GrigliaEvasioneArticoli, e)
+    End Sub
+
+    Private Sub GrigliaEvasioneArticoli_GotFocus(sender As Object, e As EventArgs) Handles GrigliaEvasioneArticoli.GotFocus
+        ModificaAllIngresso(GrigliaEvasioneArticoli)
+    End Sub
+
 End Class

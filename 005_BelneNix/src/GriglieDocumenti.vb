@@ -24,4 +24,24 @@ Module GriglieDocumenti
         Return False
     End Function
 
+    ''' <summary>
+    ''' Called from CellBeginEdit. As on Windows, a cell is edited only while the grid has the focus:
+    ''' Mono also opens the current cell of a grid that has none, so the end of that edit (when
+    ''' another control takes the focus) wrote the cell again and marked the document as modified.
+    ''' </summary>
+    Public Sub ModificaSoloConFocus(ByVal Griglia As DataGridView, ByVal e As DataGridViewCellCancelEventArgs)
+        If Not Griglia.Focused And Not Griglia.ContainsFocus Then e.Cancel = True
+    End Sub
+
+    ''' <summary>
+    ''' Called from GotFocus: with EditOnEnter the current cell is opened when the grid gets the
+    ''' focus, as Windows does (Mono does not).
+    ''' </summary>
+    Public Sub ModificaAllIngresso(ByVal Griglia As DataGridView)
+        If Griglia.EditMode <> DataGridViewEditMode.EditOnEnter Then Exit Sub
+        If Griglia.CurrentCell Is Nothing Then Exit Sub
+        If Griglia.IsCurrentCellInEditMode Or Griglia.CurrentCell.ReadOnly Then Exit Sub
+        Griglia.BeginEdit(False)
+    End Sub
+
 End Module
