@@ -1745,7 +1745,7 @@ LabelEliminaNumeroDocumento:
         Me.Enabled = True
 
         If g_NonVisualizzareMessaggioConfermaRegistrazioneDocumenti = False Then
-            g_ChiudiFormComunicazioneDatabaseWeb = True
+            ChiudiComunicazioneDatabaseWeb()
         End If
 
         If g_NonVisualizzareMessaggioConfermaRegistrazioneDocumenti = True Then
@@ -1768,7 +1768,7 @@ LabelErroreAll:
 
 
             If g_NonVisualizzareMessaggioConfermaRegistrazioneDocumenti = False Then
-                g_ChiudiFormComunicazioneDatabaseWeb = True
+                ChiudiComunicazioneDatabaseWeb()
             End If
 
             GoTo LabelEliminaNumeroDocumento

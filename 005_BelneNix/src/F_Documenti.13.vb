@@ -269,7 +269,7 @@ NessunControlloPossibile:
         End If
 
         If g_NonVisualizzareMessaggioConfermaRegistrazioneDocumenti = False Then
-            g_ChiudiFormComunicazioneDatabaseWeb = True
+            ChiudiComunicazioneDatabaseWeb()
         Else
             F_MsgBox.ShowDialog()
         End If
