@@ -31,3 +31,5 @@ mysql -e "CREATE USER IF NOT EXISTS 'belnenix'@'localhost' IDENTIFIED BY 'belnen
           GRANT ALL PRIVILEGES ON *.* TO 'belnenix'@'localhost' WITH GRANT OPTION;
           GRANT ALL PRIVILEGES ON *.* TO 'belnenix'@'127.0.0.1' WITH GRANT OPTION;
           FLUSH PRIVILEGES;"
+# BelneNix: the stand-in for the vendor's users database (notices of the main window)
+mysql < "$(dirname "$0")/stubs/MessaggiUtenti/crea-db.sql"
