@@ -140,6 +140,17 @@ Public Class BelneNixTests
         Assert.Contains("[" & dati & "]" & vbLf & "UtenteUltimoAccesso=Amministratore", ini.Replace(vbCr, ""))
     End Sub
 
+    <Fact>
+    Public Sub CambiaDatabaseUtenteTornaAllaSceltaDelDatabase()
+        Assert.Empty(Messaggi(AddressOf Accedi))
+        Dim principale = Modulo(Of BelneNix.F_PrimoAvvio)()
+        ' under Mono the logo loader (F_CaricaDati, closed in its own Load) stayed listed among the open
+        ' forms after its Dispose, and closing all the forms went round for ever
+        Controllo(Of ToolStripMenuItem)(principale, "Disconnetti").PerformClick()
+        Assert.True(principale.IsDisposed)
+        Assert.True(Modulo(Of BelneNix.F_SelezioneDatabase)().Visible)
+    End Sub
+
     ''' <summary>A cell of the lines typed in as the user does: the cell becomes current and opens for
     ''' editing (EditOnEnter, the grid has the focus), the text, then the end of the edit (Invio).</summary>
     Private Shared Sub Scrivi(ByVal righe As DataGridView, ByVal riga As Integer, ByVal colonna As Integer, ByVal testo As String)

@@ -20,8 +20,9 @@ Partial Module FunzioniGenerali
             For Each frm In Application.OpenForms
                 ' closing a form during For Each changes Application.OpenForms. The resulting
                 ' error is swallowed by On Error Resume Next, and the outer loop scans the
-                ' collection again while a pass has closed something.
-                If frm.Name <> FormDaNonChiudere And frm.Name <> "F_PrimoAvvio" Then
+                ' collection again while a pass has closed something. Under Mono a form that closes
+                ' itself in its Load (F_CaricaDati) stays listed after its Dispose: it is skipped.
+                If frm.Name <> FormDaNonChiudere And frm.Name <> "F_PrimoAvvio" And Not frm.IsDisposed Then
                     frm.Close()
                     u = True
                 Else
