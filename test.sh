@@ -6,7 +6,7 @@ dotnet build EnterpriseApplications.sln -nologo -v q
 runner="$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe"
 rm -f bin/TestResults.xml
 set +e
-MONO_IOMAP=all LANG=it_IT.UTF-8 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" bin/Tests.dll -noshadow -parallel none -xml bin/TestResults.xml
+MONO_IOMAP=all LANG=it_IT.UTF-8 timeout 1800 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" bin/Tests.dll -noshadow -parallel none -xml bin/TestResults.xml
 rc=$?
 set -e
 python3 - <<'PY'
