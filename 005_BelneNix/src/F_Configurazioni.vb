@@ -6,6 +6,18 @@ Imports System.Drawing.Printing
 Partial Public Class F_Configurazioni
     Inherits System.Windows.Forms.Form
 
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
     'Richiesto da Progettazione Windows Form
     Private components As System.ComponentModel.IContainer
 
