@@ -2,7 +2,7 @@
 # Builds every program, the stand-ins and the tests into bin/, then runs the tests under Mono and Xvfb.
 set -euo pipefail
 cd "$(dirname "$0")"
-dotnet build EnterpriseApplications.sln -nologo -v q
+dotnet build EnterpriseApplications.sln -nologo -v q -clp:ErrorsOnly
 runner="$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe"
 rm -f bin/TestResults.xml
 set +e
