@@ -82,6 +82,8 @@ Partial Public Class F_CalendarioAppuntamenti
             Me.Icon = g_IconaForm
         End If
         Me.Text = "BelneNix    -    Calendario Appuntamenti"
+        ' No load until the lists and the dates are in place (cleared below).
+        NonEseguireCaricaAppuntamenti = True
 
         tip = New System.Windows.Forms.ToolTip
         tip.SetToolTip(AnnullaSpostaAppuntamento, "Annulla modalità sposta appuntamento ...")

@@ -147,6 +147,8 @@ Public Class F_DiarioPresenze
         Me.Griglia.DataSource = Nothing
         ' Clears the previous month's rows and columns before the new layout is built.
         Me.Griglia.RowCount = 1
+        ' Under Mono removing columns below a current cell fails: the cell is released first.
+        Me.Griglia.CurrentCell = Nothing
         Me.Griglia.ColumnCount = 0
 
         Me.Griglia.Refresh()

@@ -135,6 +135,8 @@ Public Class F_ElencoAutomezziAziendali
     Griglia.Visible = False
     Griglia.DataSource = Nothing
     Griglia.RowCount = 1
+    ' Under Mono removing columns below a current cell fails: the cell is released first.
+    Griglia.CurrentCell = Nothing
     Griglia.ColumnCount = 0
     Griglia.Refresh()
     Griglia.AutoGenerateColumns = False

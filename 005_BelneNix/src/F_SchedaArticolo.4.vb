@@ -124,6 +124,8 @@ Partial Public Class F_SchedaArticolo
         ' ColumnCount = 0 empties the grid so the inserts below start at index 0.
         GrigliaFornitori.RowCount = 1
 
+        ' Under Mono removing columns below a current cell fails: the cell is released first.
+        GrigliaFornitori.CurrentCell = Nothing
         GrigliaFornitori.ColumnCount = 0
 
         GrigliaFornitori.Refresh()

@@ -390,6 +390,8 @@ Partial Public Class F_SchedaArticolo
         GrigliaCodiciFatturaPA.Visible = False
         GrigliaCodiciFatturaPA.DataSource = Nothing
         GrigliaCodiciFatturaPA.RowCount = 1
+        ' Under Mono removing columns below a current cell fails: the cell is released first.
+        GrigliaCodiciFatturaPA.CurrentCell = Nothing
         GrigliaCodiciFatturaPA.ColumnCount = 0
         GrigliaCodiciFatturaPA.Refresh()
         GrigliaCodiciFatturaPA.AutoGenerateColumns = False

@@ -15,6 +15,9 @@ Partial Public Class F_SchedaAssistenza
     Private Sub RigheAssistenza_CellEnter(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles RigheAssistenza.CellEnter
 
         KeyPreview = True
+        ' Until PulisciGrigliaRighe has built the columns (Mono enters the placeholder column of the
+        ' first row) there is nothing to fill.
+        If RigheAssistenza.ColumnCount <= 1 Or RigheAssistenza.CurrentCell Is Nothing Then Exit Sub
 
         RigaAttuale = RigheAssistenza.CurrentCell.RowIndex
         CellaModificata = False

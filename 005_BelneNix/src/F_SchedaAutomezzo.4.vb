@@ -72,6 +72,8 @@ Partial Public Class F_SchedaAutomezzo
         ' DataSource is cleared first because RowCount cannot be set while the grid is bound.
         ' Setting ColumnCount to 0 drops the columns left by the previous call.
         Griglia.RowCount = 1
+        ' Under Mono removing columns below a current cell fails: the cell is released first.
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
         ' Only the columns inserted below are shown. Otherwise every field returned by Select *
         ' would also get a column.

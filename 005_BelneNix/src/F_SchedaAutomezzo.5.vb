@@ -305,6 +305,8 @@ Partial Public Class F_SchedaAutomezzo
 
         GrigliaAssicurazione.DataSource = Nothing
         GrigliaAssicurazione.RowCount = 1
+        ' Under Mono removing columns below a current cell fails: the cell is released first.
+        GrigliaAssicurazione.CurrentCell = Nothing
         GrigliaAssicurazione.ColumnCount = 0
 
         ' Only the columns defined below are shown. Each one binds through its DataPropertyName.

@@ -120,6 +120,8 @@ Partial Public Class F_SchedaAutomezzo
         ' the column set from scratch.
         GrigliaBollo.DataSource = Nothing
         GrigliaBollo.RowCount = 1
+        ' Under Mono removing columns below a current cell fails: the cell is released first.
+        GrigliaBollo.CurrentCell = Nothing
         GrigliaBollo.ColumnCount = 0
         ' With AutoGenerateColumns off, only the six columns inserted below appear, not every
         ' field returned by Select *.

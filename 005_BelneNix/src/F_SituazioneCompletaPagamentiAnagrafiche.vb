@@ -412,8 +412,10 @@ Public Class F_SituazioneCompletaPagamentiAnagrafiche
 
         Colonna4b = New DataGridViewLinkColumn
         Colonna4b.HeaderText = "Rif. documento"
-        Colonna4b.ActiveLinkColor = Color.FromArgb(0, 0, 255)
-        Colonna4b.VisitedLinkColor = Color.FromArgb(0, 0, 255)
+        ' The colours go to the cell template, as .NET does for a column not yet in a grid (Mono's
+        ' column setters reach for the grid and fail).
+        CType(Colonna4b.CellTemplate, DataGridViewLinkCell).ActiveLinkColor = Color.FromArgb(0, 0, 255)
+        CType(Colonna4b.CellTemplate, DataGridViewLinkCell).VisitedLinkColor = Color.FromArgb(0, 0, 255)
         Colonna4b.Width = 240
 
         Colonna3 = New DataGridViewTextBoxColumn

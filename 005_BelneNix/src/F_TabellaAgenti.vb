@@ -197,6 +197,8 @@ Public Class F_TabellaAgenti
         GrigliaProvvigioniGruppo.Visible = False
         GrigliaProvvigioniGruppo.DataSource = Nothing
         GrigliaProvvigioniGruppo.RowCount = 1
+        ' Under Mono removing columns below a current cell fails: the cell is released first.
+        GrigliaProvvigioniGruppo.CurrentCell = Nothing
         GrigliaProvvigioniGruppo.ColumnCount = 0
         GrigliaProvvigioniGruppo.Refresh()
         GrigliaProvvigioniGruppo.AutoGenerateColumns = False
