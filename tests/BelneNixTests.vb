@@ -36,7 +36,6 @@ Public Class BelneNixTests
     Private Const Utente As String = "belnenix"
     Private ReadOnly m_AppData As AppDataBelneNix
     Private ReadOnly m_Nome As String = "belnenix" & Guid.NewGuid().ToString("N").Substring(0, 8)
-    Private m_Principale As BelneNix.F_PrimoAvvio
 
     Public Sub New(ByVal appData As AppDataBelneNix)
         m_AppData = appData
@@ -44,9 +43,6 @@ Public Class BelneNixTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        ' the main window has no Dispose of its components: its timers (Sveglia connessione after 10 s, with
-        ' a message box) would go on ticking in the message loop of the next tests of this process
-        If m_Principale IsNot Nothing Then CType(GetType(BelneNix.F_PrimoAvvio).GetField("components", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(m_Principale), IDisposable).Dispose()
         Dim selezione = Modulo(Of BelneNix.F_SelezioneDatabase)()
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If f IsNot selezione Then f.Dispose()
@@ -113,7 +109,6 @@ Public Class BelneNixTests
         Controllo(Of Button)(login, "CommandAccedi").PerformClick()
         ' the main window comes to the front (Xvfb has no window manager to activate it)
         Dim principale = Modulo(Of BelneNix.F_PrimoAvvio)()
-        m_Principale = principale
         GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(principale, {EventArgs.Empty})
         Application.DoEvents()
     End Sub
