@@ -9,6 +9,7 @@ Imports MySql.Data.MySqlClient
 
 <CollectionDefinition("BelneNix", DisableParallelization:=True)>
 Public Class CollezioneBelneNix
+    Implements ICollectionFixture(Of AppDataBelneNix)
 End Class
 
 ''' <summary>The %APPDATA% of BelneNix for all its tests: the program's module globals keep the first path they see.</summary>
@@ -29,13 +30,15 @@ Public Class AppDataBelneNix
     End Sub
 End Class
 
+''' <summary>A session of BelneNix on databases of its own: the base of the BelneNix test classes, which
+''' share one %APPDATA% (collection "BelneNix").</summary>
 <Collection("BelneNix")>
-Public Class BelneNixTests
-    Implements IClassFixture(Of AppDataBelneNix), IDisposable
+Public MustInherit Class SessioneBelneNix
+    Implements IDisposable
 
-    Private Const Utente As String = "belnenix"
-    Private ReadOnly m_AppData As AppDataBelneNix
-    Private ReadOnly m_Nome As String = "belnenix" & Guid.NewGuid().ToString("N").Substring(0, 8)
+    Protected Const Utente As String = "belnenix"
+    Protected ReadOnly m_AppData As AppDataBelneNix
+    Protected ReadOnly m_Nome As String = "belnenix" & Guid.NewGuid().ToString("N").Substring(0, 8)
 
     Public Sub New(ByVal appData As AppDataBelneNix)
         m_AppData = appData
@@ -56,17 +59,17 @@ Public Class BelneNixTests
     End Sub
 
     ''' <summary>The default instance of a form (My.Forms.X), the one the program's code uses.</summary>
-    Private Shared Function Modulo(Of T As Form)() As T
+    Protected Shared Function Modulo(Of T As Form)() As T
         Dim mio = GetType(BelneNix.F_SelezioneDatabase).Assembly.GetType("BelneNix.My.MyProject")
         Dim forms = mio.GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
         Return CType(forms.GetType().GetProperty(GetType(T).Name).GetValue(forms), T)
     End Function
 
-    Private Shared Function Controllo(Of T)(ByVal f As Form, ByVal nome As String) As T
+    Protected Shared Function Controllo(Of T)(ByVal f As Form, ByVal nome As String) As T
         Return CType(f.GetType().GetProperty(nome, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(f), T)
     End Function
 
-    Private Shared Function EseguiMySql(ByVal sql As String, Optional ByVal database As String = "") As Object
+    Protected Shared Function EseguiMySql(ByVal sql As String, Optional ByVal database As String = "") As Object
         Using c As New MySqlConnection("Server=127.0.0.1;Port=3306;User Id=" & Utente & ";Password=" & Utente & ";Database=" & database & ";")
             c.Open()
             Return New MySqlCommand(sql, c).ExecuteScalar()
@@ -74,7 +77,7 @@ Public Class BelneNixTests
     End Function
 
     ''' <summary>Runs the action, answering (closing) each message box the code opens; returns their texts.</summary>
-    Private Shared Function Messaggi(ByVal azione As Action) As List(Of String)
+    Protected Shared Function Messaggi(ByVal azione As Action) As List(Of String)
         Dim testi As New List(Of String)
         Using timer As New Timer With {.Interval = 200}
             AddHandler timer.Tick, Sub()
@@ -91,7 +94,7 @@ Public Class BelneNixTests
 
     ''' <summary>Database locale: the name added to the list ("Elenco ..."), server, user and password, Accedi;
     ''' then the administrator (no password in a new archive) presses Entra.</summary>
-    Private Sub Accedi()
+    Protected Sub Accedi()
         File.WriteAllText(Path.Combine(m_AppData.Cartella, "BelneNix", "DatabaseLocaliAccesso.ini"), "[ElencoDatabase]" & vbCrLf & "NomeDatabase1=" & m_Nome & vbCrLf)
         Dim selezione = Modulo(Of BelneNix.F_SelezioneDatabase)()
         selezione.Show()
@@ -111,6 +114,33 @@ Public Class BelneNixTests
         Dim principale = Modulo(Of BelneNix.F_PrimoAvvio)()
         GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(principale, {EventArgs.Empty})
         Application.DoEvents()
+    End Sub
+
+    ''' <summary>A cell of the lines typed in as the user does: the cell becomes current and opens for
+    ''' editing (EditOnEnter, the grid has the focus), the text, then the end of the edit (Invio).</summary>
+    Protected Shared Sub Scrivi(ByVal righe As DataGridView, ByVal riga As Integer, ByVal colonna As Integer, ByVal testo As String)
+        righe.Focus()
+        righe.CurrentCell = righe(colonna, riga)
+        If Not righe.IsCurrentCellInEditMode Then righe.BeginEdit(True)
+        righe.EditingControl.Text = testo
+        righe.EndEdit()
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>A key pressed in the window (its KeyDown, KeyPreview on).</summary>
+    Protected Shared Sub Tasto(ByVal f As Form, ByVal tasto As Keys)
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {New KeyEventArgs(tasto)})
+        Application.DoEvents()
+    End Sub
+
+End Class
+
+<Collection("BelneNix")>
+Public Class BelneNixTests
+    Inherits SessioneBelneNix
+
+    Public Sub New(ByVal appData As AppDataBelneNix)
+        MyBase.New(appData)
     End Sub
 
     <Fact>
@@ -149,23 +179,6 @@ Public Class BelneNixTests
         Controllo(Of ToolStripMenuItem)(principale, "Disconnetti").PerformClick()
         Assert.True(principale.IsDisposed)
         Assert.True(Modulo(Of BelneNix.F_SelezioneDatabase)().Visible)
-    End Sub
-
-    ''' <summary>A cell of the lines typed in as the user does: the cell becomes current and opens for
-    ''' editing (EditOnEnter, the grid has the focus), the text, then the end of the edit (Invio).</summary>
-    Private Shared Sub Scrivi(ByVal righe As DataGridView, ByVal riga As Integer, ByVal colonna As Integer, ByVal testo As String)
-        righe.Focus()
-        righe.CurrentCell = righe(colonna, riga)
-        If Not righe.IsCurrentCellInEditMode Then righe.BeginEdit(True)
-        righe.EditingControl.Text = testo
-        righe.EndEdit()
-        Application.DoEvents()
-    End Sub
-
-    ''' <summary>A key pressed in the window (its KeyDown, KeyPreview on).</summary>
-    Private Shared Sub Tasto(ByVal f As Form, ByVal tasto As Keys)
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {New KeyEventArgs(tasto)})
-        Application.DoEvents()
     End Sub
 
     <Fact>

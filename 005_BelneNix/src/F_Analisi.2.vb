@@ -171,6 +171,7 @@ Partial Public Class F_Analisi
 
         Griglia.DataSource = Nothing
         Griglia.RowCount = 1
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
 
         Griglia.Refresh()
@@ -226,6 +227,7 @@ Partial Public Class F_Analisi
 
         GrigliaAnniMesi.DataSource = Nothing
         GrigliaAnniMesi.RowCount = 1
+        GrigliaAnniMesi.CurrentCell = Nothing
         GrigliaAnniMesi.ColumnCount = 0
 
         GrigliaAnniMesi.Refresh()

@@ -24,6 +24,7 @@ Public Class F_ArticoliAPP
         Griglia.DataSource = Nothing
         ' The grid is emptied before rebinding so its columns are regenerated from the DataTable.
         Griglia.RowCount = 1
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
         Griglia.Refresh()
         ' Column order is relied on by index elsewhere: 0 Indice, 1 Data, 2 Identificativo, 3

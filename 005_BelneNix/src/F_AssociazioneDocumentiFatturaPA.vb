@@ -42,6 +42,7 @@ Public Class F_AssociazioneDocumentiFatturaPA
         Griglia.DataSource = Nothing
         ' Setting ColumnCount to 0 drops every row, so the grid is rebuilt empty.
         Griglia.RowCount = 1
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
         Griglia.Refresh()
         Dim Colonna0 As New DataGridViewTextBoxColumn, Colonna1 As New DataGridViewTextBoxColumn, Colonna2 As New DataGridViewTextBoxColumn, Colonna3 As New DataGridViewTextBoxColumn
@@ -387,6 +388,7 @@ Public Class F_AssociazioneDocumentiFatturaPA
         GrigliaDocumentiCollegati.Visible = False
         GrigliaDocumentiCollegati.DataSource = Nothing
         GrigliaDocumentiCollegati.RowCount = 1
+        GrigliaDocumentiCollegati.CurrentCell = Nothing
         GrigliaDocumentiCollegati.ColumnCount = 0
         GrigliaDocumentiCollegati.Refresh()
         Dim Colonna0 As New DataGridViewTextBoxColumn, Colonna1 As New DataGridViewTextBoxColumn, Colonna2 As New DataGridViewTextBoxColumn, Colonna3 As New DataGridViewTextBoxColumn, Colonna4 As New DataGridViewTextBoxColumn

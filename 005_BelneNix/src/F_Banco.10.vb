@@ -550,6 +550,7 @@ Partial Public Class F_Banco
         GrigliaIvaDocumento.DataSource = Nothing
 
         GrigliaIvaDocumento.RowCount = 1
+        GrigliaIvaDocumento.CurrentCell = Nothing
         GrigliaIvaDocumento.ColumnCount = 0
         GrigliaIvaDocumento.Refresh()
 

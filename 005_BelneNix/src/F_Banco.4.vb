@@ -63,6 +63,7 @@ Partial Public Class F_Banco
         RigheScontrino.RowCount = 1
         ' Dropping every column also drops every row, so the inserts below start from index 0 on
         ' an empty grid.
+        RigheScontrino.CurrentCell = Nothing
         RigheScontrino.ColumnCount = 0
         RigheScontrino.Refresh()
 

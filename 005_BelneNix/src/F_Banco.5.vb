@@ -141,6 +141,7 @@ Partial Public Class F_Banco
 
         GrigliaPulsanti.DataSource = Nothing
         GrigliaPulsanti.RowCount = 1
+        GrigliaPulsanti.CurrentCell = Nothing
         GrigliaPulsanti.ColumnCount = 0
         GrigliaPulsanti.Refresh()
         ' Columns are built by hand below. With auto generation off, only those columns appear, at

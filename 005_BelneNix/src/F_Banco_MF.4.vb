@@ -28,6 +28,7 @@ Partial Public Class F_Banco_MF
         ' ColumnCount is reset.
         Griglia.DataSource = Nothing
         Griglia.RowCount = 1
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
         Griglia.Refresh()
         Codice.HeaderText = "Codice"

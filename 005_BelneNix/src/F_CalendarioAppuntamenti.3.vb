@@ -441,6 +441,7 @@ Partial Public Class F_CalendarioAppuntamenti
         ' The DataSource must be cleared before RowCount and ColumnCount can be set.
         Griglia.DataSource = Nothing
         Griglia.RowCount = 1
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
 
         Dim PulsanteVisualizzaInfo As New DataGridViewButtonColumn

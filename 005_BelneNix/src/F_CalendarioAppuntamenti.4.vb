@@ -33,6 +33,7 @@ Partial Public Class F_CalendarioAppuntamenti
         ' previous week's columns before the new ones are inserted.
         Griglia.DataSource = Nothing
         Griglia.RowCount = 1
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
 
 
@@ -153,6 +154,7 @@ Partial Public Class F_CalendarioAppuntamenti
 
         GrigliaTemp.DataSource = Nothing
         GrigliaTemp.RowCount = 1
+        GrigliaTemp.CurrentCell = Nothing
         GrigliaTemp.ColumnCount = 0
 
         GrigliaTemp.Refresh()
@@ -359,6 +361,7 @@ Partial Public Class F_CalendarioAppuntamenti
 
         GrigliaTemp.DataSource = Nothing
         GrigliaTemp.RowCount = 1
+        GrigliaTemp.CurrentCell = Nothing
         GrigliaTemp.ColumnCount = 0
 
         GrigliaTemp.Refresh()

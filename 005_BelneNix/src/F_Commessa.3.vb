@@ -111,6 +111,7 @@ Partial Public Class F_Commessa
         ' DataSource is set. ColumnCount = 0 then removes every column, and the rows with them.
         GrigliaDocumenti.DataSource = Nothing
         GrigliaDocumenti.RowCount = 1
+        GrigliaDocumenti.CurrentCell = Nothing
         GrigliaDocumenti.ColumnCount = 0
         GrigliaDocumenti.Refresh()
 
@@ -229,6 +230,7 @@ Partial Public Class F_Commessa
         GrigliaArticoli.Visible = False
         GrigliaArticoli.DataSource = Nothing
         GrigliaArticoli.RowCount = 1
+        GrigliaArticoli.CurrentCell = Nothing
         GrigliaArticoli.ColumnCount = 0
         GrigliaArticoli.Refresh()
 
@@ -330,6 +332,7 @@ Partial Public Class F_Commessa
         GrigliaScadenzeDaSaldare.Visible = False
         GrigliaScadenzeDaSaldare.DataSource = Nothing
         GrigliaScadenzeDaSaldare.RowCount = 1
+        GrigliaScadenzeDaSaldare.CurrentCell = Nothing
         GrigliaScadenzeDaSaldare.ColumnCount = 0
         GrigliaScadenzeDaSaldare.Refresh()
 
@@ -422,6 +425,7 @@ Partial Public Class F_Commessa
         GrigliaScadenzeSaldate.Visible = False
         GrigliaScadenzeSaldate.DataSource = Nothing
         GrigliaScadenzeSaldate.RowCount = 1
+        GrigliaScadenzeSaldate.CurrentCell = Nothing
         GrigliaScadenzeSaldate.ColumnCount = 0
         GrigliaScadenzeSaldate.Refresh()
 

@@ -190,6 +190,7 @@ Partial Public Class F_Commessa
     ' DataGridView throws when ColumnCount or RowCount is assigned.
     GrigliaTempDocumenti.DataSource = Nothing
     GrigliaTempDocumenti.RowCount = 1
+    GrigliaTempDocumenti.CurrentCell = Nothing
     GrigliaTempDocumenti.ColumnCount = 0
     GrigliaTempDocumenti.Refresh()
 

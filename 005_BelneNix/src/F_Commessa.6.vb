@@ -14,6 +14,7 @@ Partial Public Class F_Commessa
         GrigliaTempScadenze.RowCount = 1
         ' Dropping every column makes each call start from an empty grid, so repeated calls never
         ' add a second copy of the columns.
+        GrigliaTempScadenze.CurrentCell = Nothing
         GrigliaTempScadenze.ColumnCount = 0
         GrigliaTempScadenze.Refresh()
         ' With auto-generation off, only the columns inserted below are shown, even though the
@@ -206,6 +207,7 @@ Partial Public Class F_Commessa
 
         GrigliaTempArticoli.DataSource = Nothing
         GrigliaTempArticoli.RowCount = 1
+        GrigliaTempArticoli.CurrentCell = Nothing
         GrigliaTempArticoli.ColumnCount = 0
         GrigliaTempArticoli.Refresh()
         GrigliaTempArticoli.AutoGenerateColumns = False

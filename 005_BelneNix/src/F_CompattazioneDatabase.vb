@@ -28,6 +28,7 @@ Public Class F_CompattazioneDatabase
         ' Resets the grid to unbound. Clearing the columns also drops the rows, and a single Fill
         ' column is then inserted at index 0, the cell every step in CancellaDati writes into.
         GrigliaRecordCancellati.RowCount = 1
+        GrigliaRecordCancellati.CurrentCell = Nothing
         GrigliaRecordCancellati.ColumnCount = 0
 
         GrigliaRecordCancellati.Refresh()
@@ -72,6 +73,7 @@ Public Class F_CompattazioneDatabase
 
         GrigliaAllegatiDaCancellare.DataSource = Nothing
         GrigliaAllegatiDaCancellare.RowCount = 1
+        GrigliaAllegatiDaCancellare.CurrentCell = Nothing
         GrigliaAllegatiDaCancellare.ColumnCount = 0
         GrigliaAllegatiDaCancellare.Refresh()
         ' With AutoGenerateColumns off, only the columns inserted below appear, at the fixed
@@ -122,6 +124,7 @@ Public Class F_CompattazioneDatabase
 
         GrigliaDocumentiDaCancellare.DataSource = Nothing
         GrigliaDocumentiDaCancellare.RowCount = 1
+        GrigliaDocumentiDaCancellare.CurrentCell = Nothing
         GrigliaDocumentiDaCancellare.ColumnCount = 0
         GrigliaDocumentiDaCancellare.Refresh()
         ' Only the columns inserted below appear, so Indice is always column 0 for the attachment
@@ -188,6 +191,7 @@ Public Class F_CompattazioneDatabase
 
         GrigliaMovimentiArticoli.DataSource = Nothing
         GrigliaMovimentiArticoli.RowCount = 1
+        GrigliaMovimentiArticoli.CurrentCell = Nothing
         GrigliaMovimentiArticoli.ColumnCount = 0
         GrigliaMovimentiArticoli.Refresh()
         ' Only the six columns inserted below appear, at the positions ComprimiMovimentiArticoli

@@ -280,6 +280,7 @@ Partial Public Class F_Configurazioni
         ' is assigned.
         Griglia.DataSource = Nothing
         Griglia.RowCount = 1
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
         Griglia.Refresh()
 

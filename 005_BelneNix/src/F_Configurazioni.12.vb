@@ -14,6 +14,7 @@ Partial Public Class F_Configurazioni
         GrigliaEnasarco.Visible = False
         GrigliaEnasarco.DataSource = Nothing
         GrigliaEnasarco.RowCount = 1
+        GrigliaEnasarco.CurrentCell = Nothing
         GrigliaEnasarco.ColumnCount = 0
         GrigliaEnasarco.Refresh()
 

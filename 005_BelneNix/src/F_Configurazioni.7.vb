@@ -184,6 +184,7 @@ Partial Public Class F_Configurazioni
             .Visible = False
             .DataSource = Nothing
             .RowCount = 1
+            .CurrentCell = Nothing
             .ColumnCount = 0
             .Refresh()
 

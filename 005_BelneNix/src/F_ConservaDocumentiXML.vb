@@ -65,6 +65,7 @@ Errore:
         Dim ColDimensione As New DataGridViewTextBoxColumn
 
         GrigliaFile.RowCount = 0
+        GrigliaFile.CurrentCell = Nothing
         GrigliaFile.ColumnCount = 0
 
         ColPercorso.HeaderText = "Percorso"

@@ -74,6 +74,7 @@ Public Class F_DatabaseLocaliAccesso
         Griglia.RowCount = 1
         ' Removing the columns also empties all rows; CancellaTutti_Click relies on this to clear
         ' the list.
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
         Griglia.Refresh()
         Griglia.AutoGenerateColumns = False

@@ -886,6 +886,7 @@ Public Class F_DiarioPresenze
 
         Me.GrigliaRiepilogo.DataSource = Nothing
         Me.GrigliaRiepilogo.RowCount = 1
+        Me.GrigliaRiepilogo.CurrentCell = Nothing
         Me.GrigliaRiepilogo.ColumnCount = 0
 
         Me.GrigliaRiepilogo.Refresh()
@@ -999,6 +1000,7 @@ Public Class F_DiarioPresenze
     Sub AggiornaGrigliaRiepilogoTMP()
         Me.GrigliaRiepilogoTMP.DataSource = Nothing
         Me.GrigliaRiepilogoTMP.RowCount = 1
+        Me.GrigliaRiepilogoTMP.CurrentCell = Nothing
         Me.GrigliaRiepilogoTMP.ColumnCount = 0
         Me.GrigliaRiepilogoTMP.Refresh()
         ' AutoGenerateColumns is off, so the bound grid keeps exactly the four columns below, at

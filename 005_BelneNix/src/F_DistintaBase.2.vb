@@ -35,6 +35,7 @@ Partial Public Class F_DistintaBase
         GrigliaArticoli.RowCount = 1
         ' Dropping every column also removes the button column added by the previous call. Without
         ' this, each refresh would add another Add button column.
+        GrigliaArticoli.CurrentCell = Nothing
         GrigliaArticoli.ColumnCount = 0
         GrigliaArticoli.Refresh()
 

@@ -124,6 +124,7 @@ Partial Public Class F_DistintaBase
         ' the grid is bound. Setting ColumnCount to 0 also removes every row, so all existing
         ' components are lost and the caller must refill the grid after this rebuild.
         GrigliaComponenti.RowCount = 1
+        GrigliaComponenti.CurrentCell = Nothing
         GrigliaComponenti.ColumnCount = 0
         GrigliaComponenti.Refresh()
 

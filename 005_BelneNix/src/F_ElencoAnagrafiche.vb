@@ -185,6 +185,7 @@ Public Class F_ElencoAnagrafiche
         Griglia.Visible = False
         Griglia.DataSource = Nothing
         Griglia.RowCount = 1
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
         Griglia.Refresh()
 
@@ -379,6 +380,7 @@ Public Class F_ElencoAnagrafiche
         Dim Scommessa As New MySqlClient.MySqlCommand
         GrigliaDimensioniColonne.DataSource = Nothing
         GrigliaDimensioniColonne.RowCount = 1
+        GrigliaDimensioniColonne.CurrentCell = Nothing
         GrigliaDimensioniColonne.ColumnCount = 0
         GrigliaDimensioniColonne.Refresh()
         DataTable.TableName = "LarghezzaColonne"
@@ -645,6 +647,7 @@ Public Class F_ElencoAnagrafiche
         GrigliaFiltri.Visible = False
         GrigliaFiltri.DataSource = Nothing
         GrigliaFiltri.RowCount = 1
+        GrigliaFiltri.CurrentCell = Nothing
         GrigliaFiltri.ColumnCount = 0
         GrigliaFiltri.Refresh()
         Dim ColonnaDescrizione As DataGridViewTextBoxColumn

@@ -386,6 +386,7 @@ Public Class F_ElencoAutomezziAziendali
     ' One empty row stays after the reset. The Activated handler relies on RowCount > 1 to tell
     ' that real rows were added.
     GrigliaRiepilogo.RowCount = 1
+    GrigliaRiepilogo.CurrentCell = Nothing
     GrigliaRiepilogo.ColumnCount = 0
 
     Colonna = New DataGridViewTextBoxColumn
@@ -536,6 +537,7 @@ Public Class F_ElencoAutomezziAziendali
 
     GrigliaRiepilogo.DataSource = Nothing
     GrigliaRiepilogo.RowCount = 1
+    GrigliaRiepilogo.CurrentCell = Nothing
     GrigliaRiepilogo.ColumnCount = 0
 
     Colonna = New DataGridViewTextBoxColumn

@@ -97,6 +97,7 @@ Public Class F_ElencoClientiFornitori
         Griglia.RowCount = 1
         ' Setting ColumnCount to 0 removes every column and all rows with them, so the grid is
         ' empty before the seven columns are inserted.
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
         Griglia.Refresh()
 
@@ -173,6 +174,7 @@ Public Class F_ElencoClientiFornitori
         GrigliaDettaglio.DataSource = Nothing
 
         GrigliaDettaglio.RowCount = 0
+        GrigliaDettaglio.CurrentCell = Nothing
         GrigliaDettaglio.ColumnCount = 0
         GrigliaDettaglio.Refresh()
 
@@ -338,6 +340,7 @@ Public Class F_ElencoClientiFornitori
 
         DimensionaGriglia()
         GrigliaDettaglio.RowCount = 0
+        GrigliaDettaglio.CurrentCell = Nothing
         GrigliaDettaglio.ColumnCount = 0
         GrigliaDettaglio.Refresh()
 
@@ -637,6 +640,7 @@ Public Class F_ElencoClientiFornitori
             ' ClearSelection raises SelectionChanged, which exits because no row is selected, so
             ' the detail grid is emptied here instead.
             GrigliaDettaglio.RowCount = 0
+            GrigliaDettaglio.CurrentCell = Nothing
             GrigliaDettaglio.ColumnCount = 0
             GrigliaDettaglio.Refresh()
 
@@ -708,6 +712,7 @@ Public Class F_ElencoClientiFornitori
         ' emptied instead of queried.
         If PartitaIvaRigaSelezionata.Text = "" And CodiceFiscaleRigaSelezionata.Text = "" Then
             GrigliaDettaglio.RowCount = 0
+            GrigliaDettaglio.CurrentCell = Nothing
             GrigliaDettaglio.ColumnCount = 0
             GrigliaDettaglio.Refresh()
         Else

@@ -34,6 +34,7 @@ Public Class F_ElencoInventari
         Griglia.Visible = False
         Griglia.DataSource = Nothing
         Griglia.RowCount = 1
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
         Griglia.Refresh()
         Griglia.AutoGenerateColumns = False

@@ -104,6 +104,7 @@ Public Class F_ElencoSchedeProduzione
         ' rejects them. ColumnCount = 0 drops the old columns, so the inserts below start again at
         ' index 0.
         Griglia.RowCount = 1
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
         Griglia.Refresh()
         ' With this off, only the columns defined below are shown. Otherwise Select * would add a

@@ -135,6 +135,7 @@ Public Class F_Enasarco
         ' Dimensiono la griglia...
         Griglia.DataSource = Nothing
         Griglia.RowCount = 1
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
         Griglia.Refresh()
 
@@ -207,6 +208,7 @@ Public Class F_Enasarco
     Sub AggiornaGrigliaTEMP()
         GrigliaTemp.DataSource = Nothing
         GrigliaTemp.RowCount = 1
+        GrigliaTemp.CurrentCell = Nothing
         GrigliaTemp.ColumnCount = 0
         GrigliaTemp.Refresh()
 

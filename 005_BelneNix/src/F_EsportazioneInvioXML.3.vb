@@ -313,31 +313,37 @@ errore:
         ' RowCount. Setting ColumnCount to 0 then removes all columns and rows.
         Righe.DataSource = Nothing
         Righe.RowCount = 1
+        Righe.CurrentCell = Nothing
         Righe.ColumnCount = 0
         Righe.Refresh()
 
         GrigliaRiferimentiDocumenti.DataSource = Nothing
         GrigliaRiferimentiDocumenti.RowCount = 1
+        GrigliaRiferimentiDocumenti.CurrentCell = Nothing
         GrigliaRiferimentiDocumenti.ColumnCount = 0
         GrigliaRiferimentiDocumenti.Refresh()
 
         GrigliaRiferimenti.DataSource = Nothing
         GrigliaRiferimenti.RowCount = 1
+        GrigliaRiferimenti.CurrentCell = Nothing
         GrigliaRiferimenti.ColumnCount = 0
         GrigliaRiferimenti.Refresh()
 
         GrigliaAltriDati.DataSource = Nothing
         GrigliaAltriDati.RowCount = 1
+        GrigliaAltriDati.CurrentCell = Nothing
         GrigliaAltriDati.ColumnCount = 0
         GrigliaAltriDati.Refresh()
 
         GrigliaScadenze.DataSource = Nothing
         GrigliaScadenze.RowCount = 1
+        GrigliaScadenze.CurrentCell = Nothing
         GrigliaScadenze.ColumnCount = 0
         GrigliaScadenze.Refresh()
 
         GrigliaIvaDocumento.DataSource = Nothing
         GrigliaIvaDocumento.RowCount = 1
+        GrigliaIvaDocumento.CurrentCell = Nothing
         GrigliaIvaDocumento.ColumnCount = 0
         GrigliaIvaDocumento.Refresh()
 

@@ -108,6 +108,7 @@ Partial Public Class F_EsportazioneInvioXML
         ' not duplicate them on every refresh.
         Righe.DataSource = Nothing
         Righe.RowCount = 1
+        Righe.CurrentCell = Nothing
         Righe.ColumnCount = 0
         Righe.Refresh()
 
@@ -295,6 +296,7 @@ Partial Public Class F_EsportazioneInvioXML
 
         GrigliaAltriDati.DataSource = Nothing
         GrigliaAltriDati.RowCount = 1
+        GrigliaAltriDati.CurrentCell = Nothing
         GrigliaAltriDati.ColumnCount = 0
         GrigliaAltriDati.Refresh()
 
@@ -418,6 +420,7 @@ Partial Public Class F_EsportazioneInvioXML
 
         GrigliaRiferimenti.DataSource = Nothing
         GrigliaRiferimenti.RowCount = 1
+        GrigliaRiferimenti.CurrentCell = Nothing
         GrigliaRiferimenti.ColumnCount = 0
         GrigliaRiferimenti.Refresh()
 
@@ -504,6 +507,7 @@ Partial Public Class F_EsportazioneInvioXML
 
         GrigliaScadenze.DataSource = Nothing
         GrigliaScadenze.RowCount = 1
+        GrigliaScadenze.CurrentCell = Nothing
         GrigliaScadenze.ColumnCount = 0
         GrigliaScadenze.Refresh()
 
@@ -594,6 +598,7 @@ Partial Public Class F_EsportazioneInvioXML
 
         GrigliaIvaDocumento.DataSource = Nothing
         GrigliaIvaDocumento.RowCount = 1
+        GrigliaIvaDocumento.CurrentCell = Nothing
         GrigliaIvaDocumento.ColumnCount = 0
         GrigliaIvaDocumento.Refresh()
 

@@ -8,6 +8,7 @@ Partial Public Class F_EsportazioneInvioXML
         ' Old columns are removed first so that repeated calls do not stack duplicate columns.
         GrigliaCollegamentiRigheRiferimentiDocumenti.DataSource = Nothing
         GrigliaCollegamentiRigheRiferimentiDocumenti.RowCount = 1
+        GrigliaCollegamentiRigheRiferimentiDocumenti.CurrentCell = Nothing
         GrigliaCollegamentiRigheRiferimentiDocumenti.ColumnCount = 0
         GrigliaCollegamentiRigheRiferimentiDocumenti.Refresh()
         ' Only the three columns built below are shown, even though the query returns every field.
@@ -247,6 +248,7 @@ Partial Public Class F_EsportazioneInvioXML
         ' PULISCE LE RIGHE E LE COLONNE PER LA DIMENSIONE
         GrigliaErrori.DataSource = Nothing
         GrigliaErrori.RowCount = 1
+        GrigliaErrori.CurrentCell = Nothing
         GrigliaErrori.ColumnCount = 0
         GrigliaErrori.Refresh()
 

@@ -245,6 +245,7 @@ Partial Public Class F_EsportazioneInvioXML
         GrigliaRiferimentiDocumenti.RowCount = 1
         ' Removing all columns first means the Insert calls below rebuild the layout instead of
         ' adding a second set on every refresh.
+        GrigliaRiferimentiDocumenti.CurrentCell = Nothing
         GrigliaRiferimentiDocumenti.ColumnCount = 0
         GrigliaRiferimentiDocumenti.Refresh()
         ' With AutoGenerateColumns off, only the nine columns inserted below appear. SELECT *

@@ -213,6 +213,7 @@ Partial Public Class F_FEInviate
         ' data-bound.
         Griglia.DataSource = Nothing
         Griglia.RowCount = 1
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
         Griglia.Refresh()
 

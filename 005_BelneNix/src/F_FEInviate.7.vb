@@ -13,6 +13,7 @@ Partial Public Class F_FEInviate
 
         GrigliaTemp.DataSource = Nothing
         GrigliaTemp.RowCount = 1
+        GrigliaTemp.CurrentCell = Nothing
         GrigliaTemp.ColumnCount = 0
         GrigliaTemp.Refresh()
         GrigliaTemp.AutoGenerateColumns = False

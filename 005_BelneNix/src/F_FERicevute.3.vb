@@ -19,6 +19,7 @@ Partial Public Class F_FERicevute
         ' below start from index 0 and repeated calls do not stack duplicate columns.
         Griglia.DataSource = Nothing
         Griglia.RowCount = 1
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
         Griglia.Refresh()
 
@@ -198,6 +199,7 @@ Partial Public Class F_FERicevute
         Griglia2.Visible = False
         Griglia2.DataSource = Nothing
         Griglia2.RowCount = 1
+        Griglia2.CurrentCell = Nothing
         Griglia2.ColumnCount = 0
         Griglia2.Refresh()
 
@@ -380,6 +382,7 @@ Partial Public Class F_FERicevute
         ' DimensionaGriglia.
         GrigliaTemp.DataSource = Nothing
         GrigliaTemp.RowCount = 1
+        GrigliaTemp.CurrentCell = Nothing
         GrigliaTemp.ColumnCount = 0
         GrigliaTemp.Refresh()
         ' AutoGenerateColumns must be False before DataSource is set, otherwise Select * would add
@@ -623,6 +626,7 @@ Partial Public Class F_FERicevute
         ' Same reset order as in AggiornaGrigliaTemp: unbind first, then clear rows and columns.
         GrigliaTemp2.DataSource = Nothing
         GrigliaTemp2.RowCount = 1
+        GrigliaTemp2.CurrentCell = Nothing
         GrigliaTemp2.ColumnCount = 0
         GrigliaTemp2.Refresh()
         GrigliaTemp2.AutoGenerateColumns = False

@@ -62,6 +62,7 @@ Partial Public Class F_FERicevute
                 ' the previous invoice's.
                 GrigliaEsiti.DataSource = Nothing
                 GrigliaEsiti.RowCount = 0
+                GrigliaEsiti.CurrentCell = Nothing
                 GrigliaEsiti.ColumnCount = 0
                 GrigliaEsiti.Refresh()
                 ' The flag ends as set by the last selected row. Griglia2 is processed afterwards
@@ -169,6 +170,7 @@ Partial Public Class F_FERicevute
             If Griglia2.Rows(i).Cells(14).Value = True Then
                 GrigliaEsiti.DataSource = Nothing
                 GrigliaEsiti.RowCount = 0
+                GrigliaEsiti.CurrentCell = Nothing
                 GrigliaEsiti.ColumnCount = 0
                 GrigliaEsiti.Refresh()
                 FatturaDisinbustata = False

@@ -163,6 +163,7 @@ L0:
         Griglia.RowCount = 1
         ' Dropping all columns also drops every row. The grid is then empty and Rows.Add appends
         ' from index 0.
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
         Griglia.Refresh()
 
@@ -231,6 +232,7 @@ L0:
         GrigliaAnteprimaExcel.Visible = False
         GrigliaAnteprimaExcel.DataSource = Nothing
         GrigliaAnteprimaExcel.RowCount = 1
+        GrigliaAnteprimaExcel.CurrentCell = Nothing
         GrigliaAnteprimaExcel.ColumnCount = 0
         GrigliaAnteprimaExcel.Refresh()
 

@@ -112,6 +112,7 @@ Public Class F_ImportazioneAnagrafiche
         GrigliaAnteprimaExcel.Visible = False
         GrigliaAnteprimaExcel.DataSource = Nothing
         GrigliaAnteprimaExcel.RowCount = 1
+        GrigliaAnteprimaExcel.CurrentCell = Nothing
         GrigliaAnteprimaExcel.ColumnCount = 0
         GrigliaAnteprimaExcel.Refresh()
 

@@ -223,6 +223,7 @@ Partial Public Class F_ImportazioneDocumentiXML
         GrigliaFile.Visible = False
         GrigliaFile.DataSource = Nothing
         GrigliaFile.RowCount = 1
+        GrigliaFile.CurrentCell = Nothing
         GrigliaFile.ColumnCount = 0
         GrigliaFile.Refresh()
 

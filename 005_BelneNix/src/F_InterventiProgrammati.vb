@@ -137,6 +137,7 @@ Public Class F_InterventiProgrammati
 
         GrigliaInterventi.DataSource = Nothing
         GrigliaInterventi.RowCount = 1
+        GrigliaInterventi.CurrentCell = Nothing
         GrigliaInterventi.ColumnCount = 0
         GrigliaInterventi.Refresh()
 
@@ -396,6 +397,7 @@ Public Class F_InterventiProgrammati
 
         GrigliaProgrammazioniTMP.DataSource = Nothing
         GrigliaProgrammazioniTMP.RowCount = 1
+        GrigliaProgrammazioniTMP.CurrentCell = Nothing
         GrigliaProgrammazioniTMP.ColumnCount = 0
         GrigliaProgrammazioniTMP.Refresh()
 
@@ -528,6 +530,7 @@ Public Class F_InterventiProgrammati
 
         GrigliaInterventiTMP.DataSource = Nothing
         GrigliaInterventiTMP.RowCount = 1
+        GrigliaInterventiTMP.CurrentCell = Nothing
         GrigliaInterventiTMP.ColumnCount = 0
         GrigliaInterventiTMP.Refresh()
 

@@ -173,6 +173,7 @@ Partial Public Class F_Inventario
         ' while the grid is bound.
         Griglia.DataSource = Nothing
         Griglia.RowCount = 1
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
         Griglia.Refresh()
 

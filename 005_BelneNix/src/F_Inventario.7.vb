@@ -203,6 +203,7 @@ Partial Public Class F_Inventario
         ' cancels.
         GrigliaGiacenzeDaImportare.DataSource = Nothing
         GrigliaGiacenzeDaImportare.RowCount = 1
+        GrigliaGiacenzeDaImportare.CurrentCell = Nothing
         GrigliaGiacenzeDaImportare.ColumnCount = 0
         GrigliaGiacenzeDaImportare.Refresh()
 

@@ -147,6 +147,7 @@ Public Class F_InvioMultiploFatture
         Griglia.Visible = False
         Griglia.DataSource = Nothing
         Griglia.RowCount = 0
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
 
         Dim ColIndice As New DataGridViewTextBoxColumn

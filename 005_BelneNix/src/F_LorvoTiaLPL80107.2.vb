@@ -176,6 +176,7 @@ ProseguimentoDopoInizializzazioneErrata:
 
         GrigliaLavorazioniDaInviare.DataSource = Nothing
         GrigliaLavorazioniDaInviare.RowCount = 1
+        GrigliaLavorazioniDaInviare.CurrentCell = Nothing
         GrigliaLavorazioniDaInviare.ColumnCount = 0
 
         GrigliaLavorazioniDaInviare.Refresh()

@@ -147,6 +147,7 @@ ProseguimentoDopoInizializzazioneErrata:
 
         GrigliaCommesseFuture.DataSource = Nothing
         GrigliaCommesseFuture.RowCount = 1
+        GrigliaCommesseFuture.CurrentCell = Nothing
         GrigliaCommesseFuture.ColumnCount = 0
 
         GrigliaCommesseFuture.Refresh()

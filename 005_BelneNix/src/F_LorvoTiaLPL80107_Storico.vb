@@ -58,6 +58,7 @@ Public Class F_LorvoTiaLPL80107_Storico
         ' after a delete, without adding duplicate columns.
         GrigliaStoricoLavorazioni.DataSource = Nothing
         GrigliaStoricoLavorazioni.RowCount = 1
+        GrigliaStoricoLavorazioni.CurrentCell = Nothing
         GrigliaStoricoLavorazioni.ColumnCount = 0
         GrigliaStoricoLavorazioni.Refresh()
         ' With autogeneration off, only the columns built below are shown, even though the query

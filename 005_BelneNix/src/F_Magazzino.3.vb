@@ -30,6 +30,7 @@ Partial Public Class F_Magazzino
         ' call.
         Griglia.DataSource = Nothing
         Griglia.RowCount = 1
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
         Griglia.Refresh()
 

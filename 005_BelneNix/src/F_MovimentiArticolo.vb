@@ -123,6 +123,7 @@ Public Class F_MovimentiArticolo
         GrigliaMovimentiArticolo.Visible = False
         GrigliaMovimentiArticolo.DataSource = Nothing
         GrigliaMovimentiArticolo.RowCount = 1
+        GrigliaMovimentiArticolo.CurrentCell = Nothing
         GrigliaMovimentiArticolo.ColumnCount = 0
         GrigliaMovimentiArticolo.Refresh()
         ' Without this, Select * would add a column for every table field besides the ones

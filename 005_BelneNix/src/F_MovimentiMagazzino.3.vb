@@ -384,6 +384,7 @@ Partial Public Class F_MovimentiMagazzino
         Griglia.RowCount = 1
         ' Removing every column lets the Insert calls below rebuild all 17 columns on each refresh
         ' without duplicates.
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
         Griglia.Refresh()
 

@@ -219,6 +219,7 @@ Partial Public Class F_PrimaNota
         Griglia.Visible = False
         Griglia.DataSource = Nothing
         Griglia.RowCount = 1
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
 
         Griglia.Refresh()

@@ -144,6 +144,7 @@ Partial Public Class F_PrimaNota
         ' amount.
         GrigliaTotali.DataSource = Nothing
         GrigliaTotali.RowCount = 1
+        GrigliaTotali.CurrentCell = Nothing
         GrigliaTotali.ColumnCount = 0
         GrigliaTotali.Refresh()
 

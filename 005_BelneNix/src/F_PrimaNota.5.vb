@@ -22,6 +22,7 @@ Partial Public Class F_PrimaNota
         ' ColumnCount = 0 then removes every column and row.
         GrigliaConti.DataSource = Nothing
         GrigliaConti.RowCount = 1
+        GrigliaConti.CurrentCell = Nothing
         GrigliaConti.ColumnCount = 0 'elimina tutte le righe
         GrigliaConti.Refresh()
         ' Only the five columns inserted below are bound, matched by DataPropertyName.

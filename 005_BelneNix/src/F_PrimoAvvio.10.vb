@@ -400,6 +400,7 @@ Partial Public Class F_PrimoAvvio
         ' do not add duplicate columns.
         GrigliaPerGrafico.DataSource = Nothing
         GrigliaPerGrafico.RowCount = 1
+        GrigliaPerGrafico.CurrentCell = Nothing
         GrigliaPerGrafico.ColumnCount = 0
         GrigliaPerGrafico.Refresh()
 

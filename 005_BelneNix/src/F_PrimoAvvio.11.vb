@@ -474,6 +474,7 @@ Partial Public Class F_PrimoAvvio
 
         GrigliaNotificheFE.DataSource = Nothing
         GrigliaNotificheFE.RowCount = 1
+        GrigliaNotificheFE.CurrentCell = Nothing
         GrigliaNotificheFE.ColumnCount = 0
         GrigliaNotificheFE.Refresh()
         GrigliaNotificheFE.Visible = False

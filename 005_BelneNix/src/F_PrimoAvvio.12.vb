@@ -93,6 +93,7 @@ Partial Public Class F_PrimoAvvio
         GrigliaOrdiniNSOTemp.RowCount = 1
         ' Clearing all columns stops the three columns inserted below from piling up again on
         ' every refresh.
+        GrigliaOrdiniNSOTemp.CurrentCell = Nothing
         GrigliaOrdiniNSOTemp.ColumnCount = 0
 
         GrigliaOrdiniNSOTemp.Refresh()

@@ -66,6 +66,7 @@ Partial Public Class F_PrimoAvvio
 
         GrigliaSezioni.DataSource = Nothing
         GrigliaSezioni.RowCount = 0
+        GrigliaSezioni.CurrentCell = Nothing
         GrigliaSezioni.ColumnCount = 0
         GrigliaSezioni.Refresh()
 
@@ -231,6 +232,7 @@ Partial Public Class F_PrimoAvvio
 
         GrigliaAnniMesi.DataSource = Nothing
         GrigliaAnniMesi.RowCount = 1
+        GrigliaAnniMesi.CurrentCell = Nothing
         GrigliaAnniMesi.ColumnCount = 0
         GrigliaAnniMesi.Refresh()
 

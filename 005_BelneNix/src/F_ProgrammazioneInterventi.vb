@@ -114,6 +114,7 @@ Public Class F_ProgrammazioneInterventi
         Griglia.DataSource = Nothing
 
         Griglia.RowCount = 1
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
         Griglia.Refresh()
 

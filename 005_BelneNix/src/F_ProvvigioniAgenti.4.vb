@@ -11,6 +11,7 @@ Partial Public Class F_ProvvigioniAgenti
         GrigliaDettaglio.RowCount = 1
         ' Dropping every column here lets the inserts below start from an empty grid, so repeated
         ' refreshes do not stack duplicate columns.
+        GrigliaDettaglio.CurrentCell = Nothing
         GrigliaDettaglio.ColumnCount = 0
         GrigliaDettaglio.Refresh()
 
@@ -150,6 +151,7 @@ USCITA:
         GrigliaDettaglio.Visible = False
         GrigliaDettaglio.DataSource = Nothing
         GrigliaDettaglio.RowCount = 1
+        GrigliaDettaglio.CurrentCell = Nothing
         GrigliaDettaglio.ColumnCount = 0
         GrigliaDettaglio.Refresh()
 

@@ -64,6 +64,7 @@ Public Class F_Query
         ' on screen.
         Griglia.DataSource = Nothing
         Griglia.RowCount = 0
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
         If LarghezzaColonneAutomatica.Checked Then
             ' AllCells measures every cell, which costs time on large results.
@@ -196,6 +197,7 @@ L0:
     Sub PulisciCampi()
         Griglia.DataSource = Nothing
         Griglia.RowCount = 0
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
         Query.Text = ""
         NomeQuery.Text = ""
@@ -383,6 +385,7 @@ L0:
         GrigliaFunzioni.Visible = False
         GrigliaFunzioni.DataSource = Nothing
         GrigliaFunzioni.RowCount = 1
+        GrigliaFunzioni.CurrentCell = Nothing
         GrigliaFunzioni.ColumnCount = 0
         GrigliaFunzioni.Refresh()
 

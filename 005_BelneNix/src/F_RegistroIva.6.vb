@@ -139,6 +139,7 @@ Partial Public Class F_RegistroIva
         GrigliaTotali.Visible = False
         GrigliaTotali.DataSource = Nothing
         GrigliaTotali.RowCount = 1
+        GrigliaTotali.CurrentCell = Nothing
         GrigliaTotali.ColumnCount = 0
         GrigliaTotali.Refresh()
         GrigliaTotali.AutoGenerateColumns = False

@@ -20,6 +20,7 @@ Partial Public Class F_RegistroIva
         Griglia.DataSource = Nothing
 
         Griglia.RowCount = 1
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
 
         Griglia.Refresh()

@@ -75,6 +75,7 @@ Public Class F_RiallineamentoGiacenze
 
         Griglia.DataSource = Nothing
         Griglia.RowCount = 1
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
         Griglia.Refresh()
 

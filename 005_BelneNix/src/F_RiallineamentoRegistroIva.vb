@@ -64,6 +64,7 @@ Public Class F_RiallineamentoRegistroIva
         ' Dropping all columns also drops the rows, so the grid starts empty before the columns
         ' are rebuilt.
         Griglia.RowCount = 1
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
         Griglia.Refresh()
 
@@ -484,6 +485,7 @@ Public Class F_RiallineamentoRegistroIva
 
         GrigliaIvaDocumenti.DataSource = Nothing
         GrigliaIvaDocumenti.RowCount = 1
+        GrigliaIvaDocumenti.CurrentCell = Nothing
         GrigliaIvaDocumenti.ColumnCount = 0
         GrigliaIvaDocumenti.Refresh()
         GrigliaIvaDocumenti.AutoGenerateColumns = False

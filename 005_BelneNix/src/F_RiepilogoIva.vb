@@ -41,6 +41,7 @@ Public Class F_RiepilogoIva
         ' Setting ColumnCount to 0 removes the columns from the previous call, so the inserts
         ' below don't add duplicates.
         Griglia.RowCount = 1
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
         Griglia.Refresh()
         ' Only the ten columns defined below appear. The Mensile and Trimestrale fields are not

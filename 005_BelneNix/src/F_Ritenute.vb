@@ -134,6 +134,7 @@ Public Class F_Ritenute
         ' amount, 3 third-party amount, 4 paid checkbox, 5 hidden document Indice.
         Griglia.DataSource = Nothing
         Griglia.RowCount = 1
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
         Griglia.Refresh()
         '
@@ -182,6 +183,7 @@ Public Class F_Ritenute
         '
         GrigliaTemp.DataSource = Nothing
         GrigliaTemp.RowCount = 1
+        GrigliaTemp.CurrentCell = Nothing
         GrigliaTemp.ColumnCount = 0
         GrigliaTemp.Refresh()
         ' With automatic columns off, only the nineteen columns inserted below appear, at fixed

@@ -341,6 +341,7 @@ Public Class F_SaldaPiuScadenze
         GrigliaScadenze.Visible = False
         GrigliaScadenze.DataSource = Nothing
         GrigliaScadenze.RowCount = 1
+        GrigliaScadenze.CurrentCell = Nothing
         GrigliaScadenze.ColumnCount = 0
         GrigliaScadenze.Refresh()
 

@@ -311,6 +311,7 @@ Partial Public Class F_Scadenzario
         Griglia.DataSource = Nothing
         'le reimposto a zero in modo che parta sempre da zero
         Griglia.RowCount = 1
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
         Griglia.Refresh()
         Griglia.AutoGenerateColumns = False

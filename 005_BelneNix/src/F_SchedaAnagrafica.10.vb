@@ -376,6 +376,7 @@ Partial Public Class F_SchedaAnagrafica
 
         GrigliaTipologiaAnagrafica.DataSource = Nothing
         GrigliaTipologiaAnagrafica.RowCount = 1
+        GrigliaTipologiaAnagrafica.CurrentCell = Nothing
         GrigliaTipologiaAnagrafica.ColumnCount = 0
         GrigliaTipologiaAnagrafica.Refresh()
         Dim FoglioCol0 As New DataGridViewTextBoxColumn()
@@ -625,6 +626,7 @@ Partial Public Class F_SchedaAnagrafica
 
         Griglia.DataSource = Nothing
         Griglia.RowCount = 1
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
         Griglia.Refresh()
 

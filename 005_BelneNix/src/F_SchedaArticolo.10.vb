@@ -94,6 +94,7 @@ Partial Public Class F_SchedaArticolo
         GrigliaLotti.Visible = False
         GrigliaLotti.DataSource = Nothing
         GrigliaLotti.RowCount = 1
+        GrigliaLotti.CurrentCell = Nothing
         GrigliaLotti.ColumnCount = 0
         GrigliaLotti.Refresh()
         ' With automatic generation off, only the seven columns built below appear, whatever the

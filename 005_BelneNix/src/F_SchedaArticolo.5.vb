@@ -254,6 +254,7 @@ Partial Public Class F_SchedaArticolo
         GrigliaMagazzini.Visible = False
         GrigliaMagazzini.DataSource = Nothing
         GrigliaMagazzini.RowCount = 1
+        GrigliaMagazzini.CurrentCell = Nothing
         GrigliaMagazzini.ColumnCount = 0
         GrigliaMagazzini.Refresh()
         GrigliaMagazzini.AutoGenerateColumns = False

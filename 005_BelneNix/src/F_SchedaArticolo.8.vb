@@ -461,6 +461,7 @@ Partial Public Class F_SchedaArticolo
         GrigliaSerialiDisponibili.ColumnHeadersVisible = False
         GrigliaSerialiDisponibili.DataSource = Nothing
         GrigliaSerialiDisponibili.RowCount = 1
+        GrigliaSerialiDisponibili.CurrentCell = Nothing
         GrigliaSerialiDisponibili.ColumnCount = 0
         GrigliaSerialiDisponibili.Refresh()
 

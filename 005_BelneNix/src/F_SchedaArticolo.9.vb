@@ -263,6 +263,7 @@ Partial Public Class F_SchedaArticolo
         ' cleared first. ColumnCount = 0 drops the columns inserted by the previous call;
         ' otherwise each refresh would add seven more.
         GrigliaUltimiAcquisti.RowCount = 1
+        GrigliaUltimiAcquisti.CurrentCell = Nothing
         GrigliaUltimiAcquisti.ColumnCount = 0
         GrigliaUltimiAcquisti.Refresh()
 

@@ -155,6 +155,7 @@ Partial Public Class F_SchedaArticolo
         ' columns before they are rebuilt.
         GrigliaCodiciABarre.DataSource = Nothing
         GrigliaCodiciABarre.RowCount = 1
+        GrigliaCodiciABarre.CurrentCell = Nothing
         GrigliaCodiciABarre.ColumnCount = 0
         GrigliaCodiciABarre.Refresh()
         ' This is off so a later binding does not add columns beyond the two below.

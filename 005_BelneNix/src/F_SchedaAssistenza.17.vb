@@ -268,6 +268,7 @@ Partial Public Class F_SchedaAssistenza
       ' rejects those changes. Clearing the columns keeps repeated calls from adding a second set.
       GrigliaTemp.DataSource = Nothing
       GrigliaTemp.RowCount = 1
+      GrigliaTemp.CurrentCell = Nothing
       GrigliaTemp.ColumnCount = 0
       GrigliaTemp.Refresh()
 

@@ -25,6 +25,7 @@ Partial Public Class F_SchedaAssistenza
         ' is detached first.
         Griglia.DataSource = Nothing
         Griglia.RowCount = 1
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
 
         Dim Colonna As New DataGridViewTextBoxColumn

@@ -248,6 +248,7 @@ Partial Public Class F_SchedaAssistenza
         ' before the rebuild.
         RigheAssistenza.DataSource = Nothing
         RigheAssistenza.RowCount = 1
+        RigheAssistenza.CurrentCell = Nothing
         RigheAssistenza.ColumnCount = 0
         RigheAssistenza.Refresh()
 

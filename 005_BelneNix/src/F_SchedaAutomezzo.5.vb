@@ -127,6 +127,7 @@ Partial Public Class F_SchedaAutomezzo
         GrigliaRiepilogo.DataSource = Nothing
 
         GrigliaRiepilogo.RowCount = 1
+        GrigliaRiepilogo.CurrentCell = Nothing
         GrigliaRiepilogo.ColumnCount = 0
 
         ColAnno = New DataGridViewTextBoxColumn()

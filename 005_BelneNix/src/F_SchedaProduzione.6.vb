@@ -287,6 +287,7 @@ Partial Public Class F_SchedaProduzione
         GrigliaComponenti.RowCount = 1
         ' Removing every column first keeps the inserts below from adding a second copy of each
         ' column on every refresh.
+        GrigliaComponenti.CurrentCell = Nothing
         GrigliaComponenti.ColumnCount = 0
         GrigliaComponenti.Refresh()
         ' With automatic columns off, only the columns defined here appear, even though the query

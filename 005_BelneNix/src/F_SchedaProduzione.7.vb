@@ -429,6 +429,7 @@ Partial Public Class F_SchedaProduzione
         ' The grid is emptied of data and columns before rebuilding, so repeated calls do not
         ' stack columns.
         GrigliaDistintaBaseArticoloDaProdurre.RowCount = 1
+        GrigliaDistintaBaseArticoloDaProdurre.CurrentCell = Nothing
         GrigliaDistintaBaseArticoloDaProdurre.ColumnCount = 0
         GrigliaDistintaBaseArticoloDaProdurre.Refresh()
 

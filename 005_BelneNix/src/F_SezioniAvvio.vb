@@ -22,6 +22,7 @@ Public Class F_SezioniAvvio
         ' duplicate them.
         GrigliaSezioni.DataSource = Nothing
         GrigliaSezioni.RowCount = 0
+        GrigliaSezioni.CurrentCell = Nothing
         GrigliaSezioni.ColumnCount = 0
         GrigliaSezioni.Refresh()
 
@@ -329,6 +330,7 @@ Public Class F_SezioniAvvio
 
         GrigliaSezioni.DataSource = Nothing
         GrigliaSezioni.RowCount = 1
+        GrigliaSezioni.CurrentCell = Nothing
         GrigliaSezioni.ColumnCount = 0
         GrigliaSezioni.Refresh()
 

@@ -389,6 +389,7 @@ Public Class F_SituazioneCompletaPagamentiAnagrafiche
         Griglia.Rows.Clear()
         Griglia.DataSource = Nothing
         Griglia.RowCount = 1
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
         Griglia.Refresh()
         Griglia.AutoGenerateColumns = False
@@ -827,6 +828,7 @@ Public Class F_SituazioneCompletaPagamentiAnagrafiche
 
         GrigliaTemp.DataSource = Nothing
         GrigliaTemp.RowCount = 1
+        GrigliaTemp.CurrentCell = Nothing
         GrigliaTemp.ColumnCount = 0
         GrigliaTemp.Refresh()
         LabelNessuDato.Visible = False

@@ -59,6 +59,7 @@ Partial Public Class F_SituazioneCompletaPagamentiDocumenti
         Griglia.DataSource = Nothing
 
         Griglia.RowCount = 1
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
 
         Griglia.Refresh()

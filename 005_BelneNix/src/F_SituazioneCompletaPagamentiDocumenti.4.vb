@@ -18,6 +18,7 @@ Partial Public Class F_SituazioneCompletaPagamentiDocumenti
           ' rejects both while it is data-bound.
           GrigliaTemp.DataSource = Nothing
           GrigliaTemp.RowCount = 1
+          GrigliaTemp.CurrentCell = Nothing
           GrigliaTemp.ColumnCount = 0
           GrigliaTemp.Refresh()
           ' With AutoGenerateColumns off, only the columns inserted below appear. Query fields

@@ -192,6 +192,7 @@ Partial Public Class F_SpostamentoArticoli
         ' All columns are removed and rebuilt below; other code reads cells by index 0 to 6 in
         ' this order.
         GrigliaSpostamento.RowCount = 1
+        GrigliaSpostamento.CurrentCell = Nothing
         GrigliaSpostamento.ColumnCount = 0
         GrigliaSpostamento.Refresh()
 

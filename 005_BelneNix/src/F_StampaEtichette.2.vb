@@ -329,6 +329,7 @@ Partial Public Class F_StampaEtichette
         GrigliaStampaEtichette.DataSource = Nothing
         GrigliaStampaEtichette.RowCount = 1
 
+        GrigliaStampaEtichette.CurrentCell = Nothing
         GrigliaStampaEtichette.ColumnCount = 0
 
         GrigliaStampaEtichette.Refresh()

@@ -69,6 +69,7 @@ Partial Public Class F_StampaEtichetteNEW
         GrigliaEtichette.DataSource = Nothing 'serve perchè quando faccio routine non si inizializza (se è gia inizializzata come quando faccio routine la rimette tutta vuota) ' quando carico l'anagrafica e in .temp non c'è la tabella (es. stanno creando un app su WC) se la griglia è collegata ad una tabella data source il programma si blocca!!!!
         ' One row is left, which is the new-row placeholder that users type into.
         GrigliaEtichette.RowCount = 1
+        GrigliaEtichette.CurrentCell = Nothing
         GrigliaEtichette.ColumnCount = 0
         GrigliaEtichette.Refresh()
 

@@ -133,6 +133,7 @@ Partial Public Class F_StampaEtichetteNEW
         ' the grid is bound. ColumnCount = 0 also removes the rows.
         Griglia.DataSource = Nothing
         Griglia.RowCount = 1
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
         Griglia.Refresh()
 
@@ -246,6 +247,7 @@ Partial Public Class F_StampaEtichetteNEW
 
         Griglia.DataSource = Nothing
         Griglia.RowCount = 1
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
         Griglia.Refresh()
 
@@ -352,6 +354,7 @@ Partial Public Class F_StampaEtichetteNEW
 
         Griglia.DataSource = Nothing
         Griglia.RowCount = 1
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
         Griglia.Refresh()
 

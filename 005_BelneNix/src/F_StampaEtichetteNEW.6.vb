@@ -15,6 +15,7 @@ Partial Public Class F_StampaEtichetteNEW
         ' this grid.
         Griglia.DataSource = Nothing
         Griglia.RowCount = 1
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
         Griglia.Refresh()
         ' Must be off before binding; otherwise "Select *" would add a column for every field in
@@ -131,6 +132,7 @@ Partial Public Class F_StampaEtichetteNEW
         ' before the destination columns are added.
         Griglia.DataSource = Nothing
         Griglia.RowCount = 1
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
         Griglia.Refresh()
         Griglia.AutoGenerateColumns = False

@@ -11,6 +11,7 @@ Partial Public Class F_StatisticheNEW
         ' by DataPropertyName.
         GrigliaUscita.DataSource = Nothing
         GrigliaUscita.RowCount = 1
+        GrigliaUscita.CurrentCell = Nothing
         GrigliaUscita.ColumnCount = 0
         GrigliaUscita.Refresh()
         GrigliaUscita.AutoGenerateColumns = False
@@ -259,6 +260,7 @@ Partial Public Class F_StatisticheNEW
     Public Sub AggiornaGrigliaIvaUscita()
         GrigliaUscita.DataSource = Nothing
         GrigliaUscita.RowCount = 1
+        GrigliaUscita.CurrentCell = Nothing
         GrigliaUscita.ColumnCount = 0
         GrigliaUscita.Refresh()
         GrigliaUscita.AutoGenerateColumns = False

@@ -18,6 +18,7 @@ Partial Public Class F_StatisticheNEW
         ' again at positions 0 to 3 on each call.
         GrigliaUscita.DataSource = Nothing
         GrigliaUscita.RowCount = 1
+        GrigliaUscita.CurrentCell = Nothing
         GrigliaUscita.ColumnCount = 0
         GrigliaUscita.Refresh()
 

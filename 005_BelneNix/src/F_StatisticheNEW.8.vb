@@ -202,6 +202,7 @@ Partial Public Class F_StatisticheNEW
         ' the fixed-index inserts below start from an empty grid.
         GrigliaIngresso.DataSource = Nothing
         GrigliaIngresso.RowCount = 1
+        GrigliaIngresso.CurrentCell = Nothing
         GrigliaIngresso.ColumnCount = 0
 
         GrigliaIngresso.Refresh()

@@ -16,6 +16,7 @@ Partial Public Class F_StatisticheNEW
         ' does not allow its rows or columns to be set directly.
         GrigliaIngresso.DataSource = Nothing
         GrigliaIngresso.RowCount = 1
+        GrigliaIngresso.CurrentCell = Nothing
         GrigliaIngresso.ColumnCount = 0
         GrigliaIngresso.Refresh()
 
@@ -221,6 +222,7 @@ Partial Public Class F_StatisticheNEW
         GrigliaIngresso.Visible = False
         GrigliaIngresso.DataSource = Nothing
         GrigliaIngresso.RowCount = 1
+        GrigliaIngresso.CurrentCell = Nothing
         GrigliaIngresso.ColumnCount = 0
         GrigliaIngresso.Refresh()
         GrigliaIngresso.AutoGenerateColumns = False

@@ -46,6 +46,7 @@ Public Class F_SvegliaConnessione
         ' drops the previous Indice column so it is not added twice.
         Griglia.DataSource = Nothing
         Griglia.RowCount = 1
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
         Griglia.Refresh()
         Griglia.AutoGenerateColumns = False
@@ -96,6 +97,7 @@ Public Class F_SvegliaConnessione
 
         Griglia2.DataSource = Nothing
         Griglia2.RowCount = 1
+        Griglia2.CurrentCell = Nothing
         Griglia2.ColumnCount = 0
         Griglia2.Refresh()
         Griglia2.AutoGenerateColumns = False

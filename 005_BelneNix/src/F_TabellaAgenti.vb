@@ -93,6 +93,7 @@ Public Class F_TabellaAgenti
         Griglia.Visible = False
         Griglia.DataSource = Nothing
         Griglia.RowCount = 1
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
         Griglia.Refresh()
         Griglia.AutoGenerateColumns = False
@@ -280,6 +281,7 @@ Public Class F_TabellaAgenti
     Sub AggiornaGrigliaMovimentiAgenti()
         GrigliaMovimentiAgenti.DataSource = Nothing
         GrigliaMovimentiAgenti.RowCount = 1
+        GrigliaMovimentiAgenti.CurrentCell = Nothing
         GrigliaMovimentiAgenti.ColumnCount = 0
         GrigliaMovimentiAgenti.Refresh()
         GrigliaMovimentiAgenti.AutoGenerateColumns = False

@@ -77,6 +77,7 @@ Public Class F_TabellaBanche
         GrigliaBanche.DataSource = Nothing
         'Azzera righe e colonne
         GrigliaBanche.RowCount = 1
+        GrigliaBanche.CurrentCell = Nothing
         GrigliaBanche.ColumnCount = 0
         GrigliaBanche.Refresh()
         'QUERY X SELEZIONARE LA  BANCA

@@ -44,6 +44,7 @@ Public Class F_TabellaCommesse
         Griglia.DataSource = Nothing
 
         Griglia.RowCount = 1
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
         Griglia.Refresh()
 

@@ -37,6 +37,7 @@ Public Class F_TabellaIva
         Griglia.DataSource = Nothing
         ' Columns are dropped before the rebuild so each refresh does not add a second set.
         Griglia.RowCount = 1
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
         Griglia.Refresh()
         ' Only the ten columns defined below are shown. Any other field in TabellaIva stays

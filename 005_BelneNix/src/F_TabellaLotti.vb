@@ -142,6 +142,7 @@ Public Class F_TabellaLotti
         ' Svuota le colonne e righe della griglia
         Griglia.RowCount = 1
         ' Removing all columns lets the inserts below start again at index 0 on every reload.
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
 
         ' Rende immediatamente effettive le modifiche
@@ -327,6 +328,7 @@ Public Class F_TabellaLotti
 
         ' Svuota le colonne e righe della griglia
         GrigliaMovimentiLottoTemp.RowCount = 1
+        GrigliaMovimentiLottoTemp.CurrentCell = Nothing
         GrigliaMovimentiLottoTemp.ColumnCount = 0
 
         ' Rende immediatamente effettive le modifiche
@@ -509,6 +511,7 @@ Public Class F_TabellaLotti
 
         ' Svuota le colonne e righe della griglia
         GrigliaMovimentiLotto.RowCount = 1
+        GrigliaMovimentiLotto.CurrentCell = Nothing
         GrigliaMovimentiLotto.ColumnCount = 0
 
         ' Rende immediatamente effettive le modifiche

@@ -11,6 +11,7 @@ Partial Public Class F_TabellaPagamenti
         Griglia.Visible = False
         Griglia.DataSource = Nothing
         Griglia.RowCount = 1
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
         Griglia.Refresh()
         ' Only the columns built by hand below are shown; none are generated from the query

@@ -54,6 +54,7 @@ Public Class F_TipologieDiarioPresenze
         ' Dropping all columns here keeps the five columns below from piling up again on every
         ' reload.
         Griglia.RowCount = 1
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
         Griglia.Refresh()
         ' Only the five columns built below are shown, so the cell indexes the handlers use stay

@@ -57,6 +57,7 @@ Public Class F_UtentiAccesso
         Griglia.RowCount = 1
         ' Removing every column also removes every row, so the grid restarts empty. CancellaTutti
         ' relies on this to clear the whole list.
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
         Griglia.Refresh()
         Griglia.AutoGenerateColumns = False

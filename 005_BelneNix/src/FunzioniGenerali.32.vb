@@ -20,8 +20,7 @@ Partial Module FunzioniGenerali
             ConnessioneDBL.Open()
         End If
 
-        g_Comando = "INSERT INTO TabellaLog (NomeDatabase, Utente, NomeComputer, DataEdOra, Descrizione, [Release]) VALUES (?, ?, ?, ?, ?, ?)"
-        g_ComandoSqlL.CommandText = g_Comando
+        g_ComandoSqlL.CommandText = "INSERT INTO TabellaLog (NomeDatabase, Utente, NomeComputer, DataEdOra, Descrizione, [Release]) VALUES (?, ?, ?, ?, ?, ?)"
         g_ComandoSqlL.Parameters.AddWithValue("@NomeDatabase", g_NomeDatabase)
         g_ComandoSqlL.Parameters.AddWithValue("@Utente", Utente)
         g_ComandoSqlL.Parameters.AddWithValue("@NomeComputer", NomeComputer)
