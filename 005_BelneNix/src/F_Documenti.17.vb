@@ -91,14 +91,14 @@ Partial Public Class F_Documenti
     End Sub 'CodiceIvaSpeseIncasso_TextChanged
 
     ' Evento scatenato alla pressione di un tasto quando il campo e' focalizzato
-    Private Sub CodiceIvaSpeseIncasso_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles CodiceIvaSpeseIncasso.KeyPress
+    Private Sub CodiceIvaSpeseIncasso_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles CodiceIvaSpeseIncasso.KeyPress, IvaSpese.KeyPress, IvaBollo.KeyPress
 
         Dim KeyAscii As Short = Asc(e.KeyChar)
 
         ' Backspace is the only key accepted: it empties the VAT code, and the totals are
         ' recalculated right here. Every other character is discarded.
         If (KeyAscii = Keys.Back) Then ' Back
-            Me.CodiceIvaSpeseIncasso.Text = ""
+            CType(sender, ComboBox).Text = ""
             Call CalcolaTotali()
         Else
             e.Handled = True
@@ -107,7 +107,7 @@ Partial Public Class F_Documenti
     End Sub 'CodiceIvaSpeseIncasso_KeyPress
 
     ' Evento scatenato alla pressione di un tasto quando il campo e' focalizzato
-    Private Sub CodiceIvaSpeseIncasso_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CodiceIvaSpeseIncasso.KeyDown
+    Private Sub CodiceIvaSpeseIncasso_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CodiceIvaSpeseIncasso.KeyDown, IvaSpese.KeyDown, IvaBollo.KeyDown
 
         ' Only the up and down arrows pass, so a VAT code can be changed only by choosing from the
         ' list. Setting Handled here does not suppress KeyPress, so Backspace still reaches the

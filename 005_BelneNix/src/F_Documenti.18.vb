@@ -268,6 +268,19 @@ Partial Public Class F_Documenti
         e.Handled = (moneta1 = 13)
     End Sub
 
+    Private Sub ImportoScadenza_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles ImportoScadenza.GotFocus
+        If ImportoScadenza.Text <> "" Then ImportoScadenza.SelectAll()
+    End Sub
+
+    ''' <summary>
+    ''' The full stop types the decimal comma; Enter moves on to the payment of the due date.
+    ''' </summary>
+    Private Sub ImportoScadenza_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ImportoScadenza.KeyPress
+        If Asc(e.KeyChar) = 46 Then e.KeyChar = ","
+        If Asc(e.KeyChar) = 13 Then DescrizionePagamentoScadenza.Focus()
+        e.Handled = (Asc(e.KeyChar) = 13)
+    End Sub
+
     Private Sub GrigliaScadenze_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GrigliaScadenze.Click
         ' With On Error Resume Next a failing line is skipped and the next one runs, for example
         ' when no row is current.

@@ -652,7 +652,7 @@ Partial Public Class F_Documenti
     ''' <summary>
     ''' A typed dot is replaced with a comma.
     ''' </summary>
-    Private Sub PercentualeScontoNettoDaPagare_KeyPress(sender As Object, e As KeyPressEventArgs) Handles PercentualeScontoNettoDaPagare.KeyPress
+    Private Sub PercentualeScontoNettoDaPagare_KeyPress(sender As Object, e As KeyPressEventArgs) Handles PercentualeScontoNettoDaPagare.KeyPress, PercentualeRitenuta.KeyPress, PercentualeCalcoloRitenuta.KeyPress, PercentualeEnasarco.KeyPress, PercentualeCalcoloEnasarco.KeyPress
 
         Select Case Asc(e.KeyChar)
 
@@ -702,6 +702,28 @@ Partial Public Class F_Documenti
         End If
 
 
+    End Sub
+
+    ''' <summary>
+    ''' The withholding and Enasarco rates and the shares of the taxable they apply to are
+    ''' percentages as the discount above: up to 100, the totals follow what is typed.
+    ''' </summary>
+    Private Sub PercentualiRitenutaEnasarco_KeyUp(sender As Object, e As KeyEventArgs) Handles PercentualeRitenuta.KeyUp, PercentualeCalcoloRitenuta.KeyUp, PercentualeEnasarco.KeyUp, PercentualeCalcoloEnasarco.KeyUp
+        Dim Campo As TextBox = CType(sender, TextBox)
+        If ConvertiInNumero(Campo.Text) <= 0 Then Campo.Text = ""
+        If ConvertiInNumero(Campo.Text) > 100 Then
+            Campo.Text = "100"
+            Campo.SelectAll()
+        End If
+        CalcolaTotali()
+    End Sub
+
+    Private Sub PercentualiRitenutaEnasarco_LostFocus(sender As Object, e As EventArgs) Handles PercentualeRitenuta.LostFocus, PercentualeCalcoloRitenuta.LostFocus, PercentualeEnasarco.LostFocus, PercentualeCalcoloEnasarco.LostFocus
+        Dim Campo As TextBox = CType(sender, TextBox)
+        If ConvertiInNumero(Campo.Text) <= 0 Or ConvertiInNumero(Campo.Text) > 100 Then
+            Campo.Text = ""
+            CalcolaTotali()
+        End If
     End Sub
 
 End Class

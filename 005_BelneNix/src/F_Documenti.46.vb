@@ -278,6 +278,15 @@ Partial Public Class F_Documenti
                MsgBoxStyle.Information)
     End Sub
 
+    ''' <summary>
+    ''' Shown while the Enasarco management is off (AbilitaEnasarco disabled).
+    ''' </summary>
+    Private Sub InfoEnasarco_Click(sender As Object, e As EventArgs) Handles InfoEnasarco.Click
+        MsgBox("La gestione dell'Enasarco non è abilitata." & vbLf & vbCr &
+               "Per abilitarla: Opzioni » Configurazioni » Documenti » ""Abilita gestione Enasarco"", dove impostare per ogni anno l'aliquota, la percentuale dell'imponibile su cui calcolarla e il massimale.",
+               MsgBoxStyle.Information)
+    End Sub
+
     Private Sub StampaEtichettaIntestatario_Click(sender As Object, e As EventArgs) Handles StampaEtichettaIntestatario.Click
 
         If Modificato = True Then

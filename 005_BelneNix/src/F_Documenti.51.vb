@@ -207,12 +207,25 @@ Partial Public Class F_Documenti
     ''' <summary>
     ''' The full stop types the decimal comma in the amounts; Enter is kept out of the boxes.
     ''' </summary>
-    Private Sub CampiSpese_KeyPress(sender As Object, e As KeyPressEventArgs) Handles ImportoSpese.KeyPress, ImportoAcconto.KeyPress, ImportoBollo.KeyPress, NumeroBollo.KeyPress
+    Private Sub CampiSpese_KeyPress(sender As Object, e As KeyPressEventArgs) Handles ImportoSpese.KeyPress, ImportoAcconto.KeyPress, ImportoBollo.KeyPress, NumeroBollo.KeyPress, ImportoSottraiAggiungi.KeyPress
         If Asc(e.KeyChar) = 46 And Not sender Is NumeroBollo Then e.KeyChar = ","
         If Asc(e.KeyChar) = 13 Then e.Handled = True
     End Sub
 
-    Private Sub ImportiSpese_KeyUp(sender As Object, e As KeyEventArgs) Handles ImportoSpese.KeyUp, ImportoAcconto.KeyUp, ImportoBollo.KeyUp
+    ''' <summary>
+    ''' Enter moves from the description to the next field of its row and is swallowed.
+    ''' </summary>
+    Private Sub DescrizioniSpese_KeyPress(sender As Object, e As KeyPressEventArgs) Handles DescrizioneAcconto.KeyPress, DescrizioneBollo.KeyPress, DescrizioneSpese.KeyPress
+        If Asc(e.KeyChar) <> 13 Then Exit Sub
+        Select Case True
+            Case sender Is DescrizioneAcconto : PagamentoAcconto.Focus()
+            Case sender Is DescrizioneBollo : NumeroBollo.Focus()
+            Case sender Is DescrizioneSpese : IvaSpese.Focus()
+        End Select
+        e.Handled = True
+    End Sub
+
+    Private Sub ImportiSpese_KeyUp(sender As Object, e As KeyEventArgs) Handles ImportoSpese.KeyUp, ImportoAcconto.KeyUp, ImportoBollo.KeyUp, ImportoSottraiAggiungi.KeyUp
         CalcolaTotali()
     End Sub
 
@@ -320,6 +333,37 @@ Partial Public Class F_Documenti
     Private Sub ProponiDataEOraInizioTrasporto_Click(sender As Object, e As EventArgs) Handles ProponiDataEOraInizioTrasporto.Click
         DataInizioTrasporto.Text = Now.Date
         OraInizioTrasporto.Text = Format(Now, "HH:mm")
+    End Sub
+
+    ''' <summary>
+    ''' Enter moves on to the next field of the transport, carrier and vehicle boxes, as they are
+    ''' laid out (U.M. stands before Peso), and is swallowed; the last field of a box keeps the
+    ''' focus. In Colli and Peso the full stop types the decimal comma.
+    ''' </summary>
+    Private Sub CampiTrasporto_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TrasportoAMezzoDi.KeyPress, DataInizioTrasporto.KeyPress, OraInizioTrasporto.KeyPress, Causale.KeyPress, Porto.KeyPress, Aspetto.KeyPress, Colli.KeyPress, UMPeso.KeyPress, Peso.KeyPress, RagioneSocialeVettore.KeyPress, IndirizzoVettore.KeyPress, CapVettore.KeyPress, ComuneVettore.KeyPress, ProvinciaVettore.KeyPress, PartitaIvaVettore.KeyPress, NumeroIscrizioneAlboVettore.KeyPress, CodiceAutomezzo.KeyPress, DescrizioneAutomezzo.KeyPress, Modello.KeyPress, Targa.KeyPress, Proprietario.KeyPress
+        If Asc(e.KeyChar) = 46 And (sender Is Colli Or sender Is Peso) Then e.KeyChar = ","
+        If Asc(e.KeyChar) <> 13 Then Exit Sub
+        Select Case True
+            Case sender Is TrasportoAMezzoDi : DataInizioTrasporto.Focus()
+            Case sender Is DataInizioTrasporto : OraInizioTrasporto.Focus()
+            Case sender Is OraInizioTrasporto : Causale.Focus()
+            Case sender Is Causale : Porto.Focus()
+            Case sender Is Porto : Aspetto.Focus()
+            Case sender Is Aspetto : Colli.Focus()
+            Case sender Is Colli : UMPeso.Focus()
+            Case sender Is UMPeso : Peso.Focus()
+            Case sender Is RagioneSocialeVettore : IndirizzoVettore.Focus()
+            Case sender Is IndirizzoVettore : CapVettore.Focus()
+            Case sender Is CapVettore : ComuneVettore.Focus()
+            Case sender Is ComuneVettore : ProvinciaVettore.Focus()
+            Case sender Is ProvinciaVettore : PartitaIvaVettore.Focus()
+            Case sender Is PartitaIvaVettore : NumeroIscrizioneAlboVettore.Focus()
+            Case sender Is CodiceAutomezzo : DescrizioneAutomezzo.Focus()
+            Case sender Is DescrizioneAutomezzo : Modello.Focus()
+            Case sender Is Modello : Targa.Focus()
+            Case sender Is Targa : Proprietario.Focus()
+        End Select
+        e.Handled = True
     End Sub
 
 #End Region

@@ -45,6 +45,15 @@ Partial Public Class F_Documenti
     End Sub
 
     ''' <summary>
+    ''' The other way round: a mode set on the option buttons (the XML import) moves the check box
+    ''' that the save reads. Both follow the manual one, so a document stored with neither mode
+    ''' keeps neither.
+    ''' </summary>
+    Private Sub ScadenzeManualiAutomatiche_CheckedChanged(sender As Object, e As EventArgs) Handles ScadenzeManuali.CheckedChanged, ScadenzeAutomatiche.CheckedChanged
+        UtilizzaScadenzeManuali.Checked = ScadenzeManuali.Checked
+    End Sub
+
+    ''' <summary>
     ''' A click switches the mode; back to automatic the due dates are built again from the
     ''' payment terms.
     ''' </summary>

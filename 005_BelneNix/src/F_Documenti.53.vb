@@ -162,6 +162,53 @@ Partial Public Class F_Documenti
         GrigliaRiferimenti.ClearSelection()
     End Sub
 
+    ''' <summary>
+    ''' Enter moves from the document to its number, to its date and on to "»", and is swallowed.
+    ''' </summary>
+    Private Sub CampiRiferimento_KeyPress(sender As Object, e As KeyPressEventArgs) Handles RiferimentoDocumento.KeyPress, NumeroDocumentoRiferimento.KeyPress, DataDocumentoRiferimento.KeyPress
+        If Asc(e.KeyChar) <> 13 Then Exit Sub
+        Select Case True
+            Case sender Is RiferimentoDocumento : NumeroDocumentoRiferimento.Focus()
+            Case sender Is NumeroDocumentoRiferimento : DataDocumentoRiferimento.Focus()
+            Case sender Is DataDocumentoRiferimento : InserisciRiferimento.Focus()
+        End Select
+        e.Handled = True
+    End Sub
+
+    Private Sub GrigliaRiferimenti_CellMouseLeave(sender As Object, e As DataGridViewCellEventArgs) Handles GrigliaRiferimenti.CellMouseLeave
+        Cursor = Cursors.Default
+    End Sub
+
+    ''' <summary>
+    ''' The hand marks the references, which act on click.
+    ''' </summary>
+    Private Sub GrigliaRiferimenti_CellMouseMove(sender As Object, e As DataGridViewCellMouseEventArgs) Handles GrigliaRiferimenti.CellMouseMove
+        If e.RowIndex >= 0 Then Cursor = Cursors.Hand Else Cursor = Cursors.Default
+    End Sub
+
+    ''' <summary>
+    ''' The clicked reference shows in the entry fields and stays selected, so that
+    ''' PulisciCampiRiferimento takes it out.
+    ''' </summary>
+    Private Sub GrigliaRiferimenti_Click(sender As Object, e As EventArgs) Handles GrigliaRiferimenti.Click
+        If GrigliaRiferimenti.SelectedRows.Count = 0 Then Exit Sub
+        With GrigliaRiferimenti.SelectedRows(0)
+            RiferimentoDocumento.Text = .Cells(3).FormattedValue
+            NumeroDocumentoRiferimento.Text = .Cells(4).FormattedValue
+            DataDocumentoRiferimento.Text = .Cells(5).FormattedValue
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' Which references the print shows is kept for the document type (SettaParametriDocumento
+    ''' reads it back); saved on mouse release only.
+    ''' </summary>
+    Private Sub StampaRiferimenti_MouseUp(sender As Object, e As MouseEventArgs) Handles StampaUltimoRiferimento.MouseUp, StampaTuttiRiferimenti.MouseUp, NonStampareRiferimenti.MouseUp
+        ScriviVarInteger("F_Documenti_" & CodiceDocumento.Text & "_StampaUltimoRiferimento", StampaUltimoRiferimento.Checked.GetHashCode)
+        ScriviVarInteger("F_Documenti_" & CodiceDocumento.Text & "_StampaTuttiRiferimenti", StampaTuttiRiferimenti.Checked.GetHashCode)
+        ScriviVarInteger("F_Documenti_" & CodiceDocumento.Text & "_NonStampareRiferimenti", NonStampareRiferimenti.Checked.GetHashCode)
+    End Sub
+
 #End Region
 
 #Region "Creazione anagrafiche articoli"

@@ -275,6 +275,21 @@ Partial Public Class F_Documenti
         End If
     End Sub
     ''' <summary>
+    ''' The date of a reference document and the start of the transport: the calendar on double
+    ''' click, and an unreadable date is cleared (both may be empty).
+    ''' </summary>
+    Private Sub DataRiferimentoTrasporto_DoubleClick(sender As Object, e As System.EventArgs) Handles DataDocumentoRiferimento.DoubleClick, DataInizioTrasporto.DoubleClick
+        On Error Resume Next
+        g_DataSelezionata = CType(sender, TextBox).Text
+        F_Calendario.ShowDialog()
+        If g_DataSelezionata <> "" Then CType(sender, TextBox).Text = g_DataSelezionata
+        On Error GoTo 0
+    End Sub
+    Private Sub DataRiferimentoTrasporto_LostFocus(sender As Object, e As System.EventArgs) Handles DataDocumentoRiferimento.LostFocus, DataInizioTrasporto.LostFocus
+        CType(sender, TextBox).Text = ConvertiInData(CType(sender, TextBox).Text)
+        If IsDateCris(CType(sender, TextBox).Text) = False Then CType(sender, TextBox).Text = ""
+    End Sub
+    ''' <summary>
     ''' Proposes the highest number in the year of DataDocumento plus one, for example 41 becomes
     ''' 42, or 1 when the year has none. DataDocumento must parse with DateValue.
     ''' </summary>
