@@ -20,17 +20,18 @@ Partial Public Class F_PrimoAvvio
 
         CaricaParametri()
 
+        'L'amministratore non ha una riga in TabellaUtenti: ha tutti i permessi. Quelli dell'utente
+        'si leggono prima delle sezioni, che ne dipendono
+        If g_Utente <> "Amministratore" Then
+            SettaPermessiUtente()
+        End If
+
         'Sezioni visualizzate (ordine, visibilità, predefinita) e sezione selezionata all'uscita
         DimensionaGrigliaSezioni()
         If LeggiVarString("F_PrimoAvvio_TabSelezionato") <> "" Then
             For Each Pagina As TabPage In PanelInfo.TabPages
                 If Pagina.Name = LeggiVarString("F_PrimoAvvio_TabSelezionato") Then PanelInfo.SelectedTab = Pagina
             Next
-        End If
-
-        'L'amministratore non ha una riga in TabellaUtenti: ha tutti i permessi
-        If g_Utente <> "Amministratore" Then
-            SettaPermessiUtente()
         End If
 
         AggiornaSezionePerMultimagazzino()
@@ -40,6 +41,9 @@ Partial Public Class F_PrimoAvvio
 
         'Loghi e immagini di fine pagina
         BackgroundWorkerCaricaDati.RunWorkerAsync()
+
+        'Notifiche FE automatiche come le ha lasciate questo utente su questo computer
+        NotificheFEAutomatiche.Checked = (LeggiVarInteger("F_PrimoAvvio_NotificheFEAutomatiche_" & g_Utente & "_" & My.Computer.Name) = 1)
 
         TimerFE.Start()
         TimerMessaggi.Start()

@@ -175,7 +175,10 @@ Partial Public Class F_PrimoAvvio
                 If MsgBox("Terminare la sessione di lavoro?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                     'Form ancora visibile
                     CliccatoSuX = True
-                    TerminaSessione_Click("", EventArgs.Empty)
+                    ' The session ends once this closing is over (cancelled below): a form closed
+                    ' again from inside its own closing raises no closing event under Mono, and
+                    ' the session's settings would not be saved.
+                    BeginInvoke(New EventHandler(AddressOf TerminaSessione_Click), "", EventArgs.Empty)
 
                 End If
             End If

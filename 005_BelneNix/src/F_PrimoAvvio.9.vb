@@ -314,11 +314,14 @@ Partial Public Class F_PrimoAvvio
                 FunzioniGenerali.CancellareRecordVecchiLog()
             End If
 
-            'CHIUDO TUTTI I FORM
-            FunzioniGenerali.ChiudiTuttiFormAperti(Name)
-
-            ' Set before Me.Close so the flag is already true while the closing events run.
+            ' Set before the forms close, so that the main window's closing saves the session's
+            ' settings (SalvaVariabiliInDB) as in "Cambia database / utente".
             g_PuoiChiudereFormPrimoAvvio = True
+
+            'CHIUDO TUTTI I FORM
+            ' The hidden start form stays (its closing closes the connections): the main window
+            ' closes last, saving before the connections close.
+            FunzioniGenerali.ChiudiTuttiFormAperti("F_SelezioneDatabase")
 
             Me.Close()
 
