@@ -142,8 +142,8 @@ Public Class NSOTests
     Public Sub PasswordServizioErrataNonScaricaNienteETieneLeCredenziali()
         AvviaComeBelneNix("sbagliata")
         Assert.Empty(Righe("SELECT Indice FROM TabellaOrdiniRicevuti"))
-        ' ResultCode 2: the code writes Err.Description, which is empty there (Form1.vb AggiornaSituazioneDB)
-        Assert.Contains("StatoAggiornamento=" & vbCrLf, Ini())
+        ' ResultCode 2: the service's reason is what BelneNix's wait window shows
+        Assert.Contains("StatoAggiornamento=Codice cliente o password servizio non validi" & vbCrLf, Ini())
         Assert.Contains("PasswordCifratazalvoVo=sbagliata", Ini())
     End Sub
 

@@ -707,7 +707,8 @@ PROC_Err:
 
         StatoAggiornamento = JsonTMP.SelectToken("ResultCode")
         If StatoAggiornamento = "2" Then
-            ScriviSuIni(g_CartellaCondivisa & "\" & g_FileNSOINI, "ParametriNSO", "StatoAggiornamento", Err.Description)
+            'Credenziali rifiutate: il motivo è il messaggio del servizio
+            ScriviSuIni(g_CartellaCondivisa & "\" & g_FileNSOINI, "ParametriNSO", "StatoAggiornamento", JsonTMP.SelectToken("ResultMessage"))
             If ConnessioneDBNSO.State = 1 Then ConnessioneDBNSO.Close()
             End
         End If
