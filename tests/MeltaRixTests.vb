@@ -46,6 +46,17 @@ Public Class MeltaRixTests
         GetType(MeltaRix.MeltaRix).GetField(nome, BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(m_Form, valore)
     End Sub
 
+    ''' <summary>A statement on the archive, through the form's source connection as the form last set it.</summary>
+    Private Sub EseguiSuArchivio(ByVal sql As String)
+        Dim origine = CType(Campo("ConnessioneDBOrigine"), DbConnection)
+        origine.Open()
+        Using comando = origine.CreateCommand()
+            comando.CommandText = sql
+            comando.ExecuteNonQuery()
+        End Using
+        origine.Close()
+    End Sub
+
     Private Sub Sblocca()
         Controllo(Of TextBox)("PasswordSoftware").Text = "PASSWORD_PLACEHOLDER"
         Controllo(Of Button)("Sblocca").PerformClick()
@@ -165,6 +176,21 @@ Public Class MeltaRixTests
     End Sub
 
     <Fact>
+    Public Sub ControllaCodiciDuplicatiElencaICodiciDellArchivioScelto()
+        Sblocca()
+        Controllo(Of ComboBox)("TipoDatabase").SelectedItem = "MS Access"
+        Controllo(Of TextBox)("PercorsoDatabaseMSAccess").Text = CreaArchivio()
+        Dim controlla = Controllo(Of Button)("ControllaCodiciDuplicati")
+        Assert.Equal({"Nessun codice articolo duplicato nell'archivio selezionato."}, Messaggi(Sub() controlla.PerformClick()))
+
+        EseguiSuArchivio("INSERT INTO TabellaArticoli (Codice, Descrizione) VALUES ('A003', 'Viti 4x40 sfuse')")
+        EseguiSuArchivio("INSERT INTO TabellaArticoli (Codice, Descrizione) VALUES ('A001', 'Martello doppione')")
+        EseguiSuArchivio("INSERT INTO TabellaArticoli (Codice, Descrizione) VALUES ('A003', 'Viti 4x40 in scatola')")
+        Assert.Equal({"Codici articolo duplicati nell'archivio selezionato (l'importazione copia solo il primo articolo di ciascun codice):" & vbCrLf & "A001 (2 volte)" & vbCrLf & "A003 (3 volte)"},
+                     Messaggi(Sub() controlla.PerformClick()))
+    End Sub
+
+    <Fact>
     Public Sub MigraLArchivioAccessInUnNuovoDatabaseBelneNix()
         Dim archivio = CreaArchivio()
         EseguiMySql("CREATE DATABASE " & m_Nome & "_dati; CREATE DATABASE " & m_Nome & "_file;")
@@ -182,9 +208,11 @@ Public Class MeltaRixTests
         CType(Campo("ConnessioneDBMySql_Dati"), MySqlConnection).ConnectionString = "Server=127.0.0.1; Database=" & m_Nome & "_dati;User Id=" & Utente & ";Password=" & Utente & ";Port=3306;"
         CType(Campo("ConnessioneDBMySql_File"), MySqlConnection).ConnectionString = "Server=127.0.0.1; Database=" & m_Nome & "_file;User Id=" & Utente & ";Password=" & Utente & ";Port=3306;"
         Imposta("TotaleMagazziniInDatabaseDaImportare", m_Form.TrovaTotaleMagazziniInArchivio())
+        ' A001 stands twice in the archive: the first is copied, its warehouse rows count once
+        EseguiSuArchivio("INSERT INTO TabellaArticoli (Codice, Descrizione, Qta, PrezzoVendita1, Campo1) VALUES ('A001', 'Martello doppione', 9, 13, 'Utensili')")
         m_Form.CaricaElencoTabelleDB()
-        ' Rows of the tables in the two grids (1+2+3+2+2+3+1 and 1+0), then articles and their warehouse rows
-        Assert.Equal(14 + 1 + 3 + 4, m_Form.TrovaRecordTotaliArchivio())
+        ' Rows of the tables in the two grids (1+2+4+2+2+3+1 and 1+0), then articles and their warehouse rows
+        Assert.Equal(15 + 1 + 4 + 4, m_Form.TrovaRecordTotaliArchivio())
 
         ' The repairs copy at the end of the realignment reads the vendor's SQL Server (DBGestioneInterventi)
         Dim errore = Assert.ThrowsAny(Of Exception)(Sub() m_Form.ImportaDati())

@@ -174,4 +174,48 @@ Hell:
         If connessione.State = ConnectionState.Open Then connessione.Close()
     End Function
 
+    Private Sub ControllaCodiciDuplicati_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ControllaCodiciDuplicati.Click
+        Dim Comando As New OleDbCommand
+        Dim Reader As OleDbDataReader
+        Dim Elenco As String = ""
+
+        'L'archivio scelto si verifica e si apre come in Importa
+        Select Case TipoDatabase.Text
+            Case "MS Access"
+                If Not ControllaCorrettezzaArchivio() Then
+                    MsgBox("Attenzione, l'archivio selezionato non è compatibile con il software ""BelneNix""!", MsgBoxStyle.Critical)
+                    Exit Sub
+                End If
+                ConnessioneDBOrigine.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" + PercorsoDatabaseMSAccess.Text + ";Jet OLEDB:Database Password=" + g_PasswordArchivio
+            Case "in Cloud"
+                If Not ControllaCorrettezzaDatabaseInCloud() Then Exit Sub
+                ConnessioneDBOrigine.ConnectionString = "provider=sqloledb;Data Source=" + IPServerPrincipaleSQL + ";Initial Catalog=" + g_NomeDataBaseinCloud + ";User Id=" + UserServerSQL + ";Password=" + PasswordServerSQL + ";Connection Timeout=90;"
+            Case "SQL Server"
+                If Not ControllaCorrettezzaDatabaseSQLServerLocale() Then
+                    MsgBox("Attenzione, il database SQL Server selezionato non è compatibile con il software ""BelneNix""!", MsgBoxStyle.Critical)
+                    Exit Sub
+                End If
+                ConnessioneDBOrigine.ConnectionString = "provider=sqloledb;Data Source=" + IndirizzoSQLLocale.Text + "," + PortaSQLLocale.Text + ";Initial Catalog=" + NomeDatabaseSQLLocale.Text + ";User Id=" + UtenteSQLLocale.Text + ";Password=" + PasswordSQLLocale.Text + ";"
+        End Select
+
+        'Codici presenti più volte: l'importazione copia il primo articolo di ciascuno e scarta gli altri
+        Me.Cursor = Cursors.WaitCursor
+        ConnessioneDBOrigine.Open()
+        Comando.CommandText = "Select Codice, COUNT(*) as Volte FROM TabellaArticoli Where Indice > 0 GROUP BY Codice HAVING COUNT(*) > 1 ORDER BY Codice "
+        Comando.Connection = ConnessioneDBOrigine
+        Reader = Comando.ExecuteReader
+        While Reader.Read
+            Elenco = Elenco + vbCrLf + Reader("Codice").ToString + " (" + Reader("Volte").ToString + " volte)"
+        End While
+        Reader.Close()
+        ConnessioneDBOrigine.Close()
+        Me.Cursor = Cursors.Default
+
+        If Elenco = "" Then
+            MsgBox("Nessun codice articolo duplicato nell'archivio selezionato.", MsgBoxStyle.Information)
+        Else
+            MsgBox("Codici articolo duplicati nell'archivio selezionato (l'importazione copia solo il primo articolo di ciascun codice):" + Elenco, MsgBoxStyle.Exclamation)
+        End If
+    End Sub
+
 End Class

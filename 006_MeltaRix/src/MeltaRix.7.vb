@@ -6,9 +6,10 @@ Partial Public Class MeltaRix
     ''' <summary>
     ''' Reads stock per article and warehouse from the source database and folds each article's rows
     ''' into one DataTable row. It then writes quantity and active flag for warehouses 01 to 20 into
-    ''' the MySQL TabellaArticoli, one UPDATE per article, sent in batches of 100. The INNER JOIN
-    ''' drops articles with no row in TabellaMagazziniAssociataArticoli, so their MySQL values are
-    ''' left as they were. Codes missing from the MySQL table match no UPDATE and are not inserted.
+    ''' the MySQL TabellaArticoli, one UPDATE per article, sent in batches of 100. Only the rows of
+    ''' codes in TabellaArticoli are read, each once even when the code stands twice there; articles
+    ''' with no row in TabellaMagazziniAssociataArticoli keep their MySQL values. Codes missing from
+    ''' the MySQL table match no UPDATE and are not inserted.
     ''' </summary>
     Public Sub InserisciGiacenzeMagazzini()
 
@@ -216,7 +217,7 @@ Partial Public Class MeltaRix
                                           "IIF(CodiceMagazzino = '18', FIRST(TabellaMagazziniAssociataArticoli.Attivo), '0') as Magazzino18Attivo, " &
                                           "IIF(CodiceMagazzino = '19', FIRST(TabellaMagazziniAssociataArticoli.Attivo), '0') as Magazzino19Attivo, " &
                                           "IIF(CodiceMagazzino = '20', FIRST(TabellaMagazziniAssociataArticoli.Attivo), '0') as Magazzino20Attivo " &
-                                          "FROM TabellaArticoli INNER JOIN TabellaMagazziniAssociataArticoli ON TabellaMagazziniAssociataArticoli.CodiceArticoloAssociato = TabellaArticoli.Codice " &
+                                          "FROM TabellaMagazziniAssociataArticoli WHERE CodiceArticoloAssociato IN (SELECT Codice FROM TabellaArticoli) " &
                                           "GROUP BY CodiceArticoloAssociato, CodiceMagazzino " &
                                           "ORDER BY CodiceArticoloAssociato "
         Else
@@ -264,7 +265,7 @@ Partial Public Class MeltaRix
                                           "(CASE WHEN CodiceMagazzino = '18' THEN MIN(TabellaMagazziniAssociataArticoli.Attivo) ELSE '0' END) as Magazzino18Attivo, " &
                                           "(CASE WHEN CodiceMagazzino = '19' THEN MIN(TabellaMagazziniAssociataArticoli.Attivo) ELSE '0' END) as Magazzino19Attivo, " &
                                           "(CASE WHEN CodiceMagazzino = '20' THEN MIN(TabellaMagazziniAssociataArticoli.Attivo) ELSE '0' END) as Magazzino20Attivo " &
-                                          "FROM TabellaArticoli INNER JOIN TabellaMagazziniAssociataArticoli ON TabellaMagazziniAssociataArticoli.CodiceArticoloAssociato = TabellaArticoli.Codice " &
+                                          "FROM TabellaMagazziniAssociataArticoli WHERE CodiceArticoloAssociato IN (SELECT Codice FROM TabellaArticoli) " &
                                           "GROUP BY CodiceArticoloAssociato, CodiceMagazzino " &
                                           "ORDER BY CodiceArticoloAssociato "
         End If
