@@ -498,10 +498,15 @@ Errore:
         ProcessoEsempaio = System.Diagnostics.Process.GetProcesses()
         For Each Processo In ProcessoEsempaio
             ' ProcessName has no extension ("AggiornaSituazioneLocaleFE"), so the name is compared without it.
-            If LCase(Processo.ProcessName).Contains(LCase(System.IO.Path.GetFileNameWithoutExtension(NomeEXE))) Then
-                EseguibileInEsecuzione = True
-                Exit Function
-            End If
+            ' Under Mono the name is read only now, and a process that has ended since the list was
+            ' taken has none (Windows takes it with the list): such a process is not running.
+            Try
+                If LCase(Processo.ProcessName).Contains(LCase(System.IO.Path.GetFileNameWithoutExtension(NomeEXE))) Then
+                    EseguibileInEsecuzione = True
+                    Exit Function
+                End If
+            Catch ex As InvalidOperationException
+            End Try
         Next
 
     End Function
