@@ -140,6 +140,8 @@ Partial Public Class F_Magazzino
             End If
             ComandoMySql.Parameters.Clear()
             StringaComandoSQL = ""
+            ' Committed first: the image pass reads TabellaArticoli and would wait on the open delete.
+            Semaforo("Verde")
             ' The second pass removes images through ConnessioneDB_FILE instead of ConnessioneDB.
             ' An article picture goes when the first pass deleted its article.
             For Contatore = 0 To Griglia.RowCount - 1
@@ -185,7 +187,6 @@ Partial Public Class F_Magazzino
                 ComandoMySql.Dispose()
             End If
             ComandoMySql.Parameters.Clear()
-            Semaforo("Verde")
             If g_DisabilitaLogOperazioni = False Then ScriviLog(g_Utente, My.Computer.Name, Date.Now, "Cancellazione multipla degli articoli di magazzino non utilizzati eseguita correttamente", False)
             ' The cached article datasets are reloaded before the grid is refreshed.
             CaricaDatasetGenericoDiAppoggio("TabellaArticoliCheNonMovimentano")
