@@ -45,6 +45,8 @@ Partial Public Class F_SchedaArticolo
         Application.DoEvents()
 
         F_SpostamentoArticoli.DataRiferimentoSpostamentoArticoli.Text = DataSpostamento.Text
+        F_SpostamentoArticoli.CodiceMagazzinoPartenza.Text = CodiceMagazzinoPartenza.Text
+        F_SpostamentoArticoli.CodiceMagazzinoArrivo.Text = CodiceMagazzinoArrivo.Text
         ' The values below go into Rows(0), which is taken to be the row just added. That holds
         ' only because the form instance is new.
         F_SpostamentoArticoli.GrigliaSpostamento.Rows.Add()
