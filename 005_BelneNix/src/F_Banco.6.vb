@@ -273,6 +273,10 @@ Partial Public Class F_Banco
     Private Sub Pagina16_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Pagina16.MouseUp
         CaricaPulsanti()
     End Sub
+    ' Switching page also sets the page name that the lines take (g_NomePaginaSelezionata).
+    Private Sub Pagina_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Pagina1.MouseUp, Pagina2.MouseUp, Pagina3.MouseUp, Pagina4.MouseUp, Pagina5.MouseUp, Pagina6.MouseUp, Pagina7.MouseUp, Pagina8.MouseUp, Pagina9.MouseUp, Pagina10.MouseUp, Pagina11.MouseUp, Pagina12.MouseUp, Pagina13.MouseUp, Pagina14.MouseUp, Pagina15.MouseUp, Pagina16.MouseUp
+        ControllaEsistenzaArticoliPagina()
+    End Sub
 
     Private Sub Listino_SelectedIndexChanged(sender As Object, e As System.EventArgs)
         CaricaPulsanti()
