@@ -105,6 +105,8 @@ Partial Public Class F_Banco_MF
             ' configuration, only the settings page is shown. Any other caller keeps both pages.
             If g_ChiChiamaConfigurazioniMF = "Cassa" Then
                 TabControl1.TabPages.Remove(PageConfigurazioni)
+                ' Under Mono the page left selected stays hidden until shown.
+                PageStampaScontrino.Show()
                 DimensionaGriglia()
                 InserisciArticoliInGriglia()
             End If
