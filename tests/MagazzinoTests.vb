@@ -1,0 +1,172 @@
+' BelneNix's warehouse and counter sale, from the main window as the user drives them.
+Imports System.Reflection
+Imports System.Windows.Forms
+
+<Collection("BelneNix")>
+Public Class MagazzinoTests
+    Inherits SessioneBelneNix
+
+    Public Sub New(ByVal appData As AppDataBelneNix)
+        MyBase.New(appData)
+    End Sub
+
+    ''' <summary>Runs the action, confirming each message box (its first button: OK / Sì) and handing each
+    ''' other dialog to <paramref name="rispondi"/>; returns the messages' texts.</summary>
+    Private Shared Function Conferma(ByVal azione As Action, Optional ByVal rispondi As Action(Of Form) = Nothing) As List(Of String)
+        Dim testi As New List(Of String)
+        Using timer As New Timer With {.Interval = 200}
+            AddHandler timer.Tick, Sub()
+                                       For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                           Dim testo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                           If testo IsNot Nothing Then
+                                               testi.Add(CStr(testo.GetValue(f)))
+                                               CType(f.GetType().GetField("buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), Button())(0).PerformClick()
+                                           ElseIf f.Modal AndAlso rispondi IsNot Nothing Then
+                                               rispondi(f)
+                                           End If
+                                       Next
+                                   End Sub
+            timer.Start()
+            azione()
+        End Using
+        Return testi
+    End Function
+
+    ''' <summary>A click (or another mouse event) on a control that has no PerformClick.</summary>
+    Private Shared Sub Clic(ByVal controllo As Control, Optional ByVal evento As String = "OnClick")
+        Dim argomenti As EventArgs = If(evento = "OnClick", EventArgs.Empty, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+        GetType(Control).GetMethod(evento, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(controllo, {argomenti})
+        Application.DoEvents()
+    End Sub
+
+    <Fact>
+    Public Sub CancellaSoloArticoliNonUtilizzatiConLeLoroImmagini()
+        Assert.Empty(Messaggi(AddressOf Accedi))
+        Dim dati As String = m_Nome & "_dati"
+        ' three articles with their pictures; the third is in a document line
+        For Each codice In {"A1", "A2", "A3"}
+            EseguiMySql("INSERT INTO TabellaArticoli (Codice, Descrizione255, Tipologia, ArticoloAttivo, Magazzino01) VALUES ('" & codice & "', 'Articolo " & codice & "', 'Articolo', 1, 1)", dati)
+            EseguiMySql("INSERT INTO TabellaImmagini (Tipo, IndiceAssociato, ImmagineBase64) SELECT 'ImmagineArticolo', Indice, 'AA==' FROM " & dati & ".TabellaArticoli WHERE Codice = '" & codice & "'", m_Nome & "_file")
+        Next
+        EseguiMySql("INSERT INTO TabellaRighe (Codice, Descrizione) VALUES ('A3', 'Articolo A3')", dati)
+
+        Dim principale = Modulo(Of BelneNix.F_PrimoAvvio)()
+        Assert.Empty(Messaggi(Sub() Controllo(Of ToolStripMenuItem)(principale, "Magazzin").PerformClick()))
+        Dim magazzino = Modulo(Of BelneNix.F_Magazzino)()
+        Assert.Equal(3, Controllo(Of DataGridView)(magazzino, "Griglia").RowCount)
+        ' Utility › Cancella › Solo articoli non utilizzati: two confirmations, then "CONFERMO" typed
+        Dim inizio = Date.Now
+        Dim testi = Conferma(Sub() Controllo(Of ToolStripMenuItem)(magazzino, "SoloArticoliNonUtilizzatiToolStripMenuItem").PerformClick(),
+                             Sub(f)
+                                 f.Controls.OfType(Of TextBox)().First().Text = "CONFERMO"
+                                 f.AcceptButton.PerformClick()
+                             End Sub)
+        Assert.True((Date.Now - inizio).TotalSeconds < 20)
+        Assert.Equal("Articoli non utilizzati cancellati con successo!", testi.Last())
+
+        Assert.Equal("A3", EseguiMySql("SELECT GROUP_CONCAT(Codice) FROM TabellaArticoli", dati))
+        Assert.Equal(1L, CLng(EseguiMySql("SELECT COUNT(*) FROM TabellaImmagini i JOIN " & dati & ".TabellaArticoli a ON a.Indice = i.IndiceAssociato", m_Nome & "_file")))
+        Assert.Equal(1L, CLng(EseguiMySql("SELECT COUNT(*) FROM TabellaImmagini", m_Nome & "_file")))
+        Assert.Equal(1, Controllo(Of DataGridView)(magazzino, "Griglia").RowCount)
+    End Sub
+
+    <Fact>
+    Public Sub SpostamentoDallaSchedaArticoloTraDueMagazzini()
+        Assert.Empty(Messaggi(AddressOf Accedi))
+        Dim principale = Modulo(Of BelneNix.F_PrimoAvvio)()
+        ' Tabelle › Magazzini: a second warehouse, 02
+        Controllo(Of ToolStripMenuItem)(principale, "MagazziniToolStripMenuItem").PerformClick()
+        Dim magazzini = Modulo(Of BelneNix.F_TabellaMagazzini)()
+        Controllo(Of CheckBox)(magazzini, "AttivoMagazzino02").Checked = True
+        Controllo(Of TextBox)(magazzini, "DescrizioneMagazzino02").Text = "Negozio"
+        Assert.Empty(Messaggi(Sub() Controllo(Of ToolStripMenuItem)(magazzini, "Salva").PerformClick()))
+        magazzini.Close()
+        GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(principale, {EventArgs.Empty})
+
+        ' a new article, then "Sposta Articolo": 2 from 01 to 02
+        Controllo(Of ToolStripMenuItem)(principale, "NuovoArticolo").PerformClick()
+        Dim scheda = Modulo(Of BelneNix.F_SchedaArticolo)()
+        Controllo(Of TextBox)(scheda, "Codice").Text = "PENNA"
+        Controllo(Of TextBox)(scheda, "Descrizione").Text = "Penna blu"
+        Assert.Empty(Messaggi(Sub() Controllo(Of ToolStripMenuItem)(scheda, "SalvaArticolo").PerformClick()))
+        ' the card is enabled again once the save's "comunicazione" window (shown by its worker) closes
+        Dim fine = Date.Now.AddSeconds(10)
+        Do Until scheda.Enabled OrElse Date.Now > fine : Application.DoEvents() : Loop
+        Clic(Controllo(Of Label)(scheda, "LabelSpostaArticolo"))
+        Controllo(Of ComboBox)(scheda, "CodiceMagazzinoArrivo").Text = "02"
+        Controllo(Of TextBox)(scheda, "QtaDaSpostare").Text = "2"
+        Dim testi = Conferma(Sub() Controllo(Of Button)(scheda, "SpostaArticolo").PerformClick())
+        Assert.Equal("Spostamento eseguito con successo!", testi.Last())
+
+        ' the sheet reopened (Magazzino › Strumenti › Spostamento Articoli shows the last one)
+        Controllo(Of ToolStripMenuItem)(principale, "SpostamentoArticoli").PerformClick()
+        Dim spostamento = Modulo(Of BelneNix.F_SpostamentoArticoli)()
+        Assert.Equal("01", Controllo(Of ComboBox)(spostamento, "CodiceMagazzinoPartenza").Text)
+        Assert.Equal("02", Controllo(Of ComboBox)(spostamento, "CodiceMagazzinoArrivo").Text)
+        Dim righe = Controllo(Of DataGridView)(spostamento, "GrigliaSpostamento")
+        Assert.Equal({"PENNA", "01 - ", "02 - Negozio"}, {righe(0, 0).FormattedValue, Left(righe(4, 0).FormattedValue, 5), righe(5, 0).FormattedValue})
+    End Sub
+
+    <Fact>
+    Public Sub VenditaDaUnPulsanteDellaPaginaBevandeStampataSulRegistratore()
+        Assert.Empty(Messaggi(AddressOf Accedi))
+        ' the register (Xon/Xoff over TCP) is a listener of the test
+        Dim registratore As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        registratore.Start()
+        Dim ricevuto = Threading.Tasks.Task.Run(Function()
+                                                     Using cliente = registratore.AcceptTcpClient(), lettore As New StreamReader(cliente.GetStream())
+                                                         Return lettore.ReadToEnd()
+                                                     End Using
+                                                 End Function)
+        ' a notebook on the first button of page 1, a water on the first button of page 2 (n° 36)
+        EseguiMySql("INSERT INTO TabellaArticoli (Codice, Descrizione255, Tipologia, ArticoloAttivo, Magazzino01, UM, CodiceIva, PrezzoVendita1, PrezzoVendita1IvaInclusa) VALUES " &
+                    "('QUA', 'Quaderno A4', 'Articolo', 1, 1, 'NR', '22', 1, 1.22), ('ACQ', 'Acqua', 'Articolo', 1, 1, 'NR', '22', 0.5, 0.61);" &
+                    "INSERT INTO TabellaPulsantiBanco (NumeroPulsante, Codice) VALUES (1, 'QUA'), (36, 'ACQ');" &
+                    "UPDATE TabellaConfigurazioniMF SET MetodoDiComunicazione = 'TCP / IP (Xon / Xoff)', IP = '127.0.0.1', PortaTCPIP = " & CType(registratore.LocalEndpoint, Net.IPEndPoint).Port, m_Nome & "_dati")
+
+        Dim principale = Modulo(Of BelneNix.F_PrimoAvvio)()
+        Assert.Empty(Messaggi(Sub() Controllo(Of ToolStripMenuItem)(principale, "VenditaAlBanco").PerformClick()))
+        Dim banco = Modulo(Of BelneNix.F_Banco)()
+        Controllo(Of CheckBox)(banco, "InserisciNomePaginaInDescrizione").Checked = True
+        Controllo(Of RadioButton)(banco, "SoloScontrino").Checked = True
+        ' page 2 renamed "Bevande", then chosen
+        Assert.Empty(Conferma(Sub() Clic(Controllo(Of PictureBox)(banco, "RinominaPagina2")),
+                              Sub(f)
+                                  Controllo(Of TextBox)(f, "Password").Text = "Bevande"
+                                  Controllo(Of Button)(f, "OK").PerformClick()
+                              End Sub))
+        Dim pagina2 = Controllo(Of RadioButton)(banco, "Pagina2")
+        Assert.Equal("Bevande", pagina2.Text)
+        pagina2.PerformClick()
+        Clic(pagina2, "OnMouseUp")
+        Assert.Empty(Messaggi(Sub() Controllo(Of Button)(banco, "Articolo1").PerformClick()))
+        Dim righe = Controllo(Of DataGridView)(banco, "RigheScontrino")
+        Assert.Equal({"ACQ", "Bevande - Acqua"}, {righe(0, 0).FormattedValue, righe(1, 0).FormattedValue})
+
+        ' SubTotale, CASSA: the receipt page with its line, "Stampa scontrino"
+        Dim premuti As New HashSet(Of Form)
+        Dim righePagina As Integer = -1
+        Assert.Empty(Conferma(Sub() Controllo(Of Button)(banco, "SubTotale").PerformClick(),
+                              Sub(f)
+                                  If TypeOf f Is BelneNix.F_Banco_MF Then
+                                      If Not premuti.Add(f) Then Return
+                                      If Controllo(Of TabPage)(f, "PageStampaScontrino").Visible Then
+                                          righePagina = Controllo(Of DataGridView)(f, "Griglia").RowCount
+                                          f.BeginInvoke(Sub() Controllo(Of Button)(f, "StampaScontrino").PerformClick())
+                                      Else
+                                          f.Close() ' a hidden page cannot be pressed
+                                      End If
+                                  ElseIf premuti.Add(f) Then
+                                      Controllo(Of TextBox)(f, "Importo").Text = "1"
+                                      f.BeginInvoke(Sub() Controllo(Of Button)(f, "Cassa").PerformClick())
+                                  ElseIf Not Application.OpenForms.OfType(Of BelneNix.F_Banco_MF)().Any(Function(m) m.Modal) Then
+                                      f.Close() ' no receipt printed
+                                  End If
+                              End Sub))
+        Assert.Equal(1, righePagina)
+        Assert.True(ricevuto.Wait(5000))
+        Assert.StartsWith("""Bevande - Acqua""1*", ricevuto.Result)
+        registratore.Stop()
+    End Sub
+
+End Class
