@@ -562,6 +562,7 @@ Partial Public Class F_SchedaAssistenza
         Dim Cmd As New MySqlCommand
         Dim It As MySqlDataReader
         Dim NumeroRecord As Long
+        Dim IndiceTrovato As Long
 
         If Modificato Then
             If VerificaModificato() = False Then
@@ -598,9 +599,10 @@ Partial Public Class F_SchedaAssistenza
 
             If It.HasRows Then
                 It.Read()
-                PulisciCampi()
-                Indice.Text = It.Item("Indice")
+                IndiceTrovato = It.Item("Indice")
                 It.Close()
+                PulisciCampi()
+                Indice.Text = IndiceTrovato
                 CaricaSchedaAssistenza()
             Else
                 It.Close()
@@ -620,9 +622,10 @@ Partial Public Class F_SchedaAssistenza
 
             If It.HasRows Then
                 It.Read()
-                PulisciCampi()
-                Indice.Text = It.Item("Indice")
+                IndiceTrovato = It.Item("Indice")
                 It.Close()
+                PulisciCampi()
+                Indice.Text = IndiceTrovato
                 CaricaSchedaAssistenza()
             Else
                 It.Close()
@@ -642,6 +645,7 @@ Partial Public Class F_SchedaAssistenza
         Dim Cmd As New MySqlCommand
         Dim It As MySqlDataReader
         Dim NumeroRecord As Long
+        Dim IndiceTrovato As Long
 
         If Modificato Then
             If VerificaModificato() = False Then
@@ -678,9 +682,10 @@ Partial Public Class F_SchedaAssistenza
 
             If It.HasRows Then
                 It.Read()
-                PulisciCampi()
-                Indice.Text = It.Item("Indice")
+                IndiceTrovato = It.Item("Indice")
                 It.Close()
+                PulisciCampi()
+                Indice.Text = IndiceTrovato
                 CaricaSchedaAssistenza()
             Else
                 It.Close()
@@ -700,9 +705,10 @@ Partial Public Class F_SchedaAssistenza
 
             If It.HasRows Then
                 It.Read()
-                PulisciCampi()
-                Indice.Text = It.Item("Indice")
+                IndiceTrovato = It.Item("Indice")
                 It.Close()
+                PulisciCampi()
+                Indice.Text = IndiceTrovato
                 CaricaSchedaAssistenza()
             Else
                 It.Close()
