@@ -184,11 +184,14 @@ Partial Public Class F_RegistroIva
 
         Comando.CommandText = g_Comando
 
-        Comando.Connection = ConnessioneDB
+        ' The payments are read on a connection of their own, closed with the reader: the loop reads
+        ' the document's VAT and total on ConnessioneDB meanwhile.
+        Comando.Connection = New MySqlConnection(g_StringaConnessioneDB)
+        Comando.Connection.Open()
 
         Dim Data As MySqlDataReader
 
-        Data = Comando.ExecuteReader
+        Data = Comando.ExecuteReader(CommandBehavior.CloseConnection)
 
         If Data.HasRows Then
             Do While Data.Read
@@ -301,11 +304,14 @@ Partial Public Class F_RegistroIva
 
         Comando.CommandText = g_Comando
 
-        Comando.Connection = ConnessioneDB
+        ' The payments are read on a connection of their own, closed with the reader: the loop reads
+        ' the document's VAT and total on ConnessioneDB meanwhile.
+        Comando.Connection = New MySqlConnection(g_StringaConnessioneDB)
+        Comando.Connection.Open()
 
         Dim Data As MySqlDataReader
 
-        Data = Comando.ExecuteReader
+        Data = Comando.ExecuteReader(CommandBehavior.CloseConnection)
 
         If Data.HasRows Then
             Do While Data.Read

@@ -210,9 +210,12 @@ Partial Public Class F_RegistroIva
         End If
 
         ComandoMySql.CommandText = g_Comando
-        ComandoMySql.Connection = ConnessioneDB
+        ' The payments are read on a connection of their own, closed with the reader: the loop reads
+        ' the document's VAT and total on ConnessioneDB meanwhile.
+        ComandoMySql.Connection = New MySqlConnection(g_StringaConnessioneDB)
+        ComandoMySql.Connection.Open()
         Dim MyDataReader As MySqlDataReader
-        MyDataReader = ComandoMySql.ExecuteReader
+        MyDataReader = ComandoMySql.ExecuteReader(CommandBehavior.CloseConnection)
 
         If MyDataReader.HasRows = True Then
 
