@@ -94,9 +94,12 @@ int GetPrivateProfileString(const char *sez, const char *chiave, const char *pre
         snprintf(valore, sizeof valore, "%s", predefinito ? predefinito : "");
     n = (int)strlen(valore);
     if (n > dimensione - 1) n = dimensione - 1;
+    while (n > 0 && (valore[n] & 0xC0) == 0x80) n--;   /* un carattere UTF-8 non si taglia a metà */
     memcpy(risultato, valore, n);
     risultato[n] = 0;
     free(buf); free(nome);
+    for (a = n = 0; risultato[a]; a++)                 /* i caratteri (UTF-16) copiati, non i byte */
+        n += ((risultato[a] & 0xC0) != 0x80) + ((unsigned char)risultato[a] >= 0xF0);
     return n;
 }
 
