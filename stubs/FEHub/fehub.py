@@ -94,8 +94,8 @@ def contatore(nome, inizio):
 
 
 def xml_fattura(dati):
-    """The content of a FatturaPA file (.xml, or .p7m through openssl)."""
-    if dati.lstrip()[:1] == b"<":
+    """The content of a FatturaPA file (.xml, also with a UTF-8 byte-order mark, or .p7m through openssl)."""
+    if dati.removeprefix(b"\xef\xbb\xbf").lstrip()[:1] == b"<":
         return dati
     r = subprocess.run(["openssl", "smime", "-verify", "-noverify", "-inform", "DER"], input=dati, capture_output=True)
     if r.returncode != 0:
