@@ -177,7 +177,13 @@ Optional bRaiseError As Boolean = False) As Boolean
         Dim ret As Integer
         Dim ErrMsg As String
 
-        ret = WritePrivateProfileString(Section, Key, Value, Filename)
+        Try
+            ret = WritePrivateProfileString(Section, Key, Value, Filename)
+        Catch ex As NullReferenceException When Value Is Nothing
+            ' Nothing reaches the INI as a null value and deletes the key, as on Windows; only
+            ' Mono's marshaller throws afterwards, copying the null string back.
+            ret = 1
+        End Try
         If ret = 0 And bRaiseError Then
             If Not System.IO.File.Exists(Filename) Then
                 ErrMsg = "Impossibile trovare il file " & Filename
