@@ -155,6 +155,81 @@ Partial Public Class F_CreazioneMultiplaDocumenti
 
     End Sub
 
+    ''' <summary>
+    ''' As the lines of F_Documenti: the form sees the F keys, the entered cell's value is kept for
+    ''' CellEndEdit, and the VAT code and unit of measure take their defaults (the customers are
+    ''' many, so there is no customer's own code). Leaving the code and description columns closes
+    ''' the article list.
+    ''' </summary>
+    Private Sub RigheCreazioneMultiplaDocumenti_CellEnter(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles RigheCreazioneMultiplaDocumenti.CellEnter
+        KeyPreview = True
+        ' Until PulisciGrigliaRighe has built the columns there is nothing to fill.
+        If RigheCreazioneMultiplaDocumenti.ColumnCount <= 1 Or RigheCreazioneMultiplaDocumenti.CurrentCell Is Nothing Then Exit Sub
+        RigaAttuale = RigheCreazioneMultiplaDocumenti.CurrentCell.RowIndex
+        ' A pending F4 of the code column makes this cell count as modified, once.
+        CellaModificata = CliccatoF4TMP
+        CliccatoF4TMP = False
+        With RigheCreazioneMultiplaDocumenti.Rows(RigaAttuale)
+            ValoreCellaRighe = .Cells(e.ColumnIndex).FormattedValue
+            If e.ColumnIndex = 8 And g_CodiceIvaPredefinita <> "" And .Cells(8).Value = "" And ConvertiInNumero(.Cells(3).Value) <> 0 And ConvertiInNumero(.Cells(4).Value) <> 0 Then
+                .Cells(8).Value = g_CodiceIvaPredefinita
+                .Cells(9).Value = FormatNumber(TotaleRiga(RigaAttuale), g_DecimaliValuta)
+                CalcolaTotali()
+            End If
+            If e.ColumnIndex = 8 Then CodiceIvaTMP = .Cells(8).Value
+            ' The default unit only on a row with a code or a description.
+            If e.ColumnIndex = 2 And g_UMPredefinita <> "" And .Cells(2).Value = "" And (.Cells(0).Value <> "" Or .Cells(1).Value <> "") Then .Cells(2).Value = g_UMPredefinita
+        End With
+        If e.ColumnIndex <> 0 And e.ColumnIndex <> 1 Then AbilitaDisabilitaGroupBoxArticoli("Disabilita")
+    End Sub
+
+    ''' <summary>
+    ''' As the lines of F_Documenti: a click on the "Sconti" header asks a discount (e.g. 50+10+5)
+    ''' and applies it to every priced row; an empty discount clears them.
+    ''' </summary>
+    Private Sub RigheCreazioneMultiplaDocumenti_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs) Handles RigheCreazioneMultiplaDocumenti.ColumnHeaderMouseClick
+        Dim Sconto As Double
+        Dim ScontoTEXT As String
+        If e.ColumnIndex <> NumColScontoTEXT Or RigheCreazioneMultiplaDocumenti.RowCount <= 1 Then Exit Sub
+
+        ScontoTEXT = InputBox("Inserire lo sconto da applicare (es. 50+10+5...):", "Sconto multiplo")
+        If ScontoTEXT = "" Then Exit Sub
+        ' Dots become commas so the text is read with the comma as decimal separator.
+        ScontoTEXT = ScontoTEXT.Replace(".", ",")
+        Sconto = CalcolaValorePercentualeDaTesto(ScontoTEXT)
+        If Sconto > 0 Then
+            ScontoTEXT = PulisciStringaCampoScontoTEXT(ScontoTEXT)
+            If ScontoTEXT = "" Then Sconto = 0
+        End If
+
+        ' The last row is the empty one, and rows with no price are left as they are.
+        For i As Integer = 0 To RigheCreazioneMultiplaDocumenti.RowCount - 2
+            If ConvertiInNumeroPerDB(RigheCreazioneMultiplaDocumenti.Rows(i).Cells(4).FormattedValue) <> 0 Then
+                If Sconto = 0 Then
+                    RigheCreazioneMultiplaDocumenti.Rows(i).Cells(5).Value = ""
+                    RigheCreazioneMultiplaDocumenti.Rows(i).Cells(6).Value = ""
+                Else
+                    RigheCreazioneMultiplaDocumenti.Rows(i).Cells(5).Value = ScontoTEXT
+                    RigheCreazioneMultiplaDocumenti.Rows(i).Cells(6).Value = Sconto
+                End If
+                RigheCreazioneMultiplaDocumenti.Rows(i).Cells(7).Value = ""
+                RigheCreazioneMultiplaDocumenti.Rows(i).Cells(9).Value = FormatNumber(TotaleRiga(i), g_DecimaliValuta)
+            End If
+        Next
+        CalcolaTotali()
+        RigheCreazioneMultiplaDocumenti.Focus()
+        RigheCreazioneMultiplaDocumenti.CurrentCell = RigheCreazioneMultiplaDocumenti(0, RigheCreazioneMultiplaDocumenti.RowCount - 1)
+    End Sub
+
+    ''' <summary>
+    ''' As the lines of F_Documenti: the code column, the one the user can widen (MouseUp keeps its
+    ''' width), stops at 200 unless the warehouse column is shown too.
+    ''' </summary>
+    Private Sub RigheCreazioneMultiplaDocumenti_ColumnWidthChanged(ByVal sender As Object, ByVal e As DataGridViewColumnEventArgs) Handles RigheCreazioneMultiplaDocumenti.ColumnWidthChanged
+        If VisualizzaMagazziniInRighe.Checked Or RigheCreazioneMultiplaDocumenti.ColumnCount = 0 Then Exit Sub
+        If RigheCreazioneMultiplaDocumenti.Columns(0).Width > 200 Then RigheCreazioneMultiplaDocumenti.Columns(0).Width = 200
+    End Sub
+
     Private Sub TimerColonnaDescrizione_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerColonnaDescrizione.Tick
         ' The timer is one-shot: it ends the pending edit once and then stops.
         RigheCreazioneMultiplaDocumenti.EndEdit()

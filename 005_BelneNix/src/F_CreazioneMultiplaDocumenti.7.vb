@@ -1,6 +1,123 @@
 Partial Public Class F_CreazioneMultiplaDocumenti
     Inherits System.Windows.Forms.Form
 
+    ''' <summary>
+    ''' As the lines of F_Documenti and the service card (same columns as this grid): F4 opens or
+    ''' closes the article list in the code and description columns and takes the VAT out of the
+    ''' price in column 4; F7 inserts a row, F8 adds one, F9 deletes the current one.
+    ''' </summary>
+    Private Sub F_CreazioneMultiplaDocumenti_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+        Dim Riga As Integer
+        Dim Valore As Double
+        If RigheCreazioneMultiplaDocumenti.CurrentCell Is Nothing Then Exit Sub
+
+        Select Case RigheCreazioneMultiplaDocumenti.CurrentCell.ColumnIndex
+            Case 0, 1
+                If e.KeyCode = Keys.F4 Then
+                    If GroupBoxArticoli.Visible = True Then
+                        AbilitaDisabilitaGroupBoxArticoli("Disabilita")
+                    Else
+                        ' Only the code column leaves the next cell entered marked as modified.
+                        CliccatoF4 = True
+                        CliccatoF4TMP = (RigheCreazioneMultiplaDocumenti.CurrentCell.ColumnIndex = 0)
+                        RigaInserimentoArticolo = RigheCreazioneMultiplaDocumenti.CurrentCell.RowIndex
+                        AggiornaGrigliaArticoli()
+                        CercaInGriglia()
+                        AbilitaDisabilitaGroupBoxArticoli("Abilita")
+                        If RigheCreazioneMultiplaDocumenti.CurrentCell.ColumnIndex = 0 Then
+                            ChiApreArticoli = "Codice"
+                            CodiceRic.Focus()
+                            CodiceRic.Text = RigheCreazioneMultiplaDocumenti.Rows(RigaInserimentoArticolo).Cells(0).FormattedValue
+                            CodiceRic.SelectionStart = Len(CodiceRic.Text)
+                        Else
+                            ChiApreArticoli = "Descrizione"
+                            DescrizioneRic.Focus()
+                            DescrizioneRic.Text = RigheCreazioneMultiplaDocumenti.Rows(RigaInserimentoArticolo).Cells(1).FormattedValue
+                            DescrizioneRic.SelectionStart = Len(DescrizioneRic.Text)
+                        End If
+                    End If
+                End If
+            Case 4
+                If e.KeyCode = Keys.F4 And IvaInclusa.Checked = False Then
+                    Riga = RigheCreazioneMultiplaDocumenti.CurrentRow.Index
+                    ' The price still being typed, before it is committed to the cell.
+                    Valore = ConvertiInNumero(RigheCreazioneMultiplaDocumenti.Rows(Riga).Cells(4).GetEditedFormattedValue(Riga, DataGridViewDataErrorContexts.CurrentCellChange))
+                    If Valore <> 0 And RigheCreazioneMultiplaDocumenti.Rows(Riga).Cells(8).Value <> "" Then
+                        ' Leaving the price column ends its edit, so the typed price does not
+                        ' overwrite the net one written next.
+                        RigheCreazioneMultiplaDocumenti.CurrentCell = RigheCreazioneMultiplaDocumenti(9, Riga)
+                        RigheCreazioneMultiplaDocumenti.Rows(Riga).Cells(4).Value = FormatNumber(Valore / (1 + TrovaValoreCodiceIva(RigheCreazioneMultiplaDocumenti.Rows(Riga).Cells(8).Value) / 100), g_DecimaliPrezzo)
+                        RigheCreazioneMultiplaDocumenti.Rows(Riga).Cells(9).Value = FormatNumber(TotaleRiga(Riga), g_DecimaliValuta)
+                        CalcolaTotali()
+                        RigheCreazioneMultiplaDocumenti.Focus()
+                        RigheCreazioneMultiplaDocumenti.CurrentCell = RigheCreazioneMultiplaDocumenti(4, Riga)
+                    Else
+                        MsgBox("Per poter scorporare l'iva devono essere correttamente valorizzati i campi Prezzo e Cod. Iva", MsgBoxStyle.Information)
+                    End If
+                End If
+        End Select
+
+        If e.KeyCode = Keys.F7 Then
+            ' With only the last row there is no position to insert at.
+            If RigheCreazioneMultiplaDocumenti.RowCount = 1 Then
+                MsgBox("Attenzione, impossibile inserire righe!", MsgBoxStyle.Critical)
+                Exit Sub
+            End If
+            RigheCreazioneMultiplaDocumenti.Rows(RigaAttuale).Selected = True
+            If MsgBox("Attenzione, inserire una riga nella posizione selezionata?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+                RigheCreazioneMultiplaDocumenti.Rows.Insert(RigaAttuale, 1)
+                RigheCreazioneMultiplaDocumenti.ClearSelection()
+                RigheCreazioneMultiplaDocumenti.CurrentCell = RigheCreazioneMultiplaDocumenti(0, RigaAttuale - 1)
+                Modificato = True
+            Else
+                RigheCreazioneMultiplaDocumenti.ClearSelection()
+            End If
+        End If
+
+        If e.KeyCode = Keys.F8 Then
+            RigheCreazioneMultiplaDocumenti.Rows.Add(1)
+            RigheCreazioneMultiplaDocumenti.ClearSelection()
+            RigheCreazioneMultiplaDocumenti.CurrentCell = RigheCreazioneMultiplaDocumenti(0, RigheCreazioneMultiplaDocumenti.RowCount - 1)
+            If RigheCreazioneMultiplaDocumenti.RowCount > 2 Then RigheCreazioneMultiplaDocumenti.FirstDisplayedScrollingRowIndex = RigheCreazioneMultiplaDocumenti.RowCount - 2
+            Modificato = True
+        End If
+
+        If e.KeyCode = Keys.F9 And RigheCreazioneMultiplaDocumenti.RowCount > 0 Then
+            RigheCreazioneMultiplaDocumenti.Rows(RigaAttuale).Selected = True
+            If MsgBox("Attenzione, cancellare la riga?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+                ' The last row of the grid is never deleted.
+                If RigaAttuale = RigheCreazioneMultiplaDocumenti.RowCount - 1 Then
+                    MsgBox("Attenzione impossibile cancellare l'ultima riga!", MsgBoxStyle.Critical)
+                ElseIf RigaAttuale >= 0 Then
+                    RigheCreazioneMultiplaDocumenti.Rows.RemoveAt(RigaAttuale)
+                End If
+                CalcolaTotali()
+                Modificato = True
+            End If
+            RigheCreazioneMultiplaDocumenti.ClearSelection()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Enter is swallowed in the code, unit and numeric columns; typing in the description starts
+    ''' TimerColonnaDescrizione; in the numeric columns 3 to 7 a typed period becomes the decimal
+    ''' comma. Any other key marks the cell as changed (Backspace and Ctrl+C do not).
+    ''' </summary>
+    Private Sub F_CreazioneMultiplaDocumenti_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
+        If RigheCreazioneMultiplaDocumenti.CurrentCell Is Nothing Then Exit Sub
+        If e.KeyChar = Chr(8) Or e.KeyChar = Chr(3) Then Exit Sub
+        Select Case RigheCreazioneMultiplaDocumenti.CurrentCell.ColumnIndex
+            Case 0, 2
+                If e.KeyChar = Chr(13) Then e.Handled = True
+            Case 1
+                TimerColonnaDescrizione.Start()
+            Case 3 To 7
+                If e.KeyChar = Chr(13) Then e.Handled = True
+                If e.KeyChar = "." Then e.KeyChar = Chr(44)
+        End Select
+        CellaModificata = True
+    End Sub
+
     Private Sub F_CreazioneMultiplaDocumenti_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         ' Errors are ignored, and each later statement still runs when an earlier one fails.
         On Error Resume Next

@@ -109,6 +109,17 @@ Partial Public Class F_DistintaBase
     End Sub
 
     ''' <summary>
+    ''' As the warehouse list, the articles to pick the components from are read again when another
+    ''' screen flagged them as changed (the flag stays for F_Magazzino, which clears it).
+    ''' </summary>
+    Private Sub F_DistintaBase_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+        If g_AggiornaF_MagazzinoInActivated = True Then
+            AggiornaGrigliaArticoli()
+            CercaInGriglia()
+        End If
+    End Sub
+
+    ''' <summary>
     ''' Returns True when the caller may go on. Yes saves without asking again and returns True
     ''' only if the save completed. No returns True. Cancel leaves the default False.
     ''' </summary>

@@ -25,6 +25,17 @@ Partial Public Class F_ElencoInterventiRiparazioni
         End If
     End Sub
 
+    ''' <summary>
+    ''' As F_ElencoSchedeProduzione: the list is read again, once, when another screen flagged the
+    ''' service cards as changed (documents grouped from them and marked as invoiced).
+    ''' </summary>
+    Private Sub F_ElencoInterventiRiparazioni_Activated(sender As Object, e As System.EventArgs) Handles Me.Activated
+        If g_AggiornaF_ElencoAssistenzeInActivated = True Then
+            AggiornaGriglia()
+            g_AggiornaF_ElencoAssistenzeInActivated = False
+        End If
+    End Sub
+
     Private Sub F_ElencoInterventiRiparazioni_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         SalvaDimensioniDelForm(Me.Name, Me.Width, Me.Height, Me.WindowState)
     End Sub

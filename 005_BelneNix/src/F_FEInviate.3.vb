@@ -192,6 +192,23 @@ Partial Public Class F_FEInviate
         On Error GoTo 0
     End Sub
 
+    Private Sub Griglia_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Griglia.KeyPress
+        If Asc(e.KeyChar) = Keys.Escape Then Griglia.ClearSelection()
+    End Sub
+
+    Private Sub Griglia_CellMouseLeave(sender As Object, e As DataGridViewCellEventArgs) Handles Griglia.CellMouseLeave
+        If CompressioneFileIncorso = True Then Exit Sub
+        Cursor = Cursors.Default
+    End Sub
+
+    Private Sub Griglia_CellMouseMove(sender As Object, e As DataGridViewCellMouseEventArgs) Handles Griglia.CellMouseMove
+        If CompressioneFileIncorso = True Then Exit Sub
+        ' Columns 2, 8, 10 and 11 react in Griglia_Click, 12 (the check) in Griglia_CellContentClick.
+        If e.ColumnIndex = 2 Or e.ColumnIndex = 8 Or e.ColumnIndex = 10 Or e.ColumnIndex = 11 Or e.ColumnIndex = 12 Then
+            Cursor = Cursors.Hand
+        End If
+    End Sub
+
     Private Sub MeseCorrente_Click(sender As Object, e As EventArgs) Handles MeseCorrente.Click
 
         ' Setting Mese and Anno can raise Anno_SelectedIndexChanged. The flag stops it from

@@ -52,6 +52,40 @@ Partial Public Class F_GestioneEvasi
         End If
     End Sub
 
+    Private Sub F_GestioneEvasi_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+        ' As F_ElencoDocumenti: "No" restores the saved size, centred; "Si" maximizes.
+        If System.IO.File.Exists(g_CartellaCondivisa & "\ResizeForm.ini") Then
+            If LeggiSuIni(g_CartellaCondivisa & "\ResizeForm.ini", Me.Name, "Full", "", False) = "No" Then
+                Me.Width = LeggiSuIni(g_CartellaCondivisa & "\ResizeForm.ini", Me.Name, "Width", "", False)
+                Me.Height = LeggiSuIni(g_CartellaCondivisa & "\ResizeForm.ini", Me.Name, "Height", "", False)
+                Me.Top = My.Computer.Screen.WorkingArea.Height \ 2 - Me.Height \ 2
+                Me.Left = My.Computer.Screen.WorkingArea.Width \ 2 - Me.Width \ 2
+            ElseIf LeggiSuIni(g_CartellaCondivisa & "\ResizeForm.ini", Me.Name, "Full", "", False) = "Si" Then
+                Me.WindowState = FormWindowState.Maximized
+            End If
+        End If
+    End Sub
+
+    Private Sub F_GestioneEvasi_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        On Error Resume Next
+        F_AnteprimaDiStampa.Close()
+        ' A later opening does not reuse the scroll position kept for a document opened from the list.
+        g_PrimaRigaVisualizzata = 0
+        SalvaDimensioniDelForm(Me.Name, Me.Width, Me.Height, Me.WindowState)
+        On Error GoTo 0
+    End Sub
+
+    ''' <summary>
+    ''' KeyPreview is on while a line cell is entered: in the quantity to evade (column 9) Enter is
+    ''' swallowed and a typed period becomes the decimal comma, as in the document lines.
+    ''' </summary>
+    Private Sub F_GestioneEvasi_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress
+        If GrigliaEvasioneArticoli.CurrentCell Is Nothing Then Exit Sub
+        If GrigliaEvasioneArticoli.CurrentCell.ColumnIndex <> 9 Then Exit Sub
+        If e.KeyChar = Chr(13) Then e.Handled = True
+        If e.KeyChar = "." Then e.KeyChar = Chr(44)
+    End Sub
+
     Private Sub Chiudi_Click(sender As Object, e As EventArgs) Handles Chiudi.Click
         Me.Close()
     End Sub

@@ -512,6 +512,25 @@ Partial Public Class F_Inventario
 
     End Sub
 
+    ''' <summary>
+    ''' The row reached with the keyboard is the selected one, as a click makes it (the link columns
+    ''' act only on a click); Esc clears the selection.
+    ''' </summary>
+    Private Sub Griglia_SelectionChanged(sender As Object, e As System.EventArgs) Handles Griglia.SelectionChanged
+        If Griglia.SelectedRows.Count > 0 And Griglia.ColumnCount > 1 Then
+            IndiceSelezione.Text = Griglia.SelectedRows(0).Cells(0).FormattedValue
+        Else
+            IndiceSelezione.Text = ""
+        End If
+    End Sub
+
+    Private Sub Griglia_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles Griglia.KeyPress
+        If Asc(e.KeyChar) = 27 Then
+            IndiceSelezione.Text = ""
+            Griglia.ClearSelection()
+        End If
+    End Sub
+
     Private Sub Griglia_ColumnHeaderMouseClick(sender As Object, e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles Griglia.ColumnHeaderMouseClick
 
         IndiceSelezione.Text = ""

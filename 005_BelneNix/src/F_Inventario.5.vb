@@ -271,6 +271,31 @@ Partial Public Class F_Inventario
         Magazzino.Text = Magazzino.Items.Item(CodiceMagazzino.SelectedIndex)
     End Sub
 
+    ''' <summary>
+    ''' As the transfer sheets (F_SpostamentoArticoli): a double click opens the calendar on the
+    ''' field's date (today when empty); an inventory date that is not a date becomes today.
+    ''' </summary>
+    Private Sub DataInventario_DoubleClick(sender As Object, e As System.EventArgs) Handles DataInventario.DoubleClick
+        On Error Resume Next
+        g_DataSelezionata = DataInventario.Text
+        F_Calendario.ShowDialog()
+        If g_DataSelezionata <> "" Then DataInventario.Text = g_DataSelezionata
+        On Error GoTo 0
+    End Sub
+
+    Private Sub DataInventario_LostFocus(sender As Object, e As System.EventArgs) Handles DataInventario.LostFocus
+        DataInventario.Text = ConvertiInData(DataInventario.Text)
+        If IsDateCris(DataInventario.Text) = False Then DataInventario.Text = Now.Date
+    End Sub
+
+    Private Sub DataRiferimentoInventario_DoubleClick(sender As Object, e As System.EventArgs) Handles DataRiferimentoInventario.DoubleClick
+        On Error Resume Next
+        g_DataSelezionata = DataRiferimentoInventario.Text
+        F_Calendario.ShowDialog()
+        If g_DataSelezionata <> "" Then DataRiferimentoInventario.Text = g_DataSelezionata
+        On Error GoTo 0
+    End Sub
+
     Private Sub DataRiferimentoInventario_LostFocus(sender As Object, e As System.EventArgs) Handles DataRiferimentoInventario.LostFocus
         ' An invalid date is blanked rather than kept, so later DateValue calls meet either a
         ' valid date or an empty field.
@@ -286,6 +311,10 @@ Partial Public Class F_Inventario
             Griglia.Columns(10).HeaderText = "Q.tà al ..."
         End If
 
+    End Sub
+
+    Private Sub DataInventario_TextChanged(sender As Object, e As System.EventArgs) Handles DataInventario.TextChanged, NumeroInventario.TextChanged
+        Modificato = True
     End Sub
 
     Private Sub DataRiferimentoInventario_TextChanged(sender As Object, e As System.EventArgs) Handles DataRiferimentoInventario.TextChanged

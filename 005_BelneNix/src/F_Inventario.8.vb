@@ -341,6 +341,20 @@ Partial Public Class F_Inventario
         F_ArticoliAPP.CaricaArticoli()
     End Sub
 
+    ''' <summary>
+    ''' As F_SpostamentoArticoli: with no inventory loaded (Indice 0) the command creates one and
+    ''' there is nothing to delete or export.
+    ''' </summary>
+    Private Sub Indice_TextChanged(sender As Object, e As System.EventArgs) Handles Indice.TextChanged
+        If Val(Indice.Text) = 0 Then
+            SalvaInventario.Text = "Crea"
+        Else
+            SalvaInventario.Text = "Salva"
+        End If
+        CancellaInventario.Enabled = Val(Indice.Text) <> 0
+        Esporta.Enabled = Val(Indice.Text) <> 0
+    End Sub
+
     Private Sub Avanti_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Avanti.Click
         If Modificato = True Then
             If VerificaModificato() = False Then Exit Sub

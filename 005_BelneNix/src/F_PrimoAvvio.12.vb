@@ -223,6 +223,32 @@ Errore:
 
     End Function
 
+    ''' <summary>
+    ''' The program's manual, on the site where the electronic-invoicing manual is (next entry).
+    ''' </summary>
+    Private Sub Manuale_Click(sender As Object, e As EventArgs) Handles Manuale.Click
+
+        On Error Resume Next
+
+        If ChromeInstallato() <> "" Then
+            Process.Start(ChromeInstallato(), "https://www.gestionale.example/manuale/")
+        Else
+            Process.Start("https://www.gestionale.example/manuale/")
+        End If
+
+        On Error GoTo 0
+
+    End Sub
+
+    ''' <summary>
+    ''' As in F_RegistroIva: once an export is over, the progress bar goes back to zero, once.
+    ''' </summary>
+    Private Sub TimerProgressBarEsportazione_Tick(sender As Object, e As EventArgs) Handles TimerProgressBarEsportazione.Tick
+        ProgressBarMenu.Value = 0
+        TimerProgressBarEsportazione.Stop()
+        TimerProgressBarEsportazione.Enabled = False
+    End Sub
+
     Private Sub ManualeFatturazioneElettronicaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ManualeFatturazioneElettronicaToolStripMenuItem.Click
 
         On Error Resume Next

@@ -224,6 +224,7 @@ Partial Public Class F_RaggruppamentoDocumenti
                 g_Comando = "UPDATE TabellaSchedaAssistenza SET Fatturato = 1, DocumentoDiRiferimento = @DocumentoDiRiferimento WHERE Indice IN (" & IndiciSorgenti & ")"
                 Comando = New MySqlCommand(g_Comando, ConnessioneDB)
                 Comando.Parameters.AddWithValue("@DocumentoDiRiferimento", TipoDocumentoArrivo.Text & " n° " & NumeroDocumentoArrivo.Text & SerieDocumentoArrivo.Text & " del " & DataDocumentoArrivo.Text)
+                g_AggiornaF_ElencoAssistenzeInActivated = True
             End If
             Comando.ExecuteNonQuery()
             Comando.Dispose()

@@ -119,6 +119,28 @@ Partial Public Class F_RegistroIva
 
     End Sub
 
+    Private Sub Griglia_CellMouseLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Griglia.CellMouseLeave
+        Me.Cursor = Cursors.Default
+    End Sub
+
+    Private Sub Griglia_CellMouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles Griglia.CellMouseMove
+        ' Column 0 opens the row's document (Griglia_Click), on rows that have one.
+        If e.ColumnIndex = 0 And e.RowIndex >= 0 AndAlso Val(Griglia.Rows(e.RowIndex).Cells(1).FormattedValue) <> 0 Then
+            Me.Cursor = Cursors.Hand
+        Else
+            Me.Cursor = Cursors.Default
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The VAT to pay (red) and the credit (green) lie on the same spot: only the one that holds an
+    ''' amount is shown.
+    ''' </summary>
+    Private Sub IvaDaVersare_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles IvaDaVersareADebito.TextChanged, IvaDaVersareACredito.TextChanged
+        IvaDaVersareADebito.Visible = IvaDaVersareADebito.Text <> "..."
+        IvaDaVersareACredito.Visible = IvaDaVersareACredito.Text <> "..."
+    End Sub
+
     ''' <summary>
     ''' Both ordering controls call the same reload with no argument.
     ''' </summary>

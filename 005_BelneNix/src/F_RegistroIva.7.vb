@@ -299,15 +299,11 @@ Partial Public Class F_RegistroIva
             GroupBoxCalcoli.Text = "Iva da versare"
             IvaDaVersareADebito.Text = FormatNumber(IvaDaVersare, g_DecimaliValuta) & " €"
             IvaDaVersareACredito.Text = "..."
-            IvaDaVersareADebito.Visible = True
-            IvaDaVersareACredito.Visible = False
             If IvaDaVersare > 0 And Annuale.Checked = False Then RiportaDebitoInPeriodoSuccessivo.Visible = True
         Else
             GroupBoxCalcoli.Text = "Iva a credito"
             IvaDaVersareADebito.Text = "..."
             IvaDaVersareACredito.Text = FormatNumber(-IvaDaVersare, g_DecimaliValuta) & " €"
-            IvaDaVersareADebito.Visible = False
-            IvaDaVersareACredito.Visible = True
             If Annuale.Checked = False Then RiportaCreditoInPeriodoSuccessivo.Visible = True
         End If
         LabelCalcoli.Text = GroupBoxCalcoli.Text

@@ -327,6 +327,23 @@ Partial Public Class F_SchedaAssistenza
         e.Handled = True
     End Sub
 
+    ''' <summary>
+    ''' As the document date of F_Documenti: the calendar opens on the card's date; a date that does
+    ''' not parse becomes today.
+    ''' </summary>
+    Private Sub DataSchedaAssistenza_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataSchedaAssistenza.DoubleClick
+        On Error Resume Next
+        g_DataSelezionata = DataSchedaAssistenza.Text
+        F_Calendario.ShowDialog()
+        If g_DataSelezionata <> "" Then DataSchedaAssistenza.Text = g_DataSelezionata
+        On Error GoTo 0
+    End Sub
+
+    Private Sub DataSchedaAssistenza_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataSchedaAssistenza.LostFocus
+        DataSchedaAssistenza.Text = ConvertiInData(DataSchedaAssistenza.Text)
+        If Not IsDateCris(DataSchedaAssistenza.Text) Then DataSchedaAssistenza.Text = Now.Date
+    End Sub
+
     Private Sub DataDocumentoTrasforma_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataDocumentoTrasforma.DoubleClick
 
         On Error Resume Next

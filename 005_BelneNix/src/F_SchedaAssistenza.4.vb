@@ -686,6 +686,13 @@ Partial Public Class F_SchedaAssistenza
     End Sub
 
 
+    ''' <summary>
+    ''' As in F_Documenti: the code of a stored customer (nonzero index) is locked.
+    ''' </summary>
+    Private Sub IndiceAnagrafica_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles IndiceAnagrafica.TextChanged
+        CodiceAnagrafica.Enabled = Val(IndiceAnagrafica.Text) = 0
+    End Sub
+
     Private Sub LabelCodiceAnagrafica_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelCodiceAnagrafica.Click
         LabelCodiceAnagrafica.Visible = False
         CodiceAnagrafica.Focus()

@@ -281,6 +281,28 @@ Partial Public Class F_SchedaAssistenza
     End Sub
 
     ''' <summary>
+    ''' As the document type of F_Documenti: with unsaved changes a click on the card type warns,
+    ''' once until the type changes.
+    ''' </summary>
+    Private Sub CodiceSchedaAssistenza_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CodiceSchedaAssistenza.Click, TipoSchedaAssistenza.Click
+        If Modificato = True And FareSelectionChangeTipoDocumento = False Then
+            FareSelectionChangeTipoDocumento = MsgBox("Attenzione, la scheda è stata modificata, continuando le modifiche apportate andranno perse, continuare?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes
+        End If
+    End Sub
+
+    Private Sub CodiceSchedaAssistenza_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CodiceSchedaAssistenza.SelectedIndexChanged
+        FareSelectionChangeTipoDocumento = False
+    End Sub
+
+    ''' <summary>
+    ''' A stored card whose type changes has a change to save; a new one (the menu opens it as INT
+    ''' or RIP) only takes its type.
+    ''' </summary>
+    Private Sub CodiceSchedaAssistenza_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CodiceSchedaAssistenza.TextChanged
+        If Val(Indice.Text) <> 0 Then Modificato = True
+    End Sub
+
+    ''' <summary>
     ''' Switches the layout between on-site visit (INT) and workshop repair (RIP). Any other code
     ''' leaves the layout as it is, but the per-type settings below are still read.
     ''' </summary>
