@@ -113,6 +113,9 @@ Public Class FormEventiTests
         Assert.True(articoli.Visible)
         righe.CurrentCell = righe(3, 1)
         Assert.False(articoli.Visible)
+        ' Esc in the lines leaves them as they are (under Mono the program died of it)
+        Evento(righe, "KeyDown", New KeyEventArgs(Keys.Escape))
+        Assert.Equal("22", righe(8, 0).Value)
         creazione.Close()
 
         ' the settlement of an empty period: the VAT to pay (0) is shown, the credit is hidden

@@ -41,6 +41,10 @@ Public Class DataGridViewEnterChangeCellAndNotRow
             Case Keys.Left
                 Me.MoveToNextCell("Sinistra")
                 Return True
+            Case Keys.Escape
+                ' Mono's ProcessDialogKey hands Escape back to this method (endless, the program
+                ' died on Esc in the lines); the grid's own Escape handling ends the edit as on Windows.
+                Return MyBase.ProcessDataGridViewKey(e)
             Case Else
                 Return MyBase.ProcessDialogKey(e.KeyData)
         End Select
