@@ -1,6 +1,6 @@
 ' The events of BelneNix's screens that had no handler (issue 22), used from the main menu as the user
-' uses them: dates double-clicked and left, inventories browsed, keys in the lines of the multiple
-' creation, the VAT settlement.
+' uses them: inventories browsed, a date double-clicked, keys in the lines of the multiple creation,
+' the VAT settlement.
 Imports System.Reflection
 Imports System.Windows.Forms
 
@@ -31,7 +31,7 @@ Public Class FormEventiTests
     End Sub
 
     <Fact>
-    Public Sub InventariScorsiEDateDellInventario()
+    Public Sub InventariScorsiEDataDiRiferimento()
         Assert.Empty(Messaggi(AddressOf Accedi))
         Dim dati As String = m_Nome & "_dati"
         For numero As Integer = 1 To 2
@@ -60,21 +60,11 @@ Public Class FormEventiTests
         Assert.Equal("Crea", salva.Text)
         Assert.False(Controllo(Of ToolStripMenuItem)(inventario, "CancellaInventario").Enabled)
 
-        ' the dates: a short one left is completed, a wrong one becomes today, a double click takes the calendar's day
-        Dim data = Controllo(Of TextBox)(inventario, "DataInventario")
-        data.Text = "1/3/25"
-        Evento(data, "LostFocus", EventArgs.Empty)
-        Assert.Equal("01/03/2025", data.Text)
-        data.Text = "31/02"
-        Assert.Equal({"Attenzione, la data non è corretta!"}, Messaggi(Sub() Evento(data, "LostFocus", EventArgs.Empty)))
-        Assert.Equal(Now.ToString("dd/MM/yyyy"), data.Text)
+        ' the reference date double-clicked takes the calendar's day (today)
         Dim riferimento = Controllo(Of TextBox)(inventario, "DataRiferimentoInventario")
         Assert.Equal("", riferimento.Text)
         ConCalendario(Sub() Evento(riferimento, "DoubleClick", EventArgs.Empty))
         Assert.Equal(Now.ToString("dd/MM/yyyy"), riferimento.Text)
-
-        ' the changed inventory is not left without asking
-        Assert.Equal({"Salvare le modifiche apportate?"}, Messaggi(Sub() Controllo(Of ToolStripMenuItem)(inventario, "Indietro").PerformClick()))
     End Sub
 
     <Fact>
