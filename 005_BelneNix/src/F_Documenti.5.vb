@@ -52,6 +52,9 @@ Partial Public Class F_Documenti
 
             CodiceDocumento.Text = Lettore("CodiceDocumento")
             Doc.SelectedIndex = CodiceDocumento.SelectedIndex
+            ' The type of the loaded document (name, numbering group, print format) replaces the
+            ' previous one's.
+            CaricaTipoDocumento()
 
             ' Later steps branch on TipologiaParametriDocumento, CreaCreditoDebito and the
             ' visibility of several groups, so keep this call ahead of them.
@@ -452,8 +455,6 @@ Partial Public Class F_Documenti
             BloccaSbloccaScadenzeManualiAutomatiche("Manuale")
         End If
 
-        ColoraStatoScadenze()
-
 
         If AbilitaScontoNettoDaPagare.Checked = True Then
             ValorizzaLabelBaseDiScontoNettoDaPagare()
@@ -551,6 +552,8 @@ Partial Public Class F_Documenti
         NonEffettuareEventiMentreCaricaDocumento = False
 
         CaricamentoDocumentoInCorso = False
+
+        ColoraStatoScadenze()
 
 
         NonChiedereDiModificareIMgazziniDiOgniArticolo = False

@@ -98,6 +98,9 @@ Partial Public Class F_Documenti
         Dim ConPagamenti As New List(Of Long)
         Dim Colore As Color
 
+        ' While a document loads its reader holds the connection: the load colours them at its end.
+        If CaricamentoDocumentoInCorso Then Exit Sub
+
         If Val(Indice.Text) <> 0 Then
             g_Comando = "Select TabellaScadenze.Indice from TabellaScadenze INNER JOIN TabellaPagamentiScadenza ON TabellaPagamentiScadenza.IndiceAssociatoScadenza = TabellaScadenze.Indice " &
                         " where TabellaScadenze.IndiceDocumentoAssociato = " & Val(Indice.Text) & " and TabellaPagamentiScadenza.TipoRecord = 'Manuale' "
