@@ -59,8 +59,9 @@ Partial Public Class F_Documenti
                         If Not IvaInclusa.Checked Then
                             ' While a code cell is being edited, its pending value differs from
                             ' the committed Value. The pending code is used so the summary follows
-                            ' what is being typed before the edit is committed.
-                            If Righe.Rows(ColLoop2).Cells(9).GetEditedFormattedValue(ColLoop2, DataGridViewDataErrorContexts.CurrentCellChange) <> Righe.Rows(ColLoop2).Cells(9).Value Then
+                            ' what is being typed before the edit is committed. Only the current
+                            ' cell is edited (Mono leaves the cells edited before marked as such).
+                            If Righe.CurrentCell Is Righe.Rows(ColLoop2).Cells(9) AndAlso Righe.IsCurrentCellInEditMode AndAlso Righe.Rows(ColLoop2).Cells(9).GetEditedFormattedValue(ColLoop2, DataGridViewDataErrorContexts.CurrentCellChange) <> Righe.Rows(ColLoop2).Cells(9).Value Then
                                 If Righe.Rows(ColLoop2).Cells(9).GetEditedFormattedValue(ColLoop2, DataGridViewDataErrorContexts.CurrentCellChange) = CodiceIva Then
                                     ' Net prices: VAT is line total / 100 * rate, e.g. 200 at rate
                                     ' 22 gives 44.
