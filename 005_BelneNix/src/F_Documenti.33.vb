@@ -267,8 +267,8 @@ Ricomincia:
 
                     'Gestione Provvigione Gruppo agente
                     If EsistenzaProvvigioniPerGruppo.Checked = False Then
-                        If ConvertiInNumeroPerDB(PercentualeProvvigioneAgente.Text) <> 0 Then
-                            Righe.Rows(Riga).Cells(5).Value = ConvertiInNumeroPerDB(PercentualeProvvigioneAgente.Text)
+                        If ConvertiInNumero(PercentualeProvvigioneAgente.Text) <> 0 Then
+                            Righe.Rows(Riga).Cells(5).Value = ConvertiInNumero(PercentualeProvvigioneAgente.Text)
                         Else
                             Righe.Rows(Riga).Cells(5).Value = ""
                         End If
@@ -277,13 +277,13 @@ Ricomincia:
                         ' when it is above zero; otherwise the agent's own percentage is used.
                         ' When the agent's percentage is zero, the column stays blank even if a
                         ' group percentage exists.
-                        If ConvertiInNumeroPerDB(PercentualeProvvigioneAgente.Text) <> 0 Then ' Gestione campo provvigione gruppo
+                        If ConvertiInNumero(PercentualeProvvigioneAgente.Text) <> 0 Then ' Gestione campo provvigione gruppo
                             Dim PercentualeGruppo As Double = TrovaPercentualeAgenteGruppo(CodiceAgente.Text, Trim(Righe.Rows(Riga).Cells(0).FormattedValue))
 
                             If PercentualeGruppo > 0 Then
                                 Righe.Rows(Riga).Cells(5).Value = PercentualeGruppo
                             Else
-                                Righe.Rows(Riga).Cells(5).Value = ConvertiInNumeroPerDB(PercentualeProvvigioneAgente.Text)
+                                Righe.Rows(Riga).Cells(5).Value = ConvertiInNumero(PercentualeProvvigioneAgente.Text)
                             End If
                         Else
                             Righe.Rows(Riga).Cells(5).Value = ""
