@@ -163,7 +163,10 @@ Public Class F_AltriDatiGestionali
         ' row moves to 3; removing 3 brings the count back to 5.
         If RigaSelezionata.Text = "" Then
 
+            ' The new row, selected in an empty grid, must not be copied back into the fields.
+            NoGrigliaClick = True
             GrigliaAltriDati.Rows.Add()
+            NoGrigliaClick = False
             GrigliaAltriDati.Rows(GrigliaAltriDati.RowCount - 1).Cells(0).Value = Trim(TipoDato.Text)
             GrigliaAltriDati.Rows(GrigliaAltriDati.RowCount - 1).Cells(1).Value = Trim(RiferimentoTesto.Text)
             If Trim(RiferimentoNumero.Text) <> "" Then
