@@ -1,0 +1,231 @@
+' BelneNix documents from the program's start, driven as the user drives them: saved documents
+' reopened from the list and from Indietro, a purchase invoice, an archive article with the
+' agent's commission and the "Altri dati gestionali" of the rows.
+Imports System.Reflection
+Imports System.Windows.Forms
+
+<Collection("BelneNix")>
+Public Class DocumentiTests
+    Inherits SessioneBelneNix
+
+    Public Sub New(ByVal appData As AppDataBelneNix)
+        MyBase.New(appData)
+    End Sub
+
+    Private ReadOnly Property Dati As String
+        Get
+            Return m_Nome & "_dati"
+        End Get
+    End Property
+
+    ''' <summary>A new document of the type chosen in the main menu (Crea nuovo documento or Registra
+    ''' documento in ingresso), its lines added with F8 (description, quantity, price).</summary>
+    Private Function NuovoDocumento(ByVal menu As String, ByVal codice As String, ByVal ParamArray righeDocumento As String()()) As BelneNix.F_Documenti
+        Controllo(Of ToolStripMenuItem)(Modulo(Of BelneNix.F_PrimoAvvio)(), menu).DropDownItems(codice).PerformClick()
+        Dim documento = Modulo(Of BelneNix.F_Documenti)()
+        Dim righe = Controllo(Of DataGridView)(documento, "Righe")
+        Assert.Empty(Messaggi(Sub()
+                                  righe.Focus()
+                                  righe.CurrentCell = righe(0, 0)
+                                  For r As Integer = 0 To righeDocumento.Length - 1
+                                      Tasto(documento, Keys.F8)
+                                      Scrivi(righe, r, 1, righeDocumento(r)(0))
+                                      Scrivi(righe, r, 3, righeDocumento(r)(1))
+                                      Scrivi(righe, r, 4, righeDocumento(r)(2))
+                                      righe.CurrentCell = righe(9, r)
+                                  Next
+                              End Sub))
+        Return documento
+    End Function
+
+    Private Shared Sub ScegliPagamento(ByVal documento As BelneNix.F_Documenti, ByVal pagamento As String)
+        Dim combo = Controllo(Of ComboBox)(documento, "Pagamento")
+        combo.SelectedIndex = combo.FindStringExact(pagamento)
+    End Sub
+
+    ''' <summary>Saving a stored document asks first.</summary>
+    Private Const Conferma As String = "Attenzione salvare le modifiche apportate al documento visualizzato?"
+
+    Private Shared Function Salva(ByVal documento As BelneNix.F_Documenti) As List(Of String)
+        Return Messaggi(Sub() Controllo(Of ToolStripMenuItem)(documento, "SalvaDocumento").PerformClick())
+    End Function
+
+    ''' <summary>Storico documenti of the main menu, the document's row of the list, double click.</summary>
+    Private Function ApriDallElenco(ByVal indice As String) As BelneNix.F_Documenti
+        Controllo(Of ToolStripMenuItem)(Modulo(Of BelneNix.F_PrimoAvvio)(), "StoricoDocumenti").PerformClick()
+        Dim griglia = Controllo(Of DataGridView)(Modulo(Of BelneNix.F_ElencoDocumenti)(), "Griglia")
+        griglia.CurrentCell = griglia.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).FormattedValue) = indice).Cells(1)
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(griglia, {EventArgs.Empty})
+        Application.DoEvents()
+        Return Modulo(Of BelneNix.F_Documenti)()
+    End Function
+
+    Private Function ValoreDocumento(ByVal campo As String, ByVal indice As String) As Object
+        Return EseguiMySql("SELECT " & campo & " FROM TabellaDocumenti WHERE Indice = " & indice, Dati)
+    End Function
+
+    <Fact>
+    Public Sub FatturaConPagamentoRiapertaDallElencoEDaIndietroESalvataDiNuovo()
+        Assert.Empty(Messaggi(AddressOf Accedi))
+        Dim documento = NuovoDocumento("NuovoDocumento", "FA", {"Consulenza", "2", "10"})
+        ScegliPagamento(documento, "Bonifico 30 GG DF")
+        Assert.Empty(Salva(documento))
+        Dim indice As String = Controllo(Of TextBox)(documento, "Indice").Text
+        Assert.Equal("01", ValoreDocumento("CodicePagamento", indice))
+        documento.Close()
+
+        ' the list opens it in a new window: its payment, lines and due date, changed and saved again
+        Dim testi As New List(Of String)
+        testi.AddRange(Messaggi(Sub() documento = ApriDallElenco(indice)))
+        Assert.Equal("Bonifico 30 GG DF", Controllo(Of ComboBox)(documento, "Pagamento").Text)
+        Assert.Equal(1, Controllo(Of DataGridView)(documento, "GrigliaScadenze").RowCount)
+        Dim righe = Controllo(Of DataGridView)(documento, "Righe")
+        testi.AddRange(Messaggi(Sub()
+                                    Scrivi(righe, 0, 3, "3")
+                                    righe.CurrentCell = righe(9, 0)
+                                End Sub))
+        Assert.Empty(testi)
+        Assert.Equal({Conferma}, Salva(documento))
+        Assert.Equal(indice, Controllo(Of TextBox)(documento, "Indice").Text)
+        Assert.Equal(1L, CLng(EseguiMySql("SELECT COUNT(*) FROM TabellaDocumenti", Dati)))
+        Assert.Equal(1, CInt(ValoreDocumento("NumeroDocumento", indice)))
+        Assert.Equal(36.6, CDbl(ValoreDocumento("TotaleDocumento", indice)))
+        Assert.Equal(36.6, CDbl(EseguiMySql("SELECT SUM(Avere) FROM TabellaScadenze WHERE IndiceDocumentoAssociato = " & indice, Dati)))
+
+        ' Nuovo proposes number 2, Indietro brings back number 1
+        testi = Messaggi(Sub()
+                             Controllo(Of ToolStripMenuItem)(documento, "NuovoDocumento").PerformClick()
+                             Controllo(Of ToolStripMenuItem)(documento, "Indietro").PerformClick()
+                         End Sub)
+        Assert.Empty(testi)
+        Assert.Equal(indice, Controllo(Of TextBox)(documento, "Indice").Text)
+        Assert.Equal("Bonifico 30 GG DF", Controllo(Of ComboBox)(documento, "Pagamento").Text)
+        Assert.Equal("36,60 €", Controllo(Of Label)(documento, "TotaleDocumento").Text)
+    End Sub
+
+    <Fact>
+    Public Sub OrdineRiapertoDallElencoTieneIlSuoNumero()
+        Assert.Empty(Messaggi(AddressOf Accedi))
+        ' an invoice and an order, both number 1, in numbering groups of their own
+        Dim documento = NuovoDocumento("NuovoDocumento", "FA", {"Consulenza", "2", "10"})
+        Assert.Empty(Salva(documento))
+        documento.Close()
+        documento = NuovoDocumento("NuovoDocumento", "OC", {"Ordine", "1", "5"})
+        Assert.Empty(Salva(documento))
+        Dim indice As String = Controllo(Of TextBox)(documento, "Indice").Text
+        Assert.Equal(1, CInt(ValoreDocumento("NumeroDocumento", indice)))
+        documento.Close()
+
+        ' the list opens the order in the window that starts on the invoice type; changed and saved
+        Dim testi As New List(Of String)
+        testi.AddRange(Messaggi(Sub() documento = ApriDallElenco(indice)))
+        Assert.Equal("OC", Controllo(Of ComboBox)(documento, "CodiceDocumento").Text)
+        Dim righe = Controllo(Of DataGridView)(documento, "Righe")
+        testi.AddRange(Messaggi(Sub()
+                                    Scrivi(righe, 0, 3, "4")
+                                    righe.CurrentCell = righe(9, 0)
+                                End Sub))
+        Assert.Empty(testi)
+        Assert.Equal({Conferma}, Salva(documento))
+        Assert.Equal(2L, CLng(EseguiMySql("SELECT COUNT(*) FROM TabellaDocumenti", Dati)))
+        Assert.Equal(1, CInt(ValoreDocumento("NumeroDocumento", indice)))
+        Assert.Equal(20.0, CDbl(ValoreDocumento("TotaleImponibile", indice)))
+    End Sub
+
+    <Fact>
+    Public Sub FatturaDaFornitoreConDueRigheSalvata()
+        Assert.Empty(Messaggi(AddressOf Accedi))
+        Dim documento = NuovoDocumento("NuovoDocumentoFornitore", "FAF", {"Acquisto", "2", "10"}, {"Materiale", "3", "1,5"})
+        Dim testi = Messaggi(Sub()
+                                 Controllo(Of ComboBox)(documento, "RagioneSociale").Text = "Fornitore Srl"
+                                 Controllo(Of TextBox)(documento, "RiferimentoDocumento").Text = "Fattura"
+                                 Controllo(Of TextBox)(documento, "NumeroDocumentoRiferimento").Text = "A12"
+                                 Controllo(Of TextBox)(documento, "DataDocumentoRiferimento").Text = Today.ToString("dd/MM/yyyy")
+                                 Controllo(Of Button)(documento, "InserisciRiferimento").PerformClick()
+                             End Sub)
+        testi.AddRange(Salva(documento))
+        Assert.Empty(testi)
+        Dim indice As String = Controllo(Of TextBox)(documento, "Indice").Text
+        Assert.Equal("FAF", ValoreDocumento("CodiceDocumento", indice))
+        Assert.Equal(29.89, CDbl(ValoreDocumento("TotaleDocumento", indice)))
+    End Sub
+
+    <Fact>
+    Public Sub ArticoloDellArchivioConLaProvvigioneDellAgente()
+        Assert.Empty(Messaggi(AddressOf Accedi))
+        EseguiMySql("INSERT INTO TabellaAgenti (Codice, Agente, PercentualeProvvigione, Attivo, Predefinito, TipoProvvigione) VALUES ('AG1', 'Rossi', 5, 1, 0, 'Su fatturato');" &
+                    "INSERT INTO TabellaArticoli (Codice, Descrizione, UM, CodiceIva, PrezzoVendita1, ArticoloAttivo) VALUES ('ART1', 'Vite', 'nr', '22', 10, 1);", Dati)
+        Dim carica = GetType(BelneNix.F_Documenti).Assembly.GetType("BelneNix.FunzioniGenerali").GetMethod("CaricaDatasetGenericoDiAppoggio")
+        carica.Invoke(Nothing, {"TabellaAgenti"})
+        carica.Invoke(Nothing, {"TabellaArticoli"})
+
+        Controllo(Of ToolStripMenuItem)(Modulo(Of BelneNix.F_PrimoAvvio)(), "NuovoDocumento").DropDownItems("FA").PerformClick()
+        Dim documento = Modulo(Of BelneNix.F_Documenti)()
+        Dim righe = Controllo(Of DataGridView)(documento, "Righe")
+        Dim testi = Messaggi(Sub()
+                                 Controllo(Of ComboBox)(documento, "CodiceAgente").SelectedIndex = 1
+                                 righe.Focus()
+                                 righe.CurrentCell = righe(0, 0)
+                                 Tasto(documento, Keys.F8)
+                                 ' the code typed in: its keys reach the window first (KeyPreview)
+                                 righe.CurrentCell = righe(0, 0)
+                                 For Each c As Char In "ART1"
+                                     GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(documento, {New KeyPressEventArgs(c)})
+                                 Next
+                                 Scrivi(righe, 0, 0, "ART1")
+                                 Scrivi(righe, 0, 3, "4")
+                                 righe.CurrentCell = righe(9, 0)
+                             End Sub)
+        Assert.Equal("Vite", righe(1, 0).FormattedValue)
+        Assert.Equal(5.0, CDbl(righe(5, 0).Value))
+        testi.AddRange(Salva(documento))
+        Assert.Empty(testi)
+        Dim indice As String = Controllo(Of TextBox)(documento, "Indice").Text
+        Assert.Equal(2.0, CDbl(EseguiMySql("SELECT SUM(Provvigione) FROM TabellaMovimentiAgenti WHERE IndiceDocumento = " & indice, Dati)))
+    End Sub
+
+    ''' <summary>The row's "Altri dati gestionali" (its cell in the lines opens the dialog), the entries typed and Inserisci, then closed.</summary>
+    Private Shared Sub AltriDati(ByVal documento As BelneNix.F_Documenti, ByVal riga As Integer, ByVal ParamArray voci As String()())
+        Dim righe = Controllo(Of DataGridView)(documento, "Righe")
+        Using timer As New Timer With {.Interval = 100}
+            AddHandler timer.Tick, Sub()
+                                       Dim dialogo = Modulo(Of BelneNix.F_AltriDatiGestionali)()
+                                       If Not dialogo.Visible Then Exit Sub
+                                       timer.Stop()
+                                       For Each voce In voci
+                                           Controllo(Of ComboBox)(dialogo, "TipoDato").Text = voce(0)
+                                           Controllo(Of TextBox)(dialogo, "RiferimentoTesto").Text = voce(1)
+                                           Controllo(Of Button)(dialogo, "Inserisci").PerformClick()
+                                       Next
+                                       dialogo.Close()
+                                   End Sub
+            timer.Start()
+            righe.CurrentCell = righe(BelneNix.F_Documenti.NumColAltriDati, riga)
+            GetType(Control).GetMethod("OnMouseUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(righe, {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AltriDatiGestionaliDiDueRigheSalvati()
+        Assert.Empty(Messaggi(AddressOf Accedi))
+        Dim documento = NuovoDocumento("NuovoDocumento", "FA", {"Consulenza", "2", "10"}, {"Materiale", "3", "1,5"})
+        Dim testi = Messaggi(Sub()
+                                 AltriDati(documento, 0, {"ODA", "Ordine 12"}, {"CIG", "Z123"})
+                                 AltriDati(documento, 1, {"ODA", "Ordine 13"})
+                             End Sub)
+        testi.AddRange(Salva(documento))
+        Assert.Empty(testi)
+        Dim indice As String = Controllo(Of TextBox)(documento, "Indice").Text
+        Using c As New MySql.Data.MySqlClient.MySqlConnection("Server=127.0.0.1;User Id=" & Utente & ";Password=" & Utente & ";Database=" & Dati)
+            c.Open()
+            Dim voci As New List(Of String)
+            Using r = New MySql.Data.MySqlClient.MySqlCommand("SELECT TipoDato, RiferimentoTesto FROM TabellaAltriDatiRigheDocumento WHERE IndiceAssociatoDocumento = " & indice & " ORDER BY NumeroRiga, Ordinamento", c).ExecuteReader()
+                While r.Read()
+                    voci.Add(r.GetString(0) & " " & r.GetString(1))
+                End While
+            End Using
+            Assert.Equal({"ODA Ordine 12", "CIG Z123", "ODA Ordine 13"}, voci)
+        End Using
+    End Sub
+
+End Class
