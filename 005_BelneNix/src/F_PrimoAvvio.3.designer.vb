@@ -317,7 +317,7 @@ Partial Class F_PrimoAvvio
         'VenditeAcquisti
         '
         Me.VenditeAcquisti.AutoSize = False
-        Me.VenditeAcquisti.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NuovoDocumento, Me.NuovoDocumentoFornitore, Me.StoricoDocumenti, Me.CreazioneMultiplaDocumenti, Me.RaggruppamentoDocumenti, Me.ToolStripMenuItem5, Me.FattureElettroniche, Me.OrdiniNSOToolStripMenuItem, Me.NotificheFEAutomatiche, Me.ToolStripMenuItem16, Me.CondizioniAllegate})
+        Me.VenditeAcquisti.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NuovoDocumento, Me.NuovoDocumentoFornitore, Me.StoricoDocumenti, Me.CreazioneMultiplaDocumenti, Me.ToolStripMenuItem5, Me.FattureElettroniche, Me.OrdiniNSOToolStripMenuItem, Me.NotificheFEAutomatiche, Me.ToolStripMenuItem16, Me.CondizioniAllegate})
         Me.VenditeAcquisti.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.VenditeAcquisti.ForeColor = System.Drawing.Color.Black
         Me.VenditeAcquisti.Image = CType(resources.GetObject("VenditeAcquisti.Image"), System.Drawing.Image)
@@ -358,13 +358,6 @@ Partial Class F_PrimoAvvio
         Me.CreazioneMultiplaDocumenti.Name = "CreazioneMultiplaDocumenti"
         Me.CreazioneMultiplaDocumenti.Size = New System.Drawing.Size(251, 22)
         Me.CreazioneMultiplaDocumenti.Text = "Creazione multipla documenti"
-        '
-        'RaggruppamentoDocumenti
-        '
-        Me.RaggruppamentoDocumenti.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.RaggruppamentoDocumenti.Name = "RaggruppamentoDocumenti"
-        Me.RaggruppamentoDocumenti.Size = New System.Drawing.Size(251, 22)
-        Me.RaggruppamentoDocumenti.Text = "Raggruppamento documenti"
         '
         'ToolStripMenuItem5
         '
