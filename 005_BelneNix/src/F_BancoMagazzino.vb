@@ -11,6 +11,13 @@ Public Class F_BancoMagazzino
     End Sub
 
 
+    ' As in F_EsportazioneInvioXML: the window is fixed at its size, Windows scales MinimumSize/MaximumSize
+    ' with the form's font scaling (AutoScaleMode), Mono does not and cut off the edge of the window.
+    Protected Overrides Sub ScaleControl(ByVal factor As SizeF, ByVal specified As BoundsSpecified)
+        MyBase.ScaleControl(factor, specified)
+        MinimumSize = Size : MaximumSize = Size
+    End Sub
+
     ''' <summary>
     ''' Sets the icon and grid fonts, restores the saved hide-purchase-price choice, and then builds
     ''' the grid.

@@ -53,6 +53,13 @@ Public Class F_DatiAziendaliFE
 
     End Function
 
+    ' As in F_EsportazioneInvioXML: the window is fixed at its size, Windows scales MinimumSize/MaximumSize
+    ' with the form's font scaling (AutoScaleMode), Mono does not and cut off the edge of the window.
+    Protected Overrides Sub ScaleControl(ByVal factor As SizeF, ByVal specified As BoundsSpecified)
+        MyBase.ScaleControl(factor, specified)
+        MinimumSize = Size : MaximumSize = Size
+    End Sub
+
     ''' <summary>
     ''' The mandatory colours are set before any field is filled, because the
     ''' PersonaGiuridica/PersonaFisica handlers copy IDCodiceCedente.BackColor as the mandatory

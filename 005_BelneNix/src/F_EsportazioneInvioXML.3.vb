@@ -3,6 +3,13 @@ Imports MySql.Data.MySqlClient
 Partial Public Class F_EsportazioneInvioXML
     Inherits System.Windows.Forms.Form
 
+    ' The designer fixes the window at its size (MinimumSize = MaximumSize). Windows scales both with the
+    ' form's font scaling (AutoScaleMode); Mono scales only the form and its controls, which cut off the
+    ' right-hand column (Invia, Esporta, the document references).
+    Protected Overrides Sub ScaleControl(ByVal factor As SizeF, ByVal specified As BoundsSpecified)
+        MyBase.ScaleControl(factor, specified)
+        MinimumSize = Size : MaximumSize = Size
+    End Sub
 
     Private Sub F_EsportazioneInvioXML_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 

@@ -22,6 +22,12 @@ Public Class F_ImportaDaXML
     Private Sub Chiudi_Click(sender As System.Object, e As System.EventArgs) Handles Chiudi.Click
         Me.Close()
     End Sub
+    ' As in F_EsportazioneInvioXML: the window is fixed at its size, Windows scales MinimumSize/MaximumSize
+    ' with the form's font scaling (AutoScaleMode), Mono does not and cut off the edge of the window.
+    Protected Overrides Sub ScaleControl(ByVal factor As SizeF, ByVal specified As BoundsSpecified)
+        MyBase.ScaleControl(factor, specified)
+        MinimumSize = Size : MaximumSize = Size
+    End Sub
     ''' <summary>
     ''' PreparaForm is not called at load. The designer layout already shows the Excel panels, with
     ''' FileExcel checked, and keeps the XML panels outside the client area.

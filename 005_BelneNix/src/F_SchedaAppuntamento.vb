@@ -26,6 +26,13 @@ Public Class F_SchedaAppuntamento
     Private Sub F_SchedaAppuntamento_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
     End Sub
 
+    ' As in F_EsportazioneInvioXML: the window is fixed at its size, Windows scales MinimumSize/MaximumSize
+    ' with the form's font scaling (AutoScaleMode), Mono does not and cut off the edge of the window.
+    Protected Overrides Sub ScaleControl(ByVal factor As SizeF, ByVal specified As BoundsSpecified)
+        MyBase.ScaleControl(factor, specified)
+        MinimumSize = Size : MaximumSize = Size
+    End Sub
+
     Private Sub F_SchedaAppuntamento_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If g_IconaFormImposta = True Then Me.Icon = g_IconaForm
         Me.Text = "BelneNix    -    Scheda Appuntamento"

@@ -86,6 +86,13 @@ Partial Public Class F_StampaEtichette
 
     End Sub
 
+    ' As in F_EsportazioneInvioXML: the window is fixed at its size, Windows scales MinimumSize/MaximumSize
+    ' with the form's font scaling (AutoScaleMode), Mono does not and cut off the edge of the window.
+    Protected Overrides Sub ScaleControl(ByVal factor As SizeF, ByVal specified As BoundsSpecified)
+        MyBase.ScaleControl(factor, specified)
+        MinimumSize = Size : MaximumSize = Size
+    End Sub
+
     Private Sub F_StampaEtichette_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
 
         If g_IconaFormImposta = True Then
