@@ -10,8 +10,6 @@ Public Class F_ComunicazioneDataBaseWeb
             Me.Icon = g_IconaForm
         End If
 
-        ' Reset first, or a true left from an earlier update closes the window on the first tick.
-        g_ChiudiFormComunicazioneDatabaseWeb = False
         ImmagineAnimataNEW2.Visible = True
         Me.BringToFront()
         ' Empty falls back to the default text.
@@ -34,6 +32,9 @@ Public Class F_ComunicazioneDataBaseWeb
         Timer1.Interval = 100
 
         If g_ChiudiFormComunicazioneDatabaseWeb = True Then
+            ' The window takes the flag back here, when it closes, not in its Load: it loads on the
+            ' worker thread, on a busy machine after the save has already raised the flag.
+            g_ChiudiFormComunicazioneDatabaseWeb = False
             ImmagineAnimataNEW2.Image = ImmagineOK.Image
             Label1.Text = "Aggiornamento database" & Chr(13) & Chr(10) & "eseguito con successo!"
             Me.Refresh()

@@ -20,16 +20,13 @@ Partial Public Class F_Documenti
 
     ''' <summary>
     ''' Closes the "Aggiornamento database" window that BackgroundWorker1 shows during a save or a
-    ''' delete. The window clears g_ChiudiFormComunicazioneDatabaseWeb when it loads on the worker
-    ''' thread, so a save ending before that load left it open for good (and the next save could not
-    ''' start the busy worker): the flag is raised again until the worker has ended, 3 seconds at
-    ''' most.
+    ''' delete, and waits until the worker has ended (3 seconds at most): the next save could not
+    ''' start the busy worker.
     ''' </summary>
     Private Sub ChiudiComunicazioneDatabaseWeb()
         Dim Attesa As Stopwatch = Stopwatch.StartNew()
         g_ChiudiFormComunicazioneDatabaseWeb = True
         Do While BackgroundWorker1.IsBusy And Attesa.ElapsedMilliseconds < 3000
-            g_ChiudiFormComunicazioneDatabaseWeb = True
             Application.DoEvents()
             Threading.Thread.Sleep(20)
         Loop

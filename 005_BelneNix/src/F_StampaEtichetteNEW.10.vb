@@ -27,6 +27,9 @@ Partial Public Class F_StampaEtichetteNEW
             If Trim(Griglia.Rows(i).Cells(1).FormattedValue) <> "" Then
 
                 GrigliaEtichette.Rows.Add()
+                ' Under Mono the added row takes the current cell and its editor, which would overwrite
+                ' the first value when it closes: it is closed first.
+                GrigliaEtichette.CurrentCell = Nothing
 
                 '-------------------------------------------------------------------------------
                 ' COLONNA 1

@@ -15,6 +15,9 @@ Partial Public Class F_StampaEtichetteNEW
                 ' RowCount - 2 below addresses the row just added, which relies on
                 ' GrigliaEtichette keeping its uncommitted new-entry row last.
                 GrigliaEtichette.Rows.Add()
+                ' Under Mono the added row takes the current cell and its editor, which would overwrite
+                ' the first value when it closes: it is closed first.
+                GrigliaEtichette.CurrentCell = Nothing
 
                 ' Source columns: 0 Destinazione, 1 Indirizzo, 2 Cap, 3 Comune, 4 Provincia, 5
                 ' Nazione, 6 Telefono, 7 Note. Combo text that matches no case leaves the label

@@ -18,6 +18,9 @@ Partial Public Class F_StampaEtichetteNEW
             If Griglia.Rows(x).Cells(0).FormattedValue = "CLIGEN" Then GoTo Prossimo
 
             GrigliaEtichette.Rows.Add()
+            ' Under Mono the added row takes the current cell and its editor, which would overwrite
+            ' the first value when it closes: it is closed first.
+            GrigliaEtichette.CurrentCell = Nothing
 
             Alfa = TipoColonnaRiga1.Text
             Select Case Alfa

@@ -25,6 +25,9 @@ Partial Public Class F_StampaEtichetteNEW
                 ' end. Without the placeholder, RowCount - 2 would point at the row before the new
                 ' one.
                 GrigliaEtichette.Rows.Add()
+                ' Under Mono the added row takes the current cell and its editor, which would overwrite
+                ' the first value when it closes: it is closed first.
+                GrigliaEtichette.CurrentCell = Nothing
 
                 'Riga 1
                 Select Case TipoColonnaRiga1.Text

@@ -23,6 +23,9 @@ Partial Public Class F_StampaEtichetteNEW
                 ' This code assumes the grid keeps its new-row line last. Rows.Add then inserts
                 ' before it, so the row just added is at RowCount - 2.
                 GrigliaEtichette.Rows.Add()
+                ' Under Mono the added row takes the current cell and its editor, which would overwrite
+                ' the first value when it closes: it is closed first.
+                GrigliaEtichette.CurrentCell = Nothing
 
                 'PRIMA RIGA ETICHETTA
 
