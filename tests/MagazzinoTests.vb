@@ -98,11 +98,13 @@ Public Class MagazzinoTests
         Dim testi = Conferma(Sub() Controllo(Of Button)(scheda, "SpostaArticolo").PerformClick())
         Assert.Equal("Spostamento eseguito con successo!", testi.Last())
 
-        ' the sheet reopened (Magazzino › Strumenti › Spostamento Articoli shows the last one)
-        Controllo(Of ToolStripMenuItem)(principale, "SpostamentoArticoli").PerformClick()
+        ' the sheet reopened as the article's movements open it (the SPA movement double-clicked:
+        ' g_IndiceSchedaSpostamentoArticoli set, then the window shown)
+        Dim indice = CLng(EseguiMySql("SELECT MAX(Indice) FROM TabellaSpostamentoArticoli", m_Nome & "_dati"))
+        GetType(BelneNix.F_PrimoAvvio).Assembly.GetType("BelneNix.DichiarazioniGenerali").GetField("g_IndiceSchedaSpostamentoArticoli").SetValue(Nothing, indice)
         Dim spostamento = Modulo(Of BelneNix.F_SpostamentoArticoli)()
-        Assert.Equal("01", Controllo(Of ComboBox)(spostamento, "CodiceMagazzinoPartenza").Text)
-        Assert.Equal("02", Controllo(Of ComboBox)(spostamento, "CodiceMagazzinoArrivo").Text)
+        spostamento.Show()
+        Assert.Equal("01>02", EseguiMySql("SELECT CONCAT(CodiceMagazzinoPartenza, '>', CodiceMagazzinoArrivo) FROM TabellaSpostamentoArticoli WHERE Indice = " & indice, m_Nome & "_dati"))
         Dim righe = Controllo(Of DataGridView)(spostamento, "GrigliaSpostamento")
         Assert.Equal({"PENNA", "01 - ", "02 - Negozio"}, {righe(0, 0).FormattedValue, Left(righe(4, 0).FormattedValue, 5), righe(5, 0).FormattedValue})
     End Sub

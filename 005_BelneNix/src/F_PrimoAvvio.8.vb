@@ -344,7 +344,7 @@ Partial Public Class F_PrimoAvvio
         On Error GoTo 0
     End Sub
     Private Sub BackgroundWorkerCaricaDati_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorkerCaricaDati.DoWork
-        F_CaricaDati.Show()
+        ApriFinestraDaWorker(Me, Function() F_CaricaDati)
     End Sub
 
     ''' <summary>

@@ -222,7 +222,7 @@ Partial Public Class F_RaggruppamentoDocumenti
     End Sub
 
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
-        F_ComunicazioneDataBaseWeb.ShowDialog()
+        ApriFinestraDaWorker(Me, Function() F_ComunicazioneDataBaseWeb)
     End Sub
 
     ''' <summary>

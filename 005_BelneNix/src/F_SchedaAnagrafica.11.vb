@@ -459,7 +459,7 @@ Partial Public Class F_SchedaAnagrafica
     End Sub
 
     Private Sub BackgroundWorker1_DoWork(sender As System.Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
-        F_ComunicazioneDataBaseWeb.ShowDialog()
+        ApriFinestraDaWorker(Me, Function() F_ComunicazioneDataBaseWeb)
     End Sub
 
     Private Sub ImportoFido_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ImportoFido.KeyPress

@@ -165,7 +165,7 @@ Partial Public Class F_SchedaArticolo
 
     End Sub
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
-        F_ComunicazioneDataBaseWeb.ShowDialog()
+        ApriFinestraDaWorker(Me, Function() F_ComunicazioneDataBaseWeb)
     End Sub
     Private Sub Fornitore_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles Fornitore.SelectedIndexChanged
         ' IndiceFornitore and CodiceFornitore hold items in the same order as Fornitore and are

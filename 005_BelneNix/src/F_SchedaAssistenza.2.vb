@@ -348,7 +348,7 @@ Partial Public Class F_SchedaAssistenza
 
     Private Sub BackgroundWorker1_DoWork(sender As System.Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
 
-        F_ComunicazioneDataBaseWeb.ShowDialog()
+        ApriFinestraDaWorker(Me, Function() F_ComunicazioneDataBaseWeb)
     End Sub
 
     Private Sub Chiudi_Click(sender As Object, e As EventArgs) Handles Chiudi.Click

@@ -861,7 +861,7 @@ Public Class F_TabellaAgenti
         Me.TimerProgressBar.Start()
     End Sub
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
-        F_ComunicazioneDataBaseWeb.ShowDialog()
+        ApriFinestraDaWorker(Me, Function() F_ComunicazioneDataBaseWeb)
     End Sub
 
     ''' <summary>

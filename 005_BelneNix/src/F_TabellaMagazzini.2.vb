@@ -32,7 +32,7 @@ Partial Public Class F_TabellaMagazzini
 
         ' ShowDialog blocks this worker thread until the dialog closes, so DoWork, and
         ' RunWorkerCompleted after it, finish only then.
-        F_ComunicazioneDataBaseWeb.ShowDialog()
+        ApriFinestraDaWorker(Me, Function() F_ComunicazioneDataBaseWeb)
 
     End Sub
 

@@ -108,6 +108,32 @@ Partial Module FunzioniGenerali
 
 #End Region
 
+#Region "FINESTRE DEI BACKGROUNDWORKER"
+
+    ''' <summary>
+    ''' Apre, dal DoWork di un BackgroundWorker, la finestra data da Finestra (l'attesa
+    ''' "Aggiornamento database" dei salvataggi, il caricamento dei loghi) e ritorna quando si è
+    ''' chiusa. Su Windows la finestra vive sul thread del worker; sotto Mono una finestra disegnata
+    ''' da un secondo thread rovina la memoria di libgdiplus e il programma muore: lì si apre sul
+    ''' thread di FormChiamante e il worker ne attende la chiusura, come con ShowDialog.
+    ''' </summary>
+    Public Sub ApriFinestraDaWorker(ByVal FormChiamante As Form, ByVal Finestra As Func(Of Form))
+        If Type.GetType("Mono.Runtime") Is Nothing Then
+            Finestra().ShowDialog()
+            Exit Sub
+        End If
+        Dim Aperta As Form = CType(FormChiamante.Invoke(New Func(Of Form)(Function()
+                                                                              Dim F As Form = Finestra()
+                                                                              F.Show()
+                                                                              Return F
+                                                                          End Function)), Form)
+        Do Until Aperta.IsDisposed
+            Threading.Thread.Sleep(50)
+        Loop
+    End Sub
+
+#End Region
+
 #Region "DIMENSIONI FORM"
 
     ''' <summary>
