@@ -199,4 +199,45 @@ Public Class DataGridViewEnterChangeCellAndNotRow
         End If
     End Sub
 
+    ''' <summary>
+    ''' As on Windows, EndEdit of a grid whose cells are edited on entry (EditOnEnter) only commits the
+    ''' text of the open cell, which stays open (the description timers call it after each key; Mono's
+    ''' closed the cell, and on the new row went down to the next one).
+    ''' </summary>
+    Public Shadows Function EndEdit() As Boolean
+        If Me.EditMode <> DataGridViewEditMode.EditOnEnter Or Not Me.IsCurrentCellInEditMode Then Return MyBase.EndEdit()
+        EndEdit = Me.CommitEdit(DataGridViewDataErrorContexts.Parsing Or DataGridViewDataErrorContexts.Commit)
+        CampoMono("isCurrentCellDirty", False)
+    End Function
+
+    ''' <summary>
+    ''' Under Mono the editing control does not tell the grid what the user types: the open cell never
+    ''' turns dirty, and the new row stays the new row until its edit ends (its cells read empty
+    ''' meanwhile, and that end moves the current cell down to the next new row). As on Windows, a
+    ''' character typed in the open cell makes it dirty until the edit begins again or is committed,
+    ''' and makes the new row a row of the grid with a new row below it, as Mono's end of the edit does.
+    ''' </summary>
+    Protected Overrides Function ProcessKeyPreview(ByRef m As Message) As Boolean
+        If m.Msg = &H102 AndAlso Me.IsCurrentCellInEditMode AndAlso CampoMono("isCurrentCellDirty", True) Then
+            If Me.CurrentCellAddress.Y = Me.NewRowIndex Then
+                CampoMono("new_row_editing", False)
+                CampoMono("editing_row", Nothing)
+                GetType(DataGridView).GetMethod("PrepareEditingRow", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Me, New Object() {True, False})
+            End If
+        End If
+        Return MyBase.ProcessKeyPreview(m)
+    End Function
+
+    Protected Overrides Sub OnCellBeginEdit(ByVal e As DataGridViewCellCancelEventArgs)
+        CampoMono("isCurrentCellDirty", False)
+        MyBase.OnCellBeginEdit(e)
+    End Sub
+
+    ''' <summary>Sets a private field of Mono's DataGridView; False where there is none (Windows).</summary>
+    Private Function CampoMono(ByVal Nome As String, ByVal Valore As Object) As Boolean
+        Dim Campo As Reflection.FieldInfo = GetType(DataGridView).GetField(Nome, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        If Campo IsNot Nothing Then Campo.SetValue(Me, Valore)
+        Return Campo IsNot Nothing
+    End Function
+
 End Class

@@ -35,13 +35,19 @@ Module GriglieDocumenti
 
     ''' <summary>
     ''' Called from GotFocus: with EditOnEnter the current cell is opened when the grid gets the
-    ''' focus, as Windows does (Mono does not).
+    ''' focus, as Windows does (Mono does not). Mono also gives the focus back to the grid while it
+    ''' moves from one cell to the next (its end of the edit): the cell is opened once that is over,
+    ''' if it is still closed, so that the cell left does not stay open. A cell of the new row is
+    ''' left closed, as Mono leaves it until a key is typed in it (the end of its edit would make it
+    ''' a row of the grid).
     ''' </summary>
     Public Sub ModificaAllIngresso(ByVal Griglia As DataGridView)
         If Griglia.EditMode <> DataGridViewEditMode.EditOnEnter Then Exit Sub
-        If Griglia.CurrentCell Is Nothing Then Exit Sub
-        If Griglia.IsCurrentCellInEditMode Or Griglia.CurrentCell.ReadOnly Then Exit Sub
-        Griglia.BeginEdit(False)
+        Griglia.BeginInvoke(New MethodInvoker(Sub()
+                                                  If Griglia.CurrentCell Is Nothing Then Exit Sub
+                                                  If Griglia.IsCurrentCellInEditMode Or Griglia.CurrentCell.ReadOnly Or Griglia.CurrentCell.RowIndex = Griglia.NewRowIndex Then Exit Sub
+                                                  Griglia.BeginEdit(False)
+                                              End Sub))
     End Sub
 
 End Module

@@ -1,0 +1,83 @@
+' The lines of a document typed at the keyboard: each key reaches the focused control as the message
+' loop hands it over (pre-processing, then the window's own handling, the character of a key that
+' was not taken before), so the grid and the window see what they see under a real keyboard.
+Imports System.Drawing
+Imports System.Reflection
+Imports System.Windows.Forms
+
+<Collection("BelneNix")>
+Public Class RigheDocumentoTests
+    Inherits SessioneBelneNix
+
+    Public Sub New(ByVal appData As AppDataBelneNix)
+        MyBase.New(appData)
+    End Sub
+
+    Private Shared Function ConFocus(ByVal c As Control) As Control
+        If c.Focused Then Return c
+        For Each figlio As Control In c.Controls
+            Dim trovato = ConFocus(figlio)
+            If trovato IsNot Nothing Then Return trovato
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>One key message to the focused control; False when its pre-processing took it.</summary>
+    Private Shared Function Invia(ByVal c As Control, ByVal messaggio As Integer, ByVal valore As Integer) As Boolean
+        Dim m As Message = Message.Create(c.Handle, messaggio, New IntPtr(valore), IntPtr.Zero)
+        If c.PreProcessControlMessage(m) = PreProcessControlState.MessageProcessed Then Return False
+        GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {m})
+        Return True
+    End Function
+
+    ''' <summary>A key pressed and released (WM_KEYDOWN, WM_CHAR, WM_KEYUP), then the time to the next key.</summary>
+    Private Shared Sub Premi(ByVal finestra As Form, ByVal tasto As Keys, ByVal carattere As Char)
+        Dim c = ConFocus(finestra)
+        If Invia(c, &H100, tasto) Then Invia(c, &H102, AscW(carattere))
+        Invia(ConFocus(finestra), &H101, tasto)
+        Threading.Thread.Sleep(30)
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Sub Digita(ByVal finestra As Form, ByVal testo As String)
+        For Each carattere As Char In testo
+            Premi(finestra, If(carattere = ","c, Keys.Oemcomma, CType(AscW(Char.ToUpper(carattere)), Keys)), carattere)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub RigaDigitataNellaRigaNuovaConInvio()
+        Assert.Empty(Messaggi(AddressOf Accedi))
+        ' the main window's logos, loaded on a worker thread, are in before the user goes on
+        Do While Controllo(Of System.ComponentModel.BackgroundWorker)(Modulo(Of BelneNix.F_PrimoAvvio)(), "BackgroundWorkerCaricaDati").IsBusy
+            Application.DoEvents()
+        Loop
+        Controllo(Of ToolStripMenuItem)(Modulo(Of BelneNix.F_PrimoAvvio)(), "NuovoDocumento").DropDownItems("FA").PerformClick()
+        ' the window opens with the focus on the customer's name
+        Application.DoEvents()
+        Dim documento = Modulo(Of BelneNix.F_Documenti)()
+        Dim righe = Controllo(Of DataGridView)(documento, "Righe")
+
+        ' the description of the grid's new row clicked, the line typed with Invio from cell to cell
+        Dim testi = Messaggi(Sub()
+                                 righe.Focus()
+                                 righe.CurrentCell = righe(1, 0)
+                                 Digita(documento, "Consulenza")
+                                 Premi(documento, Keys.Enter, ChrW(13))
+                                 Assert.Equal(New Point(2, 0), righe.CurrentCellAddress)
+                                 Premi(documento, Keys.Enter, ChrW(13))
+                                 Digita(documento, "2")
+                                 Premi(documento, Keys.Enter, ChrW(13))
+                                 Digita(documento, "12,5")
+                                 Premi(documento, Keys.Enter, ChrW(13))
+                                 ' Sconti, then the VAT code, which takes the default rate
+                                 Premi(documento, Keys.Enter, ChrW(13))
+                                 Assert.Equal(New Point(9, 0), righe.CurrentCellAddress)
+                             End Sub)
+        Assert.Empty(testi)
+        Assert.Equal(2, righe.RowCount)
+        Assert.Equal({"Consulenza", "2", "12,50", "22"}, {righe(1, 0).FormattedValue, righe(3, 0).FormattedValue, righe(4, 0).FormattedValue, righe(9, 0).FormattedValue})
+        Assert.Equal("30,50 €", Controllo(Of Label)(documento, "TotaleDocumento").Text)
+    End Sub
+
+End Class
