@@ -46,6 +46,14 @@ Public MustInherit Class SessioneBelneNix
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        ' the logo loader of the main window (a worker that opens F_CaricaDati) ends while the
+        ' session's connections are open, not in a later test
+        For Each principale In Application.OpenForms.OfType(Of BelneNix.F_PrimoAvvio)().ToList()
+            Dim caricamento = Controllo(Of System.ComponentModel.BackgroundWorker)(principale, "BackgroundWorkerCaricaDati")
+            Do While caricamento.IsBusy
+                Application.DoEvents()
+            Loop
+        Next
         Dim selezione = Modulo(Of BelneNix.F_SelezioneDatabase)()
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If f IsNot selezione Then f.Dispose()
