@@ -275,25 +275,17 @@ Partial Public Class F_Inventario
     ''' As the transfer sheets (F_SpostamentoArticoli): a double click opens the calendar on the
     ''' field's date (today when empty); an inventory date that is not a date becomes today.
     ''' </summary>
-    Private Sub DataInventario_DoubleClick(sender As Object, e As System.EventArgs) Handles DataInventario.DoubleClick
+    Private Sub DateInventario_DoubleClick(sender As Object, e As System.EventArgs) Handles DataInventario.DoubleClick, DataRiferimentoInventario.DoubleClick
         On Error Resume Next
-        g_DataSelezionata = DataInventario.Text
+        g_DataSelezionata = CType(sender, TextBox).Text
         F_Calendario.ShowDialog()
-        If g_DataSelezionata <> "" Then DataInventario.Text = g_DataSelezionata
+        If g_DataSelezionata <> "" Then CType(sender, TextBox).Text = g_DataSelezionata
         On Error GoTo 0
     End Sub
 
     Private Sub DataInventario_LostFocus(sender As Object, e As System.EventArgs) Handles DataInventario.LostFocus
         DataInventario.Text = ConvertiInData(DataInventario.Text)
         If IsDateCris(DataInventario.Text) = False Then DataInventario.Text = Now.Date
-    End Sub
-
-    Private Sub DataRiferimentoInventario_DoubleClick(sender As Object, e As System.EventArgs) Handles DataRiferimentoInventario.DoubleClick
-        On Error Resume Next
-        g_DataSelezionata = DataRiferimentoInventario.Text
-        F_Calendario.ShowDialog()
-        If g_DataSelezionata <> "" Then DataRiferimentoInventario.Text = g_DataSelezionata
-        On Error GoTo 0
     End Sub
 
     Private Sub DataRiferimentoInventario_LostFocus(sender As Object, e As System.EventArgs) Handles DataRiferimentoInventario.LostFocus
