@@ -46,7 +46,7 @@ Public Class RigheDocumentoTests
     End Sub
 
     <Fact>
-    Public Sub RigaDigitataNellaRigaNuovaConInvio()
+    Public Sub RigheDigitateNellaRigaNuovaConInvio()
         Assert.Empty(Messaggi(AddressOf Accedi))
         ' the main window's logos, loaded on a worker thread, are in before the user goes on
         Do While Controllo(Of System.ComponentModel.BackgroundWorker)(Modulo(Of BelneNix.F_PrimoAvvio)(), "BackgroundWorkerCaricaDati").IsBusy
@@ -57,6 +57,9 @@ Public Class RigheDocumentoTests
         Application.DoEvents()
         Dim documento = Modulo(Of BelneNix.F_Documenti)()
         Dim righe = Controllo(Of DataGridView)(documento, "Righe")
+        ' a payment whose due date is made again by each recalculation of the totals
+        Dim pagamento = Controllo(Of ComboBox)(documento, "Pagamento")
+        pagamento.SelectedIndex = pagamento.FindStringExact("Bonifico 30 GG DF")
 
         ' the description of the grid's new row clicked, the line typed with Invio from cell to cell
         Dim testi = Messaggi(Sub()
@@ -73,11 +76,24 @@ Public Class RigheDocumentoTests
                                  ' Sconti, then the VAT code, which takes the default rate
                                  Premi(documento, Keys.Enter, ChrW(13))
                                  Assert.Equal(New Point(9, 0), righe.CurrentCellAddress)
+                                 ' the next line, from its code
+                                 Premi(documento, Keys.Enter, ChrW(13))
+                                 Premi(documento, Keys.Enter, ChrW(13))
+                                 Digita(documento, "Morsetti")
+                                 Premi(documento, Keys.Enter, ChrW(13))
+                                 Premi(documento, Keys.Enter, ChrW(13))
+                                 Digita(documento, "10")
+                                 Premi(documento, Keys.Enter, ChrW(13))
+                                 Digita(documento, "0,8")
+                                 Premi(documento, Keys.Enter, ChrW(13))
+                                 Premi(documento, Keys.Enter, ChrW(13))
+                                 Assert.Equal(New Point(9, 1), righe.CurrentCellAddress)
                              End Sub)
         Assert.Empty(testi)
-        Assert.Equal(2, righe.RowCount)
+        Assert.Equal(3, righe.RowCount)
         Assert.Equal({"Consulenza", "2", "12,50", "22"}, {righe(1, 0).FormattedValue, righe(3, 0).FormattedValue, righe(4, 0).FormattedValue, righe(9, 0).FormattedValue})
-        Assert.Equal("30,50 €", Controllo(Of Label)(documento, "TotaleDocumento").Text)
+        Assert.Equal({"Morsetti", "10", "0,80", "22"}, {righe(1, 1).FormattedValue, righe(3, 1).FormattedValue, righe(4, 1).FormattedValue, righe(9, 1).FormattedValue})
+        Assert.Equal("40,26 €", Controllo(Of Label)(documento, "TotaleDocumento").Text)
     End Sub
 
 End Class

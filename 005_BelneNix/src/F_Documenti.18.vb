@@ -224,7 +224,8 @@ Partial Public Class F_Documenti
         PulisciCampiScadenze()
         VisualizzaNascondiColonnaModificaScadenza()
 
-        DataScadenza.Focus()
+        ' The automatic due dates, rebuilt by the totals while a line is typed, leave the focus in the line.
+        If Not Righe.ContainsFocus Then DataScadenza.Focus()
         GrigliaScadenze.ClearSelection()
     End Sub
 
