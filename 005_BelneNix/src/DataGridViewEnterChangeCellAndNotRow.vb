@@ -44,7 +44,10 @@ Public Class DataGridViewEnterChangeCellAndNotRow
             Case Keys.Escape
                 ' Mono's ProcessDialogKey hands Escape back to this method (endless, the program
                 ' died on Esc in the lines); the grid's own Escape handling ends the edit as on Windows.
-                Return MyBase.ProcessDataGridViewKey(e)
+                ' Mono's raises no CellEndEdit of it (KeyPreview of the documents stayed on): raised here.
+                Dim Cella As Point = Me.CurrentCellAddress, InModifica As Boolean = Me.IsCurrentCellInEditMode
+                ProcessDataGridViewKey = MyBase.ProcessDataGridViewKey(e)
+                If InModifica AndAlso Not Me.IsCurrentCellInEditMode AndAlso CampoMono("isCurrentCellDirty", False) Then Me.OnCellEndEdit(New DataGridViewCellEventArgs(Cella.X, Cella.Y))
             Case Else
                 Return MyBase.ProcessDialogKey(e.KeyData)
         End Select
@@ -228,6 +231,12 @@ Public Class DataGridViewEnterChangeCellAndNotRow
                 CampoMono("editing_row", Nothing)
                 GetType(DataGridView).GetMethod("PrepareEditingRow", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Me, New Object() {True, False})
             End If
+        End If
+        ' As on Windows, an F-key pressed in the cell's editor is previewed by the form too (F4, F8... of
+        ' the documents' KeyDown); Mono's grid keeps the keys its editor takes from the form.
+        Dim Tasto As Keys = CType(m.WParam.ToInt32(), Keys)
+        If m.Msg = &H100 AndAlso Tasto >= Keys.F1 AndAlso Tasto <= Keys.F24 AndAlso Me.IsCurrentCellInEditMode AndAlso Me.Parent IsNot Nothing AndAlso Type.GetType("Mono.Runtime") IsNot Nothing Then
+            Return GetType(Control).GetMethod("ProcessKeyPreview", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Me.Parent, New Object() {m})
         End If
         Return MyBase.ProcessKeyPreview(m)
     End Function
