@@ -18,7 +18,13 @@ Module GriglieDocumenti
         If Griglia.CurrentCell Is Nothing Then Return False
         If e.RowIndex <> Griglia.CurrentCell.RowIndex Or e.ColumnIndex <> Griglia.CurrentCell.ColumnIndex Then Return False
         If Griglia.IsCurrentCellInEditMode And Not Griglia.IsCurrentCellDirty Then
-            Griglia.RefreshEdit()
+            ' Mono's RefreshEdit knows no cell edited without a control (the check boxes): its value is
+            ' refreshed as Windows' RefreshEdit does.
+            If Griglia.EditingControl Is Nothing Then
+                CType(Griglia.CurrentCell, IDataGridViewEditingCell).EditingCellFormattedValue = Griglia.CurrentCell.FormattedValue
+            Else
+                Griglia.RefreshEdit()
+            End If
             Return True
         End If
         Return False
