@@ -12,6 +12,9 @@ Partial Public Class F_Configurazioni
     ''' </summary>
     Public Sub AggiornaGrigliaEnasarco()
         GrigliaEnasarco.Visible = False
+        ' Mono binds a grid again when its window is made (the tab first shown) and selects row 0
+        ' into the fields; made here, the ClearSelection below holds as on Windows.
+        Dim HandleGriglia As IntPtr = GrigliaEnasarco.Handle
         GrigliaEnasarco.DataSource = Nothing
         GrigliaEnasarco.RowCount = 1
         GrigliaEnasarco.CurrentCell = Nothing
