@@ -334,6 +334,8 @@ Partial Public Class F_EsportazioneInvioXML
             GrigliaRiferimentiDocumenti.Columns.Insert(8, CancellaColumn)
             'set DataSource of DataGridView to the DataView
             GrigliaRiferimentiDocumenti.DataSource = MyDataSet.Tables("TabellaDatiAggiuntiviPA").DefaultView
+            ' Mono adds the bound rows without RowsAdded, which sets the associations button on Windows.
+            AbilitaDisabilitaPulsanteAssociazioni()
 
 
         Catch ex As Exception
