@@ -787,15 +787,16 @@ Public Class F_InterventiProgrammati
     End Sub
 
     ''' <summary>
-    ''' Any edit start flags the current row. SalvaModifiche then writes the Stato of flagged rows
-    ''' only.
+    ''' Any edit start flags the row of the edited cell. SalvaModifiche then writes the Stato of
+    ''' flagged rows only.
     ''' </summary>
     Private Sub GrigliaInterventi_CellBeginEdit(sender As Object, e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles GrigliaInterventi.CellBeginEdit
         SalvaModifiche.Enabled = True
-        If GrigliaInterventi.SelectedRows.Count = 0 Or GrigliaInterventi.ColumnCount <= 1 Then
+        ' Mono begins the edit of a clicked cell before it selects the row (Windows selects it first).
+        If GrigliaInterventi.ColumnCount <= 1 Then
             Exit Sub
         Else
-            GrigliaInterventi.Rows(GrigliaInterventi.CurrentRow.Index).Cells(21).Value = "1"
+            GrigliaInterventi.Rows(e.RowIndex).Cells(21).Value = "1"
         End If
     End Sub
 
