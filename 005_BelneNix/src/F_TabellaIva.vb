@@ -228,7 +228,8 @@ Public Class F_TabellaIva
         If CliccatoSuPredefinito = True Then
             ' Clicking a row that is already default clears every default and leaves none.
             ' Clicking any other row makes it the only default.
-            If Griglia.Rows(Griglia.CurrentRow.Index).Cells(9).FormattedValue = True Then
+            ' Mono's check-box cell gives the raw value (NULL for a code made here) where Windows gives a Boolean.
+            If Val(Griglia.Rows(Griglia.CurrentRow.Index).Cells(9).Value & "") <> 0 Then
                 CancellaPredefiniti()
             Else
                 CancellaPredefiniti()
