@@ -1,5 +1,5 @@
-' BelneNix: the VAT register with a paid deferred-VAT invoice, and the service cards browsed with
-' Avanti / Indietro, driven from the program's start as the user drives them.
+' BelneNix: the VAT register with a paid deferred-VAT invoice, the service cards browsed with
+' Avanti / Indietro and a scheduled visit fixed, driven from the program's start as the user drives them.
 Imports System.Windows.Forms
 
 <Collection("BelneNix")>
@@ -87,6 +87,31 @@ Public Class AssistenzaIvaTests
                              End Sub)
         Assert.Empty(testi)
         Assert.Equal({3, 2, 1, 2, 3}.Select(Function(n) n & " 1" & n & "/0" & n & "/" & Year(Now)), viste)
+    End Sub
+
+    <Fact>
+    Public Sub VisitaProgrammataFissataColMouseGeneraLaSuccessiva()
+        Assert.Empty(Messaggi(AddressOf Accedi))
+        Dim dati As String = m_Nome & "_dati"
+        ' a yearly schedule of January: its first visit is next January
+        EseguiMySql("INSERT INTO TabellaProgrammazioneInterventi (IndiceAnagrafica, CodiceAnagrafica, RagioneSociale, Mese, DescrizioneInterventoProgrammato, Cadenza) VALUES (1, 'CLIGEN', 'CLIENTE GENERICO', 'Gennaio', 'Manutenzione caldaia', 'Annuale')", dati)
+        Controllo(Of ToolStripMenuItem)(Modulo(Of BelneNix.F_PrimoAvvio)(), "ProgrammazioneInterventiToolStripMenuItem").PerformClick()
+        Dim interventi = Modulo(Of BelneNix.F_InterventiProgrammati)()
+        Assert.Single(Messaggi(Sub() Controllo(Of ToolStripMenuItem)(interventi, "AggiornaSituazioneInterventi").PerformClick()))
+
+        ' a click on the visit's Stato (its mouse down and up in the grid), "Fissato", Salva modifiche, Aggiorna interventi
+        Dim griglia = Controllo(Of DataGridView)(interventi, "GrigliaInterventi")
+        Dim cella = griglia.GetCellDisplayRectangle(18, 0, False)
+        For Each evento In {"OnMouseDown", "OnMouseUp"}
+            GetType(Control).GetMethod(evento, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(griglia, {New MouseEventArgs(MouseButtons.Left, 1, cella.X + 5, cella.Y + 5, 0)})
+        Next
+        CType(griglia.EditingControl, ComboBox).SelectedItem = "Fissato"
+        Dim testi = Messaggi(Sub()
+                                 Controllo(Of ToolStripMenuItem)(interventi, "SalvaModifiche").PerformClick()
+                                 Controllo(Of ToolStripMenuItem)(interventi, "AggiornaSituazioneInterventi").PerformClick()
+                             End Sub)
+        Assert.StartsWith("Modifiche salvate con successo!", testi(0))
+        Assert.Equal((Year(Now) + 1) & " Fissato," & (Year(Now) + 2) & " Da Fissare", EseguiMySql("SELECT GROUP_CONCAT(Anno, ' ', Stato ORDER BY Anno) FROM TabellaInterventiProgrammati", dati))
     End Sub
 
 End Class
