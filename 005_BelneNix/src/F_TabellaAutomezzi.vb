@@ -264,7 +264,8 @@ Public Class F_TabellaAutomezzi
         If CliccatoSuPredefinito Then
             ' Every row's default flag is cleared first. Clicking the current default leaves no
             ' default, and clicking another row makes it the only one.
-            If Griglia.Rows(Griglia.CurrentRow.Index).Cells(8).FormattedValue = True Then
+            ' Mono's check-box cell gives the raw value (NULL for a vehicle made here) where Windows gives a Boolean.
+            If Val(Griglia.Rows(Griglia.CurrentRow.Index).Cells(8).Value & "") <> 0 Then
                 CancellaPredefiniti()
             Else
                 CancellaPredefiniti()

@@ -401,7 +401,8 @@ Public Class F_TabellaBanche
 
             ' Toggle: if this row is already the default, all defaults are cleared. Otherwise all
             ' are cleared first and then only this row is set, so at most one bank stays default.
-            If GrigliaBanche.Rows(GrigliaBanche.CurrentRow.Index).Cells(10).FormattedValue = True Then
+            ' Mono's check-box cell gives the raw value (NULL for a bank made here) where Windows gives a Boolean.
+            If Val(GrigliaBanche.Rows(GrigliaBanche.CurrentRow.Index).Cells(10).Value & "") <> 0 Then
 
                 CancellaBancaPredefinita()
 

@@ -497,7 +497,8 @@ Partial Public Class F_TabellaDocumenti
     Private Sub Griglia_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Griglia.MouseUp
 
         If CliccatoSuPredefinito Then
-            If Griglia.Rows(Griglia.CurrentRow.Index).Cells(7).FormattedValue = True Then
+            ' Mono's check-box cell gives the raw value (a number) where Windows gives a Boolean.
+            If Val(Griglia.Rows(Griglia.CurrentRow.Index).Cells(7).Value & "") <> 0 Then
                 CancellaPredefiniti()
             Else
                 CancellaPredefiniti()

@@ -231,7 +231,8 @@ Public Class F_TabellaUM
         If CliccatoSuPredefinito Then
             ' Clicking the current default leaves no default, clicking another row makes it the
             ' only one.
-            If Griglia.Rows(Griglia.CurrentRow.Index).Cells(6).FormattedValue = True Then
+            ' Mono's check-box cell gives the raw value (NULL or a number) where Windows gives a Boolean.
+            If Val(Griglia.Rows(Griglia.CurrentRow.Index).Cells(6).Value & "") <> 0 Then
                 CancellaPredefiniti()
             Else
                 CancellaPredefiniti()
