@@ -281,7 +281,7 @@ Public Class F_AltriDatiGestionali
     ''' </summary>
     Private Sub GrigliaAltriDati_SelectionChanged(sender As Object, e As EventArgs) Handles GrigliaAltriDati.SelectionChanged
         If GrigliaAltriDati.SelectedRows.Count > 0 Then
-            GrigliaAltriDati_Click("", AcceptButton)
+            ClickDaSelezione(GrigliaAltriDati, Sub() GrigliaAltriDati_Click("", AcceptButton))
         Else
             RigaSelezionata.Text = ""
             GrigliaAltriDati.ClearSelection()

@@ -229,7 +229,7 @@ Partial Public Class F_Configurazioni
     Private Sub Griglia_SelectionChanged(sender As Object, e As System.EventArgs) Handles Griglia.SelectionChanged
 
         If Griglia.SelectedRows.Count > 0 Then
-            Griglia_Click("", AcceptButton)
+            ClickDaSelezione(Griglia, Sub() Griglia_Click("", AcceptButton))
         Else
             PulisciCampiGrigliaUtentiDispositiviMobili()
         End If

@@ -493,7 +493,7 @@ Partial Public Class F_Configurazioni
 
         ' Any code that clears the grid selection therefore also clears the user fields.
         If GrigliaUtenti.SelectedRows.Count > 0 Then
-            GrigliaUtenti_Click("", AcceptButton)
+            ClickDaSelezione(GrigliaUtenti, Sub() GrigliaUtenti_Click("", AcceptButton))
         Else
             PulisciCampiUtente()
         End If

@@ -369,7 +369,7 @@ Partial Public Class F_LorvoTiaLPL80107
         If Me.GrigliaLavorazioniDaInviare.SelectedRows.Count > 0 Then
             ' Selection changes made by keyboard or by code go through the click handler too. That
             ' handler does not use the sender or event arguments passed here.
-            GrigliaLavorazioniDaInviare_Click("", Me.AcceptButton)
+            ClickDaSelezione(GrigliaLavorazioniDaInviare, Sub() GrigliaLavorazioniDaInviare_Click("", Me.AcceptButton))
         Else
             Call PulisciCampi()
         End If

@@ -251,7 +251,7 @@ Partial Public Class F_LorvoTiaLPL80107
 
             ' The click handler does not read its arguments, so any values are passed just to
             ' satisfy its signature.
-            GrigliaCommesseFuture_Click("", AcceptButton)
+            ClickDaSelezione(GrigliaCommesseFuture, Sub() GrigliaCommesseFuture_Click("", AcceptButton))
 
         Else
 

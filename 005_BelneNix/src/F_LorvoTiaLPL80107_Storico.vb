@@ -286,7 +286,7 @@ Errore:
         If GrigliaStoricoLavorazioni.SelectedRows.Count > 0 Then
             ' This routes keyboard selection changes through the same path as mouse clicks. The
             ' Click handler does not read its arguments.
-            GrigliaStoricoLavorazioni_Click("", Me.AcceptButton)
+            ClickDaSelezione(GrigliaStoricoLavorazioni, Sub() GrigliaStoricoLavorazioni_Click("", Me.AcceptButton))
         Else
             IndiceCommessaStorico.Text = ""
             CommessaStorico.Text = ""

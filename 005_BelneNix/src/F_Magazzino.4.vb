@@ -113,7 +113,7 @@ Partial Public Class F_Magazzino
 
             ' Selection changes from the keyboard go through the same path as a click, so
             ' Indice follows the selected row.
-            Griglia_Click("", AcceptButton)
+            ClickDaSelezione(Griglia, Sub() Griglia_Click("", AcceptButton))
 
         Else
 

@@ -474,7 +474,7 @@ Partial Public Class F_PrimaNota
         If Griglia.SelectedRows.Count > 0 Then
             ' Row changes made with the keyboard load the fields through the same path as a click.
             ' An empty selection clears them.
-            Griglia_Click("", AcceptButton)
+            ClickDaSelezione(Griglia, Sub() Griglia_Click("", AcceptButton))
         Else
             PulisciCampi()
         End If

@@ -307,7 +307,7 @@ Partial Public Class F_PrimaNota
     ''' </summary>
     Private Sub GrigliaConti_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles GrigliaConti.SelectionChanged
         If GrigliaConti.SelectedRows.Count > 0 Then
-            GrigliaConti_Click("", AcceptButton)
+            ClickDaSelezione(GrigliaConti, Sub() GrigliaConti_Click("", AcceptButton))
         Else
             PulisciCampiConti()
         End If

@@ -338,7 +338,7 @@ Public Class F_RiepilogoIva
     ''' </summary>
     Private Sub Griglia_SelectionChanged(sender As Object, e As System.EventArgs) Handles Griglia.SelectionChanged
         If Griglia.SelectedRows.Count > 0 Then
-            Griglia_Click("", AcceptButton)
+            ClickDaSelezione(Griglia, Sub() Griglia_Click("", AcceptButton))
         Else
             PulisciCampi()
         End If

@@ -349,7 +349,7 @@ Partial Public Class F_Scadenzario
 
         If Griglia.SelectedRows.Count > 0 Then
 
-            Griglia_Click("", AcceptButton)
+            ClickDaSelezione(Griglia, Sub() Griglia_Click("", AcceptButton))
 
         Else
 

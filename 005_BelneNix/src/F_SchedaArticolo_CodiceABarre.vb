@@ -529,7 +529,7 @@ Partial Public Class F_SchedaArticolo
     ''' </summary>
     Private Sub GrigliaCodiciFatturaPA_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles GrigliaCodiciFatturaPA.SelectionChanged
         If GrigliaCodiciFatturaPA.SelectedRows.Count > 0 Then
-            GrigliaCodiciFatturaPA_Click("", AcceptButton)
+            ClickDaSelezione(GrigliaCodiciFatturaPA, Sub() GrigliaCodiciFatturaPA_Click("", AcceptButton))
         Else
             PulisciCampiCodiciFatturaPA()
         End If

@@ -76,7 +76,7 @@ Partial Public Class F_SchedaAutomezzo
         If Griglia.SelectedRows.Count > 0 Then
             ' Keyboard navigation refills the fields through the same path as a click. The
             ' arguments are placeholders that Griglia_Click never reads.
-            Griglia_Click("", AcceptButton)
+            ClickDaSelezione(Griglia, Sub() Griglia_Click("", AcceptButton))
         Else
             PulisciCampiManutenzioni()
         End If

@@ -59,7 +59,7 @@ Partial Public Class F_SchedaAutomezzo
         If GrigliaAssicurazione.SelectedRows.Count > 0 Then
             ' The sender and args are placeholders that the Click handler never reads. This reuses
             ' its field-loading code.
-            GrigliaAssicurazione_Click("", AcceptButton)
+            ClickDaSelezione(GrigliaAssicurazione, Sub() GrigliaAssicurazione_Click("", AcceptButton))
         Else
             PulisciCampiAssicurazione()
         End If
@@ -381,7 +381,7 @@ Partial Public Class F_SchedaAutomezzo
     End Sub
     Private Sub GrigliaBollo_SelectionChanged(sender As Object, e As EventArgs) Handles GrigliaBollo.SelectionChanged
         If GrigliaBollo.SelectedRows.Count > 0 Then
-            GrigliaBollo_Click("", AcceptButton)
+            ClickDaSelezione(GrigliaBollo, Sub() GrigliaBollo_Click("", AcceptButton))
         Else
             PulisciCampiBollo()
         End If

@@ -429,7 +429,7 @@ Public Class F_TabellaAgenti
     Private Sub Griglia_SelectionChanged(sender As Object, e As EventArgs) Handles Griglia.SelectionChanged
         If Griglia.SelectedRows.Count > 0 Then
             ' The arguments are placeholders; Griglia_Click does not read them.
-            Griglia_Click("", AcceptButton)
+            ClickDaSelezione(Griglia, Sub() Griglia_Click("", AcceptButton))
         Else
             PulisciCampi()
         End If

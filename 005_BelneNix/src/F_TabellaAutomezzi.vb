@@ -336,7 +336,7 @@ Public Class F_TabellaAutomezzi
         If Griglia.SelectedRows.Count > 0 Then
             ' Selection changes by keyboard fill the fields through the same path as a mouse
             ' click. The arguments are not used.
-            Griglia_Click("", AcceptButton)
+            ClickDaSelezione(Griglia, Sub() Griglia_Click("", AcceptButton))
         Else
             PulisciCampi()
         End If

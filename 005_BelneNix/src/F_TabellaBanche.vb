@@ -373,7 +373,7 @@ Public Class F_TabellaBanche
         If GrigliaBanche.SelectedRows.Count > 0 Then
             ' Routes selection changes, including keyboard moves, through the click handler so the
             ' entry fields always follow the selected row.
-            GrigliaBanche_Click("", AcceptButton)
+            ClickDaSelezione(GrigliaBanche, Sub() GrigliaBanche_Click("", AcceptButton))
         Else
             PulisciCampiBanche()
         End If

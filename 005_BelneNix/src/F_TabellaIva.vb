@@ -288,7 +288,7 @@ Public Class F_TabellaIva
         If Griglia.SelectedRows.Count > 0 Then
             ' Keyboard or programmatic selection goes through the same loading logic as a mouse
             ' click.
-            Griglia_Click("", AcceptButton)
+            ClickDaSelezione(Griglia, Sub() Griglia_Click("", AcceptButton))
         Else
             PulisciCampi()
         End If

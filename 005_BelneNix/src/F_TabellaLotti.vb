@@ -892,7 +892,7 @@ Public Class F_TabellaLotti
 
         'Se non è vuota aggiorna griglia articoli
         If Griglia.SelectedRows.Count > 0 Then
-            Griglia_Click("", AcceptButton)
+            ClickDaSelezione(Griglia, Sub() Griglia_Click("", AcceptButton))
         Else
             PulisciCampi()
         End If

@@ -410,7 +410,7 @@ Partial Public Class F_TabellaPagamenti
         If Griglia.SelectedRows.Count > 0 Then
             ' Loads the selected row the same way a click does. Griglia_Click ignores both
             ' arguments.
-            Griglia_Click("", AcceptButton)
+            ClickDaSelezione(Griglia, Sub() Griglia_Click("", AcceptButton))
         Else
             PulisciCampi()
         End If

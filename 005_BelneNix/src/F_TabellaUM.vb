@@ -299,7 +299,7 @@ Public Class F_TabellaUM
 
     Private Sub Griglia_SelectionChanged(sender As Object, e As System.EventArgs) Handles Griglia.SelectionChanged
         If Griglia.SelectedRows.Count > 0 Then
-            Griglia_Click("", AcceptButton)
+            ClickDaSelezione(Griglia, Sub() Griglia_Click("", AcceptButton))
         Else
             PulisciCampi()
         End If

@@ -208,7 +208,7 @@ Public Class F_TipologieDiarioPresenze
         If Griglia.SelectedRows.Count > 0 Then
             ' Called with dummy arguments, so moving the selection with the keyboard also loads
             ' the fields.
-            Griglia_Click("", AcceptButton)
+            ClickDaSelezione(Griglia, Sub() Griglia_Click("", AcceptButton))
         Else
             PulisciCampi()
         End If

@@ -134,6 +134,19 @@ Partial Module FunzioniGenerali
 
 #End Region
 
+#Region "GRIGLIE"
+
+    ''' <summary>
+    ''' Esegue Click, il Click della griglia che il suo SelectionChanged richiama (per la tastiera);
+    ''' sotto Mono non durante un clic del mouse (la griglia ne ha la cattura), che lo esegue da sé:
+    ''' Mono solleva SelectionChanged dentro il mouse-down e dopo rilegge la riga cliccata.
+    ''' </summary>
+    Public Sub ClickDaSelezione(ByVal Griglia As DataGridView, ByVal Click As Action)
+        If Type.GetType("Mono.Runtime") Is Nothing OrElse Not Griglia.Capture Then Click()
+    End Sub
+
+#End Region
+
 #Region "DIMENSIONI FORM"
 
     ''' <summary>

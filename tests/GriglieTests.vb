@@ -1,0 +1,46 @@
+' The grids of BelneNix clicked with the mouse: the button's messages reach the grid as the message
+' loop hands them over (its window procedure: the press, then the release).
+Imports System.Reflection
+Imports System.Windows.Forms
+
+<Collection("BelneNix")>
+Public Class GriglieTests
+    Inherits SessioneBelneNix
+
+    Public Sub New(ByVal appData As AppDataBelneNix)
+        MyBase.New(appData)
+    End Sub
+
+    ''' <summary>A click of the left button on a cell: WM_LBUTTONDOWN, then WM_LBUTTONUP, at its centre.</summary>
+    Private Shared Sub Clic(ByVal griglia As DataGridView, ByVal colonna As Integer, ByVal riga As Integer)
+        Dim cella = griglia.GetCellDisplayRectangle(colonna, riga, False)
+        Dim punto As New IntPtr((cella.Y + cella.Height \ 2) << 16 Or (cella.X + cella.Width \ 2))
+        Dim wndProc = GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
+        wndProc.Invoke(griglia, {Message.Create(griglia.Handle, &H201, New IntPtr(1), punto)})
+        Application.DoEvents()
+        wndProc.Invoke(griglia, {Message.Create(griglia.Handle, &H202, IntPtr.Zero, punto)})
+        Application.DoEvents()
+    End Sub
+
+    <Fact>
+    Public Sub BancaCancellataDallaColonnaDiCancellazione()
+        Assert.Empty(Messaggi(AddressOf Accedi))
+        EseguiMySql("INSERT INTO TabellaBanche (Codice, Banca, Agenzia, Iban, Bic, SIA, Conto, Attiva, Predefinita) VALUES " &
+                    "('B1', 'Banca Uno', 'Ag. 1', 'IT60X0542811101000000123456', '', '', '', 1, 0), " &
+                    "('B2', 'Banca Due', 'Ag. 2', 'IT60X0542811101000000654321', '', '', '', 1, 0)", m_Nome & "_dati")
+        Controllo(Of ToolStripMenuItem)(Modulo(Of BelneNix.F_PrimoAvvio)(), "BancheToolStripMenuItem").PerformClick()
+        Application.DoEvents()
+        Dim banche = Modulo(Of BelneNix.F_TabellaBanche)()
+        Dim griglia = Controllo(Of DataGridView)(banche, "GrigliaBanche")
+        Assert.Equal(2, griglia.RowCount)
+
+        ' the delete column (9) of the last bank, no row selected before: the confirmation, answered
+        Dim testi = Messaggi(Sub() Clic(griglia, 9, 1))
+
+        Assert.Equal({"Attenzione cancellare la banca selezionata?"}, testi)
+        Assert.Equal("B1", EseguiMySql("SELECT GROUP_CONCAT(Codice) FROM TabellaBanche", m_Nome & "_dati"))
+        Assert.Equal(1, griglia.RowCount)
+        Assert.Equal("", Controllo(Of TextBox)(banche, "IndiceSelezione").Text)
+    End Sub
+
+End Class
