@@ -18,6 +18,9 @@ Partial Public Class F_FERicevute
         ' grid is data-bound; ColumnCount = 0 then removes every earlier column, so the inserts
         ' below start from index 0 and repeated calls do not stack duplicate columns.
         Griglia.DataSource = Nothing
+        ' Mono keeps the cell under the pointer when ColumnCount = 0 drops the rows, and the next
+        ' mouse move reads it back (empty grid: out of range); Rows.Clear lets it go.
+        Griglia.Rows.Clear()
         Griglia.RowCount = 1
         Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
@@ -198,6 +201,7 @@ Partial Public Class F_FERicevute
 
         Griglia2.Visible = False
         Griglia2.DataSource = Nothing
+        Griglia2.Rows.Clear()
         Griglia2.RowCount = 1
         Griglia2.CurrentCell = Nothing
         Griglia2.ColumnCount = 0
