@@ -279,7 +279,7 @@ Partial Public Class F_Configurazioni
         If GrigliaEnasarco.SelectedRows.Count > 0 Then
             ' Routing SelectionChanged through the click handler means arrow-key moves load the
             ' row as well.
-            GrigliaEnasarco_Click("", AcceptButton)
+            ClickDaSelezione(GrigliaEnasarco, Sub() GrigliaEnasarco_Click("", AcceptButton))
         Else
             PulisciCampiEnasarco()
         End If
