@@ -102,7 +102,7 @@ Public Class F_LogOperazioni
 
         If IsDateCris(Data.Text) = True Then
 
-            Comando = Comando & " and DataEdOra = @DataEdOra "
+            Comando = Comando & " and Date(DataEdOra) = @DataEdOra "
             Parametri.Add(New MySqlParameter("@DataEdOra", ConvertiInDataPerDBMySQL(DateValue(Data.Text))))
 
         End If

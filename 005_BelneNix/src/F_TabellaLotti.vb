@@ -209,7 +209,8 @@ Public Class F_TabellaLotti
             'Creazione delle colonne della griglia 
 
             Dim ColonnaIndice As New DataGridViewTextBoxColumn()
-            ColonnaIndice.DataPropertyName = "TabellaLotti.Indice"
+            ' Select * names the lot's Indice (the first of the join) Indice, the article's Indice1
+            ColonnaIndice.DataPropertyName = "Indice"
             ColonnaIndice.HeaderText = "Indice"
             ColonnaIndice.Name = "TabellaLotti.Indice"
 
