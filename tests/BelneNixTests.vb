@@ -240,4 +240,23 @@ Public Class BelneNixTests
         Assert.Equal({"22", "24,50", "5,39"}, {iva(0, 0).FormattedValue, iva(2, 0).FormattedValue, iva(3, 0).FormattedValue})
     End Sub
 
+    <Fact>
+    Public Sub LogOperazioniDiUnGiorno()
+        Assert.Empty(Messaggi(AddressOf Accedi))
+        ' the access of this session (now) and an operation of three days ago
+        EseguiMySql("INSERT INTO TabellaLog (Utente, NomeComputer, DataEdOra, Descrizione) VALUES ('Amministratore', 'pc', '" & Date.Today.AddDays(-3).ToString("yyyy-MM-dd") & " 10:30:00', 'Operazione')", m_Nome & "_dati")
+        Controllo(Of ToolStripMenuItem)(Modulo(Of BelneNix.F_PrimoAvvio)(), "LogOperazioni").PerformClick()
+        Dim log = Modulo(Of BelneNix.F_LogOperazioni)()
+        Dim griglia = Controllo(Of DataGridView)(log, "Griglia")
+        Dim utente = Controllo(Of ComboBox)(log, "Utente")
+        Assert.Equal(2, griglia.RowCount)
+        ' a day typed in Data, then the user chosen in its list (the rows are read again)
+        Controllo(Of TextBox)(log, "Data").Text = Date.Today.ToString("dd/MM/yyyy")
+        utente.SelectedItem = "Amministratore"
+        Assert.Equal({"Accesso"}, griglia.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(4).FormattedValue)))
+        Controllo(Of TextBox)(log, "Data").Text = Date.Today.AddDays(-1).ToString("dd/MM/yyyy")
+        utente.SelectedItem = ""
+        Assert.Equal(0, griglia.RowCount)
+    End Sub
+
 End Class

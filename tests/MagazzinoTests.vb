@@ -171,4 +171,28 @@ Public Class MagazzinoTests
         registratore.Stop()
     End Sub
 
+    <Fact>
+    Public Sub LottoTrovatoECancellatoDallaRicercaLotti()
+        Assert.Empty(Messaggi(AddressOf Accedi))
+        Dim dati As String = m_Nome & "_dati"
+        ' two lots of one article; their Indice (5, 6) is not the article's (1)
+        EseguiMySql("INSERT INTO TabellaArticoli (Codice, Descrizione255, Tipologia, ArticoloAttivo, Magazzino01) VALUES ('LATTE', 'Latte', 'Articolo', 1, 1);" &
+                    "INSERT INTO TabellaLotti (Indice, NumeroLotto, Attivo, CodiceArticoloAssociato) VALUES (5, 'L1', 1, 'LATTE'), (6, 'L2', 1, 'LATTE')", dati)
+        ' a document type manages lots (Tabella Documenti), so Magazzino › Strumenti › Ricerca Lotti opens the lots
+        GetType(BelneNix.F_PrimoAvvio).Assembly.GetType("BelneNix.DichiarazioniGenerali").GetField("g_NessunDocumentoConGestioneLotti").SetValue(Nothing, False)
+        Controllo(Of ToolStripMenuItem)(Modulo(Of BelneNix.F_PrimoAvvio)(), "RicercaLotti").PerformClick()
+        Dim lotti = Modulo(Of BelneNix.F_TabellaLotti)()
+        Controllo(Of TextBox)(lotti, "NumeroLottoRic").Text = "L2"
+        Controllo(Of Button)(lotti, "CercaLotto").PerformClick()
+        ' a click on the delete button of the lot's row (mouse down, the row selected, click), confirmed
+        Dim griglia = Controllo(Of DataGridView)(lotti, "Griglia")
+        Assert.Equal(1, griglia.RowCount)
+        Assert.Equal("Attenzione cancellare il lotto selezionato?", Conferma(Sub()
+                                                                              Clic(griglia, "OnMouseDown")
+                                                                              griglia.CurrentCell = griglia(6, 0)
+                                                                              Clic(griglia)
+                                                                          End Sub).Single())
+        Assert.Equal("L1", EseguiMySql("SELECT GROUP_CONCAT(NumeroLotto) FROM TabellaLotti", dati))
+    End Sub
+
 End Class
