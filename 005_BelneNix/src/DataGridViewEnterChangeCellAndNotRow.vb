@@ -44,7 +44,7 @@ Public Class DataGridViewEnterChangeCellAndNotRow
             Case Keys.Escape
                 ' Mono's ProcessDialogKey hands Escape back to this method (endless, the program
                 ' died on Esc in the lines); the grid's own Escape handling ends the edit as on Windows.
-                ' Mono's raises no CellEndEdit of it (KeyPreview of the documents stayed on): raised here.
+                ' Mono raises no CellEndEdit of it (KeyPreview of the documents stayed on): raised here.
                 Dim Cella As Point = Me.CurrentCellAddress, InModifica As Boolean = Me.IsCurrentCellInEditMode
                 ProcessDataGridViewKey = MyBase.ProcessDataGridViewKey(e)
                 If InModifica AndAlso Not Me.IsCurrentCellInEditMode AndAlso CampoMono("isCurrentCellDirty", False) Then Me.OnCellEndEdit(New DataGridViewCellEventArgs(Cella.X, Cella.Y))
