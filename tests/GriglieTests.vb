@@ -43,4 +43,26 @@ Public Class GriglieTests
         Assert.Equal("", Controllo(Of TextBox)(banche, "IndiceSelezione").Text)
     End Sub
 
+    <Fact>
+    Public Sub AgenteCliccatoMostraLeSueProvvigioniPerCategoria()
+        Assert.Empty(Messaggi(AddressOf Accedi))
+        EseguiMySql("INSERT INTO TabellaAgenti (Codice, Agente, PercentualeProvvigione, TipoProvvigione, Attivo) VALUES " &
+                    "('AG1', 'Agente Uno', 5, 'Su fatturato', 1), ('AG2', 'Agente Due', 7, 'Su fatturato', 1); " &
+                    "INSERT INTO TabellaGruppiProvvigioniAgenti (CodiceAgente, GruppoProvvigione, PercentualeProvvigione) VALUES " &
+                    "('AG1', 'BULLONI', 3), ('AG2', 'VITERIA', 12), ('AG2', 'STAFFE', 6)", m_Nome & "_dati")
+        Controllo(Of ToolStripMenuItem)(Modulo(Of BelneNix.F_PrimoAvvio)(), "AgentiToolStripMenuItem").PerformClick()
+        Application.DoEvents()
+        Dim agenti = Modulo(Of BelneNix.F_TabellaAgenti)()
+        Dim griglia = Controllo(Of DataGridView)(agenti, "Griglia")
+        Assert.Equal(2, griglia.RowCount)
+
+        ' the first agent clicked, then the second (its name)
+        Clic(griglia, 2, 0)
+        Clic(griglia, 2, 1)
+
+        Assert.Equal("AG2", Controllo(Of TextBox)(agenti, "Codice").Text)
+        Dim categorie = Controllo(Of DataGridView)(agenti, "GrigliaProvvigioniGruppo")
+        Assert.Equal({"VITERIA", "STAFFE"}, categorie.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("GruppoProvvigione").FormattedValue)))
+    End Sub
+
 End Class

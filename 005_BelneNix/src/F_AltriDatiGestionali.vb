@@ -258,7 +258,10 @@ Public Class F_AltriDatiGestionali
         ' with CellMouseMove and must change together with the column order.
         If indice.X = 4 Then
             If (MsgBox("Cancellare la riga selezionata?", MsgBoxStyle.Question + MsgBoxStyle.YesNo)) = MsgBoxResult.Yes Then
+                ' The next row, made current and selected, must not be loaded (nor asked about again).
+                NoGrigliaClick = True
                 GrigliaAltriDati.Rows.RemoveAt(GrigliaAltriDati.CurrentRow.Index)
+                NoGrigliaClick = False
                 PulisciCampi()
                 TipoDato.Focus()
 

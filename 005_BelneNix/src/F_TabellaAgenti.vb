@@ -381,6 +381,7 @@ Public Class F_TabellaAgenti
         PercentualeProvvigione.Text = Griglia.Rows(Griglia.CurrentRow.Index).Cells(3).FormattedValue
         TipoProvvigione.Text = Griglia.Rows(Griglia.CurrentRow.Index).Cells(4).FormattedValue
         Attivo.Checked = Griglia.Rows(Griglia.CurrentRow.Index).Cells(5).Value
+        AggiornaGrigliaGruppoProvvigione()
 
         NoGrigliaClick = False
 
@@ -434,8 +435,8 @@ Public Class F_TabellaAgenti
             PulisciCampi()
         End If
 
-        ' Runs after the fields are filled or cleared, so the category query uses the code of the
-        ' agent now selected, or '' when none is.
+        ' With no agent selected the category query uses the code ''. A loaded agent's categories
+        ' are reloaded by Griglia_Click, also when a mouse click leaves the load to the Click (Mono).
         AggiornaGrigliaGruppoProvvigione()
     End Sub
 
