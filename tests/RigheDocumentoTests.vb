@@ -96,4 +96,68 @@ Public Class RigheDocumentoTests
         Assert.Equal("40,26 €", Controllo(Of Label)(documento, "TotaleDocumento").Text)
     End Sub
 
+    ''' <summary>A mouse click on a cell of a grid, through the grid's window procedure (button down, then up).</summary>
+    Private Shared Sub Clic(ByVal griglia As DataGridView, ByVal colonna As Integer, ByVal riga As Integer)
+        Dim cella = griglia.GetCellDisplayRectangle(colonna, riga, False)
+        Dim punto As New IntPtr((cella.Y + cella.Height \ 2) << 16 Or (cella.X + cella.Width \ 2))
+        Dim wndProc = GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
+        wndProc.Invoke(griglia, {Message.Create(griglia.Handle, &H201, New IntPtr(1), punto)})
+        Application.DoEvents()
+        wndProc.Invoke(griglia, {Message.Create(griglia.Handle, &H202, IntPtr.Zero, punto)})
+        Application.DoEvents()
+    End Sub
+
+    <Fact>
+    Public Sub RitenutaCliccataSuDueRighe()
+        Assert.Empty(Messaggi(AddressOf Accedi))
+        Do While Controllo(Of System.ComponentModel.BackgroundWorker)(Modulo(Of BelneNix.F_PrimoAvvio)(), "BackgroundWorkerCaricaDati").IsBusy
+            Application.DoEvents()
+        Loop
+        ' the generic customer withholds 20% on the whole taxable, on the lines ticked in Rit.
+        Dim dati As String = m_Nome & "_dati"
+        EseguiMySql("UPDATE TabellaAnagrafiche SET RitenutaAcconto = 20, PercentualeCalcoloRitenuta = 100 WHERE Codice = 'CLIGEN'", dati)
+        GetType(BelneNix.F_Documenti).Assembly.GetType("BelneNix.FunzioniGenerali").GetMethod("CaricaDatasetGenericoDiAppoggio").Invoke(Nothing, {"TabellaAnagrafiche"})
+        Controllo(Of ToolStripMenuItem)(Modulo(Of BelneNix.F_PrimoAvvio)(), "NuovoDocumento").DropDownItems("FA").PerformClick()
+        Application.DoEvents()
+        Dim documento = Modulo(Of BelneNix.F_Documenti)()
+        Dim righe = Controllo(Of DataGridView)(documento, "Righe")
+        Dim codice = Controllo(Of TextBox)(documento, "CodiceAnagrafica")
+        codice.Focus()
+        codice.Text = "CLIGEN"
+        Premi(documento, Keys.Enter, ChrW(13))
+
+        ' two lines typed, then Rit. clicked on each and the cell left with a click on the first description
+        Assert.Empty(Messaggi(Sub()
+                                  righe.Focus()
+                                  righe.CurrentCell = righe(1, 0)
+                                  Digita(documento, "Consulenza")
+                                  Premi(documento, Keys.Enter, ChrW(13))
+                                  Premi(documento, Keys.Enter, ChrW(13))
+                                  Digita(documento, "2")
+                                  Premi(documento, Keys.Enter, ChrW(13))
+                                  Digita(documento, "12,5")
+                                  Premi(documento, Keys.Enter, ChrW(13))
+                                  Premi(documento, Keys.Enter, ChrW(13))
+                                  Premi(documento, Keys.Enter, ChrW(13))
+                                  Premi(documento, Keys.Enter, ChrW(13))
+                                  Digita(documento, "Sopralluogo")
+                                  Premi(documento, Keys.Enter, ChrW(13))
+                                  Premi(documento, Keys.Enter, ChrW(13))
+                                  Digita(documento, "1")
+                                  Premi(documento, Keys.Enter, ChrW(13))
+                                  Digita(documento, "15")
+                                  Premi(documento, Keys.Enter, ChrW(13))
+                                  Premi(documento, Keys.Enter, ChrW(13))
+                                  Clic(righe, 11, 0)
+                                  Clic(righe, 11, 1)
+                                  Clic(righe, 1, 0)
+                              End Sub))
+        Assert.Equal({True, True}, {righe(11, 0).Value, righe(11, 1).Value})
+        Assert.Equal("-8,00", Controllo(Of TextBox)(documento, "TotaleRitenuta").Text)
+
+        Assert.Empty(Messaggi(Sub() Controllo(Of ToolStripMenuItem)(documento, "SalvaDocumento").PerformClick()))
+        Dim indice = Controllo(Of TextBox)(documento, "Indice").Text
+        Assert.Equal("8|1,1", EseguiMySql("SELECT CONCAT(ABS(TotaleRitenuta), '|', (SELECT GROUP_CONCAT(Ritenuta ORDER BY Indice) FROM TabellaRighe WHERE IndiceDocumento = " & indice & ")) FROM TabellaDocumenti WHERE Indice = " & indice, dati))
+    End Sub
+
 End Class

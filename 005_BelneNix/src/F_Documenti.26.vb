@@ -287,5 +287,15 @@ Partial Public Class F_Documenti
         End If
     End Sub
 
+    Private Sub Righe_CellContentClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles Righe.CellContentClick
+        ' The check box of columns 11 and 12 also inverts itself on the click, after the Click above:
+        ' Windows inverts the value it took on entering the cell, so it ends on the Click's value; Mono
+        ' inverts the value the Click has just set, and leaving the cell wrote that back. The cell's edit
+        ' keeps the Click's value.
+        If e.ColumnIndex = NumColRitenuta Or e.ColumnIndex = NumColEnasarco Then
+            CType(Righe.CurrentCell, IDataGridViewEditingCell).EditingCellFormattedValue = Righe.CurrentCell.Value
+        End If
+    End Sub
+
 
 End Class
