@@ -37,6 +37,7 @@ Public Class F_TabellaAgenti
 
         Griglia.DefaultCellStyle.Font = New Font("Arial", 9, FontStyle.Regular)
         Griglia.DefaultCellStyle.ForeColor = Color.Black
+        CaselleDiControlloGriglia(Griglia)
 
         GrigliaProvvigioniGruppo.DefaultCellStyle.Font = New Font("Arial", 9, FontStyle.Regular)
         GrigliaProvvigioniGruppo.DefaultCellStyle.ForeColor = Color.Black

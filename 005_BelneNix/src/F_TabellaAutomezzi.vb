@@ -36,6 +36,7 @@ Public Class F_TabellaAutomezzi
         ' This replaces the bold cell font set in the designer.
         Griglia.DefaultCellStyle.Font = New Font("Arial", 9.0, FontStyle.Regular)
         Griglia.DefaultCellStyle.ForeColor = Color.Black
+        CaselleDiControlloGriglia(Griglia)
 
 
         AggiornaGriglia()

@@ -46,6 +46,7 @@ Public Class F_TabellaBanche
         'Imposta il font del datagrid
         GrigliaBanche.DefaultCellStyle.Font = New Font("Arial", 9, FontStyle.Regular)
         GrigliaBanche.DefaultCellStyle.ForeColor = Color.Black
+        CaselleDiControlloGriglia(GrigliaBanche)
 
 
         'Carica l'elenco dei conti

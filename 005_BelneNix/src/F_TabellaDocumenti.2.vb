@@ -60,6 +60,7 @@ Partial Public Class F_TabellaDocumenti
 
         Griglia.DefaultCellStyle.Font = New Font("Arial", 9, FontStyle.Regular)
         Griglia.DefaultCellStyle.ForeColor = Color.Black
+        CaselleDiControlloGriglia(Griglia)
 
         CaricaGruppi()
         CaricaSerie()

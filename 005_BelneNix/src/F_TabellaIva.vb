@@ -26,6 +26,7 @@ Public Class F_TabellaIva
         toolTip1.SetToolTip(Me.Valore, "Valore percentuale Iva")
         Griglia.DefaultCellStyle.Font = New Font("Arial", 9, FontStyle.Regular)
         Griglia.DefaultCellStyle.ForeColor = Color.Black
+        CaselleDiControlloGriglia(Griglia)
         AggiornaGriglia() ' Riempimento griglia iva
         Codice.Focus()
     End Sub

@@ -33,6 +33,7 @@ Public Class F_TabellaUM
 
         Griglia.DefaultCellStyle.Font = New Font("Arial", 9.0, FontStyle.Regular)
         Griglia.DefaultCellStyle.ForeColor = Color.Black
+        CaselleDiControlloGriglia(Griglia)
 
         AggiornaGriglia()
 

@@ -145,6 +145,25 @@ Partial Module FunzioniGenerali
         If Type.GetType("Mono.Runtime") Is Nothing OrElse Not Griglia.Capture Then Click()
     End Sub
 
+    ''' <summary>
+    ''' Caselle di controllo di una griglia che si modifica solo da codice, come sotto Windows. Sotto Mono
+    ''' la casella non di sola lettura entra in modifica e cambia da sé il proprio valore a ogni clic, e
+    ''' disegna spuntato solo un Boolean True: qui la griglia è di sola lettura e un numero diverso da 0
+    ''' (l'1 del database) è disegnato spuntato. Da chiamare una volta al caricamento del form.
+    ''' </summary>
+    Public Sub CaselleDiControlloGriglia(ByVal Griglia As DataGridView)
+        If Type.GetType("Mono.Runtime") Is Nothing Then Exit Sub
+        Griglia.ReadOnly = True
+        AddHandler Griglia.CellPainting, AddressOf DisegnaCasellaDiControllo
+    End Sub
+
+    Private Sub DisegnaCasellaDiControllo(ByVal sender As Object, ByVal e As DataGridViewCellPaintingEventArgs)
+        If e.RowIndex < 0 OrElse e.ColumnIndex < 0 OrElse Not IsNumeric(e.Value) OrElse Not TypeOf sender.Columns(e.ColumnIndex) Is DataGridViewCheckBoxColumn Then Exit Sub
+        e.Paint(e.ClipBounds, e.PaintParts And Not DataGridViewPaintParts.ContentForeground)
+        CheckBoxRenderer.DrawCheckBox(e.Graphics, New Point(e.CellBounds.X + (e.CellBounds.Width - 13) \ 2, e.CellBounds.Y + (e.CellBounds.Height - 13) \ 2), If(CBool(e.Value), VisualStyles.CheckBoxState.CheckedNormal, VisualStyles.CheckBoxState.UncheckedNormal))
+        e.Handled = True
+    End Sub
+
 #End Region
 
 #Region "DIMENSIONI FORM"
