@@ -291,9 +291,9 @@ Partial Public Class F_Documenti
         ' The check box of columns 11 and 12 also inverts itself on the click, after the Click above:
         ' Windows inverts the value it took on entering the cell, so it ends on the Click's value; Mono
         ' inverts the value the Click has just set, and leaving the cell wrote that back. The cell's edit
-        ' keeps the Click's value.
-        If e.ColumnIndex = NumColRitenuta Or e.ColumnIndex = NumColEnasarco Then
-            CType(Righe.CurrentCell, IDataGridViewEditingCell).EditingCellFormattedValue = Righe.CurrentCell.Value
+        ' keeps the Click's value (a mouse click: the grid holds the capture; the space bar has no Click).
+        If Righe.Capture AndAlso (e.ColumnIndex = NumColRitenuta Or e.ColumnIndex = NumColEnasarco) Then
+            CType(Righe.CurrentCell, IDataGridViewEditingCell).EditingCellFormattedValue = CBool(Righe.CurrentCell.Value = True)
         End If
     End Sub
 
