@@ -172,6 +172,54 @@ Public Class MagazzinoTests
     End Sub
 
     <Fact>
+    Public Sub VenditaScontrinoPiuDocumentoChiusaAlRitornoDelSubTotale()
+        Assert.Empty(Messaggi(AddressOf Accedi))
+        Dim dati As String = m_Nome & "_dati"
+        Dim registratore As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        registratore.Start()
+        Dim ricevuto = Threading.Tasks.Task.Run(Function()
+                                                     Using cliente = registratore.AcceptTcpClient(), lettore As New StreamReader(cliente.GetStream())
+                                                         Return lettore.ReadToEnd()
+                                                     End Using
+                                                 End Function)
+        EseguiMySql("INSERT INTO TabellaArticoli (Codice, Descrizione255, Tipologia, ArticoloAttivo, Magazzino01, UM, CodiceIva, PrezzoVendita1, PrezzoVendita1IvaInclusa) VALUES " &
+                    "('PENNA', 'Penna blu', 'Articolo', 1, 1, 'NR', '22', 1, 1.22), ('QUAD', 'Quaderno A4', 'Articolo', 1, 1, 'NR', '22', 2, 2.44);" &
+                    "INSERT INTO TabellaPulsantiBanco (NumeroPulsante, Codice) VALUES (1, 'PENNA'), (2, 'QUAD');" &
+                    "UPDATE TabellaConfigurazioniMF SET MetodoDiComunicazione = 'TCP / IP (Xon / Xoff)', IP = '127.0.0.1', PortaTCPIP = " & CType(registratore.LocalEndpoint, Net.IPEndPoint).Port, dati)
+
+        Assert.Empty(Messaggi(Sub() Controllo(Of ToolStripMenuItem)(Modulo(Of BelneNix.F_PrimoAvvio)(), "VenditaAlBanco").PerformClick()))
+        Dim banco = Modulo(Of BelneNix.F_Banco)()
+        Dim modo = Controllo(Of RadioButton)(banco, "ScontrinoPiuDocumento")
+        modo.PerformClick()
+        Clic(modo, "OnMouseUp")
+        Assert.Empty(Messaggi(Sub()
+                                  Controllo(Of Button)(banco, "Articolo1").PerformClick()
+                                  Controllo(Of Button)(banco, "Articolo2").PerformClick()
+                              End Sub))
+        Dim righe = Controllo(Of DataGridView)(banco, "RigheScontrino")
+        Assert.Equal(2, righe.RowCount)
+
+        ' SubTotale: 10 received, CASSA, "Stampa scontrino"; the sale is closed as soon as the sub-total is gone
+        Dim premuti As New HashSet(Of Form)
+        Assert.Empty(Conferma(Sub() Controllo(Of Button)(banco, "SubTotale").PerformClick(),
+                              Sub(f)
+                                  If Not premuti.Add(f) Then Return
+                                  If TypeOf f Is BelneNix.F_Banco_MF Then
+                                      f.BeginInvoke(Sub() Controllo(Of Button)(f, "StampaScontrino").PerformClick())
+                                  Else
+                                      Controllo(Of TextBox)(f, "Importo").Text = "10"
+                                      f.BeginInvoke(Sub() Controllo(Of Button)(f, "Cassa").PerformClick())
+                                  End If
+                              End Sub))
+        Assert.Equal(0, righe.RowCount)
+        Assert.Equal("BA", EseguiMySql("SELECT GROUP_CONCAT(CodiceDocumento) FROM TabellaDocumenti", dati))
+        Assert.Equal("PENNA,QUAD", EseguiMySql("SELECT GROUP_CONCAT(m.Codice ORDER BY m.Codice) FROM TabellaMovimentiArticoli m JOIN TabellaDocumenti d ON d.Indice = m.IndiceDocumento", dati))
+        Assert.True(ricevuto.Wait(5000))
+        Assert.Contains("""Quaderno A4""", ricevuto.Result)
+        registratore.Stop()
+    End Sub
+
+    <Fact>
     Public Sub LottoTrovatoECancellatoDallaRicercaLotti()
         Assert.Empty(Messaggi(AddressOf Accedi))
         Dim dati As String = m_Nome & "_dati"

@@ -315,6 +315,7 @@ Partial Public Class F_Documenti
         g_RiferimentoCombo = "F_Documenti_ComboRiferimentoDocumento"
         AggiornaRiferimenti = True
         F_DatiCombo.ShowDialog()
+        ActivatedDopoShowDialog(Me)
         ' The global tells the dialog which combo to fill and is cleared once the dialog closes.
         g_RiferimentoCombo = ""
 

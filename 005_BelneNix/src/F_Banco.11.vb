@@ -420,6 +420,7 @@ Partial Public Class F_Banco
     Private Sub ConfiguraMisuratoreFiscale_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ConfiguraMisuratoreFiscale.Click
         g_ChiChiamaConfigurazioniMF = "Configurazioni"
         F_Banco_MF.ShowDialog()
+        ActivatedDopoShowDialog(Me)
 
         CaricaConfigurazioniPerChiusura()
     End Sub

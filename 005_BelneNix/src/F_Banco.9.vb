@@ -198,6 +198,7 @@ Partial Public Class F_Banco
 
 
         F_Banco_SubTotale.ShowDialog()
+        ActivatedDopoShowDialog(Me)
 
         ' The sub-total button state is checked again once the dialog closes, using the same rule
         ' as TotaleScontrino_TextChanged.

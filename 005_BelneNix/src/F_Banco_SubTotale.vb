@@ -637,6 +637,7 @@ Public Class F_Banco_SubTotale
         ' caller.
         If F_Banco.SoloScontrino.Checked Or F_Banco.ScontrinoPiuDocumento.Checked Then
             F_Banco_MF.ShowDialog()
+            ActivatedDopoShowDialog(Me)
         Else
             Close()
         End If

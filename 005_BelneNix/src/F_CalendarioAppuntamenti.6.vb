@@ -262,6 +262,7 @@ Partial Public Class F_CalendarioAppuntamenti
                         ' read afterwards.
                         AppuntamentoCreatoModificato = False
                         F_SchedaAppuntamento.ShowDialog()
+                        ActivatedDopoShowDialog(Me)
                     End If
                     If Me.TipoCalendario.Text = "Interventi" Then
                         On Error Resume Next
@@ -304,6 +305,7 @@ Partial Public Class F_CalendarioAppuntamenti
                         ' dialog is closed.
                         Me.Cursor = Cursors.Default
                         F_SchedaAppuntamento.ShowDialog()
+                        ActivatedDopoShowDialog(Me)
                     End If
                     If Me.TipoCalendario.Text = "Interventi" Then
                         On Error Resume Next
@@ -351,6 +353,7 @@ Partial Public Class F_CalendarioAppuntamenti
         g_RiferimentoCombo = "F_CalendarioAppuntamenti_Riferimenti"
         AggiornaRiferimenti = True
         F_DatiCombo.ShowDialog()
+        ActivatedDopoShowDialog(Me)
         g_RiferimentoCombo = ""
     End Sub
 

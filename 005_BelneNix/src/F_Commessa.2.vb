@@ -372,6 +372,7 @@ Partial Public Class F_Commessa
                     ' Modal, so the refresh after an edit happens in Activated once the dialog
                     ' closes.
                     F_InserimentoScadenza.ShowDialog()
+                    ActivatedDopoShowDialog(Me)
                 End If
             End If
         End With

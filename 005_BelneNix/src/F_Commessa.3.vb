@@ -54,6 +54,7 @@ Partial Public Class F_Commessa
             ' default instance that has been closed is created anew on next access.
             F_InserimentoScadenza.Close()
             F_InserimentoScadenza.ShowDialog()
+            ActivatedDopoShowDialog(Me)
         End If
         On Error GoTo 0
     End Sub

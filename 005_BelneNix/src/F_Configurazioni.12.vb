@@ -408,6 +408,7 @@ Partial Public Class F_Configurazioni
         g_RiferimentoCombo = "F_SchedaAssistenza_Incaricati"
         AggiornaComboIncaricati = True
         F_DatiCombo.ShowDialog()
+        ActivatedDopoShowDialog(Me)
         g_RiferimentoCombo = ""
 
     End Sub

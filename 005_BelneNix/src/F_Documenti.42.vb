@@ -505,5 +505,6 @@ Partial Public Class F_Documenti
     ApertoFormQRCode = True
     F_QrCode.Dispose()
     F_QrCode.ShowDialog()
+    ActivatedDopoShowDialog(Me)
   End Sub
 End Class

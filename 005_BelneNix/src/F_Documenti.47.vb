@@ -233,6 +233,7 @@ Partial Public Class F_Documenti
         g_RiferimentoCombo = "AspettoBeni_DatiAccompagnatoriDocumenti"
         AggiornaComboAccompagnatori = True
         F_DatiCombo.ShowDialog()
+        ActivatedDopoShowDialog(Me)
         ' Reset so later uses of the dialog do not inherit this list. AggiornaComboAccompagnatori
         ' is left set.
         g_RiferimentoCombo = ""
@@ -245,6 +246,7 @@ Partial Public Class F_Documenti
         g_RiferimentoCombo = "Causale_DatiAccompagnatoriDocumenti"
         AggiornaComboAccompagnatori = True
         F_DatiCombo.ShowDialog()
+        ActivatedDopoShowDialog(Me)
         g_RiferimentoCombo = ""
     End Sub
     Private Sub ConfiguraPorto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ConfiguraPorto.Click
@@ -255,6 +257,7 @@ Partial Public Class F_Documenti
         g_RiferimentoCombo = "Porto_DatiAccompagnatoriDocumenti"
         AggiornaComboAccompagnatori = True
         F_DatiCombo.ShowDialog()
+        ActivatedDopoShowDialog(Me)
         g_RiferimentoCombo = ""
     End Sub
     Private Sub ConfiguraTrasportoAMezzoDi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ConfiguraTrasportoAMezzoDi.Click
@@ -265,6 +268,7 @@ Partial Public Class F_Documenti
         g_RiferimentoCombo = "TrasportoAMezzoDi_DatiAccompagnatoriDocumenti"
         AggiornaComboAccompagnatori = True
         F_DatiCombo.ShowDialog()
+        ActivatedDopoShowDialog(Me)
         g_RiferimentoCombo = ""
     End Sub
 
@@ -361,6 +365,7 @@ Partial Public Class F_Documenti
         g_RiferimentoCombo = "F_Documenti_DescrizioneSpeseDiTrasporto"
         AggiornaDescrizioneSpese = True
         F_DatiCombo.ShowDialog()
+        ActivatedDopoShowDialog(Me)
         g_RiferimentoCombo = ""
     End Sub
 

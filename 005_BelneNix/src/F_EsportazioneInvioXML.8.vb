@@ -578,6 +578,7 @@ Partial Public Class F_EsportazioneInvioXML
         ' Set before the modal dialog opens so the company-data form loads its data on open.
         CaricaDatiAziendali = True
         F_DatiAziendaliFE.ShowDialog()
+        ActivatedDopoShowDialog(Me)
     End Sub
 
 

@@ -922,6 +922,7 @@ Public Class F_InterventiProgrammati
         ' dialog never opens with state from an earlier use.
         F_ProgrammazioneInterventi.Dispose()
         F_ProgrammazioneInterventi.ShowDialog()
+        ActivatedDopoShowDialog(Me)
         F_ProgrammazioneInterventi.WindowState = FormWindowState.Normal
         Cursor = Cursors.Default
         On Error GoTo 0

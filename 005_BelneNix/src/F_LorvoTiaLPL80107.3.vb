@@ -107,6 +107,7 @@ Partial Public Class F_LorvoTiaLPL80107
         g_RiferimentoCombo = "Formati_F_LorvoTiaLPL80107"
         AggiornaComboFormati = True
         F_DatiCombo.ShowDialog()
+        ActivatedDopoShowDialog(Me)
         g_RiferimentoCombo = ""
     End Sub
 
@@ -119,6 +120,7 @@ Partial Public Class F_LorvoTiaLPL80107
         g_RiferimentoCombo = "Formati_F_LorvoTiaLPL80107"
         AggiornaComboFormati = True
         F_DatiCombo.ShowDialog()
+        ActivatedDopoShowDialog(Me)
         g_RiferimentoCombo = ""
     End Sub
 

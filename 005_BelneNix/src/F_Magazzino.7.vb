@@ -150,6 +150,7 @@ Partial Public Class F_Magazzino
         End If
 
         F_MagazzinoUtility.ShowDialog()
+        ActivatedDopoShowDialog(Me)
 
     End Sub
 

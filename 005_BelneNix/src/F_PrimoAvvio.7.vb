@@ -538,6 +538,7 @@ Partial Public Class F_PrimoAvvio
                 ' ShowDialog blocks this handler until the dialog closes.
                 g_IndiceScadenza = Val(GrigliaScadenze.Rows(GrigliaScadenze.CurrentRow.Index).Cells(0).FormattedValue)
                 F_InserimentoScadenza.ShowDialog()
+                ActivatedDopoShowDialog(Me)
             End If
         End If
         On Error GoTo 0

@@ -129,6 +129,7 @@ Partial Public Class F_SchedaAnagrafica
         ' so the dialog opens without earlier state.
         F_QrCode.Dispose()
         F_QrCode.ShowDialog()
+        ActivatedDopoShowDialog(Me)
     End Sub
 
     ''' <summary>
@@ -384,6 +385,7 @@ Partial Public Class F_SchedaAnagrafica
         g_RiferimentoCombo = "Zone_Assistenza"
         AggiornaCombo = True
         F_DatiCombo.ShowDialog()
+        ActivatedDopoShowDialog(Me)
         ' g_RiferimentoCombo holds "Zone_Assistenza" only while the dialog is open.
         g_RiferimentoCombo = ""
     End Sub

@@ -200,6 +200,7 @@ Partial Public Class F_SchedaAnagrafica
         AggiornaCombo = True
 
         F_DatiCombo.ShowDialog()
+        ActivatedDopoShowDialog(Me)
 
         g_RiferimentoCombo = ""
 
@@ -220,6 +221,7 @@ Partial Public Class F_SchedaAnagrafica
         AggiornaCombo = True
 
         F_DatiCombo.ShowDialog()
+        ActivatedDopoShowDialog(Me)
 
         g_RiferimentoCombo = ""
 
@@ -240,6 +242,7 @@ Partial Public Class F_SchedaAnagrafica
         AggiornaCombo = True
 
         F_DatiCombo.ShowDialog()
+        ActivatedDopoShowDialog(Me)
 
         g_RiferimentoCombo = ""
 
@@ -260,6 +263,7 @@ Partial Public Class F_SchedaAnagrafica
         AggiornaCombo = True
 
         F_DatiCombo.ShowDialog()
+        ActivatedDopoShowDialog(Me)
 
         g_RiferimentoCombo = ""
 
@@ -280,6 +284,7 @@ Partial Public Class F_SchedaAnagrafica
         AggiornaCombo = True
 
         F_DatiCombo.ShowDialog()
+        ActivatedDopoShowDialog(Me)
 
         g_RiferimentoCombo = ""
 
@@ -300,6 +305,7 @@ Partial Public Class F_SchedaAnagrafica
         AggiornaCombo = True
 
         F_DatiCombo.ShowDialog()
+        ActivatedDopoShowDialog(Me)
 
         g_RiferimentoCombo = ""
 
@@ -320,6 +326,7 @@ Partial Public Class F_SchedaAnagrafica
         AggiornaCombo = True
 
         F_DatiCombo.ShowDialog()
+        ActivatedDopoShowDialog(Me)
 
         g_RiferimentoCombo = ""
 
@@ -340,6 +347,7 @@ Partial Public Class F_SchedaAnagrafica
         AggiornaCombo = True
 
         F_DatiCombo.ShowDialog()
+        ActivatedDopoShowDialog(Me)
 
         g_RiferimentoCombo = ""
 
@@ -360,6 +368,7 @@ Partial Public Class F_SchedaAnagrafica
         AggiornaCombo = True
 
         F_DatiCombo.ShowDialog()
+        ActivatedDopoShowDialog(Me)
 
         g_RiferimentoCombo = ""
 

@@ -92,6 +92,7 @@ Partial Public Class F_SchedaArticolo
         g_RiferimentoCombo = "Campo1_Articolo"
         AggiornaCombo = True
         F_DatiCombo.ShowDialog()
+        ActivatedDopoShowDialog(Me)
         g_RiferimentoCombo = ""
     End Sub
 
@@ -103,6 +104,7 @@ Partial Public Class F_SchedaArticolo
         g_RiferimentoCombo = "Campo2_Articolo"
         AggiornaCombo = True
         F_DatiCombo.ShowDialog()
+        ActivatedDopoShowDialog(Me)
         g_RiferimentoCombo = ""
     End Sub
 
@@ -114,6 +116,7 @@ Partial Public Class F_SchedaArticolo
         g_RiferimentoCombo = "Campo3_Articolo"
         AggiornaCombo = True
         F_DatiCombo.ShowDialog()
+        ActivatedDopoShowDialog(Me)
         g_RiferimentoCombo = ""
     End Sub
 
@@ -125,6 +128,7 @@ Partial Public Class F_SchedaArticolo
         g_RiferimentoCombo = "Campo4_Articolo"
         AggiornaCombo = True
         F_DatiCombo.ShowDialog()
+        ActivatedDopoShowDialog(Me)
         g_RiferimentoCombo = ""
     End Sub
 
@@ -136,6 +140,7 @@ Partial Public Class F_SchedaArticolo
         g_RiferimentoCombo = "Campo5_Articolo"
         AggiornaCombo = True
         F_DatiCombo.ShowDialog()
+        ActivatedDopoShowDialog(Me)
         g_RiferimentoCombo = ""
     End Sub
 

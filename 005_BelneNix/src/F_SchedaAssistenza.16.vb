@@ -215,6 +215,7 @@ Partial Public Class F_SchedaAssistenza
         AggiornaStatiAvanzamento = True
 
         F_DatiCombo.ShowDialog()
+        ActivatedDopoShowDialog(Me)
 
         g_RiferimentoCombo = ""
 

@@ -229,6 +229,7 @@ Partial Public Class F_SchedaAssistenza
       g_RiferimentoCombo = "F_SchedaAssistenza_Incaricati"
       AggiornaComboIncaricati = True
       F_DatiCombo.ShowDialog()
+      ActivatedDopoShowDialog(Me)
       ' ShowDialog blocks until the dialog closes, so the reference stays set for the dialog's
       ' whole lifetime and is cleared only afterwards.
       g_RiferimentoCombo = ""

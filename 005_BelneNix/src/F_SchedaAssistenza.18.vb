@@ -429,6 +429,7 @@ Partial Public Class F_SchedaAssistenza
         AggiornaComboDescrizioneArticolo = True
 
         F_DatiCombo.ShowDialog()
+        ActivatedDopoShowDialog(Me)
 
         g_RiferimentoCombo = ""
 
@@ -448,6 +449,7 @@ Partial Public Class F_SchedaAssistenza
         AggiornaComboMarcaArticolo = True
 
         F_DatiCombo.ShowDialog()
+        ActivatedDopoShowDialog(Me)
 
         g_RiferimentoCombo = ""
 
@@ -467,6 +469,7 @@ Partial Public Class F_SchedaAssistenza
         AggiornaComboModelloArticolo = True
 
         F_DatiCombo.ShowDialog()
+        ActivatedDopoShowDialog(Me)
 
         g_RiferimentoCombo = ""
 

@@ -231,6 +231,7 @@ Partial Public Class F_SchedaAssistenza
         AggiornaComboStati = True
         'Apre la Form per la gestione degli Stati dell'Assistenza selezionata
         F_DatiCombo.ShowDialog()
+        ActivatedDopoShowDialog(Me)
         ' ShowDialog is modal, so the key is cleared only after the dialog closes.
         g_RiferimentoCombo = ""
 

@@ -559,6 +559,7 @@ Partial Public Class F_SituazioneCompletaPagamentiDocumenti
                          ' ShowDialog blocks, so g_IndiceScadenza stays set for the whole dialog,
                          ' and the reset and style restore below run only after it closes.
                          F_InserimentoScadenza.ShowDialog()
+                         ActivatedDopoShowDialog(Me)
 
                          Me.Cursor = Cursors.Default
 

@@ -134,6 +134,25 @@ Partial Module FunzioniGenerali
 
 #End Region
 
+#Region "FINESTRE MODALI"
+
+    ''' <summary>
+    ''' Da chiamare subito dopo Finestra.ShowDialog() nel form che completa nel proprio Activated
+    ''' quanto la finestra ha impostato. Su Windows il form, chiusa la finestra, torna attivo e
+    ''' solleva Activated prima che ShowDialog ritorni; sotto Mono no: mentre la finestra è aperta
+    ''' il form è disabilitato e Mono ne scarta la disattivazione (Form.WmActivate), così resta
+    ''' "attivo" e la riattivazione non solleva nulla. Sotto Mono lo si disattiva e riattiva qui
+    ''' (IsActive di Mono), come su Windows: Activated una volta sola, prima del codice che segue.
+    ''' </summary>
+    Public Sub ActivatedDopoShowDialog(ByVal Modulo As Form)
+        If Type.GetType("Mono.Runtime") Is Nothing Then Exit Sub
+        Dim Attivo = GetType(Form).GetProperty("IsActive", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Attivo.SetValue(Modulo, False)
+        Attivo.SetValue(Modulo, True)
+    End Sub
+
+#End Region
+
 #Region "GRIGLIE"
 
     ''' <summary>
