@@ -494,7 +494,7 @@ Partial Public Class F_Configurazioni
         ' Any code that clears the grid selection therefore also clears the user fields.
         If GrigliaUtenti.SelectedRows.Count > 0 Then
             ClickDaSelezione(GrigliaUtenti, Sub() GrigliaUtenti_Click("", AcceptButton))
-        Else
+        ElseIf Not SelezioneInSpostamento(GrigliaUtenti) Then
             PulisciCampiUtente()
         End If
 

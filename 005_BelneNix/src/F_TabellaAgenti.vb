@@ -430,7 +430,7 @@ Public Class F_TabellaAgenti
         If Griglia.SelectedRows.Count > 0 Then
             ' The arguments are placeholders; Griglia_Click does not read them.
             ClickDaSelezione(Griglia, Sub() Griglia_Click("", AcceptButton))
-        Else
+        ElseIf Not SelezioneInSpostamento(Griglia) Then
             PulisciCampi()
         End If
 

@@ -338,7 +338,7 @@ Public Class F_TabellaAutomezzi
             ' Selection changes by keyboard fill the fields through the same path as a mouse
             ' click. The arguments are not used.
             ClickDaSelezione(Griglia, Sub() Griglia_Click("", AcceptButton))
-        Else
+        ElseIf Not SelezioneInSpostamento(Griglia) Then
             PulisciCampi()
         End If
     End Sub

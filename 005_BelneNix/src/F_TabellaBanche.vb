@@ -374,7 +374,7 @@ Public Class F_TabellaBanche
             ' Routes selection changes, including keyboard moves, through the click handler so the
             ' entry fields always follow the selected row.
             ClickDaSelezione(GrigliaBanche, Sub() GrigliaBanche_Click("", AcceptButton))
-        Else
+        ElseIf Not SelezioneInSpostamento(GrigliaBanche) Then
             PulisciCampiBanche()
         End If
     End Sub

@@ -196,7 +196,7 @@ Public Class F_TabellaDiciture
     Private Sub Griglia_SelectionChanged(sender As Object, e As System.EventArgs) Handles Griglia.SelectionChanged
         If Griglia.SelectedRows.Count > 0 Then
             ClickDaSelezione(Griglia, Sub() Griglia_Click("", AcceptButton))
-        Else
+        ElseIf Not SelezioneInSpostamento(Griglia) Then
             PulisciCampi()
         End If
     End Sub

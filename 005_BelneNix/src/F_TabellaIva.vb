@@ -290,7 +290,7 @@ Public Class F_TabellaIva
             ' Keyboard or programmatic selection goes through the same loading logic as a mouse
             ' click.
             ClickDaSelezione(Griglia, Sub() Griglia_Click("", AcceptButton))
-        Else
+        ElseIf Not SelezioneInSpostamento(Griglia) Then
             PulisciCampi()
         End If
     End Sub

@@ -411,7 +411,7 @@ Partial Public Class F_TabellaPagamenti
             ' Loads the selected row the same way a click does. Griglia_Click ignores both
             ' arguments.
             ClickDaSelezione(Griglia, Sub() Griglia_Click("", AcceptButton))
-        Else
+        ElseIf Not SelezioneInSpostamento(Griglia) Then
             PulisciCampi()
         End If
     End Sub

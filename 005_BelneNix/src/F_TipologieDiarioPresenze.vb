@@ -209,7 +209,7 @@ Public Class F_TipologieDiarioPresenze
             ' Called with dummy arguments, so moving the selection with the keyboard also loads
             ' the fields.
             ClickDaSelezione(Griglia, Sub() Griglia_Click("", AcceptButton))
-        Else
+        ElseIf Not SelezioneInSpostamento(Griglia) Then
             PulisciCampi()
         End If
 

@@ -145,6 +145,19 @@ Partial Module FunzioniGenerali
         If Type.GetType("Mono.Runtime") Is Nothing OrElse Not Griglia.Capture Then Click()
     End Sub
 
+    ''' <summary>
+    ''' Vero per il SelectionChanged senza righe che solo Mono solleva mentre sposta la selezione
+    ''' (freccia: MoveCurrentCell; clic: DoSelectionOnMouseDown) prima di selezionare la riga nuova,
+    ''' già corrente: il ramo Else non deve pulire i campi. Una ClearSelection del codice resta vera.
+    ''' </summary>
+    Public Function SelezioneInSpostamento(ByVal Griglia As DataGridView) As Boolean
+        If Type.GetType("Mono.Runtime") Is Nothing OrElse Griglia.CurrentCell Is Nothing Then Return False
+        ' Le chiamate della griglia tra il gestore e il codice del programma che l'ha mossa (se c'è).
+        Dim Programma = Reflection.Assembly.GetExecutingAssembly()
+        Dim Chiamate = New StackTrace().GetFrames().Select(Function(f) f.GetMethod()).Where(Function(m) m IsNot Nothing).SkipWhile(Function(m) m.Module.Assembly Is Programma).TakeWhile(Function(m) m.Module.Assembly IsNot Programma)
+        Return Chiamate.Any(Function(m) m.Name = "MoveCurrentCell" OrElse m.Name = "DoSelectionOnMouseDown")
+    End Function
+
 #End Region
 
 #Region "DIMENSIONI FORM"
