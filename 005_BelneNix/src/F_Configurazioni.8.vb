@@ -336,7 +336,14 @@ Partial Public Class F_Configurazioni
     End Sub
 
     Private Sub TabUtenti_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabUtenti.Enter
-        TimerTabUtenti.Start()
+        ' Mono also raises the Enter of the tab page (not a ContainerControl) when the focus moves
+        ' between its own controls: there only an entry from outside the page starts the timer.
+        If Type.GetType("Mono.Runtime") Is Nothing OrElse Not FuocoInTabUtenti Then TimerTabUtenti.Start()
+        FuocoInTabUtenti = TabUtenti.Contains(ActiveControl)
+    End Sub
+
+    Private Sub TabUtenti_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabUtenti.Leave
+        FuocoInTabUtenti = False
     End Sub
 
     Private Sub TabUtentiMobili_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabUtentiMobili.Enter

@@ -69,4 +69,7 @@ Partial Public Class F_Configurazioni
 
     'serve ad individuare quando combo incaricati va aggiornata
     Private AggiornaComboIncaricati As Boolean
+
+    ' True while the focus is on a control of TabUtenti (set by its Enter, cleared by its Leave).
+    Private FuocoInTabUtenti As Boolean
 End Class
