@@ -165,6 +165,19 @@ Partial Module FunzioniGenerali
     End Sub
 
     ''' <summary>
+    ''' Vero per il SelectionChanged senza righe che solo Mono solleva mentre sposta la selezione
+    ''' (freccia: MoveCurrentCell; clic: DoSelectionOnMouseDown) prima di selezionare la riga nuova,
+    ''' già corrente: il ramo Else non deve pulire i campi. Una ClearSelection del codice resta vera.
+    ''' </summary>
+    Public Function SelezioneInSpostamento(ByVal Griglia As DataGridView) As Boolean
+        If Type.GetType("Mono.Runtime") Is Nothing OrElse Griglia.CurrentCell Is Nothing Then Return False
+        ' Le chiamate della griglia tra il gestore e il codice del programma che l'ha mossa (se c'è).
+        Dim Programma = Reflection.Assembly.GetExecutingAssembly()
+        Dim Chiamate = New StackTrace().GetFrames().Select(Function(f) f.GetMethod()).Where(Function(m) m IsNot Nothing).SkipWhile(Function(m) m.Module.Assembly Is Programma).TakeWhile(Function(m) m.Module.Assembly IsNot Programma)
+        Return Chiamate.Any(Function(m) m.Name = "MoveCurrentCell" OrElse m.Name = "DoSelectionOnMouseDown")
+    End Function
+
+    ''' <summary>
     ''' Caselle di controllo di una griglia che si modifica solo da codice, come sotto Windows. Sotto Mono
     ''' la casella non di sola lettura entra in modifica e cambia da sé il proprio valore a ogni clic, e
     ''' disegna spuntato solo un Boolean True: qui la griglia è di sola lettura e un numero diverso da 0
