@@ -48,6 +48,9 @@ Public Class DataGridViewEnterChangeCellAndNotRow
                 Dim Cella As Point = Me.CurrentCellAddress, InModifica As Boolean = Me.IsCurrentCellInEditMode
                 ProcessDataGridViewKey = MyBase.ProcessDataGridViewKey(e)
                 If InModifica AndAlso Not Me.IsCurrentCellInEditMode AndAlso CampoMono("isCurrentCellDirty", False) Then Me.OnCellEndEdit(New DataGridViewCellEventArgs(Cella.X, Cella.Y))
+                ' Mono's CancelEdit takes away the editor, which has the focus, and leaves the focus nowhere
+                ' (its EndEdit gives it back to the grid, as Windows keeps it there): given back to the grid.
+                Me.Focus()
             Case Else
                 Return MyBase.ProcessDialogKey(e.KeyData)
         End Select
