@@ -21,6 +21,15 @@ Public Class F_AssociazioneDocumentiFatturaPA
         End If
     End Sub
 
+    ''' <summary>
+    ''' Windows keeps a window above the window that owns it; under Mono the window manager raises the
+    ''' modal export window over the windows it owns. So under Mono this one is kept on top while it can
+    ''' be used, and not while a message box disables it (the box would stay under it).
+    ''' </summary>
+    Private Sub F_AssociazioneDocumentiFatturaPA_EnabledChanged(sender As Object, e As EventArgs) Handles Me.EnabledChanged, Me.Load
+        Me.TopMost = Me.Enabled And Type.GetType("Mono.Runtime") IsNot Nothing
+    End Sub
+
     Private Sub F_AssociazioneDocumentiFatturaPA_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If g_IconaFormImposta = True Then
             Me.Icon = g_IconaForm

@@ -115,7 +115,8 @@ Partial Public Class F_EsportazioneInvioXML
     End Function
 
     Private Sub ApriAssociazioni_Click(sender As Object, e As EventArgs) Handles ApriAssociazioni.Click
-        F_AssociazioneDocumentiFatturaPA.Show()
+        ' Owned by this window, it stays above it (shown without owner, a click here covered it).
+        F_AssociazioneDocumentiFatturaPA.Show(Me)
         F_AssociazioneDocumentiFatturaPA.CaricaDocumentiInseriti()
         F_AssociazioneDocumentiFatturaPA.DimensionaGriglia()
         F_AssociazioneDocumentiFatturaPA.InserisciDati()

@@ -36,6 +36,12 @@ Partial Public Class F_EsportazioneInvioXML
 
 #Region "Evento F_EsportazioneInvioXML_FormClosing"
     Private Sub F_EsportazioneInvioXML_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        ' The association window, if open, saves its links under this invoice as it closes: it closes
+        ' before the index is reset (it closed afterwards, with the references grid, under invoice 0).
+        ' Mono closes no window while a modal one is the active window (Windows does): this one, closing,
+        ' counts as closed from here, as Mono's Close marks it once this event is over.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then GetType(Form).GetField("closed", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(Me, True)
+        F_AssociazioneDocumentiFatturaPA.Close()
         ' The export preferences below are saved only when no invoice was pending; a form opened
         ' for a specific invoice closes without writing them.
         If g_InviaEsportaFattura <> "" Then
