@@ -894,7 +894,7 @@ Public Class F_TabellaLotti
         'Se non è vuota aggiorna griglia articoli
         If Griglia.SelectedRows.Count > 0 Then
             ClickDaSelezione(Griglia, Sub() Griglia_Click("", AcceptButton))
-        Else
+        ElseIf Not SelezioneInSpostamento(Griglia) Then
             PulisciCampi()
         End If
     End Sub
