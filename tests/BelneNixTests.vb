@@ -124,6 +124,17 @@ Public MustInherit Class SessioneBelneNix
         Application.DoEvents()
     End Sub
 
+    ''' <summary>A click of the left button on a cell: WM_LBUTTONDOWN, then WM_LBUTTONUP, at its centre.</summary>
+    Protected Shared Sub Clic(ByVal griglia As DataGridView, ByVal colonna As Integer, ByVal riga As Integer)
+        Dim cella = griglia.GetCellDisplayRectangle(colonna, riga, False)
+        Dim punto As New IntPtr((cella.Y + cella.Height \ 2) << 16 Or (cella.X + cella.Width \ 2))
+        Dim wndProc = GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
+        wndProc.Invoke(griglia, {Message.Create(griglia.Handle, &H201, New IntPtr(1), punto)})
+        Application.DoEvents()
+        wndProc.Invoke(griglia, {Message.Create(griglia.Handle, &H202, IntPtr.Zero, punto)})
+        Application.DoEvents()
+    End Sub
+
     ''' <summary>A cell of the lines typed in as the user does: the cell becomes current and opens for
     ''' editing (EditOnEnter, the grid has the focus), the text, then the end of the edit (Invio).</summary>
     Protected Shared Sub Scrivi(ByVal righe As DataGridView, ByVal riga As Integer, ByVal colonna As Integer, ByVal testo As String)

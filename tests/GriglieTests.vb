@@ -11,17 +11,6 @@ Public Class GriglieTests
         MyBase.New(appData)
     End Sub
 
-    ''' <summary>A click of the left button on a cell: WM_LBUTTONDOWN, then WM_LBUTTONUP, at its centre.</summary>
-    Private Shared Sub Clic(ByVal griglia As DataGridView, ByVal colonna As Integer, ByVal riga As Integer)
-        Dim cella = griglia.GetCellDisplayRectangle(colonna, riga, False)
-        Dim punto As New IntPtr((cella.Y + cella.Height \ 2) << 16 Or (cella.X + cella.Width \ 2))
-        Dim wndProc = GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
-        wndProc.Invoke(griglia, {Message.Create(griglia.Handle, &H201, New IntPtr(1), punto)})
-        Application.DoEvents()
-        wndProc.Invoke(griglia, {Message.Create(griglia.Handle, &H202, IntPtr.Zero, punto)})
-        Application.DoEvents()
-    End Sub
-
     <Fact>
     Public Sub BancaCancellataDallaColonnaDiCancellazione()
         Assert.Empty(Messaggi(AddressOf Accedi))

@@ -109,17 +109,22 @@ Public Class MagazzinoTests
         Assert.Equal({"PENNA", "01 - ", "02 - Negozio"}, {righe(0, 0).FormattedValue, Left(righe(4, 0).FormattedValue, 5), righe(5, 0).FormattedValue})
     End Sub
 
+    ''' <summary>The register's listener started; the task gives what one connection sent.</summary>
+    Private Shared Function Ascolta(ByVal registratore As Net.Sockets.TcpListener) As Threading.Tasks.Task(Of String)
+        registratore.Start()
+        Return Threading.Tasks.Task.Run(Function()
+                                            Using cliente = registratore.AcceptTcpClient(), lettore As New StreamReader(cliente.GetStream())
+                                                Return lettore.ReadToEnd()
+                                            End Using
+                                        End Function)
+    End Function
+
     <Fact>
     Public Sub VenditaDaUnPulsanteDellaPaginaBevandeStampataSulRegistratore()
         Assert.Empty(Messaggi(AddressOf Accedi))
         ' the register (Xon/Xoff over TCP) is a listener of the test
         Dim registratore As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        registratore.Start()
-        Dim ricevuto = Threading.Tasks.Task.Run(Function()
-                                                     Using cliente = registratore.AcceptTcpClient(), lettore As New StreamReader(cliente.GetStream())
-                                                         Return lettore.ReadToEnd()
-                                                     End Using
-                                                 End Function)
+        Dim ricevuto = Ascolta(registratore)
         ' a notebook on the first button of page 1, a water on the first button of page 2 (n° 36)
         EseguiMySql("INSERT INTO TabellaArticoli (Codice, Descrizione255, Tipologia, ArticoloAttivo, Magazzino01, UM, CodiceIva, PrezzoVendita1, PrezzoVendita1IvaInclusa) VALUES " &
                     "('QUA', 'Quaderno A4', 'Articolo', 1, 1, 'NR', '22', 1, 1.22), ('ACQ', 'Acqua', 'Articolo', 1, 1, 'NR', '22', 0.5, 0.61);" &
@@ -176,12 +181,7 @@ Public Class MagazzinoTests
         Assert.Empty(Messaggi(AddressOf Accedi))
         Dim dati As String = m_Nome & "_dati"
         Dim registratore As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        registratore.Start()
-        Dim ricevuto = Threading.Tasks.Task.Run(Function()
-                                                     Using cliente = registratore.AcceptTcpClient(), lettore As New StreamReader(cliente.GetStream())
-                                                         Return lettore.ReadToEnd()
-                                                     End Using
-                                                 End Function)
+        Dim ricevuto = Ascolta(registratore)
         EseguiMySql("INSERT INTO TabellaArticoli (Codice, Descrizione255, Tipologia, ArticoloAttivo, Magazzino01, UM, CodiceIva, PrezzoVendita1, PrezzoVendita1IvaInclusa) VALUES " &
                     "('PENNA', 'Penna blu', 'Articolo', 1, 1, 'NR', '22', 1, 1.22), ('QUAD', 'Quaderno A4', 'Articolo', 1, 1, 'NR', '22', 2, 2.44);" &
                     "INSERT INTO TabellaPulsantiBanco (NumeroPulsante, Codice) VALUES (1, 'PENNA'), (2, 'QUAD');" &

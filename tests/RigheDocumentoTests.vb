@@ -96,17 +96,6 @@ Public Class RigheDocumentoTests
         Assert.Equal("40,26 €", Controllo(Of Label)(documento, "TotaleDocumento").Text)
     End Sub
 
-    ''' <summary>A mouse click on a cell of a grid, through the grid's window procedure (button down, then up).</summary>
-    Private Shared Sub Clic(ByVal griglia As DataGridView, ByVal colonna As Integer, ByVal riga As Integer)
-        Dim cella = griglia.GetCellDisplayRectangle(colonna, riga, False)
-        Dim punto As New IntPtr((cella.Y + cella.Height \ 2) << 16 Or (cella.X + cella.Width \ 2))
-        Dim wndProc = GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
-        wndProc.Invoke(griglia, {Message.Create(griglia.Handle, &H201, New IntPtr(1), punto)})
-        Application.DoEvents()
-        wndProc.Invoke(griglia, {Message.Create(griglia.Handle, &H202, IntPtr.Zero, punto)})
-        Application.DoEvents()
-    End Sub
-
     <Fact>
     Public Sub RitenutaCliccataSuDueRighe()
         Assert.Empty(Messaggi(AddressOf Accedi))
