@@ -29,6 +29,7 @@ Public Class F_TabellaDiciture
 
         Griglia.DefaultCellStyle.Font = New Font("Arial", 9.0, FontStyle.Regular)
         Griglia.DefaultCellStyle.ForeColor = Color.Black
+        CaselleDiControlloGriglia(Griglia)
 
         AggiornaGriglia()
 

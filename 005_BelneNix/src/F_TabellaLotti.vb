@@ -57,6 +57,7 @@ Public Class F_TabellaLotti
         '*************************************************************
         Griglia.DefaultCellStyle.Font = New Font("Arial", 9, FontStyle.Regular)
         Griglia.DefaultCellStyle.ForeColor = Color.Black
+        CaselleDiControlloGriglia(Griglia)
 
         GrigliaMovimentiLotto.DefaultCellStyle.Font = New Font("Arial", 9, FontStyle.Regular)
         GrigliaMovimentiLotto.DefaultCellStyle.ForeColor = Color.Black

@@ -30,6 +30,7 @@ Partial Public Class F_TabellaPagamenti
 
         Griglia.DefaultCellStyle.Font = New System.Drawing.Font("Arial", 9.0!, FontStyle.Regular)
         Griglia.DefaultCellStyle.ForeColor = System.Drawing.Color.Black
+        CaselleDiControlloGriglia(Griglia)
 
         Me.DataEsempio.Text = Now.Date
 

@@ -20,6 +20,7 @@ Public Class F_TipologieDiarioPresenze
 
         Griglia.DefaultCellStyle.Font = New Font("Arial", 9, FontStyle.Regular)
         Griglia.DefaultCellStyle.ForeColor = Color.Black
+        CaselleDiControlloGriglia(Griglia)
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 
         AggiornaGriglia()
