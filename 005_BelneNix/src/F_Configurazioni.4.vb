@@ -194,6 +194,7 @@ Partial Public Class F_Configurazioni
         CaselleDiControlloGriglia(GrigliaUtenti)
         Griglia.DefaultCellStyle.Font = New Font("Arial", 9, FontStyle.Regular)
         Griglia.DefaultCellStyle.ForeColor = Color.Black
+        CaselleDiControlloGriglia(Griglia)
         GrigliaEnasarco.DefaultCellStyle.Font = New Font("Arial", 9, FontStyle.Regular)
         GrigliaEnasarco.DefaultCellStyle.ForeColor = Color.Black
         PasswordProgramma.PasswordChar = "*"c

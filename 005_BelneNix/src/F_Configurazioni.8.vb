@@ -347,7 +347,14 @@ Partial Public Class F_Configurazioni
     End Sub
 
     Private Sub TabUtentiMobili_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabUtentiMobili.Enter
-        TimerTabUtentiDispositiviMobili.Start()
+        ' Mono solleva l'Enter della pagina alla scelta della scheda e di nuovo a ogni spostamento del
+        ' fuoco tra i suoi controlli: come su Windows, il timer parte solo al primo dopo un Leave.
+        If Type.GetType("Mono.Runtime") Is Nothing OrElse Not EntratoInTabUtentiMobili Then TimerTabUtentiDispositiviMobili.Start()
+        EntratoInTabUtentiMobili = True
+    End Sub
+
+    Private Sub TabUtentiMobili_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabUtentiMobili.Leave
+        EntratoInTabUtentiMobili = False
     End Sub
 
     ''' <summary>

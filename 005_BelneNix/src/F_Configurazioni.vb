@@ -72,4 +72,6 @@ Partial Public Class F_Configurazioni
 
     ' True while the focus is on a control of TabUtenti (set by its Enter, cleared by its Leave).
     Private FuocoInTabUtenti As Boolean
+    ' Vero dall'Enter di TabUtentiMobili al suo Leave.
+    Private EntratoInTabUtentiMobili As Boolean
 End Class
