@@ -336,10 +336,10 @@ Partial Public Class F_Configurazioni
     End Sub
 
     Private Sub TabUtenti_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabUtenti.Enter
-        ' Mono also raises the Enter of the tab page (not a ContainerControl) when the focus moves
-        ' between its own controls: there only an entry from outside the page starts the timer.
+        ' Mono raises the Enter of the tab page at the tab's choice and again at every focus move
+        ' between its own controls: there only the first Enter after a Leave starts the timer.
         If Type.GetType("Mono.Runtime") Is Nothing OrElse Not FuocoInTabUtenti Then TimerTabUtenti.Start()
-        FuocoInTabUtenti = TabUtenti.Contains(ActiveControl)
+        FuocoInTabUtenti = True
     End Sub
 
     Private Sub TabUtenti_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabUtenti.Leave

@@ -70,7 +70,7 @@ Partial Public Class F_Configurazioni
     'serve ad individuare quando combo incaricati va aggiornata
     Private AggiornaComboIncaricati As Boolean
 
-    ' True while the focus is on a control of TabUtenti (set by its Enter, cleared by its Leave).
+    ' True from an Enter of TabUtenti to its Leave.
     Private FuocoInTabUtenti As Boolean
     ' Vero dall'Enter di TabUtentiMobili al suo Leave.
     Private EntratoInTabUtentiMobili As Boolean
