@@ -1,5 +1,6 @@
 ' BelneNix: the VAT register with a paid deferred-VAT invoice, the service cards browsed with
-' Avanti / Indietro and a scheduled visit fixed, driven from the program's start as the user drives them.
+' Avanti / Indietro, a scheduled visit fixed and a schedule saved, driven from the program's start as
+' the user drives them.
 Imports System.Windows.Forms
 
 <Collection("BelneNix")>
@@ -112,6 +113,31 @@ Public Class AssistenzaIvaTests
                              End Sub)
         Assert.StartsWith("Modifiche salvate con successo!", testi(0))
         Assert.Equal((Year(Now) + 1) & " Fissato," & (Year(Now) + 2) & " Da Fissare", EseguiMySql("SELECT GROUP_CONCAT(Anno, ' ', Stato ORDER BY Anno) FROM TabellaInterventiProgrammati", dati))
+    End Sub
+
+    <Fact>
+    Public Sub ProgrammazioneDelPrimoClienteSalvataColSuoCodice()
+        Assert.Empty(Messaggi(AddressOf Accedi))
+        Dim dati As String = m_Nome & "_dati"
+        ' a schedule of CLIENTE GENERICO, the first (and only) customer of the list
+        EseguiMySql("INSERT INTO TabellaDatiCombo (NumeroRiga, RiferimentoCombo, Descrizione) VALUES (1, 'F_ProgrammazioneInterventi_DescrizioneInterventoProgrammato', 'Manutenzione caldaia'); " &
+                    "INSERT INTO TabellaProgrammazioneInterventi (IndiceAnagrafica, CodiceAnagrafica, RagioneSociale, Mese, DescrizioneInterventoProgrammato, Cadenza) VALUES (1, 'CLIGEN', 'CLIENTE GENERICO', 'Gennaio', 'Manutenzione caldaia', 'Annuale')", dati)
+        Dim programmazione = Modulo(Of BelneNix.F_ProgrammazioneInterventi)()
+        programmazione.Show() ' Programmazioni opens it as a dialog
+        Dim griglia = Controllo(Of DataGridView)(programmazione, "Griglia")
+        Dim inserisci = Controllo(Of Button)(programmazione, "Inserisci")
+
+        ' the schedule clicked and saved with Modifica (its question closed, not answered No) twice, then
+        ' Inserisci with the fields it cleared
+        Dim testi = Messaggi(Sub()
+                                 For n = 1 To 2
+                                     Clic(griglia, 3, 0)
+                                     inserisci.PerformClick()
+                                 Next
+                                 inserisci.PerformClick()
+                             End Sub)
+        Assert.Equal({"Attenzione modificare la programmazione selezionata?", "Attenzione modificare la programmazione selezionata?", "Attenzione, selezionare il cliente!"}, testi)
+        Assert.Equal("1 CLIGEN CLIENTE GENERICO", EseguiMySql("SELECT GROUP_CONCAT(IndiceAnagrafica, ' ', CodiceAnagrafica, ' ', RagioneSociale) FROM TabellaProgrammazioneInterventi", dati))
     End Sub
 
 End Class

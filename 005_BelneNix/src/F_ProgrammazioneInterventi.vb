@@ -221,8 +221,9 @@ Public Class F_ProgrammazioneInterventi
 
         IndiceSelezione.Text = ""
 
-        RagioneSociale.Text = ""
-        IndiceAnagrafica.Text = ""
+        ' Nothing toglie anche la voce scelta nelle liste dei clienti (Mono con "" la tiene)
+        RagioneSociale.Text = Nothing
+        IndiceAnagrafica.Text = Nothing
         CodiceAnagrafica.Text = ""
         DescrizioneDestinazione.Items.Clear()
         IndiceDestinazione.Items.Clear()
