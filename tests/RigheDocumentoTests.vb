@@ -149,4 +149,56 @@ Public Class RigheDocumentoTests
         Assert.Equal("8|1,1", EseguiMySql("SELECT CONCAT(ABS(TotaleRitenuta), '|', (SELECT GROUP_CONCAT(Ritenuta ORDER BY Indice) FROM TabellaRighe WHERE IndiceDocumento = " & indice & ")) FROM TabellaDocumenti WHERE Indice = " & indice, dati))
     End Sub
 
+    <Fact>
+    Public Sub EnasarcoDellAnnoInFatturaNuova()
+        Assert.Empty(Messaggi(AddressOf Accedi))
+        Do While Controllo(Of System.ComponentModel.BackgroundWorker)(Modulo(Of BelneNix.F_PrimoAvvio)(), "BackgroundWorkerCaricaDati").IsBusy
+            Application.DoEvents()
+        Loop
+        ' Enasarco managed, the year's rates in its table: 8,5 % on 50 % of the taxable
+        Dim dati As String = m_Nome & "_dati"
+        EseguiMySql("UPDATE TabellaConfigurazioni SET AbilitaGestioneEnasarco = 1; INSERT INTO TabellaMassimaliEnasarco (AnnoEnasarco, EnasarcoProposto, PercentualeCalcoloEnasarcoProposto, MassimaleEnasarco) VALUES (" & Today.Year & ", 8.5, 50, 7500)", dati)
+        Dim funzioni = GetType(BelneNix.F_Documenti).Assembly.GetType("BelneNix.FunzioniGenerali")
+        funzioni.GetMethod("CaricaParametri").Invoke(Nothing, Nothing)
+        funzioni.GetMethod("CaricaDatasetGenericoDiAppoggio").Invoke(Nothing, {"TabellaMassimaliEnasarco"})
+        Controllo(Of ToolStripMenuItem)(Modulo(Of BelneNix.F_PrimoAvvio)(), "NuovoDocumento").DropDownItems("FA").PerformClick()
+        Application.DoEvents()
+        Dim documento = Modulo(Of BelneNix.F_Documenti)()
+        Dim righe = Controllo(Of DataGridView)(documento, "Righe")
+        Dim codice = Controllo(Of TextBox)(documento, "CodiceAnagrafica")
+        codice.Focus()
+        codice.Text = "CLIGEN"
+        Premi(documento, Keys.Enter, ChrW(13))
+
+        ' Enasarco clicked, two lines typed, Ens. clicked on each
+        Assert.Empty(Messaggi(Sub()
+                                  Dim enasarco = Controllo(Of CheckBox)(documento, "AbilitaEnasarco")
+                                  Dim wndProc = GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                  wndProc.Invoke(enasarco, {Message.Create(enasarco.Handle, &H201, New IntPtr(1), New IntPtr(5 << 16 Or 5))})
+                                  wndProc.Invoke(enasarco, {Message.Create(enasarco.Handle, &H202, IntPtr.Zero, New IntPtr(5 << 16 Or 5))})
+                                  Application.DoEvents()
+                                  righe.Focus()
+                                  righe.CurrentCell = righe(1, 0)
+                                  For Each riga In {"Consulenza", "Sopralluogo"}
+                                      Digita(documento, riga)
+                                      Premi(documento, Keys.Enter, ChrW(13))
+                                      Premi(documento, Keys.Enter, ChrW(13))
+                                      Digita(documento, "2")
+                                      Premi(documento, Keys.Enter, ChrW(13))
+                                      Digita(documento, "10")
+                                      For i As Integer = 1 To 4
+                                          Premi(documento, Keys.Enter, ChrW(13))
+                                      Next
+                                  Next
+                                  Clic(righe, 12, 0)
+                                  Clic(righe, 12, 1)
+                                  Clic(righe, 1, 0)
+                              End Sub))
+        Assert.Equal({"8,5", "50"}, {Controllo(Of TextBox)(documento, "PercentualeEnasarco").Text, Controllo(Of TextBox)(documento, "PercentualeCalcoloEnasarco").Text})
+
+        Assert.Empty(Messaggi(Sub() Controllo(Of ToolStripMenuItem)(documento, "SalvaDocumento").PerformClick()))
+        Dim indice = Controllo(Of TextBox)(documento, "Indice").Text
+        Assert.Equal("8.5|50|1.7", EseguiMySql("SELECT CONCAT(PercentualeEnasarco, '|', PercentualeCalcoloEnasarco, '|', ABS(TotaleEnasarco)) FROM TabellaDocumenti WHERE Indice = " & indice, dati))
+    End Sub
+
 End Class

@@ -376,9 +376,7 @@ Partial Public Class F_Documenti
         PercentualeRitenuta.BackColor = Color.White
         PercentualeCalcoloRitenuta.BackColor = Color.White
 
-        ' This must come after the date reset above, so the Enasarco reference date starts
-        ' from the document date actually in use.
-        DataRiferimentoEnasarco.Text = DataDocumento.Text
+        DataRiferimentoEnasarco.Text = ""
         PercentualeEnasarco.Text = ""
         PercentualeCalcoloEnasarco.Text = ""
         TotaleEnasarco.Text = ""
@@ -400,6 +398,10 @@ Partial Public Class F_Documenti
 
         AbilitaEnasarco.Enabled = g_AbilitaEnasarco
         InfoEnasarco.Visible = Not g_AbilitaEnasarco
+        ' This must come after the date reset above, so the Enasarco reference date starts
+        ' from the document date actually in use; and after the percentages are cleared with it
+        ' and AbilitaEnasarco.Enabled is set, as its TextChanged proposes the year's percentages.
+        DataRiferimentoEnasarco.Text = DataDocumento.Text
 
         CreateOModificateSchedeArticoliInDocumento = False
         SplitPayment.Checked = False
