@@ -45,13 +45,29 @@ Public Class RigheDocumentoTests
         Next
     End Sub
 
-    <Fact>
-    Public Sub RigheDigitateNellaRigaNuovaConInvio()
+    ''' <summary>Logged in, the main window's logos (loaded on a worker thread) in before the user goes on.</summary>
+    Private Sub Entra()
         Assert.Empty(Messaggi(AddressOf Accedi))
-        ' the main window's logos, loaded on a worker thread, are in before the user goes on
         Do While Controllo(Of System.ComponentModel.BackgroundWorker)(Modulo(Of BelneNix.F_PrimoAvvio)(), "BackgroundWorkerCaricaDati").IsBusy
             Application.DoEvents()
         Loop
+    End Sub
+
+    ''' <summary>A new invoice from the main menu, for the generic customer: its code and Invio.</summary>
+    Private Shared Function FatturaAlClienteGenerico() As BelneNix.F_Documenti
+        Controllo(Of ToolStripMenuItem)(Modulo(Of BelneNix.F_PrimoAvvio)(), "NuovoDocumento").DropDownItems("FA").PerformClick()
+        Application.DoEvents()
+        Dim documento = Modulo(Of BelneNix.F_Documenti)()
+        Dim codice = Controllo(Of TextBox)(documento, "CodiceAnagrafica")
+        codice.Focus()
+        codice.Text = "CLIGEN"
+        Premi(documento, Keys.Enter, ChrW(13))
+        Return documento
+    End Function
+
+    <Fact>
+    Public Sub RigheDigitateNellaRigaNuovaConInvio()
+        Entra()
         Controllo(Of ToolStripMenuItem)(Modulo(Of BelneNix.F_PrimoAvvio)(), "NuovoDocumento").DropDownItems("FA").PerformClick()
         ' the window opens with the focus on the customer's name
         Application.DoEvents()
@@ -98,22 +114,13 @@ Public Class RigheDocumentoTests
 
     <Fact>
     Public Sub RitenutaCliccataSuDueRighe()
-        Assert.Empty(Messaggi(AddressOf Accedi))
-        Do While Controllo(Of System.ComponentModel.BackgroundWorker)(Modulo(Of BelneNix.F_PrimoAvvio)(), "BackgroundWorkerCaricaDati").IsBusy
-            Application.DoEvents()
-        Loop
+        Entra()
         ' the generic customer withholds 20% on the whole taxable, on the lines ticked in Rit.
         Dim dati As String = m_Nome & "_dati"
         EseguiMySql("UPDATE TabellaAnagrafiche SET RitenutaAcconto = 20, PercentualeCalcoloRitenuta = 100 WHERE Codice = 'CLIGEN'", dati)
         GetType(BelneNix.F_Documenti).Assembly.GetType("BelneNix.FunzioniGenerali").GetMethod("CaricaDatasetGenericoDiAppoggio").Invoke(Nothing, {"TabellaAnagrafiche"})
-        Controllo(Of ToolStripMenuItem)(Modulo(Of BelneNix.F_PrimoAvvio)(), "NuovoDocumento").DropDownItems("FA").PerformClick()
-        Application.DoEvents()
-        Dim documento = Modulo(Of BelneNix.F_Documenti)()
+        Dim documento = FatturaAlClienteGenerico()
         Dim righe = Controllo(Of DataGridView)(documento, "Righe")
-        Dim codice = Controllo(Of TextBox)(documento, "CodiceAnagrafica")
-        codice.Focus()
-        codice.Text = "CLIGEN"
-        Premi(documento, Keys.Enter, ChrW(13))
 
         ' two lines typed, then Rit. clicked on each and the cell left with a click on the first description
         Assert.Empty(Messaggi(Sub()
@@ -151,24 +158,15 @@ Public Class RigheDocumentoTests
 
     <Fact>
     Public Sub EnasarcoDellAnnoInFatturaNuova()
-        Assert.Empty(Messaggi(AddressOf Accedi))
-        Do While Controllo(Of System.ComponentModel.BackgroundWorker)(Modulo(Of BelneNix.F_PrimoAvvio)(), "BackgroundWorkerCaricaDati").IsBusy
-            Application.DoEvents()
-        Loop
+        Entra()
         ' Enasarco managed, the year's rates in its table: 8,5 % on 50 % of the taxable
         Dim dati As String = m_Nome & "_dati"
         EseguiMySql("UPDATE TabellaConfigurazioni SET AbilitaGestioneEnasarco = 1; INSERT INTO TabellaMassimaliEnasarco (AnnoEnasarco, EnasarcoProposto, PercentualeCalcoloEnasarcoProposto, MassimaleEnasarco) VALUES (" & Today.Year & ", 8.5, 50, 7500)", dati)
         Dim funzioni = GetType(BelneNix.F_Documenti).Assembly.GetType("BelneNix.FunzioniGenerali")
         funzioni.GetMethod("CaricaParametri").Invoke(Nothing, Nothing)
         funzioni.GetMethod("CaricaDatasetGenericoDiAppoggio").Invoke(Nothing, {"TabellaMassimaliEnasarco"})
-        Controllo(Of ToolStripMenuItem)(Modulo(Of BelneNix.F_PrimoAvvio)(), "NuovoDocumento").DropDownItems("FA").PerformClick()
-        Application.DoEvents()
-        Dim documento = Modulo(Of BelneNix.F_Documenti)()
+        Dim documento = FatturaAlClienteGenerico()
         Dim righe = Controllo(Of DataGridView)(documento, "Righe")
-        Dim codice = Controllo(Of TextBox)(documento, "CodiceAnagrafica")
-        codice.Focus()
-        codice.Text = "CLIGEN"
-        Premi(documento, Keys.Enter, ChrW(13))
 
         ' Enasarco clicked, two lines typed, Ens. clicked on each
         Assert.Empty(Messaggi(Sub()
