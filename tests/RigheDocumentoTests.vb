@@ -45,13 +45,29 @@ Public Class RigheDocumentoTests
         Next
     End Sub
 
-    <Fact>
-    Public Sub RigheDigitateNellaRigaNuovaConInvio()
+    ''' <summary>Logged in, the main window's logos (loaded on a worker thread) in before the user goes on.</summary>
+    Private Sub Entra()
         Assert.Empty(Messaggi(AddressOf Accedi))
-        ' the main window's logos, loaded on a worker thread, are in before the user goes on
         Do While Controllo(Of System.ComponentModel.BackgroundWorker)(Modulo(Of BelneNix.F_PrimoAvvio)(), "BackgroundWorkerCaricaDati").IsBusy
             Application.DoEvents()
         Loop
+    End Sub
+
+    ''' <summary>A new invoice from the main menu, for the generic customer: its code and Invio.</summary>
+    Private Shared Function FatturaAlClienteGenerico() As BelneNix.F_Documenti
+        Controllo(Of ToolStripMenuItem)(Modulo(Of BelneNix.F_PrimoAvvio)(), "NuovoDocumento").DropDownItems("FA").PerformClick()
+        Application.DoEvents()
+        Dim documento = Modulo(Of BelneNix.F_Documenti)()
+        Dim codice = Controllo(Of TextBox)(documento, "CodiceAnagrafica")
+        codice.Focus()
+        codice.Text = "CLIGEN"
+        Premi(documento, Keys.Enter, ChrW(13))
+        Return documento
+    End Function
+
+    <Fact>
+    Public Sub RigheDigitateNellaRigaNuovaConInvio()
+        Entra()
         Controllo(Of ToolStripMenuItem)(Modulo(Of BelneNix.F_PrimoAvvio)(), "NuovoDocumento").DropDownItems("FA").PerformClick()
         ' the window opens with the focus on the customer's name
         Application.DoEvents()
@@ -98,22 +114,13 @@ Public Class RigheDocumentoTests
 
     <Fact>
     Public Sub RitenutaCliccataSuDueRighe()
-        Assert.Empty(Messaggi(AddressOf Accedi))
-        Do While Controllo(Of System.ComponentModel.BackgroundWorker)(Modulo(Of BelneNix.F_PrimoAvvio)(), "BackgroundWorkerCaricaDati").IsBusy
-            Application.DoEvents()
-        Loop
+        Entra()
         ' the generic customer withholds 20% on the whole taxable, on the lines ticked in Rit.
         Dim dati As String = m_Nome & "_dati"
         EseguiMySql("UPDATE TabellaAnagrafiche SET RitenutaAcconto = 20, PercentualeCalcoloRitenuta = 100 WHERE Codice = 'CLIGEN'", dati)
         GetType(BelneNix.F_Documenti).Assembly.GetType("BelneNix.FunzioniGenerali").GetMethod("CaricaDatasetGenericoDiAppoggio").Invoke(Nothing, {"TabellaAnagrafiche"})
-        Controllo(Of ToolStripMenuItem)(Modulo(Of BelneNix.F_PrimoAvvio)(), "NuovoDocumento").DropDownItems("FA").PerformClick()
-        Application.DoEvents()
-        Dim documento = Modulo(Of BelneNix.F_Documenti)()
+        Dim documento = FatturaAlClienteGenerico()
         Dim righe = Controllo(Of DataGridView)(documento, "Righe")
-        Dim codice = Controllo(Of TextBox)(documento, "CodiceAnagrafica")
-        codice.Focus()
-        codice.Text = "CLIGEN"
-        Premi(documento, Keys.Enter, ChrW(13))
 
         ' two lines typed, then Rit. clicked on each and the cell left with a click on the first description
         Assert.Empty(Messaggi(Sub()
@@ -147,6 +154,49 @@ Public Class RigheDocumentoTests
         Assert.Empty(Messaggi(Sub() Controllo(Of ToolStripMenuItem)(documento, "SalvaDocumento").PerformClick()))
         Dim indice = Controllo(Of TextBox)(documento, "Indice").Text
         Assert.Equal("8|1,1", EseguiMySql("SELECT CONCAT(ABS(TotaleRitenuta), '|', (SELECT GROUP_CONCAT(Ritenuta ORDER BY Indice) FROM TabellaRighe WHERE IndiceDocumento = " & indice & ")) FROM TabellaDocumenti WHERE Indice = " & indice, dati))
+    End Sub
+
+    <Fact>
+    Public Sub EnasarcoDellAnnoInFatturaNuova()
+        Entra()
+        ' Enasarco managed, the year's rates in its table: 8,5 % on 50 % of the taxable
+        Dim dati As String = m_Nome & "_dati"
+        EseguiMySql("UPDATE TabellaConfigurazioni SET AbilitaGestioneEnasarco = 1; INSERT INTO TabellaMassimaliEnasarco (AnnoEnasarco, EnasarcoProposto, PercentualeCalcoloEnasarcoProposto, MassimaleEnasarco) VALUES (" & Today.Year & ", 8.5, 50, 7500)", dati)
+        Dim funzioni = GetType(BelneNix.F_Documenti).Assembly.GetType("BelneNix.FunzioniGenerali")
+        funzioni.GetMethod("CaricaParametri").Invoke(Nothing, Nothing)
+        funzioni.GetMethod("CaricaDatasetGenericoDiAppoggio").Invoke(Nothing, {"TabellaMassimaliEnasarco"})
+        Dim documento = FatturaAlClienteGenerico()
+        Dim righe = Controllo(Of DataGridView)(documento, "Righe")
+
+        ' Enasarco clicked, two lines typed, Ens. clicked on each
+        Assert.Empty(Messaggi(Sub()
+                                  Dim enasarco = Controllo(Of CheckBox)(documento, "AbilitaEnasarco")
+                                  Dim wndProc = GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                  wndProc.Invoke(enasarco, {Message.Create(enasarco.Handle, &H201, New IntPtr(1), New IntPtr(5 << 16 Or 5))})
+                                  wndProc.Invoke(enasarco, {Message.Create(enasarco.Handle, &H202, IntPtr.Zero, New IntPtr(5 << 16 Or 5))})
+                                  Application.DoEvents()
+                                  righe.Focus()
+                                  righe.CurrentCell = righe(1, 0)
+                                  For Each riga In {"Consulenza", "Sopralluogo"}
+                                      Digita(documento, riga)
+                                      Premi(documento, Keys.Enter, ChrW(13))
+                                      Premi(documento, Keys.Enter, ChrW(13))
+                                      Digita(documento, "2")
+                                      Premi(documento, Keys.Enter, ChrW(13))
+                                      Digita(documento, "10")
+                                      For i As Integer = 1 To 4
+                                          Premi(documento, Keys.Enter, ChrW(13))
+                                      Next
+                                  Next
+                                  Clic(righe, 12, 0)
+                                  Clic(righe, 12, 1)
+                                  Clic(righe, 1, 0)
+                              End Sub))
+        Assert.Equal({"8,5", "50"}, {Controllo(Of TextBox)(documento, "PercentualeEnasarco").Text, Controllo(Of TextBox)(documento, "PercentualeCalcoloEnasarco").Text})
+
+        Assert.Empty(Messaggi(Sub() Controllo(Of ToolStripMenuItem)(documento, "SalvaDocumento").PerformClick()))
+        Dim indice = Controllo(Of TextBox)(documento, "Indice").Text
+        Assert.Equal("8.5|50|1.7", EseguiMySql("SELECT CONCAT(PercentualeEnasarco, '|', PercentualeCalcoloEnasarco, '|', ABS(TotaleEnasarco)) FROM TabellaDocumenti WHERE Indice = " & indice, dati))
     End Sub
 
 End Class
