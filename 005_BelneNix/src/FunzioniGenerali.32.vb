@@ -160,30 +160,29 @@ Partial Module FunzioniGenerali
     ''' sotto Mono non durante un clic del mouse (la griglia ne ha la cattura), che lo esegue da sé:
     ''' Mono solleva SelectionChanged dentro il mouse-down e dopo rilegge la riga cliccata.
     ''' Né quando un tasto (destra, Fine, Tab) sposta la cella corrente nella stessa riga: Mono toglie
-    ''' la riga dalla selezione e la riseleziona (SelezioneInSpostamento), Windows non solleva nulla.
+    ''' la riga dalla selezione (o la seleziona, se il codice l'aveva tolta) e la riseleziona, Windows non solleva nulla.
     ''' </summary>
     Public Sub ClickDaSelezione(ByVal Griglia As DataGridView, ByVal Click As Action)
-        Dim Riga = RigaInSpostamento : RigaInSpostamento = Nothing : RigaSelezionata = Griglia.SelectedRows(0)
-        If Type.GetType("Mono.Runtime") Is Nothing OrElse Not Griglia.Capture AndAlso RigaSelezionata IsNot Riga Then Click()
+        Dim Riga = RigaTolta : RigaTolta = Nothing : RigaSelezionata = Griglia.SelectedRows(0)
+        If Type.GetType("Mono.Runtime") Is Nothing OrElse Not Griglia.Capture AndAlso Not (RigaSelezionata Is Riga AndAlso SelezioneInSpostamento(Griglia)) Then Click()
     End Sub
 
-    ' Ultima riga selezionata vista da ClickDaSelezione; quella tolta dalla selezione da uno spostamento.
-    Private RigaSelezionata, RigaInSpostamento As DataGridViewRow
+    ' Ultima riga selezionata vista da ClickDaSelezione; quella che era selezionata quando la selezione si è svuotata.
+    Private RigaSelezionata, RigaTolta As DataGridViewRow
 
     ''' <summary>
     ''' Vero per il SelectionChanged senza righe che solo Mono solleva mentre sposta la selezione
     ''' (freccia: MoveCurrentCell; clic: DoSelectionOnMouseDown) prima di selezionare la riga nuova,
     ''' già corrente: il ramo Else non deve pulire i campi. Una ClearSelection del codice resta vera.
-    ''' Ricorda la riga tolta, perché ClickDaSelezione non esegua Click se è riselezionata.
+    ''' Ricorda la riga tolta, perché ClickDaSelezione non esegua Click se un tasto la riseleziona.
     ''' </summary>
     Public Function SelezioneInSpostamento(ByVal Griglia As DataGridView) As Boolean
         If Type.GetType("Mono.Runtime") Is Nothing OrElse Griglia.CurrentCell Is Nothing Then Return False
+        RigaTolta = RigaSelezionata
         ' Le chiamate della griglia tra il gestore e il codice del programma che l'ha mossa (se c'è).
         Dim Programma = Reflection.Assembly.GetExecutingAssembly()
         Dim Chiamate = New StackTrace().GetFrames().Select(Function(f) f.GetMethod()).Where(Function(m) m IsNot Nothing).SkipWhile(Function(m) m.Module.Assembly Is Programma).TakeWhile(Function(m) m.Module.Assembly IsNot Programma)
-        If Not Chiamate.Any(Function(m) m.Name = "MoveCurrentCell" OrElse m.Name = "DoSelectionOnMouseDown") Then Return False
-        RigaInSpostamento = RigaSelezionata
-        Return True
+        Return Chiamate.Any(Function(m) m.Name = "MoveCurrentCell" OrElse m.Name = "DoSelectionOnMouseDown")
     End Function
 
     ''' <summary>
