@@ -11,6 +11,17 @@ Partial Public Class F_EsportazioneInvioXML
         MinimumSize = Size : MaximumSize = Size
     End Sub
 
+    ' Un messaggio disabilita questa finestra modale: Windows ne disabilita la finestra, Mono no (la lascia al ciclo
+    ' del messaggio, che alla fine ne azzera Form.context; da allora ogni finestra non modale attivata, come
+    ' l'associazione, rimanda qui). Sotto Mono la si disabilita come su Windows.
+    Protected Overrides Sub OnEnabledChanged(ByVal e As EventArgs)
+        If Type.GetType("Mono.Runtime") Is Nothing Then MyBase.OnEnabledChanged(e) : Return
+        Dim Contesto = GetType(Form).GetField("context", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance), Valore = Contesto.GetValue(Me)
+        Contesto.SetValue(Me, Nothing)
+        MyBase.OnEnabledChanged(e)
+        Contesto.SetValue(Me, Valore)
+    End Sub
+
     Private Sub F_EsportazioneInvioXML_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Any runtime error here or in the called routines jumps to errore, which logs the errors,
