@@ -51,6 +51,9 @@ Public Class DataGridViewEnterChangeCellAndNotRow
                 ' Mono's CancelEdit takes away the editor, which has the focus, and leaves the focus nowhere
                 ' (its EndEdit gives it back to the grid, as Windows keeps it there): given back to the grid.
                 Me.Focus()
+            Case Keys.Space
+                ' Mono ticks a check-box cell on Space only here (Windows in the cell's key-up).
+                Return MyBase.ProcessDataGridViewKey(e)
             Case Else
                 Return MyBase.ProcessDialogKey(e.KeyData)
         End Select
@@ -243,6 +246,21 @@ Public Class DataGridViewEnterChangeCellAndNotRow
         End If
         Return MyBase.ProcessKeyPreview(m)
     End Function
+
+    ''' <summary>
+    ''' Mono's leave (a click on another control) disposes of the open cell's editor, which has the
+    ''' focus, before that control gets it, and then gives it only to a form that still has it: the
+    ''' focus stayed nowhere (a click on a cell opened none, keys were lost). The grid takes it back
+    ''' for Mono to pass it on, as Windows gives it to the control clicked first. The cell of the new
+    ''' row, which Mono leaves closed, ends its edit as on Windows (the documents' KeyPreview).
+    ''' </summary>
+    Protected Overrides Sub OnLeave(ByVal e As EventArgs)
+        Dim XplatUI As Type = GetType(Control).Assembly.GetType("System.Windows.Forms.XplatUI")
+        Dim Editore As Control = If(Me.EditingControl IsNot Nothing AndAlso Me.EditingControl.ContainsFocus, Me.EditingControl, Nothing)
+        If XplatUI IsNot Nothing AndAlso Me.EditMode = DataGridViewEditMode.EditOnEnter AndAlso Me.CurrentCellAddress.X >= 0 AndAlso Me.CurrentCellAddress.Y = Me.NewRowIndex AndAlso Not Me.IsCurrentCellInEditMode Then Me.OnCellEndEdit(New DataGridViewCellEventArgs(Me.CurrentCellAddress.X, Me.CurrentCellAddress.Y))
+        MyBase.OnLeave(e)
+        If XplatUI IsNot Nothing AndAlso Editore IsNot Nothing AndAlso Editore.IsDisposed Then XplatUI.GetMethod("SetFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, New Object() {Me.Handle})
+    End Sub
 
     Protected Overrides Sub OnCellBeginEdit(ByVal e As DataGridViewCellCancelEventArgs)
         CampoMono("isCurrentCellDirty", False)
