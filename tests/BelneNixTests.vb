@@ -270,4 +270,25 @@ Public Class BelneNixTests
         Assert.Equal(0, griglia.RowCount)
     End Sub
 
+    <Fact>
+    Public Sub PartitaIvaDellAccountSalvataInConfigurazioni()
+        ' the vendor account's VAT number (setting PartitaIvaAccount) is written at the login into a new company
+        Dim impostazioni = CType(GetType(BelneNix.F_PrimoAvvio).Assembly.GetType("BelneNix.My.MySettings").GetProperty("Default").GetValue(Nothing), Configuration.SettingsBase)
+        impostazioni("PartitaIvaAccount") = "01234567897"
+        Try
+            Assert.Empty(Messaggi(AddressOf Accedi))
+        Finally
+            impostazioni("PartitaIvaAccount") = ""
+        End Try
+        Controllo(Of ToolStripMenuItem)(Modulo(Of BelneNix.F_PrimoAvvio)(), "Configurazioni").PerformClick()
+        Dim configurazioni = Modulo(Of BelneNix.F_Configurazioni)()
+        Dim piva = Controllo(Of TextBox)(configurazioni, "PIva")
+        Assert.Equal({"01234567897", "False"}, {piva.Text, piva.Enabled.ToString})
+        For Each campo In {"RagioneSociale:Ditta Prova", "Indirizzo:Via Roma 1", "Cap:00100", "Comune:Roma", "Provincia:RM"}
+            Controllo(Of TextBox)(configurazioni, campo.Split(":"c)(0)).Text = campo.Split(":"c)(1)
+        Next
+        Assert.Empty(Messaggi(Sub() Controllo(Of ToolStripMenuItem)(configurazioni, "SalvaConfigurazione").PerformClick()))
+        Assert.Equal("Ditta Prova 01234567897", EseguiMySql("SELECT CONCAT(RagioneSociale, ' ', PIva) FROM TabellaConfigurazioni", m_Nome & "_dati"))
+    End Sub
+
 End Class

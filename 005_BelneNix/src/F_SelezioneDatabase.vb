@@ -358,6 +358,8 @@ Public Class F_SelezioneDatabase
 
         LeggiValoriAggiornamentoDB()
         g_PIva = LeggiPartitaIvaArchivio()
+        'Archivio senza partita iva: quella dell'account del fornitore (impostazione PartitaIvaAccount)
+        If Trim(g_PIva) = "" Then g_PIva = My.Settings.PartitaIvaAccount
         g_DataUltimoAccesso = Date.Today
         g_PrimoAvvio = True
         AvanzaProgressBar("")

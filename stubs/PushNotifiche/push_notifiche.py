@@ -12,10 +12,11 @@ and reads the answer as text. The service keeps its own store in --cartella (def
   chiavi.txt        the accepted secret keys, one a line (created with "<API_SECRET>", the key
                     BelneNix sends as written, when missing)
   notifiche.json    every notification accepted, with the id it got and the time it came in
-A POST with a known key and all five fields is stored and answered with
+A POST with a known key and the five keys is stored, their values as sent (empty ones too: a card
+with no technician sends NomeTecnico ""), and answered with
   {"Esito": "OK", "IdNotifica": <n>, "NomeTecnico": "...", "DataOra": "..."}
 (the same card sent again replaces its pending notification for that technician and keeps
-its id); an unknown key gets 401, a missing field 400. GET /v1/notifiche?NomeTecnico=...
+its id); an unknown key gets 401, a body that is not JSON or lacks a key 400. GET /v1/notifiche?NomeTecnico=...
 (or PartitaIva=...) lists the stored notifications, as the technician's app reads them.
 Start: python3 stubs/PushNotifiche/push_notifiche.py --porta 8090 [--cartella DIR]
 """
@@ -101,7 +102,7 @@ class Gestore(BaseHTTPRequestHandler):
             dati = json.loads(self.rfile.read(lunghezza).decode("utf-8"))
         except ValueError:
             return self.rispondi(400, {"Esito": "KO", "Errore": "corpo non JSON"})
-        mancanti = [k for k in CAMPI if not str(dati.get(k, "")).strip()]
+        mancanti = [k for k in CAMPI if not isinstance(dati, dict) or k not in dati]
         if mancanti:
             return self.rispondi(400, {"Esito": "KO", "Errore": "campi mancanti: " + ", ".join(mancanti)})
         nuova = registra({k: str(dati[k]) for k in CAMPI})

@@ -152,6 +152,13 @@ Namespace My
                 Return CType(Me("StringaConnessioneDBUtenti"), String)
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("")> _
+        Public ReadOnly Property PartitaIvaAccount() As String
+            Get
+                Return CType(Me("PartitaIvaAccount"), String)
+            End Get
+        End Property
     End Class
 End Namespace
 
