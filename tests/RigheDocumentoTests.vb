@@ -199,4 +199,33 @@ Public Class RigheDocumentoTests
         Assert.Equal("8.5|50|1.7", EseguiMySql("SELECT CONCAT(PercentualeEnasarco, '|', PercentualeCalcoloEnasarco, '|', ABS(TotaleEnasarco)) FROM TabellaDocumenti WHERE Indice = " & indice, dati))
     End Sub
 
+    <Fact>
+    Public Sub FrecciaSuSullaRigaSopraLaNuovaPoiDestraEInvio()
+        Entra()
+        Dim documento = FatturaAlClienteGenerico()
+        Dim righe = Controllo(Of DataGridView)(documento, "Righe")
+
+        ' three lines typed, the last one moved up with its ↑, then Right and Invio
+        Assert.Empty(Messaggi(Sub()
+                                  righe.Focus()
+                                  righe.CurrentCell = righe(1, 0)
+                                  For Each riga In {"Alfa", "Beta", "Gamma"}
+                                      Digita(documento, riga)
+                                      Premi(documento, Keys.Enter, ChrW(13))
+                                      Premi(documento, Keys.Enter, ChrW(13))
+                                      Digita(documento, "1")
+                                      Premi(documento, Keys.Enter, ChrW(13))
+                                      Digita(documento, "10")
+                                      For i As Integer = 1 To 4
+                                          Premi(documento, Keys.Enter, ChrW(13))
+                                      Next
+                                  Next
+                                  Clic(righe, 21, 2)
+                                  Premi(documento, Keys.Right, ChrW(0))
+                                  Premi(documento, Keys.Enter, ChrW(13))
+                              End Sub))
+        Assert.Equal({"Alfa", "Gamma", "Beta"}, {righe(1, 0).Value, righe(1, 1).Value, righe(1, 2).Value})
+        Assert.Equal(righe.CurrentCell.RowIndex, righe.CurrentCellAddress.Y)
+    End Sub
+
 End Class

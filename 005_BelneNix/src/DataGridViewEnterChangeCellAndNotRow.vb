@@ -262,6 +262,29 @@ Public Class DataGridViewEnterChangeCellAndNotRow
         If XplatUI IsNot Nothing AndAlso Editore IsNot Nothing AndAlso Editore.IsDisposed Then XplatUI.GetMethod("SetFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, New Object() {Me.Handle})
     End Sub
 
+    ''' <summary>
+    ''' Mono's Rows.Insert and Rows.RemoveAt move the current cell with its row (or, the row removed,
+    ''' to the next one) but leave CurrentCellAddress on the index it had: after ↑ on the line above
+    ''' the new row it pointed past the rows and the next Right or Enter ended the program. As on
+    ''' Windows, the current cell is left and entered again at its row's new index.
+    ''' </summary>
+    Protected Overrides Sub OnRowsAdded(ByVal e As DataGridViewRowsAddedEventArgs)
+        RientraNellaCellaCorrente()
+        MyBase.OnRowsAdded(e)
+    End Sub
+
+    Protected Overrides Sub OnRowsRemoved(ByVal e As DataGridViewRowsRemovedEventArgs)
+        RientraNellaCellaCorrente()
+        MyBase.OnRowsRemoved(e)
+    End Sub
+
+    Private Sub RientraNellaCellaCorrente()
+        Dim Cella As DataGridViewCell = Me.CurrentCell
+        If Type.GetType("Mono.Runtime") Is Nothing OrElse Cella Is Nothing OrElse Cella.RowIndex = Me.CurrentCellAddress.Y Then Return
+        Me.CurrentCell = Nothing
+        Me.CurrentCell = Cella
+    End Sub
+
     Protected Overrides Sub OnCellBeginEdit(ByVal e As DataGridViewCellCancelEventArgs)
         CampoMono("isCurrentCellDirty", False)
         MyBase.OnCellBeginEdit(e)
