@@ -13,7 +13,10 @@ Partial Public Class F_Configurazioni
     Public Sub AggiornaGrigliaEnasarco()
         GrigliaEnasarco.Visible = False
         ' Mono binds a grid again when its window is made (the tab first shown) and selects row 0
-        ' into the fields; made here, the ClearSelection below holds as on Windows.
+        ' into the fields; made here, the ClearSelection below holds as on Windows. Under Mono its group's
+        ' window first, or the grid's stays parked: Mono moves a window made before its parent's into it
+        ' only if visible when the parent is shown (hidden, Enasarco off, it was never drawn once ticked).
+        Dim HandleGruppo As IntPtr = If(Type.GetType("Mono.Runtime") IsNot Nothing, GroupBoxEnasarco.Handle, IntPtr.Zero)
         Dim HandleGriglia As IntPtr = GrigliaEnasarco.Handle
         GrigliaEnasarco.DataSource = Nothing
         GrigliaEnasarco.RowCount = 1
@@ -280,7 +283,7 @@ Partial Public Class F_Configurazioni
             ' Routing SelectionChanged through the click handler means arrow-key moves load the
             ' row as well.
             ClickDaSelezione(GrigliaEnasarco, Sub() GrigliaEnasarco_Click("", AcceptButton))
-        Else
+        ElseIf Not SelezioneInSpostamento(GrigliaEnasarco) Then
             PulisciCampiEnasarco()
         End If
     End Sub
