@@ -113,6 +113,48 @@ Public Class RigheDocumentoTests
     End Sub
 
     <Fact>
+    Public Sub QuantitaRiscrittaDopoEscNellaSchedaIntervento()
+        Entra()
+        Controllo(Of ToolStripMenuItem)(Modulo(Of BelneNix.F_PrimoAvvio)(), "SchedaInterventoToolStripMenuItem").PerformClick()
+        Dim scheda = Modulo(Of BelneNix.F_SchedaAssistenza)()
+        Dim righe = Controllo(Of DataGridView)(scheda, "RigheAssistenza")
+        ' a line of 1 x 2,00 with its VAT; then Q.tà typed, Esc, the same cell clicked and typed again
+        Assert.Empty(Messaggi(Sub()
+                                  Scrivi(righe, 0, 1, "Pezzo")
+                                  Scrivi(righe, 0, 3, "1")
+                                  Scrivi(righe, 0, 4, "2")
+                                  righe.CurrentCell = righe(8, 0)
+                                  Clic(righe, 3, 0)
+                                  Digita(scheda, "4")
+                                  Premi(scheda, Keys.Escape, ChrW(27))
+                                  ' the same cell clicked: the grid takes the click when the cell is closed, its editor when open
+                                  If righe.EditingControl Is Nothing Then Clic(righe, 3, 0)
+                                  Digita(scheda, "1")
+                                  Clic(righe, 1, 0)
+                              End Sub))
+        Assert.Equal({"1", "2,00"}, {righe(3, 0).FormattedValue, righe(9, 0).FormattedValue})
+        Assert.Equal("2,44 €", Controllo(Of TextBox)(scheda, "TotaleDocumento").Text)
+    End Sub
+
+    <Fact>
+    Public Sub InvioDopoUnClicSottoLeRighe()
+        Entra()
+        Controllo(Of ToolStripMenuItem)(Modulo(Of BelneNix.F_PrimoAvvio)(), "NuovoDocumento").DropDownItems("FA").PerformClick()
+        Application.DoEvents()
+        Dim documento = Modulo(Of BelneNix.F_Documenti)()
+        Dim righe = Controllo(Of DataGridView)(documento, "Righe")
+        ' a click on the empty area under the lines, Invio, then a description typed
+        Dim punto As New IntPtr((righe.Height - 10) << 16 Or 100)
+        Dim wndProc = GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
+        wndProc.Invoke(righe, {Message.Create(righe.Handle, &H201, New IntPtr(1), punto)})
+        wndProc.Invoke(righe, {Message.Create(righe.Handle, &H202, IntPtr.Zero, punto)})
+        Application.DoEvents()
+        Premi(documento, Keys.Enter, ChrW(13))
+        Digita(documento, "Alfa")
+        Assert.Equal("Alfa", righe.CurrentCell.EditedFormattedValue)
+    End Sub
+
+    <Fact>
     Public Sub RitenutaCliccataSuDueRighe()
         Entra()
         ' the generic customer withholds 20% on the whole taxable, on the lines ticked in Rit.

@@ -43,8 +43,11 @@ Public Class DataGridViewEnterChangeCellAndNotRow
                 Return True
             Case Keys.Escape
                 ' Mono's ProcessDialogKey hands Escape back to this method (endless, the program
-                ' died on Esc in the lines); the grid's own Escape handling ends the edit as on Windows.
-                ' Mono raises no CellEndEdit of it (KeyPreview of the documents stayed on): raised here.
+                ' died on Esc in the lines). As on Windows, a cell edited on entry (EditOnEnter) stays in edit
+                ' mode with its value given back (Mono's CancelEdit closed it, and a click back on it opened it
+                ' with no CellEnter: the KeyPreview of the Scheda Intervento stayed off, its total still).
+                If Me.EditMode = DataGridViewEditMode.EditOnEnter AndAlso Me.EditingControl IsNot Nothing AndAlso CampoMono("isCurrentCellDirty", False) Then Return Me.RefreshEdit()
+                ' Mono's own Escape handling closes any other cell, and raises no CellEndEdit of it: raised here.
                 Dim Cella As Point = Me.CurrentCellAddress, InModifica As Boolean = Me.IsCurrentCellInEditMode
                 ProcessDataGridViewKey = MyBase.ProcessDataGridViewKey(e)
                 If InModifica AndAlso Not Me.IsCurrentCellInEditMode AndAlso CampoMono("isCurrentCellDirty", False) Then Me.OnCellEndEdit(New DataGridViewCellEventArgs(Cella.X, Cella.Y))
@@ -260,6 +263,16 @@ Public Class DataGridViewEnterChangeCellAndNotRow
         If XplatUI IsNot Nothing AndAlso Me.EditMode = DataGridViewEditMode.EditOnEnter AndAlso Me.CurrentCellAddress.X >= 0 AndAlso Me.CurrentCellAddress.Y = Me.NewRowIndex AndAlso Not Me.IsCurrentCellInEditMode Then Me.OnCellEndEdit(New DataGridViewCellEventArgs(Me.CurrentCellAddress.X, Me.CurrentCellAddress.Y))
         MyBase.OnLeave(e)
         If XplatUI IsNot Nothing AndAlso Editore IsNot Nothing AndAlso Editore.IsDisposed Then XplatUI.GetMethod("SetFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, New Object() {Me.Handle})
+    End Sub
+
+    ''' <summary>
+    ''' As on Windows, a grid entered with no current cell makes its first displayed cell current (Mono
+    ''' left none: a click under the lines, then Enter or an arrow, ended the program in MoveToNextCell).
+    ''' Mono's FirstDisplayedScrollingRowIndex only keeps what the code set (lines since gone): the first cell.
+    ''' </summary>
+    Protected Overrides Sub OnEnter(ByVal e As EventArgs)
+        MyBase.OnEnter(e)
+        If Me.CurrentCell Is Nothing AndAlso Me.RowCount > 0 AndAlso Type.GetType("Mono.Runtime") IsNot Nothing Then Me.CurrentCell = Me(0, 0)
     End Sub
 
     Protected Overrides Sub OnCellBeginEdit(ByVal e As DataGridViewCellCancelEventArgs)
