@@ -285,7 +285,7 @@ Public Class F_AltriDatiGestionali
     Private Sub GrigliaAltriDati_SelectionChanged(sender As Object, e As EventArgs) Handles GrigliaAltriDati.SelectionChanged
         If GrigliaAltriDati.SelectedRows.Count > 0 Then
             ClickDaSelezione(GrigliaAltriDati, Sub() GrigliaAltriDati_Click("", AcceptButton))
-        Else
+        ElseIf Not SelezioneInSpostamento(GrigliaAltriDati) Then
             RigaSelezionata.Text = ""
             GrigliaAltriDati.ClearSelection()
         End If

@@ -370,7 +370,7 @@ Partial Public Class F_LorvoTiaLPL80107
             ' Selection changes made by keyboard or by code go through the click handler too. That
             ' handler does not use the sender or event arguments passed here.
             ClickDaSelezione(GrigliaLavorazioniDaInviare, Sub() GrigliaLavorazioniDaInviare_Click("", Me.AcceptButton))
-        Else
+        ElseIf Not SelezioneInSpostamento(GrigliaLavorazioniDaInviare) Then
             Call PulisciCampi()
         End If
 

@@ -253,7 +253,7 @@ Partial Public Class F_LorvoTiaLPL80107
             ' satisfy its signature.
             ClickDaSelezione(GrigliaCommesseFuture, Sub() GrigliaCommesseFuture_Click("", AcceptButton))
 
-        Else
+        ElseIf Not SelezioneInSpostamento(GrigliaCommesseFuture) Then
 
             PulisciCampiCommesseFuture()
 

@@ -287,7 +287,7 @@ Errore:
             ' This routes keyboard selection changes through the same path as mouse clicks. The
             ' Click handler does not read its arguments.
             ClickDaSelezione(GrigliaStoricoLavorazioni, Sub() GrigliaStoricoLavorazioni_Click("", Me.AcceptButton))
-        Else
+        ElseIf Not SelezioneInSpostamento(GrigliaStoricoLavorazioni) Then
             IndiceCommessaStorico.Text = ""
             CommessaStorico.Text = ""
         End If

@@ -115,7 +115,7 @@ Partial Public Class F_Magazzino
             ' Indice follows the selected row.
             ClickDaSelezione(Griglia, Sub() Griglia_Click("", AcceptButton))
 
-        Else
+        ElseIf Not SelezioneInSpostamento(Griglia) Then
 
             PulisciCampi()
 

@@ -475,7 +475,7 @@ Partial Public Class F_PrimaNota
             ' Row changes made with the keyboard load the fields through the same path as a click.
             ' An empty selection clears them.
             ClickDaSelezione(Griglia, Sub() Griglia_Click("", AcceptButton))
-        Else
+        ElseIf Not SelezioneInSpostamento(Griglia) Then
             PulisciCampi()
         End If
 

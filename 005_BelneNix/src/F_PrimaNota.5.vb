@@ -308,7 +308,7 @@ Partial Public Class F_PrimaNota
     Private Sub GrigliaConti_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles GrigliaConti.SelectionChanged
         If GrigliaConti.SelectedRows.Count > 0 Then
             ClickDaSelezione(GrigliaConti, Sub() GrigliaConti_Click("", AcceptButton))
-        Else
+        ElseIf Not SelezioneInSpostamento(GrigliaConti) Then
             PulisciCampiConti()
         End If
     End Sub

@@ -351,7 +351,7 @@ Partial Public Class F_Scadenzario
 
             ClickDaSelezione(Griglia, Sub() Griglia_Click("", AcceptButton))
 
-        Else
+        ElseIf Not SelezioneInSpostamento(Griglia) Then
 
             ' Clearing Indice fires Indice_TextChanged, which resets the menu item to "Nuova".
             Indice.Text = ""

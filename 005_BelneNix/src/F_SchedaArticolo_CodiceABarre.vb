@@ -530,7 +530,7 @@ Partial Public Class F_SchedaArticolo
     Private Sub GrigliaCodiciFatturaPA_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles GrigliaCodiciFatturaPA.SelectionChanged
         If GrigliaCodiciFatturaPA.SelectedRows.Count > 0 Then
             ClickDaSelezione(GrigliaCodiciFatturaPA, Sub() GrigliaCodiciFatturaPA_Click("", AcceptButton))
-        Else
+        ElseIf Not SelezioneInSpostamento(GrigliaCodiciFatturaPA) Then
             PulisciCampiCodiciFatturaPA()
         End If
     End Sub

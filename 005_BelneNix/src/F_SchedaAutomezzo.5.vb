@@ -77,7 +77,7 @@ Partial Public Class F_SchedaAutomezzo
             ' Keyboard navigation refills the fields through the same path as a click. The
             ' arguments are placeholders that Griglia_Click never reads.
             ClickDaSelezione(Griglia, Sub() Griglia_Click("", AcceptButton))
-        Else
+        ElseIf Not SelezioneInSpostamento(Griglia) Then
             PulisciCampiManutenzioni()
         End If
     End Sub

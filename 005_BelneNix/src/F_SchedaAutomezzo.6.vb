@@ -60,7 +60,7 @@ Partial Public Class F_SchedaAutomezzo
             ' The sender and args are placeholders that the Click handler never reads. This reuses
             ' its field-loading code.
             ClickDaSelezione(GrigliaAssicurazione, Sub() GrigliaAssicurazione_Click("", AcceptButton))
-        Else
+        ElseIf Not SelezioneInSpostamento(GrigliaAssicurazione) Then
             PulisciCampiAssicurazione()
         End If
     End Sub
@@ -382,7 +382,7 @@ Partial Public Class F_SchedaAutomezzo
     Private Sub GrigliaBollo_SelectionChanged(sender As Object, e As EventArgs) Handles GrigliaBollo.SelectionChanged
         If GrigliaBollo.SelectedRows.Count > 0 Then
             ClickDaSelezione(GrigliaBollo, Sub() GrigliaBollo_Click("", AcceptButton))
-        Else
+        ElseIf Not SelezioneInSpostamento(GrigliaBollo) Then
             PulisciCampiBollo()
         End If
     End Sub
