@@ -177,11 +177,22 @@ Partial Module FunzioniGenerali
     ''' Ricorda la riga tolta, perché ClickDaSelezione non esegua Click se un tasto la riseleziona.
     ''' </summary>
     Public Function SelezioneInSpostamento(ByVal Griglia As DataGridView) As Boolean
-        If Type.GetType("Mono.Runtime") Is Nothing OrElse Griglia.CurrentCell Is Nothing Then Return False
-        RigaTolta = RigaSelezionata
+        If Type.GetType("Mono.Runtime") Is Nothing Then Return False
         ' Le chiamate della griglia tra il gestore e il codice del programma che l'ha mossa (se c'è).
         Dim Programma = Reflection.Assembly.GetExecutingAssembly()
         Dim Chiamate = New StackTrace().GetFrames().Select(Function(f) f.GetMethod()).Where(Function(m) m IsNot Nothing).SkipWhile(Function(m) m.Module.Assembly Is Programma).TakeWhile(Function(m) m.Module.Assembly IsNot Programma)
+        If Griglia.CurrentCell Is Nothing Then
+            ' Destra, Fine o Tab verso una colonna nascosta in fondo: Mono toglie la cella corrente, Windows resta
+            ' sull'ultima colonna visibile della riga (Tab passa alla prima della riga dopo). Rimessa a spostamento finito.
+            Dim Tasto = Chiamate.Select(Function(m) m.Name).FirstOrDefault(Function(n) n = "ProcessRightKey" OrElse n = "ProcessEndKey" OrElse n = "ProcessTabKey")
+            If Tasto Is Nothing OrElse RigaSelezionata Is Nothing OrElse RigaSelezionata.DataGridView IsNot Griglia Then Return False
+            RigaTolta = RigaSelezionata
+            Dim Visibili = Griglia.Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex)
+            Dim Cella = If(Tasto = "ProcessTabKey" AndAlso RigaTolta.Index < Griglia.RowCount - 1, Griglia(Visibili.First().Index, RigaTolta.Index + 1), Griglia(Visibili.Last().Index, RigaTolta.Index))
+            Griglia.BeginInvoke(Sub() Griglia.CurrentCell = Cella)
+            Return True
+        End If
+        RigaTolta = RigaSelezionata
         Return Chiamate.Any(Function(m) m.Name = "MoveCurrentCell" OrElse m.Name = "DoSelectionOnMouseDown")
     End Function
 
