@@ -243,4 +243,27 @@ Public Class MagazzinoTests
         Assert.Equal("L1", EseguiMySql("SELECT GROUP_CONCAT(NumeroLotto) FROM TabellaLotti", dati))
     End Sub
 
+    <Fact>
+    Public Sub DestraOltreLaColonnaDiCancellazioneNonChiedeNulla()
+        Assert.Empty(Messaggi(AddressOf Accedi))
+        Dim dati As String = m_Nome & "_dati"
+        EseguiMySql("INSERT INTO TabellaArticoli (Codice, Descrizione255, Tipologia, ArticoloAttivo, Magazzino01) VALUES ('A1', 'Articolo A1', 'Articolo', 1, 1), ('A2', 'Articolo A2', 'Articolo', 1, 1)", dati)
+        Assert.Empty(Messaggi(Sub() Controllo(Of ToolStripMenuItem)(Modulo(Of BelneNix.F_PrimoAvvio)(), "Magazzin").PerformClick()))
+        Dim magazzino = Modulo(Of BelneNix.F_Magazzino)()
+        Dim griglia = Controllo(Of DataGridView)(magazzino, "Griglia")
+        ' A2 clicked in O.F. (12), then the right arrow (WM_KEYDOWN to the grid) three times: the check box,
+        ' the delete column (14), the hidden last column
+        SessioneBelneNix.Clic(griglia, 12, 1)
+        Dim testi = Messaggi(Sub()
+                                 For i = 1 To 3
+                                     GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(griglia, {Message.Create(griglia.Handle, &H100, New IntPtr(Keys.Right), New IntPtr(1))})
+                                     Application.DoEvents()
+                                 Next
+                             End Sub)
+        Assert.Empty(testi)
+        Assert.Equal("A1,A2", EseguiMySql("SELECT GROUP_CONCAT(Codice ORDER BY Codice) FROM TabellaArticoli", dati))
+        Assert.Equal(CStr(griglia(0, 1).FormattedValue), Controllo(Of TextBox)(magazzino, "Indice").Text)
+        Assert.Equal(New System.Drawing.Point(14, 1), griglia.CurrentCellAddress)
+    End Sub
+
 End Class
