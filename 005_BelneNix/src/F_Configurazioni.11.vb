@@ -248,25 +248,6 @@ Partial Public Class F_Configurazioni
 
     End Sub
 
-    ''' <summary>
-    ''' Under Mono, Right and Tab on the delete column and End go on into the hidden columns after it,
-    ''' where Mono's grid finds no cell: it drops the current cell and the selection, and the fields are
-    ''' cleared. Here they do what Windows does: Right stays, End goes to the delete column (asking
-    ''' nothing), Tab goes to the next row or, from the last one, to the next control.
-    ''' </summary>
-    Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
-        If Type.GetType("Mono.Runtime") Is Nothing OrElse Not Griglia.Focused OrElse Griglia.CurrentRow Is Nothing Then Return MyBase.ProcessCmdKey(msg, keyData)
-        Dim Riga As Integer = Griglia.CurrentRow.Index
-        If keyData = Keys.End Then
-            Griglia.CurrentCell = Griglia.Rows(Riga).Cells(4)
-        ElseIf keyData = Keys.Tab AndAlso Griglia.CurrentCell.ColumnIndex = 4 Then
-            If Riga < Griglia.RowCount - 1 Then Griglia.CurrentCell = Griglia.Rows(Riga + 1).Cells(1) Else SelectNextControl(Griglia, True, True, True, True)
-        ElseIf keyData <> Keys.Right OrElse Griglia.CurrentCell.ColumnIndex <> 4 Then
-            Return MyBase.ProcessCmdKey(msg, keyData)
-        End If
-        Return True
-    End Function
-
     Private Sub TimerTabUtentiDispositiviMobili_Tick(sender As System.Object, e As System.EventArgs) Handles TimerTabUtentiDispositiviMobili.Tick
 
         Griglia.ClearSelection()
