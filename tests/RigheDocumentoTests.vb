@@ -199,4 +199,23 @@ Public Class RigheDocumentoTests
         Assert.Equal("8.5|50|1.7", EseguiMySql("SELECT CONCAT(PercentualeEnasarco, '|', PercentualeCalcoloEnasarco, '|', ABS(TotaleEnasarco)) FROM TabellaDocumenti WHERE Indice = " & indice, dati))
     End Sub
 
+    <Fact>
+    Public Sub RigaDigitataDopoLaFinestraConnessioneWeb()
+        Entra()
+        Dim documento = FatturaAlClienteGenerico()
+        Dim righe = Controllo(Of DataGridView)(documento, "Righe")
+        ' the new invoice open when the main window shows its minimised "Connessione WEB" (10 s after login)
+        Dim timer = Controllo(Of Timer)(Modulo(Of BelneNix.F_PrimoAvvio)(), "TimerConnessioneDBCloudAttiva")
+        timer.Interval = 1
+        Do While timer.Enabled
+            Application.DoEvents()
+        Loop
+        ' a click on the description of the new row, then the text typed
+        Assert.Empty(Messaggi(Sub()
+                                  Clic(righe, 1, 0)
+                                  Digita(documento, "Alfa")
+                              End Sub))
+        Assert.Equal("Alfa", righe.EditingControl.Text)
+    End Sub
+
 End Class

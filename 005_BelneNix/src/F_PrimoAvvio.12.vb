@@ -716,7 +716,13 @@ Errore:
     End Sub
 
     Private Sub TimerConnessioneDBCloudAttiva_Tick(sender As Object, e As EventArgs) Handles TimerConnessioneDBCloudAttiva.Tick
+        ' Mono gives its focus to this minimised window, which X never activates: the window in use (the first document
+        ' window after login) stayed active without it, a click on a line cell opened none and keys were lost. Under Mono
+        ' the focus goes back to the control that had it.
+        Dim XplatUI As Type = GetType(Control).Assembly.GetType("System.Windows.Forms.XplatUI")
+        Dim Fuoco As Object = If(Type.GetType("Mono.Runtime") Is Nothing, IntPtr.Zero, XplatUI.GetMethod("GetFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, Nothing))
         F_SvegliaConnessione.Show()
+        If Not IntPtr.Zero.Equals(Fuoco) Then XplatUI.GetMethod("SetFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, New Object() {Fuoco})
         ' The timer fires once, then stays off until it is started again.
         TimerConnessioneDBCloudAttiva.Stop()
         TimerConnessioneDBCloudAttiva.Enabled = False
