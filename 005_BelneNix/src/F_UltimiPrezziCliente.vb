@@ -312,7 +312,9 @@ Public Class F_UltimiPrezziCliente
     ''' </summary>
     Private Sub Griglia_SelectionChanged(sender As Object, e As EventArgs) Handles Griglia.SelectionChanged
         If Griglia.SelectedRows.Count > 0 Then
-            Griglia_Click("", AcceptButton)
+            ClickDaSelezione(Griglia, Sub() Griglia_Click("", AcceptButton))
+        Else
+            SelezioneInSpostamento(Griglia)
         End If
 
     End Sub
