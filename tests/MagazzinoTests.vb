@@ -266,4 +266,32 @@ Public Class MagazzinoTests
         Assert.Equal(New System.Drawing.Point(14, 1), griglia.CurrentCellAddress)
     End Sub
 
+    <Fact>
+    Public Sub DestraOltreLaColonnaDiCancellazioneNonCancellaIlFornitore()
+        Assert.Empty(Messaggi(AddressOf Accedi))
+        Dim dati As String = m_Nome & "_dati"
+        EseguiMySql("INSERT INTO TabellaArticoli (Codice, Descrizione255, Tipologia, ArticoloAttivo, Magazzino01) VALUES ('ART1', 'Articolo ART1', 'Articolo', 1, 1)", dati)
+        EseguiMySql("INSERT INTO TabellaFornitoriArticoli (IndiceArticoloAssociatoOK, CodiceArticoloAssociato, CodiceFornitore, Fornitore, PrezzoFornitore) SELECT Indice, Codice, 'FOR1', 'Fornitore 1', 5 FROM TabellaArticoli UNION ALL SELECT Indice, Codice, 'FOR2', 'Fornitore 2', 6 FROM TabellaArticoli", dati)
+        Assert.Empty(Messaggi(Sub() Controllo(Of ToolStripMenuItem)(Modulo(Of BelneNix.F_PrimoAvvio)(), "Magazzin").PerformClick()))
+        ' ART1 clicked in the warehouse list, then Invio opens its card
+        Dim elenco = Controllo(Of DataGridView)(Modulo(Of BelneNix.F_Magazzino)(), "Griglia")
+        SessioneBelneNix.Clic(elenco, 1, 0)
+        Dim wndProc = GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Assert.Empty(Messaggi(Sub() wndProc.Invoke(elenco, {Message.Create(elenco.Handle, &H100, New IntPtr(Keys.Enter), New IntPtr(1))})))
+        Dim scheda = Modulo(Of BelneNix.F_SchedaArticolo)()
+        Dim griglia = Controllo(Of DataGridView)(scheda, "GrigliaFornitori")
+        ' FOR1 clicked, then the right arrow five times: Cod. Art., Imponibile, Sconti, the delete column (10), past it
+        SessioneBelneNix.Clic(griglia, 4, 0)
+        Dim testi = Messaggi(Sub()
+                                 For i = 1 To 5
+                                     wndProc.Invoke(griglia, {Message.Create(griglia.Handle, &H100, New IntPtr(Keys.Right), New IntPtr(1))})
+                                     Application.DoEvents()
+                                 Next
+                             End Sub)
+        Assert.Empty(testi)
+        Assert.Equal("FOR1,FOR2", EseguiMySql("SELECT GROUP_CONCAT(CodiceFornitore ORDER BY CodiceFornitore) FROM TabellaFornitoriArticoli", dati))
+        Assert.Equal(CStr(griglia(0, 0).FormattedValue), Controllo(Of TextBox)(scheda, "IndiceFornitori").Text)
+        Assert.Equal(New System.Drawing.Point(10, 0), griglia.CurrentCellAddress)
+    End Sub
+
 End Class

@@ -346,8 +346,8 @@ Partial Public Class F_SchedaArticolo
             ' Arrow keys and other selection changes fill the edit fields the same way a mouse
             ' click does. The handler never reads its sender or event arguments, so any values can
             ' be passed.
-            GrigliaFornitori_Click("", AcceptButton)
-        Else
+            ClickDaSelezione(GrigliaFornitori, Sub() GrigliaFornitori_Click("", AcceptButton))
+        ElseIf Not SelezioneInSpostamento(GrigliaFornitori) Then
             PulisciCampiFornitori()
         End If
 
