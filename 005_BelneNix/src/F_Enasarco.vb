@@ -70,6 +70,7 @@ Public Class F_Enasarco
         ' Imposto il carattere delle GRIGLIE...
         Griglia.DefaultCellStyle.Font = New Font("Arial", 9, FontStyle.Regular)
         Griglia.DefaultCellStyle.ForeColor = Color.Black
+        CaselleDiControlloGriglia(Griglia)
 
         GrigliaTemp.DefaultCellStyle.Font = New Font("Arial", 9, FontStyle.Regular)
         GrigliaTemp.DefaultCellStyle.ForeColor = Color.Black
@@ -829,13 +830,20 @@ Public Class F_Enasarco
     Private Sub Griglia_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Griglia.SelectionChanged
         If Griglia.SelectedRows.Count > 0 Then
             ' Selection changes go through the same handler as a mouse click.
-            Griglia_Click("", AcceptButton)
-        Else
+            ClickDaSelezione(Griglia, Sub() Griglia_Click("", AcceptButton))
+        ElseIf Not SelezioneInSpostamento(Griglia) Then
             PulisciCampiGriglia()
         End If
         ' Clearing the selection here raises SelectionChanged again with no rows selected, which
-        ' goes to the PulisciCampiGriglia branch.
-        Griglia.ClearSelection()
+        ' goes to the PulisciCampiGriglia branch. Under Mono, during a mouse click, the click's own
+        ' Click still needs the row: Griglia_MouseUp clears it after.
+        If Type.GetType("Mono.Runtime") Is Nothing OrElse Not Griglia.Capture Then Griglia.ClearSelection()
+    End Sub
+
+    Private Sub Griglia_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Griglia.CurrentCellChanged
+        ' Under Mono, Right, End or Tab towards the hidden column 7 take the current cell away with no
+        ' SelectionChanged, as no row is selected; SelezioneInSpostamento puts it back where Windows leaves it.
+        If Griglia.CurrentCell Is Nothing Then SelezioneInSpostamento(Griglia)
     End Sub
 
     Private Sub Griglia_CellMouseLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Griglia.CellMouseLeave
