@@ -61,6 +61,7 @@ Public Class F_Ritenute
         Me.Text = "BelneNix    -    Elenco Ritenute"
         Griglia.DefaultCellStyle.Font = New System.Drawing.Font("Arial", 9, FontStyle.Regular)
         Griglia.DefaultCellStyle.ForeColor = Color.Black
+        CaselleDiControlloGriglia(Griglia)
         GrigliaTemp.DefaultCellStyle.Font = New System.Drawing.Font("Arial", 9, FontStyle.Regular)
         GrigliaTemp.DefaultCellStyle.ForeColor = Color.Black
         Toolt.SetToolTip(MeseCorrente, "Imposta mese corrente")
@@ -475,6 +476,8 @@ Public Class F_Ritenute
                 ' shown, and its value is then emptied.
                 Griglia.Rows(Griglia.RowCount - 1).Cells(4).Value = False
                 Griglia.Item(4, Griglia.RowCount - 1) = New DataGridViewTextBoxCell
+                ' Mono's cell setter inserts instead of replacing: the checkbox, pushed into Indice (5), made Griglia_Click ask here.
+                If Type.GetType("Mono.Runtime") IsNot Nothing Then Griglia.Rows(Griglia.RowCount - 1).Cells.RemoveAt(5)
                 Griglia.Rows(Griglia.RowCount - 1).Cells(4).Value = ("")
             End If
             '
@@ -822,8 +825,8 @@ Public Class F_Ritenute
         If Griglia.SelectedRows.Count > 0 Then
             ' Griglia_Click does not use these arguments. The call just reuses its row handling
             ' whenever the selection changes.
-            Call Griglia_Click("", AcceptButton)
-        Else
+            ClickDaSelezione(Griglia, Sub() Griglia_Click("", AcceptButton))
+        ElseIf Not SelezioneInSpostamento(Griglia) Then
             Call PulisciCampiGriglia()
         End If
     End Sub
