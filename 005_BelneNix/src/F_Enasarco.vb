@@ -506,6 +506,8 @@ Public Class F_Enasarco
                 ' 6 still has a Boolean value type.
                 Griglia.Rows(Griglia.RowCount - 1).Cells(6).Value = False
                 Griglia(6, Griglia.RowCount - 1) = New DataGridViewTextBoxCell
+                ' Mono's cell setter inserts instead of replacing: the checkbox, pushed into Indice (7), made Griglia_Click ask here.
+                If Type.GetType("Mono.Runtime") IsNot Nothing Then Griglia.Rows(Griglia.RowCount - 1).Cells.RemoveAt(7)
                 Griglia.Rows(Griglia.RowCount - 1).Cells(6).Value = ""
             End If
 
