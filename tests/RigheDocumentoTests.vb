@@ -289,4 +289,24 @@ Public Class RigheDocumentoTests
         Assert.Equal("Alfa", righe.EditingControl.Text)
     End Sub
 
+    <Fact>
+    Public Sub F9SullaGrigliaConLaCellaApertaChiedeUnaVolta()
+        Entra()
+        Dim documento = FatturaAlClienteGenerico()
+        Dim righe = Controllo(Of DataGridView)(documento, "Righe")
+        ' a line typed up to its Q.tà, open for editing, the focus given back to the grid as after "Ultimi
+        ' prezzi" (F12), then F9 (an F-key has no character), its question answered No
+        Assert.Equal({"Attenzione, cancellare la riga?"}, Messaggi(Sub()
+                                                                     righe.Focus()
+                                                                     righe.CurrentCell = righe(1, 0)
+                                                                     Digita(documento, "Alfa")
+                                                                     Premi(documento, Keys.Enter, ChrW(13))
+                                                                     Premi(documento, Keys.Enter, ChrW(13))
+                                                                     righe.Focus()
+                                                                     Assert.True(righe.Focused And righe.IsCurrentCellInEditMode)
+                                                                     Invia(righe, &H100, Keys.F9)
+                                                                     Invia(righe, &H101, Keys.F9)
+                                                                 End Sub))
+    End Sub
+
 End Class

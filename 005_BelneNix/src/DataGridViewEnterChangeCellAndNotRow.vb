@@ -226,6 +226,21 @@ Public Class DataGridViewEnterChangeCellAndNotRow
         CampoMono("isCurrentCellDirty", False)
     End Function
 
+    Private TastoDellaGriglia As Boolean
+
+    ''' <summary>
+    ''' Mono's grid hands each key it takes on to the open cell's editor (Windows only the key that opens
+    ''' the cell): ProcessKeyPreview knows the key of the grid itself.
+    ''' </summary>
+    Protected Overrides Function ProcessKeyEventArgs(ByRef m As Message) As Boolean
+        TastoDellaGriglia = True
+        Try
+            Return MyBase.ProcessKeyEventArgs(m)
+        Finally
+            TastoDellaGriglia = False
+        End Try
+    End Function
+
     ''' <summary>
     ''' Under Mono the editing control does not tell the grid what the user types: the open cell never
     ''' turns dirty, and the new row stays the new row until its edit ends (its cells read empty
@@ -242,9 +257,12 @@ Public Class DataGridViewEnterChangeCellAndNotRow
             End If
         End If
         ' As on Windows, an F-key pressed in the cell's editor is previewed by the form too (F4, F8... of
-        ' the documents' KeyDown); Mono's grid keeps the keys its editor takes from the form.
+        ' the documents' KeyDown); Mono's grid keeps the keys its editor takes from the form. A key of the
+        ' grid itself, which the form has already previewed, is not previewed again when the grid hands it
+        ' on to the editor (F12 on the lines opened "Ultimi prezzi" again as soon as it was closed).
         Dim Tasto As Keys = CType(m.WParam.ToInt32(), Keys)
         If m.Msg = &H100 AndAlso Tasto >= Keys.F1 AndAlso Tasto <= Keys.F24 AndAlso Me.IsCurrentCellInEditMode AndAlso Me.Parent IsNot Nothing AndAlso Type.GetType("Mono.Runtime") IsNot Nothing Then
+            If TastoDellaGriglia Then Return False
             Return GetType(Control).GetMethod("ProcessKeyPreview", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Me.Parent, New Object() {m})
         End If
         Return MyBase.ProcessKeyPreview(m)
