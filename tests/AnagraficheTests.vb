@@ -59,9 +59,11 @@ Public Class AnagraficheTests
             AddHandler timer.Tick, Sub()
                                        Dim finestra = Application.OpenForms.OfType(Of BelneNix.F_StampaEtichetteNEW)().FirstOrDefault()
                                        If finestra Is Nothing OrElse Not finestra.Visible Then Return
+                                       ' the first line's field takes hold once Load has filled its list
+                                       Controllo(Of ComboBox)(finestra, "TipoColonnaRiga1").Text = campo
+                                       If Controllo(Of ComboBox)(finestra, "TipoColonnaRiga1").Text <> campo Then Return
                                        timer.Stop()
                                        Try
-                                           Controllo(Of ComboBox)(finestra, "TipoColonnaRiga1").Text = campo
                                            Controllo(Of ToolStripMenuItem)(finestra, "ImportaDati").PerformClick()
                                            For Each riga As DataGridViewRow In Controllo(Of DataGridView)(finestra, "GrigliaEtichette").Rows
                                                If Not riga.IsNewRow Then righe.Add(riga.Cells(0).FormattedValue & "|" & riga.Cells(5).FormattedValue)
