@@ -22,6 +22,7 @@ Public Class F_ATDettaglioDistinta
     End Sub
 
     Private Sub F_ATDettaglioDistinta_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
 
         If g_IconaFormImposta = True Then Me.Icon = g_IconaForm
         Me.Text = "BelneNix    -    Dettaglio Articolo Composto"

@@ -31,6 +31,7 @@ Public Class F_AssociazioneDocumentiFatturaPA
     End Sub
 
     Private Sub F_AssociazioneDocumentiFatturaPA_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
         If g_IconaFormImposta = True Then
             Me.Icon = g_IconaForm
         End If

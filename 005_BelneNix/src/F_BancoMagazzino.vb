@@ -23,6 +23,7 @@ Public Class F_BancoMagazzino
     ''' the grid.
     ''' </summary>
     Private Sub F_BancoMagazzino_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
 
         If g_IconaFormImposta Then
             Me.Icon = g_IconaForm

@@ -184,6 +184,7 @@ Partial Public Class F_Configurazioni
     End Sub
 
     Private Sub F_Configurazioni_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
         If g_IconaFormImposta = True Then Me.Icon = g_IconaForm
         Me.Text = "BelneNix    -    Configurazioni"
         Dim RuntimeTooltip As New ToolTip()

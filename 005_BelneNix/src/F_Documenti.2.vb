@@ -260,6 +260,7 @@ Partial Public Class F_Documenti
     End Sub
 
     Private Sub F_Documenti_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
 
         '####################################################################
         'Loghi Versione di PROVA

@@ -12,6 +12,7 @@ Public Class F_ElencoAllegati
 
 #Region "Gestione Form e pulsanti menu"
     Private Sub F_ElencoAllegati_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        GriglieModificateSoloDaCodice(Me)
         ' LOADING FORM 
 
         ' Impostazioni della form

@@ -112,6 +112,7 @@ Public Class F_ElencoAnagrafiche
     End Sub
 
     Private Sub F_ElencoAnagrafiche_Load(sender As Object, e As EventArgs) Handles Me.Load
+        GriglieModificateSoloDaCodice(Me)
         If g_IconaFormImposta = True Then
             Me.Icon = g_IconaForm
         End If

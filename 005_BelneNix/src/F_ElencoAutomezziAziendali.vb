@@ -42,6 +42,7 @@ Public Class F_ElencoAutomezziAziendali
   End Sub
 
   Private Sub F_ElencoAutomezziAziendali_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    GriglieModificateSoloDaCodice(Me)
     If g_IconaFormImposta = True Then
       Me.Icon = g_IconaForm
     End If

@@ -51,6 +51,7 @@ Public Class F_ElencoClientiFornitori
     End Sub
 
     Private Sub F_ElencoClientiFornitori_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
 
         If g_IconaFormImposta = True Then
             Me.Icon = g_IconaForm

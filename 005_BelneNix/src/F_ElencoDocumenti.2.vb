@@ -71,6 +71,7 @@ Partial Public Class F_ElencoDocumenti
     End Sub
 
     Private Sub F_ElencoDocumenti_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
         If g_IconaFormImposta Then
             Me.Icon = g_IconaForm
         End If

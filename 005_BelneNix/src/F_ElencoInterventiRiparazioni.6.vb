@@ -41,6 +41,7 @@ Partial Public Class F_ElencoInterventiRiparazioni
     End Sub
 
     Private Sub F_ElencoInterventiRiparazioni_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
         If g_IconaFormImposta Then Me.Icon = g_IconaForm
         Me.Text = "BelneNix    -    Elenco Interventi / Riparazioni"
 

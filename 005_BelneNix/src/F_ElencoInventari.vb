@@ -7,6 +7,7 @@ Imports MySql.Data.MySqlClient
 Public Class F_ElencoInventari
 
     Private Sub F_ElencoInventari_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
         If g_IconaFormImposta Then Me.Icon = g_IconaForm
         Me.Text = "BelneNix    -    Elenco Inventari"
 

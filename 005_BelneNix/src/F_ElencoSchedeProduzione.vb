@@ -60,6 +60,7 @@ Public Class F_ElencoSchedeProduzione
     End Sub
 
     Private Sub F_ElencoSchedeProduzione_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
         If g_IconaFormImposta Then Me.Icon = g_IconaForm
         Me.Text = "BelneNix    -    Elenco Schede Produzione"
 

@@ -8,6 +8,7 @@ Partial Public Class F_ImportazioneDocumentiXML
     Inherits System.Windows.Forms.Form
 
     Private Sub F_ImportazioneDocumentiXML_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
 
         If g_IconaFormImposta = True Then Me.Icon = g_IconaForm
         Me.Text = "BelneNix"

@@ -88,6 +88,7 @@ Partial Public Class F_Inventario
     End Sub
 
     Private Sub F_Inventario_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
 
         If g_IconaFormImposta = True Then Me.Icon = g_IconaForm
 

@@ -144,6 +144,7 @@ Partial Public Class F_LorvoTiaLPL80107
     End Sub
 
     Private Sub F_LorvoTiaLPL80107_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
         If g_IconaFormImposta = True Then
             Me.Icon = g_IconaForm
         Else

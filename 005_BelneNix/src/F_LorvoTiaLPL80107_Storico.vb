@@ -36,6 +36,7 @@ Public Class F_LorvoTiaLPL80107_Storico
         End If
     End Sub
     Private Sub F_LorvoTiaLPL80107_Storico_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
         If g_IconaFormImposta Then Me.Icon = g_IconaForm
         Me.Text = "BelneNix    -    LorvoTia (Storico - Lucidatrice LPL 80/107)"
         AggiornaGrigliaStorico()

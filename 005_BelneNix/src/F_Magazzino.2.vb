@@ -73,6 +73,7 @@ Partial Public Class F_Magazzino
     End Sub
 
     Private Sub F_Magazzino_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
 
         If g_IconaFormImposta = True Then Me.Icon = g_IconaForm
 

@@ -72,6 +72,7 @@ Public Class F_MovimentiArticolo
     End Sub
 
     Private Sub F_MovimentiArticolo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
         If g_IconaFormImposta Then
             Me.Icon = g_IconaForm
         End If

@@ -8,6 +8,7 @@ Imports MySql.Data.MySqlClient
 Public Class F_MovimentiSeriale
 
     Private Sub F_MovimentiSeriale_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
         If g_IconaFormImposta Then
             Me.Icon = g_IconaForm
         End If

@@ -4,6 +4,7 @@ Partial Public Class F_PrimaNota
     Inherits System.Windows.Forms.Form
 
     Private Sub F_PrimaNota_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
         Dim i As Integer
 
         'Icona del Form

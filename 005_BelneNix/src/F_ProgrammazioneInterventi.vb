@@ -20,6 +20,7 @@ Public Class F_ProgrammazioneInterventi
     End Sub
 
     Private Sub F_ProgrammazioneInterventi_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
         If g_IconaFormImposta Then
             Me.Icon = g_IconaForm
         End If

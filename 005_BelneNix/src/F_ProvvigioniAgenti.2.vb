@@ -70,6 +70,7 @@ Partial Public Class F_ProvvigioniAgenti
 
 
     Private Sub F_ProvvigioniAgenti_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
         If g_IconaFormImposta = True Then
             Me.Icon = g_IconaForm
         End If

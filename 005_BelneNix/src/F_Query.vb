@@ -10,6 +10,7 @@ Public Class F_Query
         ScriviVarInteger("F_Query_LarghezzaColonneAutomatica", LarghezzaColonneAutomatica.Checked.GetHashCode)
     End Sub
     Private Sub F_Query_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
         If g_IconaFormImposta Then
             Me.Icon = g_IconaForm
         End If

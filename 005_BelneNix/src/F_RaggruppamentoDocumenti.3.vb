@@ -4,6 +4,7 @@ Partial Public Class F_RaggruppamentoDocumenti
     Inherits System.Windows.Forms.Form
 
     Private Sub F_RaggruppamentoDocumenti_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
 
         If g_IconaFormImposta = True Then Me.Icon = g_IconaForm
         Me.Text = "BelneNix    -    Raggruppamento Documenti / Interventi"

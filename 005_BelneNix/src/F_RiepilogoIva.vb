@@ -22,6 +22,7 @@ Public Class F_RiepilogoIva
     End Sub
 
     Private Sub F_RiepilogoIva_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
         If g_IconaFormImposta = True Then Me.Icon = g_IconaForm
         Me.Text = "BelneNix    -    Debiti / Crediti IVA"
 

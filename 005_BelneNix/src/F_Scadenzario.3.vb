@@ -23,6 +23,7 @@ Partial Public Class F_Scadenzario
     '*****************************************************************
     Private Sub F_Scadenzario_Load(ByVal sender As System.Object, _
                      ByVal e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
 
         If g_IconaFormImposta Then Me.Icon = g_IconaForm
         Me.Text = "BelneNix    -    Scadenzario"

@@ -13,6 +13,7 @@ Public Class F_ScegliMagazziniDestinazione
     End Sub
 
     Private Sub F_ScegliMagazziniDestinazione_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
 
         If g_IconaFormImposta = True Then
             Me.Icon = g_IconaForm

@@ -9,6 +9,7 @@ Partial Public Class F_SchedaAnagrafica
     Inherits System.Windows.Forms.Form
 
     Private Sub F_SchedaAnagrafica_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
 
         If g_IconaFormImposta = True Then
             Me.Icon = g_IconaForm

@@ -10,6 +10,7 @@ Partial Public Class F_SchedaArticolo
 #Region "Form"
 
     Private Sub F_SchedaArticolo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
 
         If g_IconaFormImposta = True Then Me.Icon = g_IconaForm
 

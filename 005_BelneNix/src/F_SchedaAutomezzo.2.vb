@@ -142,6 +142,7 @@ Partial Public Class F_SchedaAutomezzo
 #Region "Caricamento della scheda"
 
     Private Sub F_SchedaAutomezzo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
 
         If g_IconaFormImposta = True Then
             Me.Icon = g_IconaForm

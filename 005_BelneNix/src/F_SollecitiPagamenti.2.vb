@@ -43,6 +43,7 @@ Partial Public Class F_SollecitiPagamenti
 
 
     Private Sub F_LettereSollecitoPagamento_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
 
         Dim i As Integer
 

@@ -7,6 +7,7 @@ Partial Public Class F_TelririoStatistiche
     ''' Fills the filter lists; the lines are loaded only by "Elabora Dati ..." (Aggiorna).
     ''' </summary>
     Private Sub F_TelririoStatistiche_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
 
         If g_IconaFormImposta = True Then Me.Icon = g_IconaForm
         Me.Text = "BelneNix    -    Statistiche Telririo"

@@ -26,6 +26,7 @@ Public Class F_UltimiPrezziCliente
     End Sub
 
     Private Sub F_UltimiPrezziCliente_Load(sender As Object, e As EventArgs) Handles Me.Load
+        GriglieModificateSoloDaCodice(Me)
         If g_IconaFormImposta = True Then Me.Icon = g_IconaForm
 
         Griglia.DefaultCellStyle.Font = New Font("Arial", 9, FontStyle.Regular)

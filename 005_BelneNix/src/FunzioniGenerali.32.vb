@@ -197,6 +197,25 @@ Partial Module FunzioniGenerali
     End Function
 
     ''' <summary>
+    ''' Le griglie del form in EditProgrammatically non entrano in modifica da mouse o tastiera, come sotto
+    ''' Windows (il programma non chiama BeginEdit su di esse). Mono apre l'editor della cella corrente a
+    ''' ogni clic su di essa e a ogni tasto di testo, in qualunque modalità: l'editor prende poi il doppio
+    ''' clic e Invio, e ciò che si digita finisce nella cella.
+    ''' Da chiamare una volta al caricamento del form.
+    ''' </summary>
+    Public Sub GriglieModificateSoloDaCodice(ByVal Contenitore As Control)
+        If Type.GetType("Mono.Runtime") Is Nothing Then Exit Sub
+        For Each Controllo As Control In Contenitore.Controls
+            If TypeOf Controllo Is DataGridView Then AddHandler DirectCast(Controllo, DataGridView).CellBeginEdit, AddressOf ModificaSoloDaCodice
+            GriglieModificateSoloDaCodice(Controllo)
+        Next
+    End Sub
+
+    Private Sub ModificaSoloDaCodice(ByVal sender As Object, ByVal e As DataGridViewCellCancelEventArgs)
+        If sender.EditMode = DataGridViewEditMode.EditProgrammatically Then e.Cancel = True
+    End Sub
+
+    ''' <summary>
     ''' Caselle di controllo di una griglia che si modifica solo da codice, come sotto Windows. Sotto Mono
     ''' la casella non di sola lettura entra in modifica e cambia da sé il proprio valore a ogni clic, e
     ''' disegna spuntato solo un Boolean True: qui la griglia è di sola lettura e un numero diverso da 0
