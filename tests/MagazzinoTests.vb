@@ -294,4 +294,33 @@ Public Class MagazzinoTests
         Assert.Equal(New System.Drawing.Point(10, 0), griglia.CurrentCellAddress)
     End Sub
 
+    <Fact>
+    Public Sub DoppioClicSullaRigaCorrenteApreLaScheda()
+        Assert.Empty(Messaggi(AddressOf Accedi))
+        EseguiMySql("INSERT INTO TabellaArticoli (Codice, Descrizione255, Tipologia, ArticoloAttivo, Magazzino01) VALUES ('ART1', 'Articolo ART1', 'Articolo', 1, 1), ('ART2', 'Articolo ART2', 'Articolo', 1, 1)", m_Nome & "_dati")
+        Assert.Empty(Messaggi(Sub() Controllo(Of ToolStripMenuItem)(Modulo(Of BelneNix.F_PrimoAvvio)(), "Magazzin").PerformClick()))
+        Dim griglia = Controllo(Of DataGridView)(Modulo(Of BelneNix.F_Magazzino)(), "Griglia")
+        ' ART2 clicked (it becomes the current cell), then double-clicked: the second press goes to the window
+        ' under the pointer, as X sends it (the grid, or a cell editor opened over it)
+        SessioneBelneNix.Clic(griglia, 1, 1)
+        SessioneBelneNix.Clic(griglia, 1, 1)
+        Dim cella = griglia.GetCellDisplayRectangle(1, 1, False)
+        Dim punto As New System.Drawing.Point(cella.X + cella.Width \ 2, cella.Y + cella.Height \ 2)
+        Dim sotto As Control = griglia
+        Do While sotto.GetChildAtPoint(punto) IsNot Nothing
+            Dim figlio = sotto.GetChildAtPoint(punto)
+            punto = figlio.PointToClient(sotto.PointToScreen(punto))
+            sotto = figlio
+        Loop
+        Dim wndProc = GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Assert.Empty(Messaggi(Sub()
+                                  wndProc.Invoke(sotto, {Message.Create(sotto.Handle, &H203, New IntPtr(1), New IntPtr(punto.Y << 16 Or punto.X))})
+                                  wndProc.Invoke(sotto, {Message.Create(sotto.Handle, &H202, IntPtr.Zero, New IntPtr(punto.Y << 16 Or punto.X))})
+                                  Application.DoEvents()
+                              End Sub))
+        Dim scheda = Modulo(Of BelneNix.F_SchedaArticolo)()
+        Assert.True(scheda.Visible)
+        Assert.Equal("ART2", Controllo(Of TextBox)(scheda, "Codice").Text)
+    End Sub
+
 End Class
