@@ -198,21 +198,17 @@ Partial Module FunzioniGenerali
 
     ''' <summary>
     ''' Le griglie del form in EditProgrammatically non entrano in modifica da mouse o tastiera, come sotto
-    ''' Windows (il programma non chiama BeginEdit su di esse). Mono apre l'editor della cella corrente a
-    ''' ogni clic su di essa e a ogni tasto di testo, in qualunque modalità: l'editor prende poi il doppio
-    ''' clic e Invio, e ciò che si digita finisce nella cella.
+    ''' Windows (il programma non chiama BeginEdit su di esse): sotto Mono sono di sola lettura. Mono apre
+    ''' l'editor della cella corrente a ogni clic su di essa e a ogni tasto di testo, in qualunque modalità:
+    ''' l'editor prende poi il doppio clic e Invio, e ciò che si digita finisce nella cella.
     ''' Da chiamare una volta al caricamento del form.
     ''' </summary>
     Public Sub GriglieModificateSoloDaCodice(ByVal Contenitore As Control)
         If Type.GetType("Mono.Runtime") Is Nothing Then Exit Sub
         For Each Controllo As Control In Contenitore.Controls
-            If TypeOf Controllo Is DataGridView Then AddHandler DirectCast(Controllo, DataGridView).CellBeginEdit, AddressOf ModificaSoloDaCodice
+            If TypeOf Controllo Is DataGridView AndAlso DirectCast(Controllo, DataGridView).EditMode = DataGridViewEditMode.EditProgrammatically Then DirectCast(Controllo, DataGridView).ReadOnly = True
             GriglieModificateSoloDaCodice(Controllo)
         Next
-    End Sub
-
-    Private Sub ModificaSoloDaCodice(ByVal sender As Object, ByVal e As DataGridViewCellCancelEventArgs)
-        If sender.EditMode = DataGridViewEditMode.EditProgrammatically Then e.Cancel = True
     End Sub
 
     ''' <summary>
