@@ -192,10 +192,8 @@ Partial Public Class F_Configurazioni
         RuntimeTooltip.SetToolTip(Me.CodiceUfficio, "Codice destinatario aziendale per la fattura elettronica")
         GrigliaUtenti.DefaultCellStyle.Font = New Font("Arial", 9, FontStyle.Regular)
         GrigliaUtenti.DefaultCellStyle.ForeColor = Color.Black
-        CaselleDiControlloGriglia(GrigliaUtenti)
         Griglia.DefaultCellStyle.Font = New Font("Arial", 9, FontStyle.Regular)
         Griglia.DefaultCellStyle.ForeColor = Color.Black
-        CaselleDiControlloGriglia(Griglia)
         GrigliaEnasarco.DefaultCellStyle.Font = New Font("Arial", 9, FontStyle.Regular)
         GrigliaEnasarco.DefaultCellStyle.ForeColor = Color.Black
         PasswordProgramma.PasswordChar = "*"c

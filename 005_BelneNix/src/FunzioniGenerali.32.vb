@@ -198,8 +198,8 @@ Partial Module FunzioniGenerali
 
     ''' <summary>
     ''' Le griglie del form in EditProgrammatically non entrano in modifica da mouse o tastiera, come sotto
-    ''' Windows (il programma non chiama BeginEdit su di esse): sotto Mono sono di sola lettura, con le caselle
-    ''' di controllo disegnate come in CaselleDiControlloGriglia (l'1 che il codice vi scrive è spuntato). Mono apre
+    ''' Windows (il programma non chiama BeginEdit su di esse): sotto Mono sono di sola lettura, con le
+    ''' caselle di controllo di CaselleDiControlloGriglia (l'1 che il codice vi scrive è spuntato). Mono apre
     ''' l'editor della cella corrente a ogni clic su di essa e a ogni tasto di testo, in qualunque modalità:
     ''' l'editor prende poi il doppio clic e Invio, e ciò che si digita finisce nella cella.
     ''' Da chiamare una volta al caricamento del form.
