@@ -21,6 +21,7 @@ Public Class F_AltriDatiGestionali
     End Sub
 
     Private Sub F_AltriDatiGestionali_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
 
         If g_IconaFormImposta = True Then Me.Icon = g_IconaForm
         GrigliaAltriDati.DefaultCellStyle.Font = New Font("Arial", 9, FontStyle.Regular)

@@ -37,6 +37,7 @@ Partial Public Class F_Analisi
     End Sub
 
     Private Sub F_Analisi_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
 
         Dim d As Integer
 

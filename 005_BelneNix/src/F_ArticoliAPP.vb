@@ -6,6 +6,7 @@ Public Class F_ArticoliAPP
         Me.Close()
     End Sub
     Private Sub F_ArticoliAPP_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
         If g_IconaFormImposta Then Icon = g_IconaForm
         Me.Text = "BelneNix    -    Articoli APP"
         Griglia.DefaultCellStyle.Font = New Font("Arial", 9, FontStyle.Regular)

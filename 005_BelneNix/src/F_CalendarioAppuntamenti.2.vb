@@ -75,6 +75,7 @@ Partial Public Class F_CalendarioAppuntamenti
     End Sub
 
     Private Sub F_CalendarioAppuntamenti_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
         Dim tip As System.Windows.Forms.ToolTip
         Dim colore As System.Drawing.Color
         Dim TipoCal As String

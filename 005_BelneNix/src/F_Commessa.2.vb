@@ -54,6 +54,7 @@ Partial Public Class F_Commessa
 #Region "Load"
 
     Private Sub F_Commessa_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
         If g_IconaFormImposta Then Me.Icon = g_IconaForm
         Me.Text = "BelneNix    -    Scheda Commessa"
         With GrigliaDocumenti

@@ -1,6 +1,7 @@
 Public Class F_CompattazioneDatabase
 
     Private Sub F_CompattazioneDatabase_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
         If g_IconaFormImposta = True Then Icon = g_IconaForm
 
         GrigliaRecordCancellati.DefaultCellStyle.Font = New Font("Courier New", 9, FontStyle.Bold)

@@ -20,6 +20,7 @@ Public Class F_ConservaDocumentiXML
     End Sub
 
     Private Sub F_ConservaDocumentiXML_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
 
         On Error GoTo Errore
 

@@ -26,6 +26,7 @@ Partial Public Class F_CreazioneMultiplaDocumenti
         Me.Close()
     End Sub
     Private Sub F_CreazioneMultiplaDocumenti_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
         If g_IconaFormImposta = True Then Me.Icon = g_IconaForm
         Me.Text = "BelneNix    -    Creazione Multipla Documenti"
         RigheCreazioneMultiplaDocumenti.DefaultCellStyle.Font = New Font("Arial", 9, FontStyle.Regular)

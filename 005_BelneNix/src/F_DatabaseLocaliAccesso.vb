@@ -13,6 +13,7 @@ Public Class F_DatabaseLocaliAccesso
     End Sub
 
     Private Sub F_DatabaseLocaliAccesso_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
 
         'Centro il Form nella parte alta dello schermo
         Me.Top = (Screen.PrimaryScreen.WorkingArea.Height / 2) - (Me.Height / 2) - 50

@@ -6,6 +6,7 @@ Partial Public Class F_DistintaBase
     Inherits System.Windows.Forms.Form
 
     Private Sub F_DistintaBase_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
         Dim ComandoSQL As New MySqlCommand
         Dim ReadArticolo As MySqlDataReader
         Dim Tipologia As String = ""

@@ -23,6 +23,7 @@ Partial Public Class F_EsportazioneInvioXML
     End Sub
 
     Private Sub F_EsportazioneInvioXML_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
 
         ' Any runtime error here or in the called routines jumps to errore, which logs the errors,
         ' disposes the grids and closes the form. There is no Resume, so nothing after the failing

@@ -64,6 +64,7 @@ Partial Public Class F_FEInviate
     End Sub
 
     Private Sub F_FEInviate_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
         If g_IconaFormImposta = True Then
             Me.Icon = g_IconaForm
         End If

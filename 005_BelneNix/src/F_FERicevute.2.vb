@@ -88,6 +88,7 @@ Partial Public Class F_FERicevute
     End Sub
 
     Private Sub F_FERicevute_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
         If g_IconaFormImposta = True Then Me.Icon = g_IconaForm
         Me.Text = "BelneNix    -    FE Ricevute"
         Me.Griglia.DefaultCellStyle.Font = New Font("Arial", 9, FontStyle.Regular)

@@ -33,6 +33,7 @@ Public Class F_ImportaDaXML
     ''' FileExcel checked, and keeps the XML panels outside the client area.
     ''' </summary>
     Private Sub F_ImportaDaXML_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
         If g_IconaFormImposta = True Then Me.Icon = g_IconaForm
         Griglia.DefaultCellStyle.Font = New Font("Arial", 9, FontStyle.Regular)
         Griglia.DefaultCellStyle.ForeColor = Color.Black

@@ -24,6 +24,7 @@ Public Class F_ImportazioneAnagrafiche
     ReadOnly DefaultAnagrafica() As String = {"1", "0", "0", "0", "''", "''", "''", "''", "''", "''", "''", "''", "''", "''", "''", "''", "''", "''", "NULL", "''", "''", "''", "''", "''", "''", "''", "''", "''", "1", "''", "0", "''", "1", "''", "0", "''", "0", "0", "0", "''", "''", "''", "''", "''", "''", "''", "''", "''", "''", "''", "''", "''", "''", "''", "''", "''", "''", "0", "0", "''", "''", "''", "0", "null", "''", "0", "0", "1", "0", "0", "'0000000'", "''"}
 
     Private Sub F_ImportazioneAnagrafiche_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
         If g_IconaFormImposta = True Then Me.Icon = g_IconaForm
         Me.Text = "BelneNix    -    Importazione Clienti / Fornitori / Articoli"
 

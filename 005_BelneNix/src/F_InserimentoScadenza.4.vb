@@ -10,6 +10,7 @@ Partial Public Class F_InserimentoScadenza
     ''' applied.
     ''' </summary>
     Private Sub F_InserimentoScadenza_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
         'Carica l'icona del form
 
         If g_IconaFormImposta = True Then

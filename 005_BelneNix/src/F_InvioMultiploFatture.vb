@@ -32,6 +32,7 @@ Public Class F_InvioMultiploFatture
     End Sub
 
     Private Sub F_InvioMultiploFatture_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
         If g_IconaFormImposta = True Then Me.Icon = g_IconaForm
         Me.Text = "BelneNix    -    Invio / Esportazione multipla fatture XML"
 

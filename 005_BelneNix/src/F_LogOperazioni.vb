@@ -43,6 +43,7 @@ Public Class F_LogOperazioni
     End Sub
 
     Private Sub F_LogOperazioni_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        GriglieModificateSoloDaCodice(Me)
 
         If g_IconaFormImposta = True Then
 

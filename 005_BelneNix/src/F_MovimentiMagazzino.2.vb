@@ -44,6 +44,7 @@ Partial Public Class F_MovimentiMagazzino
         SalvaDimensioniDelForm(Me.Name, Me.Width, Me.Height, Me.WindowState)
     End Sub
     Private Sub F_MovimentiMagazzino_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
         Dim i As Integer
 
         If g_IconaFormImposta = True Then

@@ -53,6 +53,7 @@ Public Class F_OrdinamentoDocumenti
     End Sub
 
     Private Sub F_OrdinamentoDocumenti_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
 
         'Setta l'icona se richiesto
         If g_IconaFormImposta Then

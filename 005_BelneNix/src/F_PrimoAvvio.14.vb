@@ -11,6 +11,7 @@ Partial Public Class F_PrimoAvvio
     ''' g_PrimoAvvio impostato dalla selezione database).
     ''' </summary>
     Private Sub F_PrimoAvvio_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
 
         If g_IconaFormImposta Then
             Me.Icon = g_IconaForm

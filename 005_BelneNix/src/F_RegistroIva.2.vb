@@ -70,6 +70,7 @@ Partial Public Class F_RegistroIva
     End Sub
 
     Private Sub F_RegistroIva_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
 
         If g_IconaFormImposta = True Then Me.Icon = g_IconaForm
         Me.Text = "BelneNix    -    Registro e Liquidazione Iva"

@@ -1,6 +1,7 @@
 Imports MySql.Data.MySqlClient
 Public Class F_RiallineamentoGiacenze
     Private Sub F_RiallineamentoGiacenze_Load(sender As Object, e As EventArgs) Handles Me.Load
+        GriglieModificateSoloDaCodice(Me)
         If g_IconaFormImposta Then Me.Icon = g_IconaForm
 
         Me.Text = "BelneNix    -    Riallineamento giacenze articoli"

@@ -24,6 +24,7 @@ Public Class F_RiallineamentoRegistroIva
     End Sub
 
     Private Sub F_RiallineamentoRegistroIva_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
         If g_IconaFormImposta = True Then Me.Icon = g_IconaForm
         Me.Text = "BelneNix    -    Registro e Liquidazione Iva"
         Griglia.DefaultCellStyle.Font = New Font("Arial", 9, FontStyle.Regular)

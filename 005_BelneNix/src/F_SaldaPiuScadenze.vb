@@ -35,6 +35,7 @@ Public Class F_SaldaPiuScadenze
     ''' filling writes cells by column position.
     ''' </summary>
     Private Sub F_SaldaPiuScadenze_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
         If g_IconaFormImposta = True Then Me.Icon = g_IconaForm
         Me.Text = "BelneNix" & "    -    " & "Pagamento scadenze Clienti / Fornitori / Commesse"
         GrigliaScadenze.DefaultCellStyle.Font = New Font("Arial", 9, FontStyle.Regular)

@@ -144,6 +144,7 @@ Partial Public Class F_SchedaProduzione
     End Sub
 
     Private Sub F_SchedaProduzione_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
         If g_IconaFormImposta Then Me.Icon = g_IconaForm
 
         Text = "BelneNix    -    Scheda Produzione"

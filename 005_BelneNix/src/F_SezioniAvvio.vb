@@ -11,6 +11,7 @@ Public Class F_SezioniAvvio
     End Sub
 
     Private Sub F_SezioniAvvio_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
         If (g_IconaFormImposta) Then Me.Icon = g_IconaForm
         DimensionaGrigliaSezioni()
     End Sub

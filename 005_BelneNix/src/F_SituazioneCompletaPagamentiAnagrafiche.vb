@@ -69,6 +69,7 @@ Public Class F_SituazioneCompletaPagamentiAnagrafiche
     End Sub
 
     Private Sub F_SituazioneCompletaPagamentiAnagrafiche_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
         If g_IconaFormImposta = True Then Me.Icon = g_IconaForm
         Me.Text = "BelneNix    -    Estratto Conto Clienti / Fornitori"
         Griglia.DefaultCellStyle.Font = New Font("Arial", 8, FontStyle.Regular)

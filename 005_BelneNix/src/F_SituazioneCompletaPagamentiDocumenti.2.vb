@@ -84,6 +84,7 @@ Partial Public Class F_SituazioneCompletaPagamentiDocumenti
     End Sub
 
     Private Sub F_SituazioneCompletaPagamentiDocumenti_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
 
         Dim i As Integer
         Dim UnColore As System.Drawing.Color

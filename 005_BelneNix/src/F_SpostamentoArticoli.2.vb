@@ -89,6 +89,7 @@ Partial Public Class F_SpostamentoArticoli
     End Sub
 
     Private Sub F_SpostamentoArticoli_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
         'ESECUZIONE CODICE AL CARICAMENTO MODULO
 
         If g_IconaFormImposta = True Then Me.Icon = g_IconaForm

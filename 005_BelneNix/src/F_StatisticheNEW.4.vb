@@ -4,6 +4,7 @@ Partial Public Class F_StatisticheNEW
     Inherits System.Windows.Forms.Form
 
     Private Sub F_StatisticheNEW_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
 
         If g_IconaFormImposta = True Then Me.Icon = g_IconaForm
         Me.Text = "BelneNix    -    Statistiche"

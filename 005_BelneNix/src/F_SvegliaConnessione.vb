@@ -15,6 +15,7 @@ Public Class F_SvegliaConnessione
     Dim UltimoValoreAnagraficheAggiornamentoDB As String
 
     Private Sub F_SvegliaConnessione_Load(sender As Object, e As EventArgs) Handles Me.Load
+        GriglieModificateSoloDaCodice(Me)
 
         If g_IconaFormImposta = True Then
             Me.Icon = g_IconaForm

@@ -28,6 +28,7 @@ Public Class F_TabellaAgenti
     ''' starts with the rows stored under an empty agent code.
     ''' </summary>
     Private Sub F_TabellaAgenti_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
         If g_IconaFormImposta = True Then Me.Icon = g_IconaForm
         Me.Text = "BelneNix    -    Tabella Agenti"
 
@@ -37,7 +38,6 @@ Public Class F_TabellaAgenti
 
         Griglia.DefaultCellStyle.Font = New Font("Arial", 9, FontStyle.Regular)
         Griglia.DefaultCellStyle.ForeColor = Color.Black
-        CaselleDiControlloGriglia(Griglia)
 
         GrigliaProvvigioniGruppo.DefaultCellStyle.Font = New Font("Arial", 9, FontStyle.Regular)
         GrigliaProvvigioniGruppo.DefaultCellStyle.ForeColor = Color.Black

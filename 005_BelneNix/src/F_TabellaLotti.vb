@@ -44,6 +44,7 @@ Public Class F_TabellaLotti
 
 
     Private Sub F_TabellaLotti_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        GriglieModificateSoloDaCodice(Me)
 
 
         If g_IconaFormImposta = True Then Me.Icon = g_IconaForm
@@ -57,7 +58,6 @@ Public Class F_TabellaLotti
         '*************************************************************
         Griglia.DefaultCellStyle.Font = New Font("Arial", 9, FontStyle.Regular)
         Griglia.DefaultCellStyle.ForeColor = Color.Black
-        CaselleDiControlloGriglia(Griglia)
 
         GrigliaMovimentiLotto.DefaultCellStyle.Font = New Font("Arial", 9, FontStyle.Regular)
         GrigliaMovimentiLotto.DefaultCellStyle.ForeColor = Color.Black

@@ -7,6 +7,7 @@ Public Class F_UtentiAccesso
     End Sub
 
     Private Sub F_UtentiAccesso_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        GriglieModificateSoloDaCodice(Me)
         ' Puts the form 50 pixels above vertical centre. For example, a 1040-pixel working area
         ' and a 306-pixel form give 520 - 153 - 50 = 317.
         Top = Screen.PrimaryScreen.WorkingArea.Height / 2 - Me.Height / 2 - 50
