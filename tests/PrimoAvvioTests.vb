@@ -124,4 +124,33 @@ Public Class PrimoAvvioTests
         Assert.Equal("TabPageAutomezzi", Sezioni().SelectedTab.Name)
     End Sub
 
+    ''' <summary>Opzioni › Personalizza Sezioni: Documenti's "Visib." box clicked three times (the second and the
+    ''' third time it is the current cell) is unticked; closed, the section is kept hidden (issue 58: Mono opened
+    ''' the box's editor, whose Boolean ended over the 1/0 of the code).</summary>
+    <Fact>
+    Public Sub SezioneToltaConIClicRestaNascosta()
+        Assert.Empty(Messaggi(AddressOf Accedi))
+        Using timer As New Timer With {.Interval = 100}
+            AddHandler timer.Tick, Sub()
+                                       Dim f = Application.OpenForms.OfType(Of BelneNix.F_SezioniAvvio)().FirstOrDefault()
+                                       If f Is Nothing Then Exit Sub
+                                       timer.Stop()
+                                       Dim griglia = Controllo(Of DataGridView)(f, "GrigliaSezioni")
+                                       ' on the box's left part: Mono's vertical scroll bar covers the rest of the column
+                                       Dim cella = griglia.GetCellDisplayRectangle(4, 1, False)
+                                       Dim punto As New IntPtr((cella.Y + cella.Height \ 2) << 16 Or (cella.X + 10))
+                                       Dim wndProc = GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                       For Each messaggio In {&H201, &H202, &H201, &H202, &H201, &H202}
+                                           wndProc.Invoke(griglia, {Message.Create(griglia.Handle, messaggio, New IntPtr(If(messaggio = &H201, 1, 0)), punto)})
+                                           Application.DoEvents()
+                                       Next
+                                       f.Close()
+                                   End Sub
+            timer.Start()
+            Controllo(Of ToolStripMenuItem)(Modulo(Of BelneNix.F_PrimoAvvio)(), "PersonalizzaSezioni").PerformClick()
+        End Using
+        CambiaDatabaseUtente()
+        Assert.Equal("no", EseguiMySql("SELECT ValoreString FROM TabellaVariabili WHERE NomeVariabile = 'F_PrimoAvvio_VisualizzaSezione1'", m_Nome & "_dati"))
+    End Sub
+
 End Class
