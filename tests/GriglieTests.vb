@@ -54,4 +54,47 @@ Public Class GriglieTests
         Assert.Equal({"VITERIA", "STAFFE"}, categorie.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("GruppoProvvigione").FormattedValue)))
     End Sub
 
+    <Fact>
+    Public Sub PagaScadenzeClienteSaldaSoloLaScadenzaSpuntata()
+        Assert.Empty(Messaggi(AddressOf Accedi))
+        EseguiMySql("INSERT INTO TabellaAnagrafiche (Codice, RagioneSociale, Cliente, Attiva) VALUES ('C001', 'Rossi Srl', 1, 1)", m_Nome & "_dati")
+        Dim cliente = EseguiMySql("SELECT Indice FROM TabellaAnagrafiche WHERE Codice = 'C001'", m_Nome & "_dati")
+        EseguiMySql("INSERT INTO TabellaScadenze (Data, IndiceAnagrafica, Anagrafica, Descrizione255, Riferimento, CodicePagamento, Pagamento, CodiceBanca, Banca, Avere, ResiduoDaPagare, TotaleImportoPagato, Aperta, Saldata, Insoluta, Visibile, Nascosta, NoteInterneScadenza, EsigibilitaIva, RegistroIva, RiferimentoDocumentoInterno, BancaFornitore, IBANFornitore) VALUES " &
+                    "('2025-01-31', " & cliente & ", 'Rossi Srl', 'A', '', '', '', '', '', 100, 100, 0, 1, 0, 0, 1, 0, '', '', '', 'FT 1', '', ''), " &
+                    "('2025-02-28', " & cliente & ", 'Rossi Srl', 'B', '', '', '', '', '', 200, 200, 0, 1, 0, 0, 1, 0, '', '', '', 'FT 1', '', '')", m_Nome & "_dati")
+        ' opened and given the customer as F_Commessa does (SaldaPiùScadenze_Click)
+        Dim salda = Modulo(Of BelneNix.F_SaldaPiuScadenze)()
+        salda.Show()
+        Controllo(Of ComboBox)(salda, "IndiceAnagrafica").Text = CStr(cliente)
+        salda.CaricaDatiAnagrafica("Indice")
+        ' "Salda selezionate" clicked (its MouseUp shows the tick column), the amount, then A, B and B again
+        Dim radio = Controllo(Of RadioButton)(salda, "SaldaScadenzeSelezionate")
+        Dim wndProc = GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
+        wndProc.Invoke(radio, {Message.Create(radio.Handle, &H201, New IntPtr(1), New IntPtr(5 << 16 Or 5))})
+        wndProc.Invoke(radio, {Message.Create(radio.Handle, &H202, IntPtr.Zero, New IntPtr(5 << 16 Or 5))})
+        Application.DoEvents()
+        Controllo(Of TextBox)(salda, "ImportoRicevuto").Text = "100"
+        Dim griglia = Controllo(Of DataGridView)(salda, "GrigliaScadenze")
+        Clic(griglia, 7, 0)
+        Clic(griglia, 7, 1)
+        Clic(griglia, 7, 1)
+        Assert.Equal("100,00", Controllo(Of Label)(salda, "LabelImportoSelezionato").Text)
+
+        ' Salda: the question closed (not No), the date proposed by the InputBox taken (OK), "Pagamento effettuato!"
+        Dim testi As List(Of String)
+        Using dataSaldo As New Timer With {.Interval = 200}
+            AddHandler dataSaldo.Tick, Sub()
+                                           For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Text = "Data saldo").ToList()
+                                               f.AcceptButton.PerformClick()
+                                           Next
+                                       End Sub
+            dataSaldo.Start()
+            testi = Messaggi(Sub() Controllo(Of Button)(salda, "SaldaScadenze").PerformClick())
+        End Using
+
+        Assert.Equal({"Pagare le scadenze evidenziate?", "Pagamento effettuato!"}, testi)
+        Assert.Equal("A", EseguiMySql("SELECT IFNULL(GROUP_CONCAT(Descrizione255), '') FROM TabellaScadenze WHERE Saldata = 1", m_Nome & "_dati"))
+        Assert.Equal("B", EseguiMySql("SELECT IFNULL(GROUP_CONCAT(Descrizione255), '') FROM TabellaScadenze WHERE Aperta = 1 AND TotaleImportoPagato = 0", m_Nome & "_dati"))
+    End Sub
+
 End Class
