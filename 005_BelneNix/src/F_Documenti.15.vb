@@ -195,7 +195,7 @@ Partial Public Class F_Documenti
         g_AnagraficaRichiamataDaDocumento = True
         g_IndiceAnagrafica = Val(IndiceAnagrafica.Text)
         ' Closing before showing makes the form open again with the index set just above.
-        F_SchedaAnagrafica.Close()
+        ChiudiForm(F_SchedaAnagrafica)
         F_SchedaAnagrafica.Show()
     End Sub
 

@@ -479,7 +479,7 @@ Partial Public Class F_Documenti
         g_CodicePagamento = CodicePagamento.Text
         ' Errors are ignored while closing, so a form that is not open does not stop the reopen.
         On Error Resume Next
-        F_TabellaPagamenti.Close()
+        ChiudiForm(F_TabellaPagamenti)
         On Error GoTo 0
         ' The form is shown after g_CodicePagamento is set.
         F_TabellaPagamenti.Show()

@@ -222,8 +222,8 @@ Partial Public Class F_Documenti
         ' when closing another window raises an error. Error handling is restored at the end.
         On Error Resume Next
 
-        F_AnteprimaDiStampa.Close()
-        F_ImportaDaXML.Close()
+        ChiudiForm(F_AnteprimaDiStampa)
+        ChiudiForm(F_ImportaDaXML)
 
         ' These keys are read back in Load under the same names; a renamed key loses the saved
         ' value.

@@ -21,7 +21,7 @@ Partial Public Class F_Documenti
         ' no current cell.
         On Error Resume Next
         ' Closing first makes the fields below be filled on a new form each time.
-        F_UltimiPrezziCliente.Close()
+        ChiudiForm(F_UltimiPrezziCliente)
         If Val(IndiceAnagrafica.Text) <> 0 Then
             F_UltimiPrezziCliente.CodiceAnagrafica.Text = Trim$(CodiceAnagrafica.Text)
             F_UltimiPrezziCliente.Anagrafica.Text = Trim$(RagioneSociale.Text)
@@ -185,7 +185,7 @@ Partial Public Class F_Documenti
                     g_CodiceArticolo = Trim$(Righe.Rows(Righe.CurrentCell.RowIndex).Cells(0).FormattedValue)
                     ' Closing first makes Show open the card again rather than bring forward one
                     ' already open on another article.
-                    F_SchedaArticolo.Close()
+                    ChiudiForm(F_SchedaArticolo)
                     F_SchedaArticolo.Show()
                 End If
             End If

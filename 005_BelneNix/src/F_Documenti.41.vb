@@ -365,7 +365,7 @@ Partial Public Class F_Documenti
         ' The index is set before the form is closed and reopened, so a new instance starts after
         ' the value is in place.
         g_IndiceCommessa = Val(IndiceCommessa.Text)
-        F_Commessa.Close()
+        ChiudiForm(F_Commessa)
         F_Commessa.Show()
     End Sub
 
@@ -449,7 +449,7 @@ Partial Public Class F_Documenti
 
         ' Closing first means rows are added to a new default instance rather than one already on
         ' screen.
-        F_StampaEtichette.Close()
+        ChiudiForm(F_StampaEtichette)
         F_StampaEtichette.Show()
         F_StampaEtichette.Campo1.Focus()
 

@@ -568,7 +568,7 @@ Partial Public Class F_EsportazioneInvioXML
         g_ChiChiamaInformazioni = "TipologieFatturaElettronica"
         ' Closing first makes Show open a fresh default instance, which then loads content for the
         ' current caller.
-        F_InformazioniNEW.Close()
+        ChiudiForm(F_InformazioniNEW)
         F_InformazioniNEW.Show()
 
         On Error GoTo 0

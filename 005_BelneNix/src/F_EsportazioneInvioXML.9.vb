@@ -550,7 +550,7 @@ Partial Public Class F_EsportazioneInvioXML
 
         ' Errors raised by closing that form are ignored.
         On Error Resume Next
-        F_AssociazioneDocumentiFatturaPA.Close()
+        ChiudiForm(F_AssociazioneDocumentiFatturaPA)
         On Error GoTo 0
 
     End Sub

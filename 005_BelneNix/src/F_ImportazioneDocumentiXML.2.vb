@@ -17,7 +17,7 @@ Partial Public Class F_ImportazioneDocumentiXML
         ' My.Forms creates a default instance on first access. Checking first keeps the code from
         ' building a new F_Documenti just to close it when none is open.
         If VerificaFormAperto("F_Documenti") Then
-            My.Forms.F_Documenti.Close()
+            ChiudiForm(My.Forms.F_Documenti)
         End If
     End Sub
 

@@ -17,7 +17,7 @@ Partial Public Class F_ImportazioneDocumentiXML
         If TrovaParametriDocumento(CodiceDocumento.Text, "CreaAutomaticamenteAnagraficaArticolo") = 1 Then CreaCodiceArticoloSeMancante = True
 
         'Apro il form documenti
-        If VerificaFormAperto("F_Documenti") Then F_Documenti.Close()
+        If VerificaFormAperto("F_Documenti") Then ChiudiForm(F_Documenti)
         ' Any open document form is closed first so the import never mixes into a document the
         ' user was already editing.
         F_Documenti.Show()
@@ -500,7 +500,7 @@ errore:
         Cursor = Cursors.Default
         MsgBox("Attenzione, si è verificato un errore durante la procedura di importazione, impossibile continuare!" & Chr(13) & vbLf & "Errore: " & Err.Description, MsgBoxStyle.Critical)
         ' The partially filled document is closed so an incomplete import cannot be saved.
-        F_Documenti.Close()
+        ChiudiForm(F_Documenti)
 
     End Sub
 

@@ -18,7 +18,7 @@ Partial Public Class F_ImportazioneDocumentiXML
 
         ' Closing and reopening gives an empty document instead of adding to one already open.
         If VerificaFormAperto("F_Documenti") = True Then
-            F_Documenti.Close()
+            ChiudiForm(F_Documenti)
         End If
         F_Documenti.Show()
         F_Documenti.Doc.Text = Doc.Text
@@ -139,7 +139,7 @@ Errore:
         ' Any error above lands here with no resume. F_Documenti is closed, so a half-filled
         ' document is discarded.
         MsgBox("Attenzione, si è verificato un errore durante la procedura di importazione, impossibile continuare!" & Chr(13) & Chr(10) & "Errore: " & Err.Description, MsgBoxStyle.Critical)
-        F_Documenti.Close()
+        ChiudiForm(F_Documenti)
         Exit Sub
     End Sub
 

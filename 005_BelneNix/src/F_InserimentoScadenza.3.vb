@@ -349,7 +349,7 @@ Partial Public Class F_InserimentoScadenza
 
         Me.Cursor = Cursors.Default
 
-        Me.Close()
+        ChiudiForm(Me)
     End Sub
 
     ''' <summary>

@@ -68,7 +68,7 @@ Partial Public Class F_Magazzino
         ' Reset so the next opening does not restore a row from this session.
         g_RigaSelezionataMagazzino = 0
         g_PrimaRigaVisualizzata = 0
-        F_AnteprimaDiStampa.Close()
+        ChiudiForm(F_AnteprimaDiStampa)
         On Error GoTo 0
     End Sub
 

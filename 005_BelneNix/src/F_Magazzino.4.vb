@@ -98,7 +98,7 @@ Partial Public Class F_Magazzino
 
                 ' The card is closed before Show, so an open card is not just brought forward
                 ' with the previous article.
-                F_SchedaArticolo.Close()
+                ChiudiForm(F_SchedaArticolo)
                 F_SchedaArticolo.Show()
 
             End If
@@ -270,7 +270,7 @@ Partial Public Class F_Magazzino
 
                 g_IndiceArticolo = Val(Indice.Text)
 
-                F_SchedaArticolo.Close()
+                ChiudiForm(F_SchedaArticolo)
                 F_SchedaArticolo.Show()
 
             End If

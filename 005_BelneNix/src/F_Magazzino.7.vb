@@ -207,7 +207,7 @@ Partial Public Class F_Magazzino
         ' The default instance is closed first so that Show always starts a fresh card and never
         ' reuses one already open.
         If F_SchedaArticolo.Visible Then
-            F_SchedaArticolo.Close()
+            ChiudiForm(F_SchedaArticolo)
         End If
 
         F_SchedaArticolo.Show()

@@ -433,24 +433,24 @@ Public Class F_MovimentiArticolo
                 g_IndiceInventario = Val(IndiceDocumento.Text)
                 ' Closing before Show makes the form load again with the index just set instead of
                 ' keeping an instance already open.
-                F_Inventario.Close()
+                ChiudiForm(F_Inventario)
                 F_Inventario.Show()
             Case "SP"
                 g_IndiceSchedaProduzione = Val(IndiceDocumento.Text)
-                F_SchedaProduzione.Close()
+                ChiudiForm(F_SchedaProduzione)
                 F_SchedaProduzione.Show()
             Case "SPA"
                 g_IndiceSchedaSpostamentoArticoli = Val(IndiceDocumento.Text)
-                F_SpostamentoArticoli.Close()
+                ChiudiForm(F_SpostamentoArticoli)
                 F_SpostamentoArticoli.Show()
             Case "INT", "RIP"
                 g_IndiceSchedaAssistenza = Val(IndiceDocumento.Text)
-                F_SchedaAssistenza.Close()
+                ChiudiForm(F_SchedaAssistenza)
                 F_SchedaAssistenza.Show()
 
             Case Else
                 g_IndiceDocumento = Val(IndiceDocumento.Text)
-                F_Documenti.Close()
+                ChiudiForm(F_Documenti)
                 F_Documenti.Show()
         End Select
 

@@ -14,7 +14,7 @@ Public Class F_ProgrammazioneInterventi
     Private Sub F_ProgrammazioneInterventi_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         On Error Resume Next
 
-        F_AnteprimaDiStampa.Close()
+        ChiudiForm(F_AnteprimaDiStampa)
 
         On Error GoTo 0
     End Sub

@@ -25,7 +25,7 @@ Public Class F_SaldaPiuScadenze
         ' Errors are ignored so that failing to close the preview or save the size never stops the
         ' form from closing.
         On Error Resume Next
-        F_AnteprimaDiStampa.Close()
+        ChiudiForm(F_AnteprimaDiStampa)
         SalvaDimensioniDelForm(Me.Name, Me.Width, Me.Height, Me.WindowState)
         On Error GoTo 0
     End Sub
@@ -640,7 +640,7 @@ Public Class F_SaldaPiuScadenze
                 If GrigliaScadenze.Rows(i).Cells(5).FormattedValue <> "" Then
                     ' Closing the default instance first makes Show open a new one for this row
                     ' instead of reusing the one from the previous row.
-                    F_InserimentoScadenza.Close()
+                    ChiudiForm(F_InserimentoScadenza)
                     ' Set before Show, so the index is in place when the form opens.
                     g_IndiceScadenza = Val(GrigliaScadenze.Rows(i).Cells(0).FormattedValue)
                     F_InserimentoScadenza.WindowState = FormWindowState.Minimized

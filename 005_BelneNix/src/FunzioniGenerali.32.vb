@@ -213,6 +213,27 @@ Partial Module FunzioniGenerali
     End Sub
 
     ''' <summary>
+    ''' Chiude il form come fa Windows anche quando la finestra attiva è un'altra aperta con ShowDialog:
+    ''' Mono in quel caso non lo chiude (e il suo Show successivo lo porta solo avanti, senza il Load).
+    ''' Sotto Mono il dialogo attivo non conta come modale per la durata del Close; FormClosing e
+    ''' FormClosed del form girano come sempre.
+    ''' </summary>
+    Public Sub ChiudiForm(ByVal Finestra As Form)
+        Dim Attiva As Form = Form.ActiveForm
+        If Type.GetType("Mono.Runtime") Is Nothing OrElse Attiva Is Nothing OrElse Attiva Is Finestra OrElse Not Attiva.Modal Then
+            Finestra.Close()
+            Exit Sub
+        End If
+        Dim Modale As Reflection.FieldInfo = GetType(Form).GetField("is_modal", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Modale.SetValue(Attiva, False)
+        Try
+            Finestra.Close()
+        Finally
+            Modale.SetValue(Attiva, True)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Caselle di controllo di una griglia che si modifica solo da codice, come sotto Windows. Sotto Mono
     ''' la casella non di sola lettura entra in modifica e cambia da sé il proprio valore a ogni clic, e
     ''' disegna spuntato solo un Boolean True: qui la griglia è di sola lettura e un numero diverso da 0
