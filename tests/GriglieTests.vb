@@ -1,6 +1,7 @@
 ' The grids of BelneNix clicked with the mouse: the button's messages reach the grid as the message
 ' loop hands them over (its window procedure: the press, then the release).
 Imports System.Reflection
+Imports System.Runtime.InteropServices
 Imports System.Windows.Forms
 
 <Collection("BelneNix")>
@@ -57,44 +58,93 @@ Public Class GriglieTests
     <Fact>
     Public Sub PagaScadenzeClienteSaldaSoloLaScadenzaSpuntata()
         Assert.Empty(Messaggi(AddressOf Accedi))
-        EseguiMySql("INSERT INTO TabellaAnagrafiche (Codice, RagioneSociale, Cliente, Attiva) VALUES ('C001', 'Rossi Srl', 1, 1)", m_Nome & "_dati")
-        Dim cliente = EseguiMySql("SELECT Indice FROM TabellaAnagrafiche WHERE Codice = 'C001'", m_Nome & "_dati")
-        EseguiMySql("INSERT INTO TabellaScadenze (Data, IndiceAnagrafica, Anagrafica, Descrizione255, Riferimento, CodicePagamento, Pagamento, CodiceBanca, Banca, Avere, ResiduoDaPagare, TotaleImportoPagato, Aperta, Saldata, Insoluta, Visibile, Nascosta, NoteInterneScadenza, EsigibilitaIva, RegistroIva, RiferimentoDocumentoInterno, BancaFornitore, IBANFornitore) VALUES " &
-                    "('2025-01-31', " & cliente & ", 'Rossi Srl', 'A', '', '', '', '', '', 100, 100, 0, 1, 0, 0, 1, 0, '', '', '', 'FT 1', '', ''), " &
-                    "('2025-02-28', " & cliente & ", 'Rossi Srl', 'B', '', '', '', '', '', 200, 200, 0, 1, 0, 0, 1, 0, '', '', '', 'FT 1', '', '')", m_Nome & "_dati")
+        Dim cliente = ScadenzeCliente()
         ' opened and given the customer as F_Commessa does (SaldaPiùScadenze_Click)
         Dim salda = Modulo(Of BelneNix.F_SaldaPiuScadenze)()
         salda.Show()
-        Controllo(Of ComboBox)(salda, "IndiceAnagrafica").Text = CStr(cliente)
-        salda.CaricaDatiAnagrafica("Indice")
-        ' "Salda selezionate" clicked (its MouseUp shows the tick column), the amount, then A, B and B again
-        Dim radio = Controllo(Of RadioButton)(salda, "SaldaScadenzeSelezionate")
-        Dim wndProc = GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
-        wndProc.Invoke(radio, {Message.Create(radio.Handle, &H201, New IntPtr(1), New IntPtr(5 << 16 Or 5))})
-        wndProc.Invoke(radio, {Message.Create(radio.Handle, &H202, IntPtr.Zero, New IntPtr(5 << 16 Or 5))})
-        Application.DoEvents()
-        Controllo(Of TextBox)(salda, "ImportoRicevuto").Text = "100"
-        Dim griglia = Controllo(Of DataGridView)(salda, "GrigliaScadenze")
-        Clic(griglia, 7, 0)
-        Clic(griglia, 7, 1)
-        Clic(griglia, 7, 1)
+        ' the amount, then A, B and B again
+        Spunta(salda, cliente, "100", 0, 1, 1)
         Assert.Equal("100,00", Controllo(Of Label)(salda, "LabelImportoSelezionato").Text)
 
-        ' Salda: the question closed (not No), the date proposed by the InputBox taken (OK), "Pagamento effettuato!"
-        Dim testi As List(Of String)
-        Using dataSaldo As New Timer With {.Interval = 200}
-            AddHandler dataSaldo.Tick, Sub()
-                                           For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Text = "Data saldo").ToList()
-                                               f.AcceptButton.PerformClick()
-                                           Next
-                                       End Sub
-            dataSaldo.Start()
-            testi = Messaggi(Sub() Controllo(Of Button)(salda, "SaldaScadenze").PerformClick())
-        End Using
+        Dim testi = Paga(salda)
 
         Assert.Equal({"Pagare le scadenze evidenziate?", "Pagamento effettuato!"}, testi)
         Assert.Equal("A", EseguiMySql("SELECT IFNULL(GROUP_CONCAT(Descrizione255), '') FROM TabellaScadenze WHERE Saldata = 1", m_Nome & "_dati"))
         Assert.Equal("B", EseguiMySql("SELECT IFNULL(GROUP_CONCAT(Descrizione255), '') FROM TabellaScadenze WHERE Aperta = 1 AND TotaleImportoPagato = 0", m_Nome & "_dati"))
     End Sub
+
+    <Fact>
+    Public Sub PagaScadenzeClienteDalloScadenzarioSaldaLeDueScadenzeSpuntate()
+        Assert.Empty(Messaggi(AddressOf Accedi))
+        Dim cliente = ScadenzeCliente()
+        Controllo(Of ToolStripMenuItem)(Modulo(Of BelneNix.F_PrimoAvvio)(), "Scadenzario").PerformClick()
+        Application.DoEvents()
+        ' "Saldo Scadenze Multiple" opens it with ShowDialog: there 300, A and B ticked, Salda, then closed
+        Dim testi As List(Of String) = Nothing
+        Using aperta As New Timer With {.Interval = 200}
+            AddHandler aperta.Tick, Sub()
+                                        aperta.Stop()
+                                        Dim salda = Modulo(Of BelneNix.F_SaldaPiuScadenze)()
+                                        Spunta(salda, cliente, "300", 0, 1)
+                                        testi = Paga(salda)
+                                        salda.Close()
+                                    End Sub
+            aperta.Start()
+            Controllo(Of ToolStripMenuItem)(Modulo(Of BelneNix.F_Scadenzario)(), "PagaScadenzeClienteToolStripMenuItem").PerformClick()
+        End Using
+
+        Assert.Equal({"Pagare le scadenze evidenziate?", "Pagamento effettuato!"}, testi)
+        Assert.Equal("A,B", EseguiMySql("SELECT IFNULL(GROUP_CONCAT(Descrizione255 ORDER BY Descrizione255), '') FROM TabellaScadenze WHERE Saldata = 1", m_Nome & "_dati"))
+    End Sub
+
+    ''' <summary>Rossi Srl, customer, with the open due dates A (100) and B (200); returns its index.</summary>
+    Private Function ScadenzeCliente() As Object
+        EseguiMySql("INSERT INTO TabellaAnagrafiche (Codice, RagioneSociale, Cliente, Attiva) VALUES ('C001', 'Rossi Srl', 1, 1)", m_Nome & "_dati")
+        Dim cliente = EseguiMySql("SELECT Indice FROM TabellaAnagrafiche WHERE Codice = 'C001'", m_Nome & "_dati")
+        EseguiMySql("INSERT INTO TabellaScadenze (Data, IndiceAnagrafica, Anagrafica, Descrizione255, Riferimento, CodicePagamento, Pagamento, CodiceBanca, Banca, Avere, ResiduoDaPagare, TotaleImportoPagato, Aperta, Saldata, Insoluta, Visibile, Nascosta, NoteInterneScadenza, EsigibilitaIva, RegistroIva, RiferimentoDocumentoInterno, BancaFornitore, IBANFornitore) VALUES " &
+                    "('2025-01-31', " & cliente & ", 'Rossi Srl', 'A', '', '', '', '', '', 100, 100, 0, 1, 0, 0, 1, 0, '', '', '', 'FT 1', '', ''), " &
+                    "('2025-02-28', " & cliente & ", 'Rossi Srl', 'B', '', '', '', '', '', 200, 200, 0, 1, 0, 0, 1, 0, '', '', '', 'FT 1', '', '')", m_Nome & "_dati")
+        Return cliente
+    End Function
+
+    ''' <summary>In Paga scadenze: the customer, "Salda selezionate" clicked (its MouseUp shows the tick column),
+    ''' the amount, then a click on the tick column of each row given.</summary>
+    Private Shared Sub Spunta(ByVal salda As BelneNix.F_SaldaPiuScadenze, ByVal cliente As Object, ByVal importo As String, ByVal ParamArray righe() As Integer)
+        Controllo(Of ComboBox)(salda, "IndiceAnagrafica").Text = CStr(cliente)
+        salda.CaricaDatiAnagrafica("Indice")
+        Dim radio = Controllo(Of RadioButton)(salda, "SaldaScadenzeSelezionate")
+        Dim wndProc = GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
+        wndProc.Invoke(radio, {Message.Create(radio.Handle, &H201, New IntPtr(1), New IntPtr(5 << 16 Or 5))})
+        wndProc.Invoke(radio, {Message.Create(radio.Handle, &H202, IntPtr.Zero, New IntPtr(5 << 16 Or 5))})
+        Application.DoEvents()
+        Controllo(Of TextBox)(salda, "ImportoRicevuto").Text = importo
+        For Each riga In righe
+            Clic(Controllo(Of DataGridView)(salda, "GrigliaScadenze"), 7, riga)
+        Next
+    End Sub
+
+    ''' <summary>Salda, with the window manager's part (Xvfb has none: the input focus, from which Mono takes the active
+    ''' window, to the box on top, then to Paga scadenze again): the question closed (not No), the date proposed by the
+    ''' InputBox taken (OK); returns the messages.</summary>
+    Private Shared Function Paga(ByVal salda As Form) As List(Of String)
+        Dim display = CType(GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11").GetField("DisplayHandle", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing), IntPtr)
+        Dim testi As New List(Of String)
+        Using finestre As New Timer With {.Interval = 200}
+            AddHandler finestre.Tick, Sub()
+                                          For Each f In Application.OpenForms.Cast(Of Form).ToList()
+                                              Dim testo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                              If testo IsNot Nothing Then XSetInputFocus(display, f.Handle, 1, IntPtr.Zero) : testi.Add(CStr(testo.GetValue(f))) : f.Close()
+                                              If f.Text = "Data saldo" Then f.AcceptButton.PerformClick() : XSetInputFocus(display, salda.Handle, 1, IntPtr.Zero)
+                                          Next
+                                      End Sub
+            finestre.Start()
+            Controllo(Of Button)(salda, "SaldaScadenze").PerformClick()
+        End Using
+        Return testi
+    End Function
+
+    <DllImport("libX11")>
+    Private Shared Function XSetInputFocus(ByVal display As IntPtr, ByVal finestra As IntPtr, ByVal ripristino As Integer, ByVal tempo As IntPtr) As Integer
+    End Function
 
 End Class
