@@ -213,23 +213,27 @@ Partial Module FunzioniGenerali
     End Sub
 
     ''' <summary>
-    ''' Chiude il form come fa Windows anche quando la finestra attiva è un'altra aperta con ShowDialog:
-    ''' Mono in quel caso non lo chiude (e il suo Show successivo lo porta solo avanti, senza il Load).
-    ''' Sotto Mono il dialogo attivo non conta come modale per la durata del Close; FormClosing e
-    ''' FormClosed del form girano come sempre.
+    ''' Chiude il form come fa Windows anche mentre è aperta una finestra con ShowDialog: Mono non lo chiude
+    ''' se la finestra attiva è quel dialogo, né se il form era già aperto (ShowDialog lo disattiva), e il suo
+    ''' Show successivo lo porta solo avanti, senza il Load. Sotto Mono, per la durata del Close, il dialogo
+    ''' attivo non conta come modale e il form è attivo; FormClosing e FormClosed girano come sempre.
     ''' </summary>
     Public Sub ChiudiForm(ByVal Finestra As Form)
-        Dim Attiva As Form = Form.ActiveForm
-        If Type.GetType("Mono.Runtime") Is Nothing OrElse Attiva Is Nothing OrElse Attiva Is Finestra OrElse Not Attiva.Modal Then
+        If Type.GetType("Mono.Runtime") Is Nothing Then
             Finestra.Close()
             Exit Sub
         End If
         Dim Modale As Reflection.FieldInfo = GetType(Form).GetField("is_modal", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-        Modale.SetValue(Attiva, False)
+        Dim Attiva As Form = Form.ActiveForm
+        Dim Dialogo As Boolean = Attiva IsNot Nothing AndAlso Attiva IsNot Finestra AndAlso Attiva.Modal
+        Dim Disattivato As Boolean = Not Finestra.Enabled
+        If Dialogo Then Modale.SetValue(Attiva, False)
+        Finestra.Enabled = True
         Try
             Finestra.Close()
         Finally
-            Modale.SetValue(Attiva, True)
+            If Dialogo Then Modale.SetValue(Attiva, True)
+            If Disattivato AndAlso Not Finestra.IsDisposed Then Finestra.Enabled = False
         End Try
     End Sub
 
