@@ -159,9 +159,11 @@ Partial Public Class F_Commessa
         Cursor = Cursors.WaitCursor
         If IndiceCommessa.Text <> "" Then CaricaDatiCommessa("Indice")
         Cursor = Cursors.Default
-        DescrizioneCommessa.DropDownStyle = ComboBoxStyle.Simple
-        Application.DoEvents()
-        DescrizioneCommessa.DropDownStyle = ComboBoxStyle.DropDownList
+        If Type.GetType("Mono.Runtime") Is Nothing Then
+            DescrizioneCommessa.DropDownStyle = ComboBoxStyle.Simple
+            Application.DoEvents()
+            DescrizioneCommessa.DropDownStyle = ComboBoxStyle.DropDownList
+        End If
         On Error GoTo 0
     End Sub
 

@@ -249,9 +249,11 @@ Partial Public Class F_CreazioneMultiplaDocumenti
         Cursor = Cursors.WaitCursor
         CaricaDatiAnagrafica("Indice")
         Cursor = Cursors.Default
-        RagioneSociale.DropDownStyle = ComboBoxStyle.Simple
-        System.Windows.Forms.Application.DoEvents()
-        RagioneSociale.DropDownStyle = ComboBoxStyle.DropDown
+        If Type.GetType("Mono.Runtime") Is Nothing Then
+            RagioneSociale.DropDownStyle = ComboBoxStyle.Simple
+            System.Windows.Forms.Application.DoEvents()
+            RagioneSociale.DropDownStyle = ComboBoxStyle.DropDown
+        End If
         On Error GoTo 0
     End Sub
 
