@@ -1,6 +1,6 @@
 ' The events of BelneNix's screens that had no handler (issue 22), used from the main menu as the user
 ' uses them: inventories browsed, a date double-clicked, keys in the lines of the multiple creation,
-' the VAT settlement.
+' the VAT settlement; the list of Scheda Commessa's descriptions browsed with a key (issue 62).
 Imports System.Reflection
 Imports System.Windows.Forms
 
@@ -115,6 +115,27 @@ Public Class FormEventiTests
         Assert.Equal("0,00 €", debito.Text)
         Assert.True(debito.Visible)
         Assert.False(Controllo(Of Label)(registro, "IvaDaVersareACredito").Visible)
+    End Sub
+
+    <Fact>
+    Public Sub FrecciaNellElencoApertoDelleCommesseCaricaLaSuccessiva()
+        Assert.Empty(Messaggi(AddressOf Accedi))
+        EseguiMySql("INSERT INTO TabellaCommesse (Codice, Descrizione, Annotazioni, Attiva) VALUES ('C1', 'Alfa', '', 1), ('C2', 'Beta', '', 1), ('C3', 'Gamma', '', 1)", m_Nome & "_dati")
+        GetType(BelneNix.F_Documenti).Assembly.GetType("BelneNix.FunzioniGenerali").GetMethod("CaricaDatasetGenericoDiAppoggio").Invoke(Nothing, {"TabellaCommesse"})
+        Controllo(Of ToolStripMenuItem)(Modulo(Of BelneNix.F_PrimoAvvio)(), "ConsultaCommesse").PerformClick()
+        Dim commessa = Modulo(Of BelneNix.F_Commessa)()
+        Dim descrizione = Controllo(Of ComboBox)(commessa, "DescrizioneCommessa")
+        descrizione.Focus()
+        descrizione.SelectedIndex = 0
+        Application.DoEvents()
+
+        ' the list open, Down (WM_KEYDOWN to the combo): under Mono the program died of it
+        descrizione.DroppedDown = True
+        GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(descrizione, {Message.Create(descrizione.Handle, &H100, New IntPtr(Keys.Down), IntPtr.Zero)})
+        Application.DoEvents()
+
+        Assert.Equal("C2", Controllo(Of TextBox)(commessa, "CodiceCommessa").Text)
+        Assert.Equal("Beta", descrizione.Text)
     End Sub
 
 End Class
