@@ -1,6 +1,6 @@
 ' BelneNix documents from the program's start, driven as the user drives them: saved documents
 ' reopened from the list and from Indietro, a purchase invoice, an archive article with the
-' agent's commission and the "Altri dati gestionali" of the rows.
+' agent's commission, the "Altri dati gestionali" of the rows and a supplier's e-invoice imported.
 Imports System.Reflection
 Imports System.Windows.Forms
 
@@ -226,6 +226,50 @@ Public Class DocumentiTests
             End Using
             Assert.Equal({"ODA Ordine 12", "CIG Z123", "ODA Ordine 13"}, voci)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub FatturaXMLImportataConUnaFatturaDaFornitoreApertaNeCreaUnAltra()
+        Assert.Empty(Messaggi(AddressOf Accedi))
+        Dim aperta = NuovoDocumento("NuovoDocumentoFornitore", "FAF", {"Acquisto", "2", "10"})
+        Dim testi = Messaggi(Sub()
+                                 Controllo(Of ComboBox)(aperta, "RagioneSociale").Text = "Fornitore Srl"
+                                 Controllo(Of TextBox)(aperta, "RiferimentoDocumento").Text = "Fattura"
+                                 Controllo(Of TextBox)(aperta, "NumeroDocumentoRiferimento").Text = "F7"
+                                 Controllo(Of TextBox)(aperta, "DataDocumentoRiferimento").Text = Today.ToString("dd/MM/yyyy")
+                                 Controllo(Of Button)(aperta, "InserisciRiferimento").PerformClick()
+                             End Sub)
+        testi.AddRange(Salva(aperta))
+        Assert.Empty(testi)
+        Dim indice As String = Controllo(Of TextBox)(aperta, "Indice").Text
+        Dim xml As String = Path.Combine(m_AppData.Cartella, "IT03456789019_00001.xml")
+        File.WriteAllText(xml, "<?xml version=""1.0"" encoding=""UTF-8""?><p:FatturaElettronica versione=""FPR12"" xmlns:p=""http://ivaservizi.agenziaentrate.gov.it/docs/xsd/fatture/v1.2""><FatturaElettronicaHeader>" &
+            "<CedentePrestatore><DatiAnagrafici><IdFiscaleIVA><IdPaese>IT</IdPaese><IdCodice>03456789019</IdCodice></IdFiscaleIVA><Anagrafica><Denominazione>Alfa Forniture Srl</Denominazione></Anagrafica></DatiAnagrafici>" &
+            "<Sede><Indirizzo>Via Verdi 1</Indirizzo><CAP>20100</CAP><Comune>Milano</Comune><Nazione>IT</Nazione></Sede></CedentePrestatore>" &
+            "<CessionarioCommittente><DatiAnagrafici><Anagrafica><Denominazione>Ditta Prova</Denominazione></Anagrafica></DatiAnagrafici></CessionarioCommittente></FatturaElettronicaHeader>" &
+            "<FatturaElettronicaBody><DatiGenerali><DatiGeneraliDocumento><TipoDocumento>TD01</TipoDocumento><Divisa>EUR</Divisa><Data>2025-03-01</Data><Numero>A-1</Numero><ImportoTotaleDocumento>18.30</ImportoTotaleDocumento></DatiGeneraliDocumento></DatiGenerali>" &
+            "<DatiBeniServizi><DettaglioLinee><NumeroLinea>1</NumeroLinea><Descrizione>Viti</Descrizione><Quantita>10.00</Quantita><PrezzoUnitario>1.50</PrezzoUnitario><PrezzoTotale>15.00</PrezzoTotale><AliquotaIVA>22.00</AliquotaIVA></DettaglioLinee></DatiBeniServizi></FatturaElettronicaBody></p:FatturaElettronica>")
+
+        ' Importazione documento XML of the main window (its ShowDialog), the saved invoice still open: the file, the document to create and
+        ' Importa; the new document saved, then the import window closed
+        Using timer As New Timer With {.Interval = 100}
+            AddHandler timer.Tick, Sub()
+                                       Dim dialogo = Modulo(Of BelneNix.F_ImportazioneDocumentiXML)()
+                                       If Not dialogo.Visible Then Exit Sub
+                                       timer.Stop()
+                                       Controllo(Of TextBox)(dialogo, "PercorsoFile").Text = xml
+                                       dialogo.AggiornaTreeview()
+                                       Controllo(Of ComboBox)(dialogo, "Doc").Text = "Fattura da Fornitore  (FAF)"
+                                       Controllo(Of Button)(dialogo, "Importa").PerformClick()
+                                       Salva(Modulo(Of BelneNix.F_Documenti)())
+                                       dialogo.Close()
+                                   End Sub
+            timer.Start()
+            Messaggi(Sub() Controllo(Of ToolStripMenuItem)(Modulo(Of BelneNix.F_PrimoAvvio)(), "ImportazioneFE").PerformClick())
+        End Using
+
+        Assert.Equal("Fornitore Srl 24.4, Alfa Forniture Srl 18.3", EseguiMySql("SELECT GROUP_CONCAT(RagioneSociale, ' ', TotaleDocumento ORDER BY Indice SEPARATOR ', ') FROM TabellaDocumenti WHERE CodiceDocumento = 'FAF'", Dati))
+        Assert.Equal("Acquisto", EseguiMySql("SELECT GROUP_CONCAT(Descrizione) FROM TabellaRighe WHERE IndiceDocumento = " & indice, Dati))
     End Sub
 
 End Class
