@@ -41,7 +41,7 @@ Public Class F_ComunicazioneDataBaseWeb
 
             ' Keeps the success text visible 300 ms; the UI thread is blocked meanwhile.
             System.Threading.Thread.Sleep(300)
-            Me.Close()
+            ChiudiForm(Me)
         End If
     End Sub
 End Class

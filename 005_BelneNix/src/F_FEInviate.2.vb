@@ -126,6 +126,11 @@ Partial Public Class F_FEInviate
             ' turns any non-ASCII character into "?".
             Autentificazione.Password = System.Text.Encoding.ASCII.GetBytes(g_PasswordCifratazalvoVo)
             '--------------------'
+            If Not File.Exists(g_PercorsoDBFE) = True Then
+                MsgBox("Errore imprevisto! Si consiglia di chiudere BelneNix ed eseguire un'ottimizzazione del database.", MsgBoxStyle.Exclamation)
+                Me.Close()
+                Exit Sub
+            End If
             If ConnessioneDBFE.State = ConnectionState.Closed Then
                 ' The connection string is only assigned while the connection is closed, because
                 ' changing it on an open OleDbConnection throws.

@@ -117,6 +117,11 @@ Partial Public Class F_FERicevute
         Me.OmettiCodiceArticolo.Checked = Converti10(LeggiVarInteger("F_FERicevute_OmettiCodiceArticolo"))
         Me.EsportaMetaDati.Checked = Converti10(LeggiVarInteger("F_FERicevute_EsportaMetaDati"))
         Me.EsportaFatturaFirmata.Checked = Converti10(LeggiVarInteger("F_FERicevute_EsportaFatturaFirmata"))
+        If Not File.Exists(g_PercorsoDBFE) = True Then
+            MsgBox("Errore imprevisto! Si consiglia di chiudere BelneNix ed eseguire un'ottimizzazione del database.", MsgBoxStyle.Exclamation)
+            Me.Close()
+            Exit Sub
+        End If
         If ConnessioneDBFE.State = ConnectionState.Closed Then
             ConnessioneDBFE.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & g_PercorsoDBFE & ";Jet OLEDB:Database Password=ARCHIVE_PASSWORD_PLACEHOLDER"
             ConnessioneDBFE.Open()

@@ -13,12 +13,12 @@ Public Class F_MsgBox
 
     Private Sub TimerChiusura_Tick(sender As Object, e As System.EventArgs) Handles TimerChiusura.Tick
         TimerChiusura.Stop()
-        Me.Close()
+        ChiudiForm(Me)
     End Sub
 
     Private Sub LabelMessaggio_Click(sender As Object, e As System.EventArgs) Handles LabelMessaggio.Click
         TimerChiusura.Stop()
-        Me.Close()
+        ChiudiForm(Me)
     End Sub
 
 End Class

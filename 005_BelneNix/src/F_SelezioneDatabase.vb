@@ -30,6 +30,7 @@ Public Class F_SelezioneDatabase
         g_VersioneApp = g_Versione
 
         CreaCartelleDiLavoro()
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then AddHandler Application.Idle, AddressOf RipristinaContestoDialoghi
 
         ControlloConfigurazioniWindowsErrate()
 

@@ -215,8 +215,8 @@ Partial Module FunzioniGenerali
     ''' <summary>
     ''' Chiude il form come fa Windows anche mentre è aperta una finestra con ShowDialog: Mono non lo chiude
     ''' se la finestra attiva è quel dialogo, né se il form era già aperto (ShowDialog lo disattiva), e il suo
-    ''' Show successivo lo porta solo avanti, senza il Load. Sotto Mono, per la durata del Close, il dialogo
-    ''' attivo non conta come modale e il form è attivo; FormClosing e FormClosed girano come sempre.
+    ''' Show successivo lo porta solo avanti, senza il Load. Sotto Mono, per la durata del Close, nessun
+    ''' dialogo aperto conta come modale e il form è attivo; FormClosing e FormClosed girano come sempre.
     ''' </summary>
     Public Sub ChiudiForm(ByVal Finestra As Form)
         If Type.GetType("Mono.Runtime") Is Nothing Then
@@ -224,17 +224,34 @@ Partial Module FunzioniGenerali
             Exit Sub
         End If
         Dim Modale As Reflection.FieldInfo = GetType(Form).GetField("is_modal", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-        Dim Attiva As Form = Form.ActiveForm
-        Dim Dialogo As Boolean = Attiva IsNot Nothing AndAlso Attiva IsNot Finestra AndAlso Attiva.Modal
+        Dim Dialoghi As New List(Of Form)
+        For Each Aperto As Form In Application.OpenForms
+            If Aperto IsNot Finestra AndAlso Aperto.Modal Then Dialoghi.Add(Aperto)
+        Next
         Dim Disattivato As Boolean = Not Finestra.Enabled
-        If Dialogo Then Modale.SetValue(Attiva, False)
+        For Each Dialogo As Form In Dialoghi : Modale.SetValue(Dialogo, False) : Next
         Finestra.Enabled = True
         Try
             Finestra.Close()
         Finally
-            If Dialogo Then Modale.SetValue(Attiva, True)
+            For Each Dialogo As Form In Dialoghi : Modale.SetValue(Dialogo, True) : Next
             If Disattivato AndAlso Not Finestra.IsDisposed Then Finestra.Enabled = False
+            RipristinaContestoDialoghi(Nothing, EventArgs.Empty)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Sotto Mono, alla fine di ogni ciclo modale annidato (un MsgBox, un altro ShowDialog) il dialogo
+    ''' rimasto aperto perde il proprio ApplicationContext; da allora ogni form aperto da lì con Show è
+    ''' rimandato dietro al dialogo, che si tiene i tasti e rifiuta il Close del form. Qui ogni form
+    ''' modale aperto senza contesto ne riceve uno nuovo, come prima del MsgBox. Agganciato ad
+    ''' Application.Idle all'avvio e chiamato da ChiudiForm.
+    ''' </summary>
+    Public Sub RipristinaContestoDialoghi(ByVal sender As Object, ByVal e As EventArgs)
+        Dim Contesto As Reflection.FieldInfo = GetType(Form).GetField("context", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        For Each Aperto As Form In Application.OpenForms
+            If Aperto.Modal AndAlso Contesto.GetValue(Aperto) Is Nothing Then Contesto.SetValue(Aperto, New ApplicationContext)
+        Next
     End Sub
 
     ''' <summary>
