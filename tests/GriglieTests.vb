@@ -144,7 +144,7 @@ Public Class GriglieTests
     End Function
 
     <DllImport("libX11")>
-    Private Shared Function XSetInputFocus(ByVal display As IntPtr, ByVal finestra As IntPtr, ByVal ripristino As Integer, ByVal tempo As IntPtr) As Integer
+    Friend Shared Function XSetInputFocus(ByVal display As IntPtr, ByVal finestra As IntPtr, ByVal ripristino As Integer, ByVal tempo As IntPtr) As Integer
     End Function
 
 End Class

@@ -220,6 +220,48 @@ Public Class MagazzinoTests
     End Sub
 
     <Fact>
+    Public Sub SchedaApertaDallElencoDiConfiguraPulsantiSalvataDueVolte()
+        Assert.Empty(Messaggi(AddressOf Accedi))
+        Dim dati As String = m_Nome & "_dati"
+        EseguiMySql("INSERT INTO TabellaArticoli (Codice, Descrizione, Tipologia, ArticoloAttivo, Magazzino01) VALUES ('ART1', 'Vite', 'Articolo', 1, 1)", dati)
+        Assert.Empty(Messaggi(Sub() Controllo(Of ToolStripMenuItem)(Modulo(Of BelneNix.F_PrimoAvvio)(), "VenditaAlBanco").PerformClick()))
+        Dim banco = Modulo(Of BelneNix.F_Banco)()
+        Dim configura = Controllo(Of CheckBox)(banco, "AbilitaConfigurazionePulsante")
+        Clic(configura) : Clic(configura, "OnMouseUp")
+        ' Articolo1 opens the article list with ShowDialog: there Invio on ART1 opens its card, saved (Sì) as "Vite A",
+        ' then as "Vite B", each time once the save's "Aggiornamento database" window has gone
+        Dim display = CType(GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11").GetField("DisplayHandle", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing), IntPtr)
+        Dim testi As New List(Of String)
+        Using aperta As New Timer With {.Interval = 200}
+            AddHandler aperta.Tick, Sub()
+                                        aperta.Stop()
+                                        Dim elenco = Modulo(Of BelneNix.F_Magazzino)()
+                                        Dim griglia = Controllo(Of DataGridView)(elenco, "Griglia")
+                                        SessioneBelneNix.Clic(griglia, 1, 0)
+                                        GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(griglia, {Message.Create(griglia.Handle, &H100, New IntPtr(Keys.Enter), New IntPtr(1))})
+                                        Dim scheda = Modulo(Of BelneNix.F_SchedaArticolo)()
+                                        Dim salvataggio = Controllo(Of System.ComponentModel.BackgroundWorker)(scheda, "BackgroundWorker1")
+                                        For Each descrizione In {"Vite A", "Vite B"}
+                                            Controllo(Of TextBox)(scheda, "Descrizione").Text = descrizione
+                                            ' the window manager's part: the list (the open modal window) active again after the question
+                                            testi.AddRange(Conferma(Sub()
+                                                                        Controllo(Of ToolStripMenuItem)(scheda, "SalvaArticolo").PerformClick()
+                                                                        Dim limite = Date.Now.AddSeconds(5)
+                                                                        Do While salvataggio.IsBusy AndAlso Date.Now < limite
+                                                                            Application.DoEvents()
+                                                                        Loop
+                                                                    End Sub, Sub(f) GriglieTests.XSetInputFocus(display, f.Handle, 1, IntPtr.Zero)))
+                                        Next
+                                        elenco.Close()
+                                    End Sub
+            aperta.Start()
+            Controllo(Of Button)(banco, "Articolo1").PerformClick()
+        End Using
+        Assert.Equal({"Attenzione salvare le modifiche apportate all'articolo selezionato?", "Attenzione salvare le modifiche apportate all'articolo selezionato?"}, testi)
+        Assert.Equal("Vite B", EseguiMySql("SELECT Descrizione FROM TabellaArticoli", dati))
+    End Sub
+
+    <Fact>
     Public Sub LottoTrovatoECancellatoDallaRicercaLotti()
         Assert.Empty(Messaggi(AddressOf Accedi))
         Dim dati As String = m_Nome & "_dati"
