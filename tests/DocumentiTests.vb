@@ -1,6 +1,7 @@
 ' BelneNix documents from the program's start, driven as the user drives them: saved documents
 ' reopened from the list and from Indietro, a purchase invoice, an archive article with the
-' agent's commission, the "Altri dati gestionali" of the rows and a supplier's e-invoice imported.
+' agent's commission, the "Altri dati gestionali" of the rows, a supplier's e-invoice imported and
+' FE Ricevute opened before the local FE archive exists.
 Imports System.Reflection
 Imports System.Windows.Forms
 
@@ -270,6 +271,18 @@ Public Class DocumentiTests
 
         Assert.Equal("Fornitore Srl 24.4, Alfa Forniture Srl 18.3", EseguiMySql("SELECT GROUP_CONCAT(RagioneSociale, ' ', TotaleDocumento ORDER BY Indice SEPARATOR ', ') FROM TabellaDocumenti WHERE CodiceDocumento = 'FAF'", Dati))
         Assert.Equal("Acquisto", EseguiMySql("SELECT GROUP_CONCAT(Descrizione) FROM TabellaRighe WHERE IndiceDocumento = " & indice, Dati))
+    End Sub
+
+    <Fact>
+    Public Sub FERicevuteSenzaArchivioFELocaleDaIlMessaggioENonRestaAperta()
+        Assert.Empty(Messaggi(AddressOf Accedi))
+        ' no DBFE.mdb yet (AggiornaSituazioneLocaleFE has not run): Ricevute opened as the login opens it once the
+        ' hub accepts the credentials (F_InviaFatturaXMLzalvoVo.Accedi_Click)
+        Dim ricevute = Modulo(Of BelneNix.F_FERicevute)()
+        Dim testi = Messaggi(AddressOf ricevute.Show)
+
+        Assert.Equal({"Errore imprevisto! Si consiglia di chiudere BelneNix ed eseguire un'ottimizzazione del database."}, testi)
+        Assert.True(ricevute.IsDisposed)
     End Sub
 
 End Class
