@@ -80,13 +80,15 @@ Public Class GriglieTests
         Controllo(Of ToolStripMenuItem)(Modulo(Of BelneNix.F_PrimoAvvio)(), "Scadenzario").PerformClick()
         Application.DoEvents()
         ' "Saldo Scadenze Multiple" opens it with ShowDialog: there 300, A and B ticked, Salda, then closed
-        Dim testi As List(Of String) = Nothing
+        Dim testi As List(Of String) = Nothing, abilitata As Boolean
         Using aperta As New Timer With {.Interval = 200}
             AddHandler aperta.Tick, Sub()
                                         aperta.Stop()
                                         Dim salda = Modulo(Of BelneNix.F_SaldaPiuScadenze)()
                                         Spunta(salda, cliente, "300", 0, 1)
                                         testi = Paga(salda)
+                                        ' Mono takes input only in a window it has not left disabled after the question and the InputBox
+                                        abilitata = CBool(GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("IsEnabled", BindingFlags.NonPublic Or BindingFlags.Static).Invoke(Nothing, {salda.Handle}))
                                         salda.Close()
                                     End Sub
             aperta.Start()
@@ -94,6 +96,7 @@ Public Class GriglieTests
         End Using
 
         Assert.Equal({"Pagare le scadenze evidenziate?", "Pagamento effettuato!"}, testi)
+        Assert.True(abilitata)
         Assert.Equal("A,B", EseguiMySql("SELECT IFNULL(GROUP_CONCAT(Descrizione255 ORDER BY Descrizione255), '') FROM TabellaScadenze WHERE Saldata = 1", m_Nome & "_dati"))
     End Sub
 

@@ -244,13 +244,14 @@ Partial Module FunzioniGenerali
     ''' Sotto Mono, alla fine di ogni ciclo modale annidato (un MsgBox, un altro ShowDialog) il dialogo
     ''' rimasto aperto perde il proprio ApplicationContext; da allora ogni form aperto da lì con Show è
     ''' rimandato dietro al dialogo, che si tiene i tasti e rifiuta il Close del form. Qui ogni form
-    ''' modale aperto senza contesto ne riceve uno nuovo, come prima del MsgBox. Agganciato ad
+    ''' modale aperto senza contesto ne riceve uno nuovo, come prima del MsgBox; non mentre è disattivato da
+    ''' un ShowDialog aperto sopra (Mono lo riattiverebbe solo senza contesto: resterebbe disattivato). Agganciato ad
     ''' Application.Idle all'avvio e chiamato da ChiudiForm.
     ''' </summary>
     Public Sub RipristinaContestoDialoghi(ByVal sender As Object, ByVal e As EventArgs)
         Dim Contesto As Reflection.FieldInfo = GetType(Form).GetField("context", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         For Each Aperto As Form In Application.OpenForms
-            If Aperto.Modal AndAlso Contesto.GetValue(Aperto) Is Nothing Then Contesto.SetValue(Aperto, New ApplicationContext)
+            If Aperto.Modal AndAlso Aperto.Enabled AndAlso Contesto.GetValue(Aperto) Is Nothing Then Contesto.SetValue(Aperto, New ApplicationContext)
         Next
     End Sub
 
