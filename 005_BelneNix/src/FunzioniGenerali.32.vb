@@ -244,9 +244,9 @@ Partial Module FunzioniGenerali
     ''' Sotto Mono, alla fine di ogni ciclo modale annidato (un MsgBox, un altro ShowDialog) il dialogo
     ''' rimasto aperto perde il proprio ApplicationContext; da allora ogni form aperto da lì con Show è
     ''' rimandato dietro al dialogo, che si tiene i tasti e rifiuta il Close del form. Qui ogni form
-    ''' modale aperto senza contesto ne riceve uno nuovo, come prima del MsgBox; non mentre è disattivato da
-    ''' un ShowDialog aperto sopra (Mono lo riattiverebbe solo senza contesto: resterebbe disattivato). Agganciato ad
-    ''' Application.Idle all'avvio e chiamato da ChiudiForm.
+    ''' modale aperto senza contesto ne riceve uno nuovo, come prima del MsgBox; non mentre un ShowDialog
+    ''' aperto sopra lo tiene disattivato (Mono riattiva la finestra solo a un form senza contesto).
+    ''' Agganciato ad Application.Idle all'avvio e chiamato da ChiudiForm.
     ''' </summary>
     Public Sub RipristinaContestoDialoghi(ByVal sender As Object, ByVal e As EventArgs)
         Dim Contesto As Reflection.FieldInfo = GetType(Form).GetField("context", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
