@@ -272,4 +272,79 @@ Public Class DocumentiTests
         Assert.Equal("Acquisto", EseguiMySql("SELECT GROUP_CONCAT(Descrizione) FROM TabellaRighe WHERE IndiceDocumento = " & indice, Dati))
     End Sub
 
+    <Fact>
+    Public Sub TabellaPagamentiDiUnaFatturaApertaDallEstrattoContoDopoUnMessaggioVieneAvantiESiChiude()
+        Assert.Empty(Messaggi(AddressOf Accedi))
+        Dim documento = NuovoDocumento("NuovoDocumento", "FA", {"Consulenza", "1", "10"})
+        EseguiMySql("INSERT INTO TabellaAnagrafiche (Codice, RagioneSociale, Cliente, Attiva) VALUES ('C001', 'Rossi Srl', 1, 1)", Dati)
+        Controllo(Of ComboBox)(documento, "IndiceAnagrafica").Text = CStr(EseguiMySql("SELECT Indice FROM TabellaAnagrafiche WHERE Codice = 'C001'", Dati))
+        Controllo(Of ComboBox)(documento, "RagioneSociale").Text = "Rossi Srl"
+        ScegliPagamento(documento, "Bonifico 30 GG DF")
+        Salva(documento)
+        documento.Close()
+        ' Estratto Conto, the invoice's link, "Aprire il documento selezionato?" Yes: the invoice in ShowDialog; there a
+        ' message box (F7's question, closed), then the payment's "...": its Tabella Pagamenti, then its Chiudi
+        Controllo(Of ToolStripMenuItem)(Modulo(Of BelneNix.F_PrimoAvvio)(), "EstrattoContoClientiFornitori").PerformClick()
+        Dim estratto = Modulo(Of BelneNix.F_SituazioneCompletaPagamentiAnagrafiche)()
+        Controllo(Of ToolStripMenuItem)(estratto, "VisualizzaEstratti").PerformClick()
+        Dim griglia = Controllo(Of DataGridView)(estratto, "Griglia")
+        griglia.CurrentCell = griglia.Rows.Cast(Of DataGridViewRow).First(Function(r) Val(r.Cells(10).FormattedValue) > 0).Cells(3)
+        Dim pagamenti As Form = Nothing, davanti As Form = Nothing, aperta As Boolean
+        Using timer As New Timer With {.Interval = 200}
+            AddHandler timer.Tick, Sub()
+                                       Dim domanda = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.AcceptButton IsNot Nothing AndAlso f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance) IsNot Nothing)
+                                       If domanda IsNot Nothing Then domanda.AcceptButton.PerformClick() : Exit Sub
+                                       Dim dialogo = Modulo(Of BelneNix.F_Documenti)()
+                                       If Not dialogo.Modal Then Exit Sub
+                                       timer.Stop()
+                                       Messaggi(Sub() Tasto(dialogo, Keys.F7))
+                                       Controllo(Of Button)(dialogo, "ApriPagamento").PerformClick()
+                                       pagamenti = Modulo(Of BelneNix.F_TabellaPagamenti)()
+                                       FinestraAttiva(pagamenti, Sub()
+                                                                     davanti = Form.ActiveForm
+                                                                     Controllo(Of ToolStripMenuItem)(pagamenti, "Chiudi").PerformClick()
+                                                                     aperta = pagamenti.Visible
+                                                                 End Sub)
+                                       dialogo.Close()
+                                   End Sub
+            timer.Start()
+            GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(griglia, {EventArgs.Empty})
+        End Using
+        Assert.Same(pagamenti, davanti)
+        Assert.False(aperta)
+    End Sub
+
+    ''' <summary>The window manager's part Xvfb lacks: the window becomes the active one (the root window's
+    ''' _NET_ACTIVE_WINDOW), and each _NET_ACTIVE_WINDOW request the program then sends is honoured the same way;
+    ''' then the action, then the property goes (Mono takes the active window from the input focus again).</summary>
+    Private Shared Sub FinestraAttiva(ByVal finestra As Form, ByVal azione As Action)
+        Dim x = XOpenDisplay(IntPtr.Zero), radice = XDefaultRootWindow(x), atomo = XInternAtom(x, "_NET_ACTIVE_WINDOW", False)
+        XSelectInput(x, radice, New IntPtr(&H80000))
+        Dim evento(23) As IntPtr, attiva = finestra.Handle
+        Do Until attiva = IntPtr.Zero
+            XChangeProperty(x, radice, atomo, New IntPtr(33), 32, 0, {attiva}, 1)
+            XSync(x, False)
+            Threading.Thread.Sleep(200) : Application.DoEvents() : XSync(x, False)
+            attiva = IntPtr.Zero
+            While XPending(x) > 0
+                XNextEvent(x, evento)
+                If evento(0).ToInt32() = 33 AndAlso evento(5) = atomo Then attiva = evento(4)
+            End While
+        Loop
+        azione()
+        XDeleteProperty(x, radice, atomo)
+        XCloseDisplay(x)
+    End Sub
+
+    Private Declare Function XOpenDisplay Lib "libX11" (ByVal nome As IntPtr) As IntPtr
+    Private Declare Function XDefaultRootWindow Lib "libX11" (ByVal x As IntPtr) As IntPtr
+    Private Declare Function XInternAtom Lib "libX11" (ByVal x As IntPtr, ByVal nome As String, ByVal esistente As Boolean) As IntPtr
+    Private Declare Function XSelectInput Lib "libX11" (ByVal x As IntPtr, ByVal finestra As IntPtr, ByVal maschera As IntPtr) As Integer
+    Private Declare Function XChangeProperty Lib "libX11" (ByVal x As IntPtr, ByVal finestra As IntPtr, ByVal proprieta As IntPtr, ByVal tipo As IntPtr, ByVal formato As Integer, ByVal modo As Integer, ByVal dati As IntPtr(), ByVal n As Integer) As Integer
+    Private Declare Function XSync Lib "libX11" (ByVal x As IntPtr, ByVal scarta As Boolean) As Integer
+    Private Declare Function XPending Lib "libX11" (ByVal x As IntPtr) As Integer
+    Private Declare Function XNextEvent Lib "libX11" (ByVal x As IntPtr, ByVal evento As IntPtr()) As Integer
+    Private Declare Function XDeleteProperty Lib "libX11" (ByVal x As IntPtr, ByVal finestra As IntPtr, ByVal proprieta As IntPtr) As Integer
+    Private Declare Function XCloseDisplay Lib "libX11" (ByVal x As IntPtr) As Integer
+
 End Class
