@@ -324,6 +324,8 @@ Public Class DocumentiTests
             timer.Start()
             GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(griglia, {EventArgs.Empty})
         End Using
+        ' closed after ShowDialog, the invoice is not disposed: a later test's new document would load into it
+        Modulo(Of BelneNix.F_Documenti)().Dispose()
         Assert.Same(pagamenti, davanti)
         Assert.False(aperta)
     End Sub
