@@ -371,7 +371,7 @@ namespace FP_Epson
 			this.Griglia.Columns["IVA"].Width = 40;
 			this.Griglia.Columns["Rep"].Width = 40;
 			this.Griglia.Columns["Tipo"].Width = 80;
-			// Row values are placed in XML attributes as read; ConvertiInStringa is not applied
+			// Row texts are escaped for XML attributes; ConvertiInStringa is not applied
 			// here.
 			DatiDaInviare = "<printerFiscalReceipt><beginFiscalReceipt operator=\"" + FP_Operator + "\" />";
 			for (int Cont_R = 0, loopTo4 = T.Rows.Count - 1; Cont_R <= loopTo4; Cont_R++) {
@@ -382,13 +382,13 @@ namespace FP_Epson
 				//#### SE E' UN ARTICOLO ###
 				//#########################
 				if (ielem == Strings.LCase("Articolo")) {
-					DatiDaInviare = Conversions.ToString(Operators.ConcatenateObject(Operators.ConcatenateObject(Operators.ConcatenateObject(Operators.ConcatenateObject(Operators.ConcatenateObject(Operators.ConcatenateObject(Operators.ConcatenateObject(Operators.ConcatenateObject(DatiDaInviare + "<printRecItem Ope=\"" + FP_Operator + "\" Text=\"", T.Rows[Cont_R]["Testo"]), "\" Qty=\""), T.Rows[Cont_R]["Qta"]), "\" UnitCost=\""), ConvertiInNumero(T.Rows[Cont_R]["Prezzo"])), "\" Dep=\""), T.Rows[Cont_R]["Rep"]), "\" Just=\"1\"/>"));
+					DatiDaInviare = Conversions.ToString(Operators.ConcatenateObject(Operators.ConcatenateObject(Operators.ConcatenateObject(Operators.ConcatenateObject(Operators.ConcatenateObject(Operators.ConcatenateObject(Operators.ConcatenateObject(Operators.ConcatenateObject(DatiDaInviare + "<printRecItem Ope=\"" + FP_Operator + "\" Text=\"", System.Security.SecurityElement.Escape(Conversions.ToString(T.Rows[Cont_R]["Testo"]))), "\" Qty=\""), T.Rows[Cont_R]["Qta"]), "\" UnitCost=\""), ConvertiInNumero(T.Rows[Cont_R]["Prezzo"])), "\" Dep=\""), T.Rows[Cont_R]["Rep"]), "\" Just=\"1\"/>"));
 					// A per-item discount is sent only when positive, as an adjustment on the same
 					// department as the item.
 					if (ConvertiInNumero(T.Rows[Cont_R]["Sconto"]) > 0)
 						DatiDaInviare = Conversions.ToString(Operators.ConcatenateObject(Operators.ConcatenateObject(DatiDaInviare + "<printRecItemAdjustment Ope=\"" + FP_Operator + "\" Text=\"Sconto\" Type=\"0\" amount=\"" + Conversions.ToString(ConvertiInNumero(T.Rows[Cont_R]["Sconto"])) + "\" Dep=\"", T.Rows[Cont_R]["Rep"]), "\" Just=\"1\"/>"));
 				} else if (ielem == Strings.LCase("Descrizione")) {
-					DatiDaInviare = Conversions.ToString(Operators.ConcatenateObject(Operators.ConcatenateObject(DatiDaInviare + "<printRecMessage Ope=\"" + FP_Operator + "\" Text=\"", T.Rows[Cont_R]["Testo"]), "\" Type=\"4\" Index=\"1\" Font=\"1\"/>"));
+					DatiDaInviare = Conversions.ToString(Operators.ConcatenateObject(Operators.ConcatenateObject(DatiDaInviare + "<printRecMessage Ope=\"" + FP_Operator + "\" Text=\"", System.Security.SecurityElement.Escape(Conversions.ToString(T.Rows[Cont_R]["Testo"]))), "\" Type=\"4\" Index=\"1\" Font=\"1\"/>"));
 				}
 			}
 			//----CODICE FISCALE E LOTTERIA-----
@@ -481,8 +481,14 @@ namespace FP_Epson
 			} else if (EventNumber == 0) {
 				Interaction.MsgBox("TIMEOUT", MsgBoxStyle.OkOnly);
 			}
-			// After a timeout or an error event the tree is still built from mDOM, so the path
-			// lookups below depend on what that DOM holds.
+			if (EventNumber != 1) {
+				mDOM = null;
+				StampaTerminata = true;
+				ScriviSuIni(FileScontrino, "Risposta", "Esito", "Errore: nessuna risposta valida dal misuratore fiscale (evento " + Conversions.ToString(EventNumber) + ")", false);
+				return;
+			}
+			// The tree is built from mDOM only for a received reply, so the path lookups below
+			// depend on what that DOM holds.
 			AggiornaTreeview(mDOM.xml.ToString());
 			// The elementList text names which addinfo children are present; each value is read
 			// only when its name appears there.
