@@ -94,6 +94,13 @@ Public Class FPEpsonTests
         Assert.False(r.ContainsKey("UltimoScontrinoNumero"))
     End Sub
 
+    <Fact>
+    Public Sub UnTestoConEcommercialeVirgoletteEParentesiAngolariVieneStampato()
+        Dim r = Esegui(Scontrino.Replace("Testo=PANE INTEGRALE", "Testo=PANE & OLIO").Replace("Testo=Offerta della settimana", "Testo=Offerta ""<3 x 2>"""))
+        Assert.Equal("ok", r("Esito"))
+        Assert.Equal("29,20", r("UltimoScontrinoImporto"))
+    End Sub
+
     Private Function Annullo(ByVal chiusura As String, ByVal numero As String) As Dictionary(Of String, String)
         Return Esegui(Parametri & "Operazione=AnnulloScontrino" & vbCrLf & "DataScontrino=" & Format(Today, "ddMMyyyy") & vbCrLf &
                       "NumeroScontrino=" & numero & vbCrLf & "NumeroChiusura=" & chiusura & vbCrLf)
