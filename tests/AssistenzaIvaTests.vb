@@ -68,7 +68,7 @@ Public Class AssistenzaIvaTests
     Public Sub SchedeInterventoDiDateDiverseScorseConAvantiEIndietro()
         Assert.Empty(Messaggi(AddressOf Accedi))
         ' three service cards of this year, of different dates, put in the archive (saving a card from its
-        ' window shows the cloud window from a worker thread: issue 27)
+        ' window shows the cloud window from a worker thread)
         Dim vuoti As String = "Incaricato, StatoIntervento, Annotazioni, CodiceAnagrafica, RagioneSociale, Indirizzo, Cap, Comune, Provincia, PartitaIva, CodiceFiscale, Stato, RagioneSocialeDestinazione, IndirizzoDestinazione, CapDestinazione, ComuneDestinazione, ProvinciaDestinazione, StatoDestinazione, TelefonoDestinazione, NoteDestinazione, InterventoRiparazioneRichiesta, InterventoRiparazioneEffettuata"
         For n = 1 To 3
             Dim giorno As String = "'" & Year(Now) & "-0" & n & "-1" & n & "'"

@@ -1,4 +1,4 @@
-' The document window's fields typed in as the user types them (issue 21): Invio through the transport,
+' The document window's fields typed in as the user types them: Invio through the transport,
 ' carrier, vehicle and reference fields, the withholding share that the totals follow, a reference
 ' clicked in its grid and the manual due dates set as the XML import sets them; each document saved.
 Imports System.Reflection

@@ -1,6 +1,6 @@
-' The events of BelneNix's screens that had no handler (issue 22), used from the main menu as the user
+' The events of BelneNix's screens that had no handler, used from the main menu as the user
 ' uses them: inventories browsed, a date double-clicked, keys in the lines of the multiple creation,
-' the VAT settlement; the list of Scheda Commessa's descriptions browsed with a key (issue 62).
+' the VAT settlement; the list of Scheda Commessa's descriptions browsed with a key.
 Imports System.Reflection
 Imports System.Windows.Forms
 

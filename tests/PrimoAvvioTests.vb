@@ -125,7 +125,7 @@ Public Class PrimoAvvioTests
     End Sub
 
     ''' <summary>Opzioni › Personalizza Sezioni: Documenti's "Visib." box clicked three times (the second and the
-    ''' third time it is the current cell) is unticked; closed, the section is kept hidden (issue 58: Mono opened
+    ''' third time it is the current cell) is unticked; closed, the section is kept hidden (Mono opened
     ''' the box's editor, whose Boolean ended over the 1/0 of the code).</summary>
     <Fact>
     Public Sub SezioneToltaConIClicRestaNascosta()
