@@ -296,7 +296,7 @@ Public Class Form1
 
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyClass.FormClosing
 
-        If ConnessioneDBNSO.State = 1 Then ConnessioneDBNSO.Close()
+        If ConnessioneDBNSO.State = ConnectionState.Open Then ConnessioneDBNSO.Close()
 
     End Sub
 
@@ -377,7 +377,7 @@ Public Class Form1
 
         ScriviSuIni(g_CartellaCondivisa & "\" & g_FileNSOINI, "ParametriNSO", "StatoAggiornamento", "InCorso")
 
-        If ConnessioneDBNSO.State = 0 Then ConnessioneDBNSO.Open()
+        If ConnessioneDBNSO.State = ConnectionState.Closed Then ConnessioneDBNSO.Open()
 
         LeggiDati()
 
@@ -388,7 +388,7 @@ Public Class Form1
 PROC_Err:
 
         ScriviSuIni(g_CartellaCondivisa & "\" & g_FileNSOINI, "ParametriNSO", "StatoAggiornamento", Err.Description)
-        If ConnessioneDBNSO.State = 1 Then ConnessioneDBNSO.Close()
+        If ConnessioneDBNSO.State = ConnectionState.Open Then ConnessioneDBNSO.Close()
         End
 
     End Sub
@@ -402,7 +402,7 @@ PROC_Err:
         Dim ObjLettura As OleDbDataReader
         Dim SqlString As String = ""
 
-        If ConnessioneDBNSO.State = 0 Then ConnessioneDBNSO.Open()
+        If ConnessioneDBNSO.State = ConnectionState.Closed Then ConnessioneDBNSO.Open()
 
         SqlString = "Select * FROM TabellaVersioneSoftware where Indice > 0 "
 
@@ -444,7 +444,7 @@ PROC_Err:
         Dim SqlString As String
         Dim VersioneTMP As String = ""
 
-        If ConnessioneDBNSO.State = 0 Then ConnessioneDBNSO.Open()
+        If ConnessioneDBNSO.State = ConnectionState.Closed Then ConnessioneDBNSO.Open()
 
         SqlString = "Select * FROM TabellaVersioneSoftware where Indice > 0 "
 
@@ -664,7 +664,7 @@ PROC_Err:
 
 PROC_Err:
         ScriviSuIni(g_CartellaCondivisa & "\" & g_FileNSOINI, "ParametriNSO", "StatoAggiornamento", Err.Description)
-        If ConnessioneDBNSO.State = 1 Then ConnessioneDBNSO.Close()
+        If ConnessioneDBNSO.State = ConnectionState.Open Then ConnessioneDBNSO.Close()
         End
 
     End Sub
@@ -709,7 +709,7 @@ PROC_Err:
         If StatoAggiornamento = "2" Then
             'Credenziali rifiutate: il motivo è il messaggio del servizio
             ScriviSuIni(g_CartellaCondivisa & "\" & g_FileNSOINI, "ParametriNSO", "StatoAggiornamento", JsonTMP.SelectToken("ResultMessage"))
-            If ConnessioneDBNSO.State = 1 Then ConnessioneDBNSO.Close()
+            If ConnessioneDBNSO.State = ConnectionState.Open Then ConnessioneDBNSO.Close()
             End
         End If
 
@@ -799,7 +799,7 @@ PROC_Err:
 PROC_Err:
 
         ScriviSuIni(g_CartellaCondivisa & "\" & g_FileNSOINI, "ParametriNSO", "StatoAggiornamento", Err.Description)
-        If ConnessioneDBNSO.State = 1 Then ConnessioneDBNSO.Close()
+        If ConnessioneDBNSO.State = ConnectionState.Open Then ConnessioneDBNSO.Close()
         End
 
     End Sub
@@ -1087,7 +1087,7 @@ PROC_Err:
         Catch ex As Exception
 
             ScriviSuIni(g_CartellaCondivisa & "\" & g_FileNSOINI, "ParametriNSO", "StatoAggiornamento", Err.Description)
-            If ConnessioneDBNSO.State = 1 Then ConnessioneDBNSO.Close()
+            If ConnessioneDBNSO.State = ConnectionState.Open Then ConnessioneDBNSO.Close()
             End
 
         Finally
@@ -1156,7 +1156,7 @@ PROC_Err:
 
         Catch ex As Exception
             ScriviSuIni(g_CartellaCondivisa & "\" & g_FileNSOINI, "ParametriNSO", "StatoAggiornamento", Err.Description)
-            If ConnessioneDBNSO.State = 1 Then ConnessioneDBNSO.Close()
+            If ConnessioneDBNSO.State = ConnectionState.Open Then ConnessioneDBNSO.Close()
             End
 
         Finally
@@ -1219,7 +1219,7 @@ PROC_Err:
 
         Catch ex As Exception
             ScriviSuIni(g_CartellaCondivisa & "\" & g_FileNSOINI, "ParametriNSO", "StatoAggiornamento", Err.Description)
-            If ConnessioneDBNSO.State = 1 Then ConnessioneDBNSO.Close()
+            If ConnessioneDBNSO.State = ConnectionState.Open Then ConnessioneDBNSO.Close()
             End
 
         Finally
