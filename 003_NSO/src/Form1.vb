@@ -634,7 +634,7 @@ PROC_Err:
 
             Dim responseFromServer As String = reader.ReadToEnd()
 
-            Risposta.Text = JsonConvert.DeserializeObject(responseFromServer.ToString()).ToString()
+            Risposta.Text = JsonConvert.DeserializeObject(responseFromServer).ToString()
 
 
         End Using
@@ -848,7 +848,7 @@ PROC_Err:
 
             Dim responseFromServer As String = reader.ReadToEnd()
 
-            stringaJSONTMP = JsonConvert.DeserializeObject(responseFromServer.ToString()).ToString()
+            stringaJSONTMP = JsonConvert.DeserializeObject(responseFromServer).ToString()
         End Using
         response.Close()
         JsonTMP = Newtonsoft.Json.Linq.JObject.Parse(stringaJSONTMP)
@@ -907,7 +907,7 @@ PROC_Err:
 
             Dim responseFromServer As String = reader.ReadToEnd()
 
-            stringaJSONTMP = JsonConvert.DeserializeObject(responseFromServer.ToString()).ToString()
+            stringaJSONTMP = JsonConvert.DeserializeObject(responseFromServer).ToString()
         End Using
         response.Close()
         JsonTMP = Newtonsoft.Json.Linq.JObject.Parse(stringaJSONTMP)
@@ -972,7 +972,7 @@ PROC_Err:
 
             Dim responseFromServer As String = reader.ReadToEnd()
 
-            stringaJSONTMP = JsonConvert.DeserializeObject(responseFromServer.ToString()).ToString()
+            stringaJSONTMP = JsonConvert.DeserializeObject(responseFromServer).ToString()
         End Using
         response.Close()
         JsonTMP = Newtonsoft.Json.Linq.JObject.Parse(stringaJSONTMP)
@@ -1409,7 +1409,7 @@ PROC_Err:
 
             Dim responseFromServer As String = reader.ReadToEnd()
 
-            Risposta.Text = JsonConvert.DeserializeObject(responseFromServer.ToString()).ToString()
+            Risposta.Text = JsonConvert.DeserializeObject(responseFromServer).ToString()
 
         End Using
 
