@@ -1021,15 +1021,12 @@ PROC_Err:
     Public Sub SalvaDocumentoInDB(ByVal IdTMP As String, ByVal DataTMP As String, ByVal DataTermineTMP As String, ByVal MittenteAcquirenteTMP As String, ByVal NomeFileTMP As String, ByVal FileBase64TMP As String, ByVal PartitaIvaMittenteAcquirenteTMP As String, ByVal ImportoIVATMP As Double, ByVal TotaleDocumentoTMP As Double, ByVal DataRicezioneTMP As String, ByVal OriginatorDocumentReferenceIDTMP As String, ByVal ContractIDTMP As String, ByVal IDDocumentoTMP As String, ByVal StatoTMP As String)
 
         Dim NomeTMP As String
-        Dim Base64TMP As String
 
         Dim PathFileTMP As String
 
         NomeTMP = "XMLTemp-" & Format(Now, "ddMMyyyyHHmmssffffff") & ".xml"
 
-        Base64TMP = FileBase64TMP
-
-        Dim bytesTMP = Convert.FromBase64String(Base64TMP)
+        Dim bytesTMP = Convert.FromBase64String(FileBase64TMP)
 
 
         ''''''''''''''''''''
@@ -1105,7 +1102,6 @@ PROC_Err:
 
     End Sub
     Public Sub SalvaAllegatoInDB(ByVal IdTMP As String, ByVal NomeFileTMP As String, ByVal FileBase64TMP As String)
-        Dim Base64TMP As String
         Dim bytesTMP As Byte()
         Dim TMPStream As System.IO.FileStream
         Dim ArrayByte() As Byte
@@ -1120,8 +1116,7 @@ PROC_Err:
 
         End If
 
-        Base64TMP = FileBase64TMP
-        bytesTMP = Convert.FromBase64String(Base64TMP)
+        bytesTMP = Convert.FromBase64String(FileBase64TMP)
 
         TMPStream = New System.IO.FileStream(g_CartellaCondivisa & "\Temp\" & NomeFileTMP, IO.FileMode.CreateNew)
         TMPStream.Write(bytesTMP, 0, bytesTMP.Length)
@@ -1165,7 +1160,6 @@ PROC_Err:
 
     End Sub
     Public Sub SalvaEsitoInDB(ByVal IdTMP As String, ByVal CodiceEsitoTMP As String, ByVal TipoEsitoTMP As String, ByVal DescrizioneEsitoTMP As String, ByVal NomeFileTMP As String, ByVal FileBase64TMP As String)
-        Dim Base64TMP As String
         Dim bytesTMP As Byte()
         Dim TMPStream As System.IO.FileStream
         Dim ArrayByte() As Byte
@@ -1180,8 +1174,7 @@ PROC_Err:
 
         End If
 
-        Base64TMP = FileBase64TMP
-        bytesTMP = Convert.FromBase64String(Base64TMP)
+        bytesTMP = Convert.FromBase64String(FileBase64TMP)
 
         TMPStream = New System.IO.FileStream(g_CartellaCondivisa & "\Temp\" & NomeFileTMP, IO.FileMode.CreateNew)
         TMPStream.Write(bytesTMP, 0, bytesTMP.Length)
