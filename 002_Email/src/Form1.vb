@@ -52,16 +52,16 @@ Public Class Form1
         On Error GoTo 0
     End Sub
     Function InserisciInvio(ByVal TestoTMP As String) As String
-        Dim Bool As Integer
+        Dim i As Integer
         InserisciInvio = ""
         ' Each literal "%0D" becomes CR LF, and the loop repeats until none is left. For example,
         ' "A%0DB" (5 chars) becomes "A", CR, LF, "B" (4 chars).
         Do While TestoTMP Like "*%0D*"
-            For Bool = 1 To Len(TestoTMP)
-                If Mid(TestoTMP, Bool, 3) = "%0D" Then
-                    TestoTMP = Microsoft.VisualBasic.Left(TestoTMP, Bool - 1) + Chr(13) + Chr(10) + Mid(TestoTMP, Bool + 3, Len(TestoTMP) - Bool - 3 + 1)
+            For i = 1 To Len(TestoTMP)
+                If Mid(TestoTMP, i, 3) = "%0D" Then
+                    TestoTMP = Microsoft.VisualBasic.Left(TestoTMP, i - 1) + Chr(13) + Chr(10) + Mid(TestoTMP, i + 3, Len(TestoTMP) - i - 3 + 1)
                 End If
-            Next Bool
+            Next i
         Loop
         InserisciInvio = TestoTMP
 
