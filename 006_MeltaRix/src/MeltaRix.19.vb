@@ -14,7 +14,7 @@ Partial Public Class MeltaRix
         ' procedure simply returns. The caller gets no sign that the table or some of its columns
         ' are missing.
         On Error Resume Next
-        Dim CommandoSqlite As New MySqlCommand
+        Dim ComandoMySql As New MySqlCommand
 
         Dim NomeTabella As String = "TabellaRigheInventario"
         ' This is a plain assignment, not a concatenation, so the batch left by any earlier
@@ -42,13 +42,13 @@ Partial Public Class MeltaRix
         g_Comando = g_Comando & "ALTER TABLE " & NomeTabella & " ADD COLUMN IF NOT EXISTS " & CampoDB("ScontoAcquistoTEXT", "TEXT", "256") & ";"
         ' The whole batch runs as one command. MySQL stops at the first statement that fails, so
         ' columns listed after a failing one are not added.
-        CommandoSqlite.CommandText = g_Comando
-        CommandoSqlite.Connection = ConnessioneDBMySql_Dati
+        ComandoMySql.CommandText = g_Comando
+        ComandoMySql.Connection = ConnessioneDBMySql_Dati
         ' The connection must already be open, or this throws and the error handler skips it.
-        CommandoSqlite.ExecuteNonQuery()
+        ComandoMySql.ExecuteNonQuery()
         ' This line is reached even when the execution failed, because errors resume at the next
         ' line.
-        CommandoSqlite.Dispose()
+        ComandoMySql.Dispose()
         On Error GoTo 0
     End Sub
     ''' <summary>
@@ -58,7 +58,7 @@ Partial Public Class MeltaRix
     ''' </summary>
     Sub TabellaRiba()
         On Error Resume Next
-        Dim CommandoSqlite As New MySqlCommand
+        Dim ComandoMySql As New MySqlCommand
 
         Dim NomeTabella As String = "TabellaRiba"
         g_Comando = "CREATE TABLE IF NOT EXISTS " & NomeTabella & " (Indice MEDIUMINT UNSIGNED NOT NULL AUTO_INCREMENT, PRIMARY KEY (Indice)) ENGINE=InnoDB DEFAULT CHARSET=latin1 COLLATE=latin1_swedish_ci ;"
@@ -106,10 +106,10 @@ Partial Public Class MeltaRix
         g_Comando = g_Comando & "ALTER TABLE " & NomeTabella & " ADD COLUMN IF NOT EXISTS " & CampoDB("NumeroScadenza", "TEXT", "256") & ";"
         g_Comando = g_Comando & "ALTER TABLE " & NomeTabella & " ADD COLUMN IF NOT EXISTS " & CampoDB("RibaSelezionata", "INTEGER", "") & ";"
         g_Comando = g_Comando & "ALTER TABLE " & NomeTabella & " ADD COLUMN IF NOT EXISTS " & CampoDB("NoteBancaCliente", "TEXT", "256") & ";"
-        CommandoSqlite.CommandText = g_Comando
-        CommandoSqlite.Connection = ConnessioneDBMySql_Dati
-        CommandoSqlite.ExecuteNonQuery()
-        CommandoSqlite.Dispose()
+        ComandoMySql.CommandText = g_Comando
+        ComandoMySql.Connection = ConnessioneDBMySql_Dati
+        ComandoMySql.ExecuteNonQuery()
+        ComandoMySql.Dispose()
         On Error GoTo 0
     End Sub
     ''' <summary>
@@ -119,16 +119,16 @@ Partial Public Class MeltaRix
     ''' </summary>
     Sub TabellaPulsantiBanco()
         On Error Resume Next
-        Dim CommandoSqlite As New MySqlCommand
+        Dim ComandoMySql As New MySqlCommand
 
         Dim NomeTabella As String = "TabellaPulsantiBanco"
         g_Comando = "CREATE TABLE IF NOT EXISTS " & NomeTabella & " (Indice MEDIUMINT UNSIGNED NOT NULL AUTO_INCREMENT, PRIMARY KEY (Indice)) ENGINE=InnoDB DEFAULT CHARSET=latin1 COLLATE=latin1_swedish_ci ;"
         g_Comando = g_Comando & "ALTER TABLE " & NomeTabella & " ADD COLUMN IF NOT EXISTS " & CampoDB("NumeroPulsante", "INTEGER", "") & ";"
         g_Comando = g_Comando & "ALTER TABLE " & NomeTabella & " ADD COLUMN IF NOT EXISTS " & CampoDB("Codice", "TEXT", "256") & ";"
-        CommandoSqlite.CommandText = g_Comando
-        CommandoSqlite.Connection = ConnessioneDBMySql_Dati
-        CommandoSqlite.ExecuteNonQuery()
-        CommandoSqlite.Dispose()
+        ComandoMySql.CommandText = g_Comando
+        ComandoMySql.Connection = ConnessioneDBMySql_Dati
+        ComandoMySql.ExecuteNonQuery()
+        ComandoMySql.Dispose()
         On Error GoTo 0
     End Sub
 
