@@ -20,7 +20,7 @@ Partial Public Class MeltaRix
         Dim TabellaGiacenzeArticoli As New DataTable
         Dim dr As OleDb.OleDbDataReader
 
-        Dim TabellaArticoliDaDB As String
+        Dim CodiceArticoloInCorso As String
 
         Dim QtaMagazzino01 As String
         Dim QtaMagazzino02 As String
@@ -347,7 +347,7 @@ Partial Public Class MeltaRix
 
             ' Holds the code of the article being merged. It stays unset until the first row is
             ' read, which is how the first row is told apart from a change of article.
-            TabellaArticoliDaDB = ""
+            CodiceArticoloInCorso = ""
 
             ' With an empty result no row is added, so the update loop below does nothing.
             If dr.HasRows Then
@@ -358,11 +358,11 @@ Partial Public Class MeltaRix
                     ' complete. It is flushed and the accumulators are reset before the current
                     ' row is stored. This works only because the query orders by article code;
                     ' unsorted input would split one article across several DataTable rows.
-                    If TabellaArticoliDaDB <> "" And TabellaArticoliDaDB <> dr("Codice") Then
+                    If CodiceArticoloInCorso <> "" And CodiceArticoloInCorso <> dr("Codice") Then
 
                         ' Writes the finished previous article. The argument order must follow the
                         ' column order defined above.
-                        .Rows.Add(TabellaArticoliDaDB, QtaMagazzino01,
+                        .Rows.Add(CodiceArticoloInCorso, QtaMagazzino01,
                                                 QtaMagazzino02,
                                                 QtaMagazzino03,
                                                 QtaMagazzino04,
@@ -711,13 +711,13 @@ Partial Public Class MeltaRix
 
                     ' Stored after the branch, so the comparison on the next row sees this row's
                     ' article.
-                    TabellaArticoliDaDB = dr("Codice")
+                    CodiceArticoloInCorso = dr("Codice")
 
                 End While
 
                 ' The loop flushes only on a change of article, so the last article is still
                 ' pending here. It is added once, after the final row.
-                .Rows.Add(TabellaArticoliDaDB, QtaMagazzino01,
+                .Rows.Add(CodiceArticoloInCorso, QtaMagazzino01,
                                                 QtaMagazzino02,
                                                 QtaMagazzino03,
                                                 QtaMagazzino04,
