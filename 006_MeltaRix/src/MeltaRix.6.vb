@@ -315,7 +315,6 @@ Errore:
     ''' later searches scan fewer rows.
     ''' </summary>
     Public Function TrovaCodiciABarreArticolo(ByVal CodiceArticoloTMP As String) As String
-        Dim RisCodiceABarre As String = ""
         Dim CodiceABarreTMP As String = ""
         Dim FineCiclo As Integer
         Dim Ciclo As Integer
@@ -337,9 +336,7 @@ Errore:
             End If
         Next
 
-        RisCodiceABarre = CodiceABarreTMP
-
-        TrovaCodiciABarreArticolo = RisCodiceABarre
+        TrovaCodiciABarreArticolo = CodiceABarreTMP
     End Function
 
     ''' <summary>
