@@ -510,8 +510,8 @@ namespace FP_Epson
 					ScriviSuIni(FileScontrino, "Risposta", "UltimoScontrinoNumero", Ultimo_Scontrino_Numero, false);
 					ScriviSuIni(FileScontrino, "Risposta", "UltimoScontrinoChiusura", Ultimo_Scontrino_Chiusura, false);
 					// Day and month are written without leading zeros, e.g. 5 rather than 05.
-					ScriviSuIni(FileScontrino, "Risposta", "UltimoScontrinoGiorno", Strings.FormatNumber(DateAndTime.Now.Date.Day, Conversions.ToInteger("0"), TriState.UseDefault, TriState.UseDefault, TriState.UseDefault), false);
-					ScriviSuIni(FileScontrino, "Risposta", "UltimoScontrinoMese", Strings.FormatNumber(DateAndTime.Now.Date.Month, Conversions.ToInteger("0"), TriState.UseDefault, TriState.UseDefault, TriState.UseDefault), false);
+					ScriviSuIni(FileScontrino, "Risposta", "UltimoScontrinoGiorno", Strings.FormatNumber(DateAndTime.Now.Date.Day, 0, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault), false);
+					ScriviSuIni(FileScontrino, "Risposta", "UltimoScontrinoMese", Strings.FormatNumber(DateAndTime.Now.Date.Month, 0, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault), false);
 					ScriviSuIni(FileScontrino, "Risposta", "UltimoScontrinoAnno", Conversions.ToString(DateAndTime.Now.Date.Year), false);
 				}
 				if (!(Operators.CompareString(Ultimo_Scontrino_Importo, "", false) == 0))
