@@ -411,7 +411,7 @@ namespace FP_Epson
 				this.DatiDaInviare = this.DatiDaInviare + "<printRecItemAdjustment Ope=\"" + this.FP_Operator + "\" Text=\"Acconti\" Type=\"3\" amount=\"" + Conversions.ToString(ConvertiInNumero(FP_AccontiFatturati)) + "\" Dep=\"" + FP_RepartoAccontiFatturati + "\" Just=\"1\"/>";
 			}
 			int Cont_B = 1;
-			string color;
+			string AttributoIndice;
 			do {
 				// Only payments Pagamento1 to Pagamento5 are read, and a slot is sent only when
 				// both the method and the amount are present; empty slots in between are skipped.
@@ -419,10 +419,10 @@ namespace FP_Epson
 					// TipoPagamento "1" is sent without an index attribute; every other type gets
 					// index="1".
 					if (Operators.CompareString(LeggiSuIni(FileScontrino, "Pagamento" + Conversions.ToString(Cont_B), "TipoPagamento", "", false), "1", false) == 0)
-						color = "";
+						AttributoIndice = "";
 					else
-						color = "index=\"1\"";
-					this.DatiDaInviare = this.DatiDaInviare + "<printRecTotal Ope=\"" + this.FP_Operator + "\" Text=\"" + LeggiSuIni(FileScontrino, "Pagamento" + Conversions.ToString(Cont_B), "MetodoPagamento", "", false) + "\" payment=\"" + Conversions.ToString(ConvertiInNumero(LeggiSuIni(FileScontrino, "Pagamento" + Conversions.ToString(Cont_B), "ImportoPagamento", "", false))) + "\" paymentType=\"" + LeggiSuIni(FileScontrino, "Pagamento" + Conversions.ToString(Cont_B), "TipoPagamento", "", false) + "\" " + color + " Just = \"1\"/>";
+						AttributoIndice = "index=\"1\"";
+					this.DatiDaInviare = this.DatiDaInviare + "<printRecTotal Ope=\"" + this.FP_Operator + "\" Text=\"" + LeggiSuIni(FileScontrino, "Pagamento" + Conversions.ToString(Cont_B), "MetodoPagamento", "", false) + "\" payment=\"" + Conversions.ToString(ConvertiInNumero(LeggiSuIni(FileScontrino, "Pagamento" + Conversions.ToString(Cont_B), "ImportoPagamento", "", false))) + "\" paymentType=\"" + LeggiSuIni(FileScontrino, "Pagamento" + Conversions.ToString(Cont_B), "TipoPagamento", "", false) + "\" " + AttributoIndice + " Just = \"1\"/>";
 				}
 				Cont_B += 1;
 			} while (!(Cont_B > 5));
