@@ -72,7 +72,7 @@ namespace FP_Epson
 			}
 			// WritePrivateProfileString returns zero on failure; without bRaiseError the caller
 			// only gets false.
-			return Conversions.ToBoolean(Interaction.IIf(retVal == 0, false, true));
+			return retVal != 0;
 		}
 		#region Declarazioni
 		private string FileScontrino;
