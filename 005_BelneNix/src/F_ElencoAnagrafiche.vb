@@ -177,7 +177,7 @@ Public Class F_ElencoAnagrafiche
         If NonEseguireAggiorna = True Then Exit Sub
 
         Dim DataTable As New DataTable
-        Dim Scommessa As New MySqlClient.MySqlCommand
+        Dim Comando As New MySqlClient.MySqlCommand
         Dim Indice As Integer
 
         Cursor = Cursors.WaitCursor
@@ -211,93 +211,93 @@ Public Class F_ElencoAnagrafiche
         ' CercaInGriglia.
         Query = "select * FROM TabellaAnagrafiche where Indice > 0 "
 
-        Scommessa.CommandText = Query
-        Scommessa.Connection = ConnessioneDB
-        Dim scrittore As MySqlClient.MySqlDataReader = Scommessa.ExecuteReader
+        Comando.CommandText = Query
+        Comando.Connection = ConnessioneDB
+        Dim Lettore As MySqlClient.MySqlDataReader = Comando.ExecuteReader
         Dim Indice1 As Integer
-        If scrittore.HasRows Then
-            While scrittore.Read
+        If Lettore.HasRows Then
+            While Lettore.Read
                 ' Passes exactly 69 values, columns 0 to 68: the 9 fixed columns plus 60 text
                 ' columns, one per filter row. InserisciFiltriDiDefault writes 60 filter rows, so
                 ' the two counts must change together. With fewer filter rows Columns(n) fails;
                 ' with more, the extra columns get no value. Each value is read by column name, so
                 ' every filter field name must be a column of TabellaAnagrafiche. Text fields go
                 ' through ToString, so a NULL field becomes an empty string.
-                DataTable.Rows.Add(scrittore(DataTable.Columns(0).ColumnName), _
-                                   scrittore(DataTable.Columns(1).ColumnName), _
-                                   scrittore(DataTable.Columns(2).ColumnName), _
-                                   scrittore(DataTable.Columns(3).ColumnName), _
-                                   scrittore(DataTable.Columns(4).ColumnName), _
-                                   scrittore(DataTable.Columns(5).ColumnName), _
-                                   scrittore(DataTable.Columns(6).ColumnName), _
-                                   scrittore(DataTable.Columns(7).ColumnName), _
-                                   scrittore(DataTable.Columns(8).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(9).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(10).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(11).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(12).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(13).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(14).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(15).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(16).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(17).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(18).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(19).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(20).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(21).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(22).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(23).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(24).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(25).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(26).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(27).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(28).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(29).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(30).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(31).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(32).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(33).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(34).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(35).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(36).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(37).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(38).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(39).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(40).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(41).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(42).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(43).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(44).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(45).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(46).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(47).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(48).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(49).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(50).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(51).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(52).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(53).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(54).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(55).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(56).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(57).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(58).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(59).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(60).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(61).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(62).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(63).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(64).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(65).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(66).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(67).ColumnName).ToString, _
-                                   scrittore(DataTable.Columns(68).ColumnName).ToString)
+                DataTable.Rows.Add(Lettore(DataTable.Columns(0).ColumnName), _
+                                   Lettore(DataTable.Columns(1).ColumnName), _
+                                   Lettore(DataTable.Columns(2).ColumnName), _
+                                   Lettore(DataTable.Columns(3).ColumnName), _
+                                   Lettore(DataTable.Columns(4).ColumnName), _
+                                   Lettore(DataTable.Columns(5).ColumnName), _
+                                   Lettore(DataTable.Columns(6).ColumnName), _
+                                   Lettore(DataTable.Columns(7).ColumnName), _
+                                   Lettore(DataTable.Columns(8).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(9).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(10).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(11).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(12).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(13).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(14).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(15).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(16).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(17).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(18).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(19).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(20).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(21).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(22).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(23).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(24).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(25).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(26).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(27).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(28).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(29).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(30).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(31).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(32).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(33).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(34).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(35).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(36).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(37).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(38).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(39).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(40).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(41).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(42).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(43).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(44).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(45).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(46).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(47).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(48).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(49).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(50).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(51).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(52).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(53).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(54).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(55).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(56).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(57).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(58).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(59).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(60).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(61).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(62).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(63).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(64).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(65).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(66).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(67).ColumnName).ToString, _
+                                   Lettore(DataTable.Columns(68).ColumnName).ToString)
 
             End While
         End If
         ' The reader must be closed before any other command runs on ConnessioneDB, because
         ' Connector/NET allows only one open reader per connection.
-        scrittore.Close()
+        Lettore.Close()
 
         Griglia.DataSource = DataTable
 
@@ -378,7 +378,7 @@ Public Class F_ElencoAnagrafiche
     ''' </summary>
     Public Sub AggiornaGrigliaDimensioniColonne()
         Dim DataTable As New DataTable
-        Dim Scommessa As New MySqlClient.MySqlCommand
+        Dim Comando As New MySqlClient.MySqlCommand
         GrigliaDimensioniColonne.DataSource = Nothing
         GrigliaDimensioniColonne.RowCount = 1
         GrigliaDimensioniColonne.CurrentCell = Nothing
@@ -388,16 +388,16 @@ Public Class F_ElencoAnagrafiche
         DataTable.Columns.Add("NomeColonna", System.Type.GetType("System.String"))
         DataTable.Columns.Add("Dimensione", System.Type.GetType("System.String"))
         g_Comando = "Select * FROM TabellaVariabiliKEY where LEFT(NomeVariabile, 37) = 'F_ElencoAnagrafiche_LarghezzaColonna_'"
-        Scommessa.CommandText = g_Comando
-        Scommessa.Connection = ConnessioneDB
-        Dim scrittore As MySqlClient.MySqlDataReader = Scommessa.ExecuteReader
-        If scrittore.HasRows Then
-            While scrittore.Read
-                DataTable.Rows.Add(scrittore("NomeVariabile"), _
-                                   scrittore("ValoreLong"))
+        Comando.CommandText = g_Comando
+        Comando.Connection = ConnessioneDB
+        Dim Lettore As MySqlClient.MySqlDataReader = Comando.ExecuteReader
+        If Lettore.HasRows Then
+            While Lettore.Read
+                DataTable.Rows.Add(Lettore("NomeVariabile"), _
+                                   Lettore("ValoreLong"))
             End While
         End If
-        scrittore.Close()
+        Lettore.Close()
         GrigliaDimensioniColonne.DataSource = DataTable
     End Sub
 
@@ -524,15 +524,15 @@ Public Class F_ElencoAnagrafiche
     ''' </summary>
     Public Sub SalvaOrdinamentoGriglia(NomeForm As String, NomeGriglia As String, NumeroColonnaCliccata As Integer)
 
-        Dim Scommessa As New MySqlClient.MySqlCommand
-        Dim scrittore As MySqlClient.MySqlDataReader
+        Dim Comando As New MySqlClient.MySqlCommand
+        Dim Lettore As MySqlClient.MySqlDataReader
 
         g_Comando = "Select Indice from TabellaOrdinamentoGriglia WHERE Form = '" & FunzioniGenerali.ConvertiInStringa(NomeForm) & "' and Griglia = '" & FunzioniGenerali.ConvertiInStringa(NomeGriglia) & "'"
-        Scommessa.CommandText = g_Comando
-        Scommessa.Connection = ConnessioneDB
-        scrittore = Scommessa.ExecuteReader
-        scrittore.Read()
-        If Not scrittore.HasRows Then
+        Comando.CommandText = g_Comando
+        Comando.Connection = ConnessioneDB
+        Lettore = Comando.ExecuteReader
+        Lettore.Read()
+        If Not Lettore.HasRows Then
             g_Comando = "INSERT INTO TabellaOrdinamentoGriglia (Form,Griglia,Colonna,NomeColonnaDB,Ordinamento) "
             g_Comando = g_Comando & "VALUES ("
             g_Comando = g_Comando & "'" & FunzioniGenerali.ConvertiInStringa(NomeForm) & "',"
@@ -556,11 +556,11 @@ Public Class F_ElencoAnagrafiche
         End If
         ' Closed before ExecuteNonQuery on the same connection, which Connector/NET refuses while
         ' a reader is open.
-        scrittore.Close()
-        Scommessa.CommandText = g_Comando
-        Scommessa.Connection = ConnessioneDB
-        Scommessa.ExecuteNonQuery()
-        Scommessa.Dispose()
+        Lettore.Close()
+        Comando.CommandText = g_Comando
+        Comando.Connection = ConnessioneDB
+        Comando.ExecuteNonQuery()
+        Comando.Dispose()
     End Sub
 
     ''' <summary>
@@ -569,7 +569,7 @@ Public Class F_ElencoAnagrafiche
     ''' while the deletes use Indice.Text.
     ''' </summary>
     Public Sub CancellaAnagrafica(IndiceAnagraficaSelezionata As Long)
-        Dim Scommessa As New MySqlClient.MySqlCommand
+        Dim Comando As New MySqlClient.MySqlCommand
         If Val(Indice.Text) = 0 Then
             MsgBox("Selezionare l'anagrafica da cancellare!", vbCritical)
             Exit Sub
@@ -587,17 +587,17 @@ Public Class F_ElencoAnagrafiche
         g_Comando = g_Comando & "DELETE from TabellaDestinazioniAnagrafica where IndiceAnagrafica = " & Val(Indice.Text) & "; "
         g_Comando = g_Comando & "DELETE from TabellaFornitoriArticoli where IndiceFornitore = " & Val(Indice.Text) & "; "
         g_Comando = g_Comando & "DELETE from TabellaDiarioPresenze where IndiceDipendente = " & Val(Indice.Text) & "; "
-        Scommessa.CommandText = g_Comando
-        Scommessa.Connection = ConnessioneDB
-        Scommessa.ExecuteNonQuery()
-        Scommessa.Dispose()
+        Comando.CommandText = g_Comando
+        Comando.Connection = ConnessioneDB
+        Comando.ExecuteNonQuery()
+        Comando.Dispose()
 
         g_Comando = "DELETE from TabellaImmagini where IndiceAssociato = " & Val(Indice.Text) & " and Tipo = 'ImmagineAnagrafica'; "
         g_Comando = g_Comando & "DELETE from TabellaAllegati where IndiceAssociato = " & Val(Indice.Text) & " and Tipo = 'Anagrafiche';"
-        Scommessa.CommandText = g_Comando
-        Scommessa.Connection = ConnessioneDB_FILE
-        Scommessa.ExecuteNonQuery()
-        Scommessa.Dispose()
+        Comando.CommandText = g_Comando
+        Comando.Connection = ConnessioneDB_FILE
+        Comando.ExecuteNonQuery()
+        Comando.Dispose()
 
         AggiornaGrigliaNEW()
 
@@ -723,28 +723,28 @@ Public Class F_ElencoAnagrafiche
     ''' ValoreInteger the visible flag. It expects the empty grid left by DimensionaGrigliaFiltri.
     ''' </summary>
     Public Sub CaricaGrigliaFiltri()
-        Dim Scommessa As New MySqlClient.MySqlCommand
-        Dim scrittore As MySqlClient.MySqlDataReader
+        Dim Comando As New MySqlClient.MySqlCommand
+        Dim Lettore As MySqlClient.MySqlDataReader
         Dim FontResetGriglia As New Font("Arial", 9, FontStyle.Bold)
         Dim FontStandardGriglia As New Font("Arial", 9, FontStyle.Regular)
         g_Comando = "Select * FROM TabellaVariabiliKEY where LEFT(NomeVariabile, 25) = 'FiltriRicercaAnagrafiche_' ORDER BY ValoreLong"
-        Scommessa.CommandText = g_Comando
-        Scommessa.Connection = ConnessioneDB
-        scrittore = Scommessa.ExecuteReader
-        If scrittore.HasRows Then
-            While scrittore.Read
+        Comando.CommandText = g_Comando
+        Comando.Connection = ConnessioneDB
+        Lettore = Comando.ExecuteReader
+        If Lettore.HasRows Then
+            While Lettore.Read
                 GrigliaFiltri.Rows.Add()
-                GrigliaFiltri.Rows(GrigliaFiltri.RowCount - 1).Cells(0).Value = scrittore("NomeVariabile")
-                GrigliaFiltri.Rows(GrigliaFiltri.RowCount - 1).Cells(1).Value = scrittore("ValoreString")
-                GrigliaFiltri.Rows(GrigliaFiltri.RowCount - 1).Cells(2).Value = FunzioniGenerali.Converti10(scrittore("ValoreInteger"))
+                GrigliaFiltri.Rows(GrigliaFiltri.RowCount - 1).Cells(0).Value = Lettore("NomeVariabile")
+                GrigliaFiltri.Rows(GrigliaFiltri.RowCount - 1).Cells(1).Value = Lettore("ValoreString")
+                GrigliaFiltri.Rows(GrigliaFiltri.RowCount - 1).Cells(2).Value = FunzioniGenerali.Converti10(Lettore("ValoreInteger"))
                 ' Strips the 25-character prefix "FiltriRicercaAnagrafiche_" to get the database
                 ' field name, e.g. "FiltriRicercaAnagrafiche_RagioneSociale" gives
                 ' "RagioneSociale". This value names the DataTable columns and the fields used in
                 ' the row filter.
-                GrigliaFiltri.Rows(GrigliaFiltri.RowCount - 1).Cells(6).Value = scrittore("NomeVariabile").ToString.Substring(25, scrittore("NomeVariabile").ToString.Length - 25)
+                GrigliaFiltri.Rows(GrigliaFiltri.RowCount - 1).Cells(6).Value = Lettore("NomeVariabile").ToString.Substring(25, Lettore("NomeVariabile").ToString.Length - 25)
             End While
         End If
-        scrittore.Close()
+        Lettore.Close()
         GrigliaFiltri.ClearSelection()
     End Sub
 
@@ -752,7 +752,7 @@ Public Class F_ElencoAnagrafiche
     ''' Runs from FormClosing only when ModificataGrigliaFiltri is set.
     ''' </summary>
     Public Sub SalvaGrigliaFiltri()
-        Dim Scommessa As New MySqlClient.MySqlCommand
+        Dim Comando As New MySqlClient.MySqlCommand
 
         Dim StringaSQL As String = ""
         For Indice As Integer = 0 To GrigliaFiltri.RowCount - 1
@@ -763,10 +763,10 @@ Public Class F_ElencoAnagrafiche
         Next
 
         If StringaSQL <> "" Then
-            Scommessa.CommandText = StringaSQL
-            Scommessa.Connection = ConnessioneDB
-            Scommessa.ExecuteNonQuery()
-            Scommessa.Dispose()
+            Comando.CommandText = StringaSQL
+            Comando.Connection = ConnessioneDB
+            Comando.ExecuteNonQuery()
+            Comando.Dispose()
         End If
 
     End Sub
@@ -777,7 +777,7 @@ Public Class F_ElencoAnagrafiche
     ''' must be set before the call.
     ''' </summary>
     Public Sub InserisciFiltriDiDefault()
-        Dim Scommessa As New MySqlClient.MySqlCommand
+        Dim Comando As New MySqlClient.MySqlCommand
         Dim StringaSQL As String
         StringaSQL = "DELETE FROM TabellaVariabiliKEY where LEFT(NomeVariabile, 25) = 'FiltriRicercaAnagrafiche_';"
         StringaSQL = StringaSQL & "REPLACE INTO TabellaVariabiliKEY (NomeVariabile, ValoreString, ValoreLong, ValoreInteger) VALUES ('FiltriRicercaAnagrafiche_Codice', 'Codice', 1, 1);"
@@ -843,14 +843,14 @@ Public Class F_ElencoAnagrafiche
         StringaSQL = StringaSQL & "REPLACE INTO TabellaVariabiliKEY (NomeVariabile, ValoreString, ValoreLong, ValoreInteger) VALUES ('FiltriRicercaAnagrafiche_TelefonoDestinazione', 'Telefono Dest.', 59, 1);"
         StringaSQL = StringaSQL & "REPLACE INTO TabellaVariabiliKEY (NomeVariabile, ValoreString, ValoreLong, ValoreInteger) VALUES ('FiltriRicercaAnagrafiche_ZonaDestinazione', 'Zona Dest.', 60, 1);"
 
-        Scommessa.CommandText = StringaSQL
-        Scommessa.Connection = ConnessioneDB
-        Scommessa.ExecuteNonQuery()
-        Scommessa.Dispose()
+        Comando.CommandText = StringaSQL
+        Comando.Connection = ConnessioneDB
+        Comando.ExecuteNonQuery()
+        Comando.Dispose()
     End Sub
 
     Public Sub SalvaDimensioniColonne()
-        Dim Scommessa As New MySqlClient.MySqlCommand
+        Dim Comando As New MySqlClient.MySqlCommand
         Dim StringaSQL As String = ""
         For Indice As Integer = 0 To Griglia.ColumnCount - 1
             ' Keys each width by header text, which is the relabelled description, so two filters
@@ -859,10 +859,10 @@ Public Class F_ElencoAnagrafiche
             StringaSQL = StringaSQL & "REPLACE INTO TabellaVariabiliKEY (NomeVariabile, ValoreLong) VALUES ('F_ElencoAnagrafiche_LarghezzaColonna_" & FunzioniGenerali.ConvertiInStringa(Griglia.Columns(Indice).HeaderText) & "', " & Griglia.Columns(Indice).Width & ");"
         Next
         If StringaSQL <> "" Then
-            Scommessa.CommandText = StringaSQL
-            Scommessa.Connection = ConnessioneDB
-            Scommessa.ExecuteNonQuery()
-            Scommessa.Dispose()
+            Comando.CommandText = StringaSQL
+            Comando.Connection = ConnessioneDB
+            Comando.ExecuteNonQuery()
+            Comando.Dispose()
         End If
     End Sub
 
@@ -1026,14 +1026,14 @@ Public Class F_ElencoAnagrafiche
     End Sub
 
     Public Sub ResetDimensioniGriglia()
-        Dim Scommessa As New MySqlClient.MySqlCommand
+        Dim Comando As New MySqlClient.MySqlCommand
         ' Removes every stored width for this list, so columns fall back to their default width at
         ' the next rebuild.
         Query = "DELETE From TabellaVariabiliKEY WHERE LEFT(NomeVariabile, 37) = 'F_ElencoAnagrafiche_LarghezzaColonna_'"
-        Scommessa.CommandText = Query
-        Scommessa.Connection = ConnessioneDB
-        Scommessa.ExecuteNonQuery()
-        Scommessa.Dispose()
+        Comando.CommandText = Query
+        Comando.Connection = ConnessioneDB
+        Comando.ExecuteNonQuery()
+        Comando.Dispose()
     End Sub
 
     Public Function ContaFiltriSelezionati() As Integer
