@@ -3,34 +3,34 @@ Partial Public Class F_Banco
     Inherits Form
 
     Sub CaricaParametriDocumento(ByVal CodiceDocumentoTMP As String)
-        Dim Database As MySqlCommand = New MySqlCommand
+        Dim Comando As MySqlCommand = New MySqlCommand
         Dim SQLString As String = "Select * FROM TabellaParametriDocumenti where CodiceDocumentoAssociato = @CodiceDocumentoAssociato "
-        Database.CommandText = SQLString
-        Database.Parameters.AddWithValue("@CodiceDocumentoAssociato", CodiceDocumentoTMP)
-        Database.Connection = ConnessioneDB
+        Comando.CommandText = SQLString
+        Comando.Parameters.AddWithValue("@CodiceDocumentoAssociato", CodiceDocumentoTMP)
+        Comando.Connection = ConnessioneDB
         ' The reader holds ConnessioneDB open. MySQL Connector allows only one open reader per
         ' connection, so it must be closed before any other command runs on that connection.
-        Dim Registratore As MySqlDataReader = Database.ExecuteReader()
+        Dim Lettore As MySqlDataReader = Comando.ExecuteReader()
         ' Only the first row for the document code is read. If there is no row, every checkbox
         ' keeps whatever value it had before.
-        If Registratore.HasRows = True Then
-            Registratore.Read()
+        If Lettore.HasRows = True Then
+            Lettore.Read()
             ' CInt throws if the column is DBNull, so each of these flags needs a value in the
             ' row.
-            Scarica.Checked = FunzioniGenerali.Converti10(CInt(Registratore("ScaricaMagazzino")))
-            Carica.Checked = FunzioniGenerali.Converti10(CInt(Registratore("CaricaMagazzino")))
-            Impegna.Checked = FunzioniGenerali.Converti10(CInt(Registratore("ImpegnaMagazzino")))
-            OrdinaPerCliente.Checked = FunzioniGenerali.Converti10(CInt(Registratore("OrdinaDaClienteMagazzino")))
-            OrdinaAFornitore.Checked = FunzioniGenerali.Converti10(CInt(Registratore("OrdinaAFornitoreMagazzino")))
-            Evaso.Checked = FunzioniGenerali.Converti10(CInt(Registratore("Evaso")))
-            Agenti.Checked = FunzioniGenerali.Converti10(CInt(Registratore("Agente")))
-            DaTerzi.Checked = FunzioniGenerali.Converti10(CInt(Registratore("DocumentoDaTerzi")))
-            DocumentoACliente.Checked = FunzioniGenerali.Converti10(CInt(Registratore("DocumentoACliente")))
-            DocumentoAFornitore.Checked = FunzioniGenerali.Converti10(CInt(Registratore("DocumentoAFornitore")))
-            Seriali.Checked = FunzioniGenerali.Converti10(CInt(Registratore("Seriali")))
-            Lotti.Checked = FunzioniGenerali.Converti10(CInt(Registratore("Lotti")))
+            Scarica.Checked = FunzioniGenerali.Converti10(CInt(Lettore("ScaricaMagazzino")))
+            Carica.Checked = FunzioniGenerali.Converti10(CInt(Lettore("CaricaMagazzino")))
+            Impegna.Checked = FunzioniGenerali.Converti10(CInt(Lettore("ImpegnaMagazzino")))
+            OrdinaPerCliente.Checked = FunzioniGenerali.Converti10(CInt(Lettore("OrdinaDaClienteMagazzino")))
+            OrdinaAFornitore.Checked = FunzioniGenerali.Converti10(CInt(Lettore("OrdinaAFornitoreMagazzino")))
+            Evaso.Checked = FunzioniGenerali.Converti10(CInt(Lettore("Evaso")))
+            Agenti.Checked = FunzioniGenerali.Converti10(CInt(Lettore("Agente")))
+            DaTerzi.Checked = FunzioniGenerali.Converti10(CInt(Lettore("DocumentoDaTerzi")))
+            DocumentoACliente.Checked = FunzioniGenerali.Converti10(CInt(Lettore("DocumentoACliente")))
+            DocumentoAFornitore.Checked = FunzioniGenerali.Converti10(CInt(Lettore("DocumentoAFornitore")))
+            Seriali.Checked = FunzioniGenerali.Converti10(CInt(Lettore("Seriali")))
+            Lotti.Checked = FunzioniGenerali.Converti10(CInt(Lettore("Lotti")))
         End If
-        Registratore.Close()
+        Lettore.Close()
 
         CreaCreditoDebito.Text = FunzioniGenerali.DocumentoCreaDebitoCredito(CodiceDocumentoTMP)
 
