@@ -145,70 +145,70 @@ Public Class F_DatiAziendaliFE
 
     Public Sub CaricaDatiAziendaliFE()
 
-        Dim dbUtilitiesMgr As New MySql.Data.MySqlClient.MySqlCommand
-        Dim ListinoMgr As MySqlDataReader
+        Dim Comando As New MySql.Data.MySqlClient.MySqlCommand
+        Dim Lettore As MySqlDataReader
 
         ' Only the row with Indice 1 is read, and only its first match is used. Salva_Click keeps
         ' that row as the only one in the table.
         g_Comando = "Select * FROM TabellaDatiAziendaliFE Where Indice = 1 "
-        dbUtilitiesMgr.CommandText = g_Comando
-        dbUtilitiesMgr.Connection = ConnessioneDB
-        ListinoMgr = dbUtilitiesMgr.ExecuteReader
-        If ListinoMgr.HasRows Then
-            ListinoMgr.Read()
+        Comando.CommandText = g_Comando
+        Comando.Connection = ConnessioneDB
+        Lettore = Comando.ExecuteReader
+        If Lettore.HasRows Then
+            Lettore.Read()
             ' Text columns below are assigned straight to Text, so a NULL in any of them throws,
             ' because DBNull does not convert to String. Only Telefono and Email are checked for
             ' NULL.
-            PersonaGiuridica.Checked = Converti10(ListinoMgr.Item("PersonaGiuridica"))
-            PersonaFisica.Checked = Converti10(ListinoMgr.Item("PersonaFisica"))
+            PersonaGiuridica.Checked = Converti10(Lettore.Item("PersonaGiuridica"))
+            PersonaFisica.Checked = Converti10(Lettore.Item("PersonaFisica"))
             ' Country and VAT code are never taken from the stored row. They are always "IT" and
             ' the VAT number from the configuration, whatever was saved.
             IDPaeseCedente.Text = "IT"
             IDCodiceCedente.Text = g_PartitaIvaInseritaInConfigurazioni
-            DenominazioneCedente.Text = ListinoMgr.Item("DenominazioneCedente")
-            NomeCedente.Text = ListinoMgr.Item("NomeCedente")
-            CognomeCedente.Text = ListinoMgr.Item("CognomeCedente")
-            RegimeFiscaleCedente.SelectedIndex = TrovaPosizioneRegimeFiscaleInCombo(ListinoMgr.Item("RegimeFiscaleCedente"))
+            DenominazioneCedente.Text = Lettore.Item("DenominazioneCedente")
+            NomeCedente.Text = Lettore.Item("NomeCedente")
+            CognomeCedente.Text = Lettore.Item("CognomeCedente")
+            RegimeFiscaleCedente.SelectedIndex = TrovaPosizioneRegimeFiscaleInCombo(Lettore.Item("RegimeFiscaleCedente"))
             ' This acts only if no item ended up selected. An unmatched code already selects RF01
             ' through the index 0 returned above.
             If RegimeFiscaleCedente.Text = "" Then RegimeFiscaleCedente.Text = "RF01 - Ordinario"
-            RiferimentoAmministrazione.Text = ListinoMgr.Item("RiferimentoAmministrazione")
-            IndirizzoCedente.Text = ListinoMgr.Item("IndirizzoCedente")
-            CapCedente.Text = ListinoMgr.Item("CapCedente")
-            ComuneCedente.Text = ListinoMgr.Item("ComuneCedente")
+            RiferimentoAmministrazione.Text = Lettore.Item("RiferimentoAmministrazione")
+            IndirizzoCedente.Text = Lettore.Item("IndirizzoCedente")
+            CapCedente.Text = Lettore.Item("CapCedente")
+            ComuneCedente.Text = Lettore.Item("ComuneCedente")
             NazioneCedente.Text = "IT"
 
-            IndirizzoStabileOrganizzazione.Text = ListinoMgr.Item("IndirizzoStabileOrganizzazione")
-            CapStabileOrganizzazione.Text = ListinoMgr.Item("CapStabileOrganizzazione")
-            ComuneStabileOrganizzazione.Text = ListinoMgr.Item("ComuneStabileOrganizzazione")
+            IndirizzoStabileOrganizzazione.Text = Lettore.Item("IndirizzoStabileOrganizzazione")
+            CapStabileOrganizzazione.Text = Lettore.Item("CapStabileOrganizzazione")
+            ComuneStabileOrganizzazione.Text = Lettore.Item("ComuneStabileOrganizzazione")
             ' Stored country codes are shown in upper case, whatever case was saved.
-            NazioneStabileOrganizzazione.Text = UCase(ListinoMgr.Item("NazioneStabileOrganizzazione"))
+            NazioneStabileOrganizzazione.Text = UCase(Lettore.Item("NazioneStabileOrganizzazione"))
 
-            Ufficio.Text = ListinoMgr.Item("Ufficio")
-            NumeroREA.Text = ListinoMgr.Item("NumeroREA")
-            CapitaleSociale.Text = ListinoMgr.Item("CapitaleSociale")
-            SocioUnico.Checked = Converti10(ListinoMgr.Item("SocioUnico"))
-            InLiquidazione.Checked = Converti10(ListinoMgr.Item("InLiquidazione"))
+            Ufficio.Text = Lettore.Item("Ufficio")
+            NumeroREA.Text = Lettore.Item("NumeroREA")
+            CapitaleSociale.Text = Lettore.Item("CapitaleSociale")
+            SocioUnico.Checked = Converti10(Lettore.Item("SocioUnico"))
+            InLiquidazione.Checked = Converti10(Lettore.Item("InLiquidazione"))
 
-            PersonaGiuridicaRappresentanteFiscale.Checked = Converti10(ListinoMgr.Item("PersonaGiuridicaRappresentanteFiscale"))
-            PersonaFisicaRappresentanteFiscale.Checked = Converti10(ListinoMgr.Item("PersonaFisicaRappresentanteFiscale"))
+            PersonaGiuridicaRappresentanteFiscale.Checked = Converti10(Lettore.Item("PersonaGiuridicaRappresentanteFiscale"))
+            PersonaFisicaRappresentanteFiscale.Checked = Converti10(Lettore.Item("PersonaFisicaRappresentanteFiscale"))
             ' A stored row with both flags at 0 would leave no type selected, so legal person
             ' becomes the default.
             If PersonaGiuridicaRappresentanteFiscale.Checked = False And PersonaFisicaRappresentanteFiscale.Checked = False Then PersonaGiuridicaRappresentanteFiscale.Checked = True
 
-            IDPaeseRappresentanteFiscale.Text = ListinoMgr.Item("IDPaeseRappresentanteFiscale")
-            IDCodiceRappresentanteFiscale.Text = ListinoMgr.Item("IDCodiceRappresentanteFiscale")
-            DenominazioneRappresentanteFiscale.Text = ListinoMgr.Item("DenominazioneRappresentanteFiscale")
-            NomeRappresentanteFiscale.Text = ListinoMgr.Item("NomeRappresentanteFiscale")
-            CognomeRappresentanteFiscale.Text = ListinoMgr.Item("CognomeRappresentanteFiscale")
+            IDPaeseRappresentanteFiscale.Text = Lettore.Item("IDPaeseRappresentanteFiscale")
+            IDCodiceRappresentanteFiscale.Text = Lettore.Item("IDCodiceRappresentanteFiscale")
+            DenominazioneRappresentanteFiscale.Text = Lettore.Item("DenominazioneRappresentanteFiscale")
+            NomeRappresentanteFiscale.Text = Lettore.Item("NomeRappresentanteFiscale")
+            CognomeRappresentanteFiscale.Text = Lettore.Item("CognomeRappresentanteFiscale")
 
-            Art73.Checked = Converti10(ListinoMgr.Item("Art73"))
+            Art73.Checked = Converti10(Lettore.Item("Art73"))
 
-            CodiceCausalePagamentoRitenuta.Text = ListinoMgr.Item("CodiceCausalePagamentoRitenuta")
-            CodiceCausalePagamentoEnasarco.Text = ListinoMgr.Item("CodiceCausalePagamentoEnasarco")
+            CodiceCausalePagamentoRitenuta.Text = Lettore.Item("CodiceCausalePagamentoRitenuta")
+            CodiceCausalePagamentoEnasarco.Text = Lettore.Item("CodiceCausalePagamentoEnasarco")
 
-            If Not IsDBNull(ListinoMgr.Item("Telefono")) Then Telefono.Text = ListinoMgr.Item("Telefono") Else Telefono.Text = ""
-            If Not IsDBNull(ListinoMgr.Item("Email")) Then Email.Text = ListinoMgr.Item("Email") Else Email.Text = ""
+            If Not IsDBNull(Lettore.Item("Telefono")) Then Telefono.Text = Lettore.Item("Telefono") Else Telefono.Text = ""
+            If Not IsDBNull(Lettore.Item("Email")) Then Email.Text = Lettore.Item("Email") Else Email.Text = ""
 
         Else
 
@@ -261,7 +261,7 @@ Public Class F_DatiAziendaliFE
 
         End If
         ' Closed before any other command can run on ConnessioneDB, which Salva_Click uses too.
-        ListinoMgr.Close()
+        Lettore.Close()
 
         Exit Sub
 
@@ -380,24 +380,24 @@ Public Class F_DatiAziendaliFE
 
     Private Sub Salva_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Salva.Click
 
-        Dim dbUtilitiesMgr As New MySql.Data.MySqlClient.MySqlCommand
-        Dim ListinoMgr As MySqlDataReader
+        Dim Comando As New MySql.Data.MySqlClient.MySqlCommand
+        Dim Lettore As MySqlDataReader
 
         Cursor = Cursors.WaitCursor
 
         ' This runs first so that at most the row with Indice 1 survives. The load reads only that
         ' row, and the UPDATE below has no filter.
         g_Comando = "DELETE from TabellaDatiAziendaliFE where indice <> 1"
-        dbUtilitiesMgr.CommandText = g_Comando
-        dbUtilitiesMgr.Connection = ConnessioneDB
-        dbUtilitiesMgr.ExecuteNonQuery()
-        dbUtilitiesMgr.Dispose()
+        Comando.CommandText = g_Comando
+        Comando.Connection = ConnessioneDB
+        Comando.ExecuteNonQuery()
+        Comando.Dispose()
 
         g_Comando = "Select Indice from TabellaDatiAziendaliFE where indice = 1 "
-        dbUtilitiesMgr.CommandText = g_Comando
-        dbUtilitiesMgr.Connection = ConnessioneDB
-        ListinoMgr = dbUtilitiesMgr.ExecuteReader
-        If ListinoMgr.HasRows Then
+        Comando.CommandText = g_Comando
+        Comando.Connection = ConnessioneDB
+        Lettore = Comando.ExecuteReader
+        If Lettore.HasRows Then
 
             ' This UPDATE has no WHERE clause. It relies on the DELETE above leaving the Indice 1
             ' row as the only row in the table, so moving or dropping that DELETE would overwrite
@@ -500,45 +500,45 @@ Public Class F_DatiAziendaliFE
         End If
         ' The reader must be closed before the same connection runs another command. Connector/NET
         ' allows only one open reader per connection.
-        ListinoMgr.Close()
+        Lettore.Close()
 
-        dbUtilitiesMgr.CommandText = g_Comando
-        dbUtilitiesMgr.Connection = ConnessioneDB
+        Comando.CommandText = g_Comando
+        Comando.Connection = ConnessioneDB
         ' The UPDATE and the INSERT use the same parameter names, so this one set serves whichever
         ' statement was built. Clear drops anything left on the command from earlier.
-        dbUtilitiesMgr.Parameters.Clear()
-        dbUtilitiesMgr.Parameters.AddWithValue("@IDPaeseCedente", IDPaeseCedente.Text)
-        dbUtilitiesMgr.Parameters.AddWithValue("@IDCodiceCedente", IDCodiceCedente.Text)
-        dbUtilitiesMgr.Parameters.AddWithValue("@DenominazioneCedente", DenominazioneCedente.Text)
-        dbUtilitiesMgr.Parameters.AddWithValue("@NomeCedente", NomeCedente.Text)
-        dbUtilitiesMgr.Parameters.AddWithValue("@CognomeCedente", CognomeCedente.Text)
+        Comando.Parameters.Clear()
+        Comando.Parameters.AddWithValue("@IDPaeseCedente", IDPaeseCedente.Text)
+        Comando.Parameters.AddWithValue("@IDCodiceCedente", IDCodiceCedente.Text)
+        Comando.Parameters.AddWithValue("@DenominazioneCedente", DenominazioneCedente.Text)
+        Comando.Parameters.AddWithValue("@NomeCedente", NomeCedente.Text)
+        Comando.Parameters.AddWithValue("@CognomeCedente", CognomeCedente.Text)
         ' This stores the full item text, e.g. "RF19 - Regime forfettario (art.1, c.54-89, L.
         ' 190/2014)". Loading compares only its first four characters.
-        dbUtilitiesMgr.Parameters.AddWithValue("@RegimeFiscaleCedente", RegimeFiscaleCedente.Text)
-        dbUtilitiesMgr.Parameters.AddWithValue("@RiferimentoAmministrazione", RiferimentoAmministrazione.Text)
-        dbUtilitiesMgr.Parameters.AddWithValue("@IndirizzoCedente", IndirizzoCedente.Text)
-        dbUtilitiesMgr.Parameters.AddWithValue("@CapCedente", CapCedente.Text)
-        dbUtilitiesMgr.Parameters.AddWithValue("@ComuneCedente", ComuneCedente.Text)
-        dbUtilitiesMgr.Parameters.AddWithValue("@NazioneCedente", NazioneCedente.Text)
-        dbUtilitiesMgr.Parameters.AddWithValue("@IndirizzoStabileOrganizzazione", IndirizzoStabileOrganizzazione.Text)
-        dbUtilitiesMgr.Parameters.AddWithValue("@CapStabileOrganizzazione", CapStabileOrganizzazione.Text)
-        dbUtilitiesMgr.Parameters.AddWithValue("@ComuneStabileOrganizzazione", ComuneStabileOrganizzazione.Text)
-        dbUtilitiesMgr.Parameters.AddWithValue("@NazioneStabileOrganizzazione", NazioneStabileOrganizzazione.Text)
-        dbUtilitiesMgr.Parameters.AddWithValue("@Ufficio", Ufficio.Text)
-        dbUtilitiesMgr.Parameters.AddWithValue("@NumeroREA", NumeroREA.Text)
+        Comando.Parameters.AddWithValue("@RegimeFiscaleCedente", RegimeFiscaleCedente.Text)
+        Comando.Parameters.AddWithValue("@RiferimentoAmministrazione", RiferimentoAmministrazione.Text)
+        Comando.Parameters.AddWithValue("@IndirizzoCedente", IndirizzoCedente.Text)
+        Comando.Parameters.AddWithValue("@CapCedente", CapCedente.Text)
+        Comando.Parameters.AddWithValue("@ComuneCedente", ComuneCedente.Text)
+        Comando.Parameters.AddWithValue("@NazioneCedente", NazioneCedente.Text)
+        Comando.Parameters.AddWithValue("@IndirizzoStabileOrganizzazione", IndirizzoStabileOrganizzazione.Text)
+        Comando.Parameters.AddWithValue("@CapStabileOrganizzazione", CapStabileOrganizzazione.Text)
+        Comando.Parameters.AddWithValue("@ComuneStabileOrganizzazione", ComuneStabileOrganizzazione.Text)
+        Comando.Parameters.AddWithValue("@NazioneStabileOrganizzazione", NazioneStabileOrganizzazione.Text)
+        Comando.Parameters.AddWithValue("@Ufficio", Ufficio.Text)
+        Comando.Parameters.AddWithValue("@NumeroREA", NumeroREA.Text)
         ' The capital is stored as the displayed text, as formatted on LostFocus.
-        dbUtilitiesMgr.Parameters.AddWithValue("@CapitaleSociale", CapitaleSociale.Text)
-        dbUtilitiesMgr.Parameters.AddWithValue("@IDPaeseRappresentanteFiscale", IDPaeseRappresentanteFiscale.Text)
-        dbUtilitiesMgr.Parameters.AddWithValue("@IDCodiceRappresentanteFiscale", IDCodiceRappresentanteFiscale.Text)
-        dbUtilitiesMgr.Parameters.AddWithValue("@DenominazioneRappresentanteFiscale", DenominazioneRappresentanteFiscale.Text)
-        dbUtilitiesMgr.Parameters.AddWithValue("@NomeRappresentanteFiscale", NomeRappresentanteFiscale.Text)
-        dbUtilitiesMgr.Parameters.AddWithValue("@CognomeRappresentanteFiscale", CognomeRappresentanteFiscale.Text)
-        dbUtilitiesMgr.Parameters.AddWithValue("@CodiceCausalePagamentoRitenuta", CodiceCausalePagamentoRitenuta.Text)
-        dbUtilitiesMgr.Parameters.AddWithValue("@CodiceCausalePagamentoEnasarco", CodiceCausalePagamentoEnasarco.Text)
-        dbUtilitiesMgr.Parameters.AddWithValue("@Telefono", Telefono.Text)
-        dbUtilitiesMgr.Parameters.AddWithValue("@Email", Email.Text)
-        dbUtilitiesMgr.ExecuteNonQuery()
-        dbUtilitiesMgr.Dispose()
+        Comando.Parameters.AddWithValue("@CapitaleSociale", CapitaleSociale.Text)
+        Comando.Parameters.AddWithValue("@IDPaeseRappresentanteFiscale", IDPaeseRappresentanteFiscale.Text)
+        Comando.Parameters.AddWithValue("@IDCodiceRappresentanteFiscale", IDCodiceRappresentanteFiscale.Text)
+        Comando.Parameters.AddWithValue("@DenominazioneRappresentanteFiscale", DenominazioneRappresentanteFiscale.Text)
+        Comando.Parameters.AddWithValue("@NomeRappresentanteFiscale", NomeRappresentanteFiscale.Text)
+        Comando.Parameters.AddWithValue("@CognomeRappresentanteFiscale", CognomeRappresentanteFiscale.Text)
+        Comando.Parameters.AddWithValue("@CodiceCausalePagamentoRitenuta", CodiceCausalePagamentoRitenuta.Text)
+        Comando.Parameters.AddWithValue("@CodiceCausalePagamentoEnasarco", CodiceCausalePagamentoEnasarco.Text)
+        Comando.Parameters.AddWithValue("@Telefono", Telefono.Text)
+        Comando.Parameters.AddWithValue("@Email", Email.Text)
+        Comando.ExecuteNonQuery()
+        Comando.Dispose()
 
         ' Reached only after every command above returned without an exception.
         RegistrazioneCompletata = True
