@@ -14,7 +14,7 @@ Partial Public Class F_EsportazioneInvioXML
         On Error GoTo ErroreEsportazione
 
         Dim CodiceNatura As String
-        Dim Bevuto As Boolean
+        Dim NaturaScritta As Boolean
         Dim NomeFileSorgenteAllegato As String
         Dim NomeAttachment As String
         Dim EstensioneAttachment As String
@@ -470,7 +470,7 @@ Partial Public Class F_EsportazioneInvioXML
 
                 ' Reset on every row so that a Natura written for an earlier row cannot trigger a
                 ' RiferimentoNormativo on this one.
-                Bevuto = False
+                NaturaScritta = False
                 ' Controllo se devo scrivere la natura
 
                 CodiceNatura = TrovaClasseCodiceIva(Righe.Rows(K).Cells(8).FormattedValue)
@@ -480,13 +480,13 @@ Partial Public Class F_EsportazioneInvioXML
                 If TrovaNaturaClasseIva(CodiceNatura) <> "" Then
 
                     SW.WriteElementString("Natura", TrovaNaturaClasseIva(CodiceNatura))
-                    Bevuto = True
+                    NaturaScritta = True
 
                 End If
 
                 ' Fine
 
-                If Bevuto = True Then
+                If NaturaScritta = True Then
                     ' Va scritta, controllo se c'è la dicitura specifica nell'anagrafica
                     If DicituraIvaAnagrafica.Text <> "" And CodiceIvaAnagrafica.Text = GrigliaIvaDocumento.Rows(K).Cells(0).FormattedValue Then '   ' Rif.Norm.
 
