@@ -126,7 +126,7 @@ Public Class F_ElencoAutomezziAziendali
     Dim Targa As System.Windows.Forms.DataGridViewTextBoxColumn
     Dim ColonnaTipologia As System.Windows.Forms.DataGridViewTextBoxColumn
     Dim Adattatore As MySql.Data.MySqlClient.MySqlDataAdapter
-    Dim Cominciale As String
+    Dim StringaSQL As String
     Dim Ds As DataSet
     Dim Errore As Exception
     Dim num As Integer
@@ -145,7 +145,7 @@ Public Class F_ElencoAutomezziAziendali
     ' The LEFT JOIN can return one row per cost line, and the GROUP BY on Indice folds them back
     ' into one row per vehicle. Each MIN() only picks the vehicle's own value, which is the same
     ' on every joined row.
-    Cominciale = "Select MIN(TabellaAutomezziAziendali.Indice) as PrimoDiIndice, " &
+    StringaSQL = "Select MIN(TabellaAutomezziAziendali.Indice) as PrimoDiIndice, " &
                  "MIN(TabellaAutomezziAziendali.Codice) as PrimoDiCodice, " &
                  "MIN(TabellaAutomezziAziendali.Descrizione) as PrimoDiDescrizione, " &
                  "MIN(TabellaAutomezziAziendali.Targa) as PrimoDiTarga, " &
@@ -155,32 +155,32 @@ Public Class F_ElencoAutomezziAziendali
                  "LEFT JOIN TabellaRigheAutomezziAziendali ON TabellaRigheAutomezziAziendali.IndiceAutomezzo = TabellaAutomezziAziendali.Indice " &
                  "WHERE TabellaAutomezziAziendali.Indice > 0 "
     If SoloAttivi.Checked = True Then
-      Cominciale &= " and TabellaAutomezziAziendali.Attivo = 1 "
+      StringaSQL &= " and TabellaAutomezziAziendali.Attivo = 1 "
     End If
     If SoloNonAttivi.Checked = True Then
-      Cominciale &= " and TabellaAutomezziAziendali.Attivo = 0 "
+      StringaSQL &= " and TabellaAutomezziAziendali.Attivo = 0 "
     End If
 
     If Tipologia.Text <> "" Then
-      Cominciale &= " and TabellaAutomezziAziendali.Tipologia = @Tipologia "
+      StringaSQL &= " and TabellaAutomezziAziendali.Tipologia = @Tipologia "
     End If
 
     ' The three due-date tests are ORed inside one bracket, so a vehicle is listed when any
     ' enabled deadline falls in its chosen month, while the status and type filters still apply to
     ' every row.
     If AbilitaScadenzaAssicurazione.Checked = True Or AbilitaScadenzaBollo.Checked = True Or AbilitaScadenzaRevisione.Checked = True Then
-      Cominciale &= " and ("
+      StringaSQL &= " and ("
     End If
     If AbilitaScadenzaAssicurazione.Checked = True Then
       ' Month and year come from the picker as integers, so only digits are concatenated here.
       ' Only the type text goes through a parameter.
-      Cominciale &= " (Month(ScadenzaAssicurazione) = " & ScadenzaAssicurazione.Value.Month &
+      StringaSQL &= " (Month(ScadenzaAssicurazione) = " & ScadenzaAssicurazione.Value.Month &
                     " and Year(ScadenzaAssicurazione) = " & ScadenzaAssicurazione.Value.Year &
                     " and AbilitaScadenzaAssicurazione = 1) "
     End If
     If AbilitaScadenzaBollo.Checked = True Then
       If AbilitaScadenzaAssicurazione.Checked = True Then
-        Cominciale &= " or "
+        StringaSQL &= " or "
       End If
       ' AND binds tighter than OR in SQL, so the trailing AbilitaScadenzaBollo test stays tied to
       ' its own month test even though it sits outside the inner bracket. With insurance set to
@@ -188,27 +188,27 @@ Public Class F_ElencoAutomezziAziendali
       ' (Month(ScadenzaAssicurazione) = 11 and Year(ScadenzaAssicurazione) = 2016 and
       ' AbilitaScadenzaAssicurazione = 1) or (Month(ScadenzaBollo) = 3 and Year(ScadenzaBollo) =
       ' 2016) and AbilitaScadenzaBollo = 1)".
-      Cominciale &= " (Month(ScadenzaBollo) = " & ScadenzaBollo.Value.Month &
+      StringaSQL &= " (Month(ScadenzaBollo) = " & ScadenzaBollo.Value.Month &
                     " and Year(ScadenzaBollo) = " & ScadenzaBollo.Value.Year &
                     ")  and AbilitaScadenzaBollo = 1"
     End If
     If AbilitaScadenzaRevisione.Checked = True Then
       If AbilitaScadenzaAssicurazione.Checked = True Or AbilitaScadenzaBollo.Checked = True Then
-        Cominciale &= " or "
+        StringaSQL &= " or "
       End If
-      Cominciale &= " (Month(ScadenzaRevisione) = " & ScadenzaRevisione.Value.Month &
+      StringaSQL &= " (Month(ScadenzaRevisione) = " & ScadenzaRevisione.Value.Month &
                     " and Year(ScadenzaRevisione) = " & ScadenzaRevisione.Value.Year &
                     ")  and AbilitaScadenzaRevisione = 1"
     End If
 
     If AbilitaScadenzaAssicurazione.Checked = True Or AbilitaScadenzaBollo.Checked = True Or AbilitaScadenzaRevisione.Checked = True Then
-      Cominciale &= ")"
+      StringaSQL &= ")"
     End If
 
-    Cominciale &= " GROUP BY TabellaAutomezziAziendali.Indice "
+    StringaSQL &= " GROUP BY TabellaAutomezziAziendali.Indice "
     Try
       Ds = New DataSet
-      Adattatore = New MySql.Data.MySqlClient.MySqlDataAdapter(Cominciale, ConnessioneDB)
+      Adattatore = New MySql.Data.MySqlClient.MySqlDataAdapter(StringaSQL, ConnessioneDB)
       If Tipologia.Text <> "" Then
         Adattatore.SelectCommand.Parameters.AddWithValue("@Tipologia", Tipologia.Text)
       End If
