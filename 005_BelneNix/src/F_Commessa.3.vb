@@ -92,7 +92,7 @@ Partial Public Class F_Commessa
     ''' this insertion order.
     ''' </summary>
     Public Sub DimensionaGrigliaDocumenti()
-        Dim ColonnaDict As System.Windows.Forms.DataGridViewTextBoxColumn                          '0
+        Dim ColonnaIndice As System.Windows.Forms.DataGridViewTextBoxColumn                        '0
         Dim ColonnaCodice As System.Windows.Forms.DataGridViewTextBoxColumn                        '1
         Dim ColonnaTipo As System.Windows.Forms.DataGridViewTextBoxColumn                          '2
         Dim ColonnaN As System.Windows.Forms.DataGridViewTextBoxColumn                             '3
@@ -116,9 +116,9 @@ Partial Public Class F_Commessa
         GrigliaDocumenti.ColumnCount = 0
         GrigliaDocumenti.Refresh()
 
-        ColonnaDict = New System.Windows.Forms.DataGridViewTextBoxColumn
-        ColonnaDict.HeaderText = "IndiceDocumento"
-        ColonnaDict.Width = 100
+        ColonnaIndice = New System.Windows.Forms.DataGridViewTextBoxColumn
+        ColonnaIndice.HeaderText = "IndiceDocumento"
+        ColonnaIndice.Width = 100
 
         ColonnaCodice = New System.Windows.Forms.DataGridViewTextBoxColumn
         ColonnaCodice.HeaderText = "Codice"
@@ -186,7 +186,7 @@ Partial Public Class F_Commessa
         ColonnaApri.Width = 40
 
 
-        GrigliaDocumenti.Columns.Insert(0, ColonnaDict)
+        GrigliaDocumenti.Columns.Insert(0, ColonnaIndice)
         GrigliaDocumenti.Columns.Insert(1, ColonnaCodice)
         GrigliaDocumenti.Columns.Insert(2, ColonnaTipo)
         GrigliaDocumenti.Columns.Insert(3, ColonnaN)
@@ -324,7 +324,7 @@ Partial Public Class F_Commessa
         Dim ColonnaData As System.Windows.Forms.DataGridViewTextBoxColumn                       '1
         Dim ColonnaRagioneSociale As System.Windows.Forms.DataGridViewTextBoxColumn             '2
         Dim ColonnaDescrizione As System.Windows.Forms.DataGridViewTextBoxColumn                '3
-        Dim ColonnaAsHoc As System.Windows.Forms.DataGridViewTextBoxColumn                     '4
+        Dim ColonnaRiferimento As System.Windows.Forms.DataGridViewTextBoxColumn               '4
         Dim ColonnaDare As System.Windows.Forms.DataGridViewTextBoxColumn                 '5
         Dim ColonnaAvere As System.Windows.Forms.DataGridViewTextBoxColumn                '6
         Dim ColonnaApri As System.Windows.Forms.DataGridViewButtonColumn                        '7
@@ -358,10 +358,10 @@ Partial Public Class F_Commessa
         ColonnaDescrizione.Width = 200
         ColonnaDescrizione.AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
 
-        ColonnaAsHoc = New System.Windows.Forms.DataGridViewTextBoxColumn
-        ColonnaAsHoc.HeaderText = "Riferimento"
-        ColonnaAsHoc.Width = 300
-        ColonnaAsHoc.AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
+        ColonnaRiferimento = New System.Windows.Forms.DataGridViewTextBoxColumn
+        ColonnaRiferimento.HeaderText = "Riferimento"
+        ColonnaRiferimento.Width = 300
+        ColonnaRiferimento.AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
 
         ColonnaDare = New System.Windows.Forms.DataGridViewTextBoxColumn
         ColonnaDare.HeaderText = "Dare"
@@ -394,7 +394,7 @@ Partial Public Class F_Commessa
         GrigliaScadenzeDaSaldare.Columns.Insert(1, ColonnaData)                                     '1
         GrigliaScadenzeDaSaldare.Columns.Insert(2, ColonnaRagioneSociale)                           '2
         GrigliaScadenzeDaSaldare.Columns.Insert(3, ColonnaDescrizione)                              '3
-        GrigliaScadenzeDaSaldare.Columns.Insert(4, ColonnaAsHoc)                                    '4
+        GrigliaScadenzeDaSaldare.Columns.Insert(4, ColonnaRiferimento)                                    '4
         GrigliaScadenzeDaSaldare.Columns.Insert(5, ColonnaDare)                                     '5
         GrigliaScadenzeDaSaldare.Columns.Insert(6, ColonnaAvere)                                    '6
         GrigliaScadenzeDaSaldare.Columns.Insert(7, ColonnaApri)                                     '7
@@ -418,7 +418,7 @@ Partial Public Class F_Commessa
         Dim ColonnaData As System.Windows.Forms.DataGridViewTextBoxColumn                       '1
         Dim ColonnaRagioneSociale As System.Windows.Forms.DataGridViewTextBoxColumn             '2
         Dim ColonnaDescrizione As System.Windows.Forms.DataGridViewTextBoxColumn                '3
-        Dim ColonnaAsHoc As System.Windows.Forms.DataGridViewTextBoxColumn                     '4
+        Dim ColonnaRiferimento As System.Windows.Forms.DataGridViewTextBoxColumn               '4
         Dim ColonnaDare As System.Windows.Forms.DataGridViewTextBoxColumn                 '5
         Dim ColonnaAvere As System.Windows.Forms.DataGridViewTextBoxColumn                '6
         Dim ColonnaApri As System.Windows.Forms.DataGridViewButtonColumn                        '7
@@ -448,10 +448,10 @@ Partial Public Class F_Commessa
         ColonnaDescrizione.Width = 200
         ColonnaDescrizione.AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
 
-        ColonnaAsHoc = New System.Windows.Forms.DataGridViewTextBoxColumn
-        ColonnaAsHoc.HeaderText = "Riferimento"
-        ColonnaAsHoc.Width = 300
-        ColonnaAsHoc.AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
+        ColonnaRiferimento = New System.Windows.Forms.DataGridViewTextBoxColumn
+        ColonnaRiferimento.HeaderText = "Riferimento"
+        ColonnaRiferimento.Width = 300
+        ColonnaRiferimento.AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
 
         ColonnaDare = New System.Windows.Forms.DataGridViewTextBoxColumn
         ColonnaDare.HeaderText = "Dare"
@@ -482,7 +482,7 @@ Partial Public Class F_Commessa
         GrigliaScadenzeSaldate.Columns.Insert(1, ColonnaData)                                     '1
         GrigliaScadenzeSaldate.Columns.Insert(2, ColonnaRagioneSociale)                           '2
         GrigliaScadenzeSaldate.Columns.Insert(3, ColonnaDescrizione)                              '3
-        GrigliaScadenzeSaldate.Columns.Insert(4, ColonnaAsHoc)                                    '4
+        GrigliaScadenzeSaldate.Columns.Insert(4, ColonnaRiferimento)                                    '4
         GrigliaScadenzeSaldate.Columns.Insert(5, ColonnaDare)                                     '5
         GrigliaScadenzeSaldate.Columns.Insert(6, ColonnaAvere)                                    '6
         GrigliaScadenzeSaldate.Columns.Insert(7, ColonnaApri)                                     '7
