@@ -568,7 +568,7 @@ Public Class F_DiarioPresenze
         Next
         If Griglia.RowCount > 0 Then
             If g_DisabilitaLogOperazioni = False Then
-                ScriviLog(g_Utente, My.Computer.Name, Date.Now, "Salvataggio/Modifica del mese di " & CStr(Me.Mese.Text) & " del Diario Presenze")
+                ScriviLog(g_Utente, My.Computer.Name, Date.Now, "Salvataggio/Modifica del mese di " & Me.Mese.Text & " del Diario Presenze")
             End If
         End If
         Griglia.ClearSelection()
@@ -683,7 +683,7 @@ Public Class F_DiarioPresenze
         ComandoTMP.Dispose()
 
         If g_DisabilitaLogOperazioni = False Then
-            ScriviLog(g_Utente, My.Computer.Name, Date.Now, "Cancellazione del mese di " & CStr(Me.Mese.Text) & " del Diario Presenze")
+            ScriviLog(g_Utente, My.Computer.Name, Date.Now, "Cancellazione del mese di " & Me.Mese.Text & " del Diario Presenze")
         End If
 
         ' After the delete the grid is rebuilt with no rows, matching the "Crea mese" state.
@@ -717,7 +717,7 @@ Public Class F_DiarioPresenze
         ' The code must not already appear in column 1 for this month.
         For CICLO = 0 To Griglia.RowCount - 1
             If Me.Griglia.Rows(CICLO).Cells(1).FormattedValue = CodiceDipendente Then
-                MsgBox("Codice dipendente già presente per il mese di " & CStr(Me.Mese.Text) & " " & CStr(Me.Anno.Text) & "!", MsgBoxStyle.Exclamation)
+                MsgBox("Codice dipendente già presente per il mese di " & Me.Mese.Text & " " & Me.Anno.Text & "!", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
         Next
@@ -757,7 +757,7 @@ Public Class F_DiarioPresenze
         Me.Griglia.RowCount = 0
 
         If g_DisabilitaLogOperazioni = False Then
-            ScriviLog(g_Utente, My.Computer.Name, Date.Now, "Aggiunta dipendente " & "(cod. " & CodiceDipendente & ") nel mese di " & CStr(Me.Mese.Text) & " del Diario Presenze")
+            ScriviLog(g_Utente, My.Computer.Name, Date.Now, "Aggiunta dipendente " & "(cod. " & CodiceDipendente & ") nel mese di " & Me.Mese.Text & " del Diario Presenze")
         End If
 
         CaricaMese()
@@ -786,10 +786,10 @@ Public Class F_DiarioPresenze
             End If
         Next
         If Flag = False Then
-            MsgBox("Dipendente non presente nel mese di " & CStr(Me.Mese.Text) & " " & CStr(Me.Anno.Text) & "!", MsgBoxStyle.Exclamation)
+            MsgBox("Dipendente non presente nel mese di " & Me.Mese.Text & " " & Me.Anno.Text & "!", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
-        If MsgBox("Attenzione, cancellare il dipendente con codice " & CodiceDipendente & " dal mese di " & CStr(Me.Mese.Text) & " " & CStr(Me.Anno.Text) & "?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
+        If MsgBox("Attenzione, cancellare il dipendente con codice " & CodiceDipendente & " dal mese di " & Me.Mese.Text & " " & Me.Anno.Text & "?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
 
         ' Deleting by IndiceDipendente removes the employee row and all of its type rows, since
         ' the type rows carry the same index but no code. The Flag check above guarantees the code
@@ -802,7 +802,7 @@ Public Class F_DiarioPresenze
         ComandoTMP.Dispose()
 
         If g_DisabilitaLogOperazioni = False Then
-            ScriviLog(g_Utente, My.Computer.Name, Date.Now, "Cancellazione dipendente " & "(cod. " & CodiceDipendente & ") dal mese di " & CStr(Me.Mese.Text) & " del Diario Presenze")
+            ScriviLog(g_Utente, My.Computer.Name, Date.Now, "Cancellazione dipendente " & "(cod. " & CodiceDipendente & ") dal mese di " & Me.Mese.Text & " del Diario Presenze")
         End If
 
         DimensionaGriglia()
