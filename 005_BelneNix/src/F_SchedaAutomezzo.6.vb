@@ -138,9 +138,9 @@ Partial Public Class F_SchedaAutomezzo
 
         Try
             Dim DS As New DataSet
-            Dim DT As New MySqlDataAdapter(Sql, ConnessioneDB)
+            Dim Adattatore As New MySqlDataAdapter(Sql, ConnessioneDB)
 
-            DT.Fill(DS, "TabellaRigheAutomezziAziendali")
+            Adattatore.Fill(DS, "TabellaRigheAutomezziAziendali")
 
             Dim TextColumn1 As New DataGridViewTextBoxColumn
             Dim TextColumn7 As New DataGridViewTextBoxColumn
@@ -572,7 +572,7 @@ Partial Public Class F_SchedaAutomezzo
     End Sub
     Public Sub AggiornaGrigliaAllegati()
 
-        Dim DT As MySql.Data.MySqlClient.MySqlDataReader
+        Dim Lettore As MySql.Data.MySqlClient.MySqlDataReader
 
         Dim dt_trov As New DataTable
         Dim cmd As New MySqlCommand
@@ -592,20 +592,20 @@ Partial Public Class F_SchedaAutomezzo
         cmd.CommandText = g_Comando
         ' Attachments are read over ConnessioneDB_FILE, not ConnessioneDB.
         cmd.Connection = ConnessioneDB_FILE
-        DT = cmd.ExecuteReader
+        Lettore = cmd.ExecuteReader
 
 
-        If DT.HasRows Then
+        If Lettore.HasRows Then
 
-            Do While DT.Read()
+            Do While Lettore.Read()
                 ' The date is stored as a short-date string, so this column sorts as text rather
                 ' than as a date.
-                dt_trov.Rows.Add(DT("Indice"), FormatDateTime(DT("Data"), DateFormat.ShortDate), DT("IndiceAssociato"), DT("Tipo"), DT("Nome"), DT("Estensione"))
+                dt_trov.Rows.Add(Lettore("Indice"), FormatDateTime(Lettore("Data"), DateFormat.ShortDate), Lettore("IndiceAssociato"), Lettore("Tipo"), Lettore("Nome"), Lettore("Estensione"))
             Loop
 
         End If
 
-        DT.Close()
+        Lettore.Close()
 
         GrigliaAllegati.DataSource = dt_trov
         GrigliaAllegati.ClearSelection()

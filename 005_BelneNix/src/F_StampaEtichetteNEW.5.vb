@@ -127,7 +127,7 @@ Partial Public Class F_StampaEtichetteNEW
     Public Sub AggiornaGrigliaArticoli()
 
         Dim tabellaArticoliTMP As New DataTable
-        Dim objConnessione As New MySqlCommand
+        Dim objComando As New MySqlCommand
 
         ' DataSource must be cleared first, because RowCount and ColumnCount cannot be set while
         ' the grid is bound. ColumnCount = 0 also removes the rows.
@@ -172,18 +172,18 @@ Partial Public Class F_StampaEtichetteNEW
 
         If g_ChiChiamaStampaEtichetteNEW = "F_SchedaArticolo" Then ' Se la finestra Stampa Etichette è stata chiamata da grossi da F_SchedaArticolo estragge i dati giusti
             ' Val turns non-numeric text into 0, so an unreadable Indice queries Indice = 0.
-            objConnessione.CommandText = "Select * From TabellaArticoli WHERE Indice = " & Val(F_SchedaArticolo.Indice.Text) & ""
+            objComando.CommandText = "Select * From TabellaArticoli WHERE Indice = " & Val(F_SchedaArticolo.Indice.Text) & ""
         Else
             ' F_Magazzino's own query is reused, so the labels cover the same articles that list
             ' shows. It must return every column read below.
-            objConnessione.CommandText = F_Magazzino.Query
+            objComando.CommandText = F_Magazzino.Query
         End If
 
         ' ConnessioneDB is shared. The reader is closed right after the loop, because a MySQL
         ' connection allows only one open reader at a time.
-        objConnessione.Connection = ConnessioneDB
+        objComando.Connection = ConnessioneDB
         Dim objLettura As MySqlDataReader
-        objLettura = objConnessione.ExecuteReader()
+        objLettura = objComando.ExecuteReader()
 
         ' With no rows the table keeps only its columns, and the grid shows headers with no data.
         If objLettura.HasRows = True Then
@@ -243,7 +243,7 @@ Partial Public Class F_StampaEtichetteNEW
     Public Sub AggiornaGrigliaAnagrafiche()
 
         Dim tabellaAnagraficheTMP As New DataTable
-        Dim objConnessione As New MySqlCommand
+        Dim objComando As New MySqlCommand
 
         Griglia.DataSource = Nothing
         Griglia.RowCount = 1
@@ -278,14 +278,14 @@ Partial Public Class F_StampaEtichetteNEW
 
         ' As for articles, Val maps non-numeric Indice text to 0.
         If g_ChiChiamaStampaEtichetteNEW = "F_SchedaAnagrafica" Then ' Se la finestra Stampa Etichette è stata chiamata da grossi da F_SchedaAnagrafica estragge i dati giusti
-            objConnessione.CommandText = "Select * From TabellaAnagrafiche WHERE Indice = " & Val(F_SchedaAnagrafica.Indice.Text) & ""
+            objComando.CommandText = "Select * From TabellaAnagrafiche WHERE Indice = " & Val(F_SchedaAnagrafica.Indice.Text) & ""
         Else
-            objConnessione.CommandText = F_ElencoAnagrafiche.Query
+            objComando.CommandText = F_ElencoAnagrafiche.Query
         End If
 
-        objConnessione.Connection = ConnessioneDB
+        objComando.Connection = ConnessioneDB
         Dim objLettura As MySqlDataReader
-        objLettura = objConnessione.ExecuteReader()
+        objLettura = objComando.ExecuteReader()
 
         ' The column order of tabellaAnagraficheTMP must match the Rows.Add arguments below, with
         ' CapComuneProvincia in the ninth position.

@@ -31,22 +31,22 @@ Partial Public Class F_StatisticheNEW
 
         Me.Cursor = Cursors.WaitCursor
 
-        Dim objReader As New IO.StreamWriter(PercorsoFile, True)
+        Dim objWriter As New IO.StreamWriter(PercorsoFile, True)
 
         ' Cell 0 is never exported; values are taken as displayed in the grid, and each line ends
         ' with a semicolon.
         For i = 0 To GrigliaUscita.RowCount - 1
             ' Withholding-tax documents add cell 11, giving 11 fields per line instead of 10.
             If EsistenzaDocumentiConRitenutaTMP Then
-                objReader.WriteLine(GrigliaUscita.Rows(i).Cells(1).FormattedValue & ";" & GrigliaUscita.Rows(i).Cells(2).FormattedValue & ";" & GrigliaUscita.Rows(i).Cells(3).FormattedValue & ";" & GrigliaUscita.Rows(i).Cells(4).FormattedValue & ";" & GrigliaUscita.Rows(i).Cells(5).FormattedValue & ";" & GrigliaUscita.Rows(i).Cells(6).FormattedValue & ";" & GrigliaUscita.Rows(i).Cells(7).FormattedValue & ";" & GrigliaUscita.Rows(i).Cells(8).FormattedValue & ";" & GrigliaUscita.Rows(i).Cells(9).FormattedValue & ";" & GrigliaUscita.Rows(i).Cells(10).FormattedValue & ";" & GrigliaUscita.Rows(i).Cells(11).FormattedValue & ";")
+                objWriter.WriteLine(GrigliaUscita.Rows(i).Cells(1).FormattedValue & ";" & GrigliaUscita.Rows(i).Cells(2).FormattedValue & ";" & GrigliaUscita.Rows(i).Cells(3).FormattedValue & ";" & GrigliaUscita.Rows(i).Cells(4).FormattedValue & ";" & GrigliaUscita.Rows(i).Cells(5).FormattedValue & ";" & GrigliaUscita.Rows(i).Cells(6).FormattedValue & ";" & GrigliaUscita.Rows(i).Cells(7).FormattedValue & ";" & GrigliaUscita.Rows(i).Cells(8).FormattedValue & ";" & GrigliaUscita.Rows(i).Cells(9).FormattedValue & ";" & GrigliaUscita.Rows(i).Cells(10).FormattedValue & ";" & GrigliaUscita.Rows(i).Cells(11).FormattedValue & ";")
             Else
-                objReader.WriteLine(GrigliaUscita.Rows(i).Cells(1).FormattedValue & ";" & GrigliaUscita.Rows(i).Cells(2).FormattedValue & ";" & GrigliaUscita.Rows(i).Cells(3).FormattedValue & ";" & GrigliaUscita.Rows(i).Cells(4).FormattedValue & ";" & GrigliaUscita.Rows(i).Cells(5).FormattedValue & ";" & GrigliaUscita.Rows(i).Cells(6).FormattedValue & ";" & GrigliaUscita.Rows(i).Cells(7).FormattedValue & ";" & GrigliaUscita.Rows(i).Cells(8).FormattedValue & ";" & GrigliaUscita.Rows(i).Cells(9).FormattedValue & ";" & GrigliaUscita.Rows(i).Cells(10).FormattedValue & ";")
+                objWriter.WriteLine(GrigliaUscita.Rows(i).Cells(1).FormattedValue & ";" & GrigliaUscita.Rows(i).Cells(2).FormattedValue & ";" & GrigliaUscita.Rows(i).Cells(3).FormattedValue & ";" & GrigliaUscita.Rows(i).Cells(4).FormattedValue & ";" & GrigliaUscita.Rows(i).Cells(5).FormattedValue & ";" & GrigliaUscita.Rows(i).Cells(6).FormattedValue & ";" & GrigliaUscita.Rows(i).Cells(7).FormattedValue & ";" & GrigliaUscita.Rows(i).Cells(8).FormattedValue & ";" & GrigliaUscita.Rows(i).Cells(9).FormattedValue & ";" & GrigliaUscita.Rows(i).Cells(10).FormattedValue & ";")
             End If
 
             ProgressBarMenu.Value = ProgressBarMenu.Value + 1
         Next
 
-        objReader.Close()
+        objWriter.Close()
 
         Me.Cursor = Cursors.Default
 

@@ -103,11 +103,11 @@ Public Class StampaModuloUscita
     ''' </summary>
     Sub CaricaIntestazione()
 
-        Dim MyConnection As New MySqlCommand
+        Dim MyComando As New MySqlCommand
         g_Comando = "Select * from TabellaConfigurazioni where indice > 0"
-        MyConnection.CommandText = g_Comando
-        MyConnection.Connection = ConnessioneDB
-        Dim MyReader As MySqlDataReader = MyConnection.ExecuteReader
+        MyComando.CommandText = g_Comando
+        MyComando.Connection = ConnessioneDB
+        Dim MyReader As MySqlDataReader = MyComando.ExecuteReader
         If MyReader.HasRows Then
 
             MyReader.Read()
