@@ -87,8 +87,7 @@ Partial Public Class F_SchedaAutomezzo
         ' Stops Enter from moving the selection to the next row.
         If (e.KeyCode = Keys.Enter) Then e.SuppressKeyPress = True
 
-        ' Key code 46 here is Keys.Delete.
-        If (e.KeyCode = 46) Then CancellaManutenzione()
+        If (e.KeyCode = Keys.Delete) Then CancellaManutenzione()
 
     End Sub
 

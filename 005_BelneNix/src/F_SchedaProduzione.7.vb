@@ -38,19 +38,19 @@ Partial Public Class F_SchedaProduzione
                 End If
 
             Else
-                MsgBox("Attenzione, l'articolo selezionato non ha lotti associati!", 48)
+                MsgBox("Attenzione, l'articolo selezionato non ha lotti associati!", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
 
             If Trim(NumeroLottoTMP) = "" Then
-                MsgBox("Operazione annullata!", 64)
+                MsgBox("Operazione annullata!", MsgBoxStyle.Information)
                 Exit Sub
             Else
                 ' ControllaNumeroLotto returns "Valido" or a reason shown to the user; DateValue
                 ' raises an error if DataRiferimento does not hold a date.
                 Lotto = ControllaNumeroLotto(Trim(NumeroLottoTMP), Val(GrigliaComponenti.Rows(GrigliaComponenti.CurrentRow.Index).Cells(2).FormattedValue), Trim(ConvertiInStringa(GrigliaComponenti.Rows(GrigliaComponenti.CurrentRow.Index).Cells(3).FormattedValue)), DateValue(DataRiferimento.Text))
                 If Lotto <> "Valido" Then
-                    MsgBox("Numero lotto non valido in quanto: " + Chr(34) + Lotto + Chr(34), 48)
+                    MsgBox("Numero lotto non valido in quanto: " + Chr(34) + Lotto + Chr(34), MsgBoxStyle.Exclamation)
                     Exit Sub
                 End If
 
@@ -87,8 +87,7 @@ Partial Public Class F_SchedaProduzione
 
         'qui CLICK SU COLONNA "Del"
         If (GrigliaComponenti.CurrentCellAddress.X = 15) Then
-            ' Style 36 is Yes/No with a question icon; 6 is the Yes answer.
-            If MsgBox("Cancellare il lotto associato all'articolo: " & GrigliaComponenti.Rows(GrigliaComponenti.CurrentRow.Index).Cells(3).FormattedValue & " - " & GrigliaComponenti.Rows(GrigliaComponenti.CurrentRow.Index).Cells(4).FormattedValue & "?", 36) = 6 Then
+            If MsgBox("Cancellare il lotto associato all'articolo: " & GrigliaComponenti.Rows(GrigliaComponenti.CurrentRow.Index).Cells(3).FormattedValue & " - " & GrigliaComponenti.Rows(GrigliaComponenti.CurrentRow.Index).Cells(4).FormattedValue & "?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 'qui cancella lotto
                 g_Comando = "UPDATE TabellaAssociataSchedaProduzione SET "
                 ' The lot number is cleared to an empty string, while the expiry becomes Null.
@@ -502,9 +501,7 @@ Partial Public Class F_SchedaProduzione
             Exit Sub
         End If
 
-        ' Style 292 is Yes/No with a question icon and No as the default button; 7 is the No
-        ' answer.
-        If MsgBox("Attenzione, aggiornare i prezzi degli articoli inseriti in base a quelli attuali in magazzino?", 292) = 7 Then
+        If MsgBox("Attenzione, aggiornare i prezzi degli articoli inseriti in base a quelli attuali in magazzino?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2) = MsgBoxResult.No Then
             Exit Sub
         End If
 

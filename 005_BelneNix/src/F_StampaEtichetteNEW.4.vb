@@ -527,8 +527,7 @@ Partial Public Class F_StampaEtichetteNEW
 
         If TipoColonnaBarcode.Text = "Barcode" Then
 
-            ' 36 is vbQuestion (32) + vbYesNo (4).
-            If MsgBox("Attenzione, creare ed associare un codice EAN13 a tutti gli articoli presenti nell'elenco che non hanno alcun barcode associato?", 36) = vbNo Then Exit Sub
+            If MsgBox("Attenzione, creare ed associare un codice EAN13 a tutti gli articoli presenti nell'elenco che non hanno alcun barcode associato?", vbQuestion + vbYesNo) = vbNo Then Exit Sub
 
             ParteFissaCodiceBarra = Trim(InputBox("Parte fissa barcode (max 7)", "Parte Fissa"))
             If ParteFissaCodiceBarra.Length > 7 Then
@@ -536,7 +535,7 @@ Partial Public Class F_StampaEtichetteNEW
             End If
 
         Else
-            If MsgBox("Attenzione, inserire un QRCode a tutti gli articoli presenti nell'elenco?", 36) = vbNo Then Exit Sub
+            If MsgBox("Attenzione, inserire un QRCode a tutti gli articoli presenti nell'elenco?", vbQuestion + vbYesNo) = vbNo Then Exit Sub
 
             QRCode = Trim(InputBox("Testo del QRCode", "QrCode"))
         End If
