@@ -157,9 +157,9 @@ Partial Module FunzioniGenerali
             ' 800x600 into 200x200 gives 0.25 and 0.333, so 0.25 is used and the result is
             ' 200x150.
             If PercentualeDimensioneY < PercentualeDimensioneX Then
-                Proporzione = CType(PercentualeDimensioneY, Single)
+                Proporzione = PercentualeDimensioneY
             Else
-                Proporzione = CType(PercentualeDimensioneX, Single)
+                Proporzione = PercentualeDimensioneX
             End If
 
             Dimensione_X = CType(OriginalWidth * Proporzione, Integer)

@@ -644,7 +644,7 @@ Public Class StampaEvasioneArticoli
             If Me.Documento.Text <> "" Then
                 ' Grouping only works if rows of one document arrive next to each other. The ORDER
                 ' BY Indice in ReportStart decides that order.
-                If CType(UltimoDocumentoInserito, String) = Me.Documento.Text Then
+                If UltimoDocumentoInserito = Me.Documento.Text Then
                     Me.Line1.Visible = False
                     ' Repeated document: the item fields move up to the row where Documento sits,
                     ' so the row prints as one line under the group instead of leaving the
