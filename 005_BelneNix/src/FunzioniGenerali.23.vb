@@ -4,7 +4,6 @@ Partial Module FunzioniGenerali
 
     Public Function PulisciStringaPerEsportazioniInTXT(TestoTMP As String) As String
         Dim Carattere As String
-        Dim StringaRitorno As String = ""
         Dim StringaTMP As String = ""
 
         Dim Indice As Integer
@@ -24,8 +23,7 @@ Partial Module FunzioniGenerali
             End Select
         Next
 
-        StringaRitorno = StringaTMP
-        Return StringaRitorno
+        Return StringaTMP
     End Function
 
     Public Function CriptaPartitaIvaFE(PartitaIvaTMP As String) As String
