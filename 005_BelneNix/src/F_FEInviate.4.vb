@@ -102,7 +102,7 @@ Partial Class F_FEInviate
         Dim FatturePA As Boolean
         Dim FatturePR As Boolean
         Dim FattureSemplificate As Boolean = False
-        Dim FattureTrovate As Integer = 0
+        Dim ContaFattureNonEsportate As Integer = 0
         Dim FattureNonEsportate As String = ""
         Dim NomeZipFile As String
         Dim PercorsoFileZip As String
@@ -233,14 +233,14 @@ Partial Class F_FEInviate
                 ' FSM10 included, sets FatturePR.
                 If Mid(Griglia.Rows(Indice).Cells(4).FormattedValue, 1, 3) = "FPA" Then FatturePA = True Else FatturePR = True
                 ' Conta counts every selected row, including rows that raised a handled error.
-                ' Conta - FattureTrovate is therefore the number logged as exported.
+                ' Conta - ContaFattureNonEsportate is therefore the number logged as exported.
                 Conta = Conta + 1
             End If
             ProgressBarMenu.Value = ProgressBarMenu.Value + 1
             Application.DoEvents()
         Next Indice
         ' The zip is built only when more selected rows were processed than errors were counted.
-        If FattureDaEsportare = True And Conta > FattureTrovate Then
+        If FattureDaEsportare = True And Conta > ContaFattureNonEsportate Then
             If EsportaFatturaFirmata.Checked = False Then
                 ' Viewing files are added only for the plain export, since signed files carry no
                 ' stylesheet instruction.
@@ -271,14 +271,14 @@ Partial Class F_FEInviate
         End If
         CompressioneFileIncorso = False
         Cursor = Cursors.Default
-        If (FattureDaEsportare = True And Conta > FattureTrovate) Then
-            If g_DisabilitaLogOperazioni = False Then ScriviLog(g_Utente, My.Computer.Name, Now, "Esportazione FE inviate in file ZIP (Fatture esportate: " & Conta - FattureTrovate & ")", False)
+        If (FattureDaEsportare = True And Conta > ContaFattureNonEsportate) Then
+            If g_DisabilitaLogOperazioni = False Then ScriviLog(g_Utente, My.Computer.Name, Now, "Esportazione FE inviate in file ZIP (Fatture esportate: " & Conta - ContaFattureNonEsportate & ")", False)
             ' The completion message appears only when no invoice was skipped.
-            If FattureTrovate = 0 Then F_MsgBox.Show()
+            If ContaFattureNonEsportate = 0 Then F_MsgBox.Show()
         Else
             If FattureDaEsportare = False Then MsgBox("Nessuna fattura selezionata!", 16)
         End If
-        If FattureTrovate > 0 Then MsgBox("Si sono verificati degli errori in fase di esportazione per una o più fatture." & Chr(10) & Chr(13) & Chr(10) & Chr(13) & "Fatture non esportate:" & Chr(10) & Chr(13) & Chr(10) & Chr(13) & FattureNonEsportate, 16)
+        If ContaFattureNonEsportate > 0 Then MsgBox("Si sono verificati degli errori in fase di esportazione per una o più fatture." & Chr(10) & Chr(13) & Chr(10) & Chr(13) & "Fatture non esportate:" & Chr(10) & Chr(13) & Chr(10) & Chr(13) & FattureNonEsportate, 16)
         TimerProgressBarEsportazione.Start()
         On Error GoTo 0
         Exit Sub
@@ -289,7 +289,7 @@ Partial Class F_FEInviate
 VerificaErrore:
         If Err.Number = 5 Or Err.Number = 53 Then
             FatturaSaltata = True
-            FattureTrovate = FattureTrovate + 1
+            ContaFattureNonEsportate = ContaFattureNonEsportate + 1
             If FattureNonEsportate <> "" Then FattureNonEsportate = FattureNonEsportate & Chr(10) & Chr(13) & Griglia.Rows(Indice).Cells(2).FormattedValue & " - Documento: " & Griglia.Rows(Indice).Cells(6).FormattedValue Else FattureNonEsportate = Griglia.Rows(Indice).Cells(2).FormattedValue & " - Documento: " & Griglia.Rows(Indice).Cells(6).FormattedValue
             Resume Next
         End If

@@ -11,12 +11,12 @@ Partial Public Class F_FERicevute
         Dim ContenutoFileXML As String
         Dim j As Integer
         Dim PosizionePuntoElenco As Integer
-        Dim TipoDocumento As Integer = 0
+        Dim ContaFattureNonEsportate As Integer = 0
         Dim PercorsoFileDaEsportare As String
         Dim NomeFileDaEsportare As String
         Dim XMLString As String
-        Dim CartellaXsl As String
-        Dim TrovatoAtro As Boolean = False
+        Dim FoglioXSL As String
+        Dim FattureSemplificateTrovate As Boolean = False
         Dim PercorsoFileZip As String
         Dim m_xmld As XmlDocument
         Dim m_xmld2 As XmlDocument
@@ -96,7 +96,7 @@ Partial Public Class F_FERicevute
                         m_xmld.Load(g_CartellaCondivisaFileTemporanei & "\" & NomeFileTemporaneoXML)
                         XMLString = m_xmld.InnerXml
 
-                        CartellaXsl = ""
+                        FoglioXSL = ""
 
                         ' Inserts the stylesheet instruction right after the first '>', which
                         ' closes the XML declaration when the document has one. Example: <?xml
@@ -107,18 +107,18 @@ Partial Public Class F_FERicevute
                             If Mid(XMLString, j, 1) = ">" Then
                                 Select Case UCase(Griglia.Rows(i).Cells(3).FormattedValue)
                                     Case "FPA12"
-                                        CartellaXsl = "fatturaPA_v1_2_1.xsl"
+                                        FoglioXSL = "fatturaPA_v1_2_1.xsl"
                                     Case "FPR12"
-                                        CartellaXsl = "fatturaordinaria_v1_2_1.xsl"
+                                        FoglioXSL = "fatturaordinaria_v1_2_1.xsl"
                                     Case "SDI11"
-                                        CartellaXsl = "fatturaPA_v1_1.xsl"
+                                        FoglioXSL = "fatturaPA_v1_1.xsl"
                                     Case "FSM10"
-                                        CartellaXsl = "FSM_10.xsl"
+                                        FoglioXSL = "FSM_10.xsl"
                                         ' Marks that the simplified-invoice CSS must also be
                                         ' copied next to the exported files.
-                                        TrovatoAtro = True
+                                        FattureSemplificateTrovate = True
                                 End Select
-                                XMLString = Mid(XMLString, 1, j) & "<?xml-stylesheet type='text/xsl' href='" & CartellaXsl & "'?>" & Mid(XMLString, j + 1)
+                                XMLString = Mid(XMLString, 1, j) & "<?xml-stylesheet type='text/xsl' href='" & FoglioXSL & "'?>" & Mid(XMLString, j + 1)
                                 Exit For
                             End If
                         Next j
@@ -191,22 +191,22 @@ Partial Public Class F_FERicevute
                         m_xmld2.Load(g_CartellaCondivisaFileTemporanei & "\" & NomeFileTemporaneoXML)
                         XMLString = m_xmld2.InnerXml
 
-                        CartellaXsl = ""
+                        FoglioXSL = ""
 
                         For j = 1 To Len(XMLString)
                             If Mid(XMLString, j, 1) = ">" Then
                                 Select Case UCase(Griglia2.Rows(i).Cells(3).FormattedValue)
                                     Case "FPA12"
-                                        CartellaXsl = "fatturaPA_v1_2_1.xsl"
+                                        FoglioXSL = "fatturaPA_v1_2_1.xsl"
                                     Case "FPR12"
-                                        CartellaXsl = "fatturaordinaria_v1_2_1.xsl"
+                                        FoglioXSL = "fatturaordinaria_v1_2_1.xsl"
                                     Case "SDI11"
-                                        CartellaXsl = "fatturaPA_v1_1.xsl"
+                                        FoglioXSL = "fatturaPA_v1_1.xsl"
                                     Case "FSM10"
-                                        CartellaXsl = "FSM_10.xsl"
-                                        TrovatoAtro = True
+                                        FoglioXSL = "FSM_10.xsl"
+                                        FattureSemplificateTrovate = True
                                 End Select
-                                XMLString = Mid(XMLString, 1, j) & "<?xml-stylesheet type='text/xsl' href='" & CartellaXsl & "'?>" & Mid(XMLString, j + 1)
+                                XMLString = Mid(XMLString, 1, j) & "<?xml-stylesheet type='text/xsl' href='" & FoglioXSL & "'?>" & Mid(XMLString, j + 1)
                                 Exit For
                             End If
                         Next j
@@ -242,12 +242,12 @@ Partial Public Class F_FERicevute
             System.Windows.Forms.Application.DoEvents()
         Next
 
-        ' TipoDocumento counts trapped errors, while ContaFattureEsportate counts every selected
+        ' ContaFattureNonEsportate counts trapped errors, while ContaFattureEsportate counts every selected
         ' row, failed ones included. The zip is built only when the rows outnumber the errors.
         ' Example: 5 selected rows and 2 errors give 3 logged as exported.
-        If EsportatiFattureAttive = True And ContaFattureEsportate > TipoDocumento Then
+        If EsportatiFattureAttive = True And ContaFattureEsportate > ContaFattureNonEsportate Then
             AggiornaCSSPerVisualizzazioneXML(g_PercorsoCartellaZip, "FatturaPR")
-            If TrovatoAtro = True Then
+            If FattureSemplificateTrovate = True Then
                 AggiornaCSSPerVisualizzazioneXML(g_PercorsoCartellaZip, "FatturaSemplificata")
             End If
 
@@ -282,22 +282,22 @@ Partial Public Class F_FERicevute
 
         If EsportatiFattureAttive = False Then
             MsgBox("Nessuna fattura selezionata!", MsgBoxStyle.Critical)
-        ElseIf ContaFattureEsportate > TipoDocumento Then
+        ElseIf ContaFattureEsportate > ContaFattureNonEsportate Then
 
             If FatturaDisinbustata = True Then
                 ImpostaComeArchiviate_Click("", Me.AcceptButton)
             End If
 
             If g_DisabilitaLogOperazioni = False Then
-                ScriviLog(g_Utente, My.Computer.Name, CStr(Now), "Esportazione FE ricevute in file ZIP (Fatture esportate: " & (ContaFattureEsportate - TipoDocumento) & ")", False)
+                ScriviLog(g_Utente, My.Computer.Name, CStr(Now), "Esportazione FE ricevute in file ZIP (Fatture esportate: " & (ContaFattureEsportate - ContaFattureNonEsportate) & ")", False)
             End If
 
             ' The completion form appears only when no error was trapped. Otherwise the failure
             ' list below is shown.
-            If TipoDocumento = 0 Then F_MsgBox.Show()
+            If ContaFattureNonEsportate = 0 Then F_MsgBox.Show()
         End If
 
-        If (TipoDocumento > 0) Then
+        If (ContaFattureNonEsportate > 0) Then
             MsgBox("Si sono verificati degli errori in fase di esportazione per una o più fatture." + vbLf + vbCr + vbLf + vbCr +
             "Fatture non esportate:" + vbLf + vbCr + vbLf + vbCr +
             ListaFatturETemp, MsgBoxStyle.Critical)
@@ -310,7 +310,7 @@ Partial Public Class F_FERicevute
 gestore:
         If Err.Number = 5 Or Err.Number = 53 Then
             FileIncoerente = True
-            TipoDocumento = TipoDocumento + 1
+            ContaFattureNonEsportate = ContaFattureNonEsportate + 1
             If ListaFatturETemp <> "" Then
                 ' i still points at the failing row, because the handler runs inside that
                 ' iteration.
@@ -328,7 +328,7 @@ gestore:
 gestore2:
         If Err.Number = 5 Or Err.Number = 53 Then
             FileIncoerente = True
-            TipoDocumento = TipoDocumento + 1
+            ContaFattureNonEsportate = ContaFattureNonEsportate + 1
             If ListaFatturETemp <> "" Then
                 ListaFatturETemp = ListaFatturETemp + vbLf + vbCr & Griglia2.Rows(i).Cells(0).FormattedValue & " - Mittente: " & Griglia2.Rows(i).Cells(6).FormattedValue
             Else

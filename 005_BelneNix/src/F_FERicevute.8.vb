@@ -353,7 +353,7 @@ Partial Public Class F_FERicevute
         Dim ArrayPDF As String
         Dim DocumentoXML As XmlDocument
         Dim FileXML As String
-        Dim ComandiMentali As MsgBoxResult
+        Dim Risposta As MsgBoxResult
         Dim StreamPDF As Byte()
         Dim FileStream As System.IO.FileStream
         Dim PercorsoDestinazione As String
@@ -366,8 +366,8 @@ Partial Public Class F_FERicevute
             Exit Sub
         End If
 
-        ComandiMentali = MsgBox("Procedere con l'esportazione dei documenti selezionati in versione ""Compatta""?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2)
-        If ComandiMentali = vbNo Then
+        Risposta = MsgBox("Procedere con l'esportazione dei documenti selezionati in versione ""Compatta""?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2)
+        If Risposta = vbNo Then
             Exit Sub
         End If
 
