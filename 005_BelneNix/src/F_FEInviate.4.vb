@@ -110,10 +110,10 @@ Partial Class F_FEInviate
         FatturePA = False
         FatturePR = False
         If Griglia.RowCount = 0 Then
-            MsgBox("Nessun documento in elenco da esportare!", 16)
+            MsgBox("Nessun documento in elenco da esportare!", MsgBoxStyle.Critical)
             Exit Sub
         End If
-        If MsgBox("Esportare i file XML dei documenti selezionati in un file zip?", 292) = MsgBoxResult.No Then Exit Sub
+        If MsgBox("Esportare i file XML dei documenti selezionati in un file zip?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2) = MsgBoxResult.No Then Exit Sub
         Cursor = Cursors.WaitCursor
         CompressioneFileIncorso = True
         FattureDaEsportare = False
@@ -276,9 +276,9 @@ Partial Class F_FEInviate
             ' The completion message appears only when no invoice was skipped.
             If ContaFattureNonEsportate = 0 Then F_MsgBox.Show()
         Else
-            If FattureDaEsportare = False Then MsgBox("Nessuna fattura selezionata!", 16)
+            If FattureDaEsportare = False Then MsgBox("Nessuna fattura selezionata!", MsgBoxStyle.Critical)
         End If
-        If ContaFattureNonEsportate > 0 Then MsgBox("Si sono verificati degli errori in fase di esportazione per una o più fatture." & Chr(10) & Chr(13) & Chr(10) & Chr(13) & "Fatture non esportate:" & Chr(10) & Chr(13) & Chr(10) & Chr(13) & FattureNonEsportate, 16)
+        If ContaFattureNonEsportate > 0 Then MsgBox("Si sono verificati degli errori in fase di esportazione per una o più fatture." & Chr(10) & Chr(13) & Chr(10) & Chr(13) & "Fatture non esportate:" & Chr(10) & Chr(13) & Chr(10) & Chr(13) & FattureNonEsportate, MsgBoxStyle.Critical)
         TimerProgressBarEsportazione.Start()
         On Error GoTo 0
         Exit Sub
@@ -296,7 +296,7 @@ VerificaErrore:
         CompressioneFileIncorso = False
         Cursor = Cursors.Default
         TimerProgressBarEsportazione.Start()
-        MsgBox(Err.Description, 16)
+        MsgBox(Err.Description, MsgBoxStyle.Critical)
     End Sub
 
     Private Sub Formato_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Formato.SelectedIndexChanged
