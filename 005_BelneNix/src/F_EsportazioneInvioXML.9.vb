@@ -173,7 +173,7 @@ Partial Public Class F_EsportazioneInvioXML
 
         ' Marks only Enter as handled, so the TextBox does not process that key itself. Other
         ' characters are typed as usual.
-        e.Handled = CBool(e.KeyChar = Chr(Keys.Enter))
+        e.Handled = e.KeyChar = Chr(Keys.Enter)
 
     End Sub
 
@@ -186,7 +186,7 @@ Partial Public Class F_EsportazioneInvioXML
 
         End Select
 
-        e.Handled = CBool(e.KeyChar = Chr(Keys.Enter))
+        e.Handled = e.KeyChar = Chr(Keys.Enter)
 
     End Sub
 
@@ -199,7 +199,7 @@ Partial Public Class F_EsportazioneInvioXML
 
         End Select
 
-        e.Handled = CBool(e.KeyChar = Chr(Keys.Enter))
+        e.Handled = e.KeyChar = Chr(Keys.Enter)
 
     End Sub
 
@@ -464,7 +464,7 @@ Partial Public Class F_EsportazioneInvioXML
 
         End Select
 
-        e.Handled = CBool(e.KeyChar = Chr(Keys.Enter))
+        e.Handled = e.KeyChar = Chr(Keys.Enter)
 
     End Sub
 

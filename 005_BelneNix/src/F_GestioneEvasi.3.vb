@@ -95,7 +95,7 @@ Partial Public Class F_GestioneEvasi
         End If
         ' Handled is recomputed for every key, so only Enter is suppressed and all other keys
         ' reach the box.
-        e.Handled = CBool(Convert.ToInt32(e.KeyChar) = 13)
+        e.Handled = Convert.ToInt32(e.KeyChar) = 13
     End Sub
     Private Sub Al_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Al.KeyPress
 
@@ -103,7 +103,7 @@ Partial Public Class F_GestioneEvasi
             e.Handled = True
             Al.Focus()
         End If
-        e.Handled = CBool(Convert.ToInt32(e.KeyChar) = 13)
+        e.Handled = Convert.ToInt32(e.KeyChar) = 13
     End Sub
     Sub PulisciCampiRagioneSociale()
         IndiceAnagrafica.Text = ""
@@ -118,7 +118,7 @@ Partial Public Class F_GestioneEvasi
             If Val(IndiceAnagrafica.Text) = 0 Then CaricaDatiAnagrafica("Codice")
             e.Handled = True
         End If
-        e.Handled = CBool(Convert.ToInt32(e.KeyChar) = 13)
+        e.Handled = Convert.ToInt32(e.KeyChar) = 13
     End Sub
     Private Sub RagioneSociale_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles RagioneSociale.KeyPress
         If e.KeyChar = Chr(13) Then
@@ -222,7 +222,7 @@ Partial Public Class F_GestioneEvasi
             End If
             e.Handled = True
         End If
-        e.Handled = CBool(Convert.ToInt32(e.KeyChar) = 13)
+        e.Handled = Convert.ToInt32(e.KeyChar) = 13
     End Sub
     Private Sub PartitaIva_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PartitaIva.KeyUp
         If PartitaIva.Text <> "" Then

@@ -64,7 +64,7 @@ Partial Public Class F_InserimentoScadenza
 
         ' This overwrites the value set above. Handled ends True only for Enter (Keys.Enter is
         ' 13), so every other key reaches the text box.
-        e.Handled = CBool(Convert.ToInt32(e.KeyChar) = (Keys.Enter))
+        e.Handled = Convert.ToInt32(e.KeyChar) = (Keys.Enter)
 
     End Sub
 
@@ -287,7 +287,7 @@ Partial Public Class F_InserimentoScadenza
 
         ' The same Enter-only rule as in CodiceCommessa_KeyPress; the earlier assignment is
         ' overwritten.
-        e.Handled = CBool(Convert.ToInt32(e.KeyChar) = (Keys.Enter))
+        e.Handled = Convert.ToInt32(e.KeyChar) = (Keys.Enter)
     End Sub
 
     Private Sub BancaFornitore_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles BancaFornitore.KeyPress
@@ -297,7 +297,7 @@ Partial Public Class F_InserimentoScadenza
             e.Handled = True
         End If
 
-        e.Handled = CBool(Convert.ToInt32(e.KeyChar) = (Keys.Enter))
+        e.Handled = Convert.ToInt32(e.KeyChar) = (Keys.Enter)
     End Sub
 
     Private Sub IBANFornitore_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles IBANFornitore.KeyPress
@@ -307,7 +307,7 @@ Partial Public Class F_InserimentoScadenza
             e.Handled = True
         End If
 
-        e.Handled = CBool(Convert.ToInt32(e.KeyChar) = (Keys.Enter))
+        e.Handled = Convert.ToInt32(e.KeyChar) = (Keys.Enter)
     End Sub
 
     Private Sub MetodoDiPagamento_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MetodoDiPagamento.SelectedIndexChanged

@@ -83,7 +83,7 @@ Public Class F_InvioMultiploFatture
             IndiceAnagrafica.Text = ""
             AggiornaGriglia()
         End If
-        e.Handled = CBool(Convert.ToInt32(e.KeyChar) = CInt(Keys.Enter))
+        e.Handled = Convert.ToInt32(e.KeyChar) = CInt(Keys.Enter)
     End Sub
 
     Private Sub Cerca_Click(sender As System.Object, e As System.EventArgs) Handles Cerca.Click

@@ -74,7 +74,7 @@ Public Class F_Memo
 
     Private Sub Data_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Data.KeyPress
         If Asc(e.KeyChar) = 13 Then Descrizione.Focus()
-        e.Handled = CBool(Convert.ToInt32(e.KeyChar) = 13)
+        e.Handled = Convert.ToInt32(e.KeyChar) = 13
     End Sub
 
     Private Sub Chiudi_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Chiudi.Click

@@ -245,7 +245,7 @@ Partial Public Class F_PrimaNota
         If KeyAscii = 13 Then
             Descrizione.Focus()
         End If
-        e.Handled = CType(KeyAscii, Integer) = 13
+        e.Handled = KeyAscii = 13
     End Sub
 
     Private Sub Entrate_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Entrate.TextChanged

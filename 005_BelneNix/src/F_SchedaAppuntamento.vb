@@ -228,7 +228,7 @@ Public Class F_SchedaAppuntamento
         Select Case Asc(e.KeyChar)
             Case 13 : e.Handled = True ' E' stato premuto invio
         End Select
-        e.Handled = CBool(Convert.ToInt32(e.KeyChar) = 13)
+        e.Handled = Convert.ToInt32(e.KeyChar) = 13
     End Sub
 
     Private Sub Data_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Data.TextChanged
@@ -266,7 +266,7 @@ Public Class F_SchedaAppuntamento
                 If Val(Indice.Text) = 0 Then CaricaDatiAnagrafica("Codice")
                 RagioneSociale.Focus()
         End Select
-        e.Handled = CBool(Convert.ToInt32(e.KeyChar) = 13)
+        e.Handled = Convert.ToInt32(e.KeyChar) = 13
     End Sub
 
     ''' <summary>
@@ -279,7 +279,7 @@ Public Class F_SchedaAppuntamento
                 IndiceAnagrafica.Text = ""
                 CodiceAnagrafica.Text = ""
         End Select
-        e.Handled = CBool(Convert.ToInt32(e.KeyChar) = 13)
+        e.Handled = Convert.ToInt32(e.KeyChar) = 13
     End Sub
 
     Private Sub RagioneSociale_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RagioneSociale.SelectedIndexChanged

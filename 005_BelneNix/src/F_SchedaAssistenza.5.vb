@@ -68,7 +68,7 @@ Partial Public Class F_SchedaAssistenza
 
         ' Each handler swallows only the NumColArticolo key, so the box never receives it. All
         ' other keys, code 27 included, still reach the TextBox.
-        Dim keyAscii As Integer = CInt(Convert.ToInt32(e.KeyChar))
+        Dim keyAscii As Integer = Convert.ToInt32(e.KeyChar)
         e.Handled = (keyAscii = NumColArticolo)
     End Sub
 
@@ -113,7 +113,7 @@ Partial Public Class F_SchedaAssistenza
                 Provincia.Focus()
         End Select
 
-        Dim keyAscii As Integer = CInt(Convert.ToInt32(e.KeyChar))
+        Dim keyAscii As Integer = Convert.ToInt32(e.KeyChar)
         e.Handled = (keyAscii = NumColArticolo)
     End Sub
 
@@ -170,7 +170,7 @@ Partial Public Class F_SchedaAssistenza
                 Stato.Focus()
         End Select
 
-        Dim keyAscii As Integer = CInt(Convert.ToInt32(e.KeyChar))
+        Dim keyAscii As Integer = Convert.ToInt32(e.KeyChar)
         e.Handled = (keyAscii = NumColArticolo)
     End Sub
 
@@ -215,7 +215,7 @@ Partial Public Class F_SchedaAssistenza
                 End If
         End Select
 
-        Dim keyAscii As Integer = CInt(Convert.ToInt32(e.KeyChar))
+        Dim keyAscii As Integer = Convert.ToInt32(e.KeyChar)
         e.Handled = (keyAscii = NumColArticolo)
     End Sub
 
@@ -271,7 +271,7 @@ Partial Public Class F_SchedaAssistenza
                 CodiceFiscale.Focus()
         End Select
 
-        Dim keyAscii As Integer = CInt(Convert.ToInt32(e.KeyChar))
+        Dim keyAscii As Integer = Convert.ToInt32(e.KeyChar)
         e.Handled = (keyAscii = NumColArticolo)
     End Sub
 
@@ -375,7 +375,7 @@ Partial Public Class F_SchedaAssistenza
                 End If
         End Select
 
-        Dim keyAscii As Integer = CInt(Convert.ToInt32(e.KeyChar))
+        Dim keyAscii As Integer = Convert.ToInt32(e.KeyChar)
         e.Handled = (keyAscii = NumColArticolo)
     End Sub
 
@@ -433,7 +433,7 @@ Partial Public Class F_SchedaAssistenza
                 PEC.Focus()
         End Select
 
-        Dim keyAscii As Integer = CInt(Convert.ToInt32(e.KeyChar))
+        Dim keyAscii As Integer = Convert.ToInt32(e.KeyChar)
         e.Handled = (keyAscii = NumColArticolo)
     End Sub
 
@@ -472,7 +472,7 @@ Partial Public Class F_SchedaAssistenza
                 Email.Focus()
         End Select
 
-        Dim keyAscii As Integer = CInt(Convert.ToInt32(e.KeyChar))
+        Dim keyAscii As Integer = Convert.ToInt32(e.KeyChar)
         e.Handled = (keyAscii = NumColArticolo)
     End Sub
 
@@ -511,7 +511,7 @@ Partial Public Class F_SchedaAssistenza
                 Altro.Focus()
         End Select
 
-        Dim keyAscii As Integer = CInt(Convert.ToInt32(e.KeyChar))
+        Dim keyAscii As Integer = Convert.ToInt32(e.KeyChar)
         e.Handled = (keyAscii = NumColArticolo)
     End Sub
 
@@ -551,7 +551,7 @@ Partial Public Class F_SchedaAssistenza
 
         End Select
 
-        Dim keyAscii As Integer = CInt(Convert.ToInt32(e.KeyChar))
+        Dim keyAscii As Integer = Convert.ToInt32(e.KeyChar)
         e.Handled = (keyAscii = NumColArticolo)
     End Sub
 
@@ -590,7 +590,7 @@ Partial Public Class F_SchedaAssistenza
                 IndirizzoDestinazione.Focus()
         End Select
 
-        Dim keyAscii As Integer = CInt(Convert.ToInt32(e.KeyChar))
+        Dim keyAscii As Integer = Convert.ToInt32(e.KeyChar)
         e.Handled = (keyAscii = NumColArticolo)
     End Sub
 
@@ -629,7 +629,7 @@ Partial Public Class F_SchedaAssistenza
                 CapDestinazione.Focus()
         End Select
 
-        Dim keyAscii As Integer = CInt(Convert.ToInt32(e.KeyChar))
+        Dim keyAscii As Integer = Convert.ToInt32(e.KeyChar)
         e.Handled = (keyAscii = NumColArticolo)
     End Sub
 
@@ -694,7 +694,7 @@ Partial Public Class F_SchedaAssistenza
                 ComuneDestinazione.Focus()
         End Select
 
-        Dim keyAscii As Integer = CInt(Convert.ToInt32(e.KeyChar))
+        Dim keyAscii As Integer = Convert.ToInt32(e.KeyChar)
         e.Handled = (keyAscii = NumColArticolo)
     End Sub
 
@@ -738,7 +738,7 @@ Partial Public Class F_SchedaAssistenza
                 ProvinciaDestinazione.Focus()
         End Select
 
-        Dim keyAscii As Integer = CInt(Convert.ToInt32(e.KeyChar))
+        Dim keyAscii As Integer = Convert.ToInt32(e.KeyChar)
         e.Handled = (keyAscii = NumColArticolo)
     End Sub
 
@@ -795,7 +795,7 @@ Partial Public Class F_SchedaAssistenza
                 StatoDestinazione.Focus()
         End Select
 
-        Dim keyAscii As Integer = CInt(Convert.ToInt32(e.KeyChar))
+        Dim keyAscii As Integer = Convert.ToInt32(e.KeyChar)
         e.Handled = (keyAscii = NumColArticolo)
     End Sub
 

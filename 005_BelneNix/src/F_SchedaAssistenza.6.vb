@@ -43,7 +43,7 @@ Partial Public Class F_SchedaAssistenza
         If Tasto = 13 Then
             TelefonoDestinazione.Focus()
         End If
-        Dim keyAscii As Integer = CInt(Convert.ToInt32(e.KeyChar))
+        Dim keyAscii As Integer = Convert.ToInt32(e.KeyChar)
         If keyAscii = 13 Then
             e.Handled = True
         End If
@@ -85,7 +85,7 @@ Partial Public Class F_SchedaAssistenza
         If Tasto = 13 Then
             ZonaDestinazione.Focus()
         End If
-        Dim keyAscii As Integer = CInt(Convert.ToInt32(e.KeyChar))
+        Dim keyAscii As Integer = Convert.ToInt32(e.KeyChar)
         If keyAscii = 13 Then
             e.Handled = True
         End If
@@ -118,7 +118,7 @@ Partial Public Class F_SchedaAssistenza
     End Sub
     Private Sub NoteDestinazione_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles NoteDestinazione.KeyPress
         Dim Tasto As Short = Asc(e.KeyChar)
-        Dim keyAscii As Integer = CInt(Convert.ToInt32(e.KeyChar))
+        Dim keyAscii As Integer = Convert.ToInt32(e.KeyChar)
         ' Enter is consumed here, and focus stays in the notes field.
         If keyAscii = 13 Then
             e.Handled = True
@@ -156,7 +156,7 @@ Partial Public Class F_SchedaAssistenza
         If Tasto = 13 Then
             Stato.Focus()
         End If
-        Dim keyAscii As Integer = CInt(Convert.ToInt32(e.KeyChar))
+        Dim keyAscii As Integer = Convert.ToInt32(e.KeyChar)
         If keyAscii = 13 Then
             e.Handled = True
         End If
@@ -191,7 +191,7 @@ Partial Public Class F_SchedaAssistenza
         If Tasto = 13 Then
             NoteDestinazione.Focus()
         End If
-        Dim keyAscii As Integer = CInt(Convert.ToInt32(e.KeyChar))
+        Dim keyAscii As Integer = Convert.ToInt32(e.KeyChar)
         If keyAscii = 13 Then
             e.Handled = True
         End If
