@@ -235,7 +235,7 @@ Errore:
         ' at 1. These two hidden text boxes hold the selected job for double-click and delete.
         IndiceCommessaStorico.Text = GrigliaStoricoLavorazioni.Rows(GrigliaStoricoLavorazioni.CurrentRow.Index).Cells(0).FormattedValue
         CommessaStorico.Text = GrigliaStoricoLavorazioni.Rows(GrigliaStoricoLavorazioni.CurrentRow.Index).Cells(2).FormattedValue
-        NoGrigliaStoricoClick = False : Dim iCol As Point = CType(GrigliaStoricoLavorazioni.CurrentCellAddress, Point)
+        NoGrigliaStoricoClick = False : Dim iCol As Point = GrigliaStoricoLavorazioni.CurrentCellAddress
         ' Column 9 is the image column CancellaRiga inserted last in AggiornaGrigliaStorico. If
         ' that insert order changes, this index must change with it, and so must the one in
         ' CellMouseMove.

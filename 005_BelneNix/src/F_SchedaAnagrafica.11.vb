@@ -51,7 +51,7 @@ Partial Public Class F_SchedaAnagrafica
                 Griglia.Rows(Val(RigaSelezionata.Text)).Cells(8).Value = NoteDestinazione.Text
                 ' Boolean.GetHashCode gives 1 for True and 0 for False. That is the same 0/1 that
                 ' the column 10 toggle uses.
-                Griglia.Rows(Val(RigaSelezionata.Text)).Cells(10).Value = CBool(Predefinita.Checked).GetHashCode
+                Griglia.Rows(Val(RigaSelezionata.Text)).Cells(10).Value = Predefinita.Checked.GetHashCode
                 Griglia.Rows(Val(RigaSelezionata.Text)).Cells(11).Value = ZonaDestinazione.Text
 
                 RigaSelezionata.Text = ""
@@ -69,7 +69,7 @@ Partial Public Class F_SchedaAnagrafica
                 Griglia.Rows(Griglia.RowCount - 1).Cells(6).Value = StatoDestinazione.Text
                 Griglia.Rows(Griglia.RowCount - 1).Cells(7).Value = TelefonoDestinazione.Text
                 Griglia.Rows(Griglia.RowCount - 1).Cells(8).Value = NoteDestinazione.Text
-                Griglia.Rows(Griglia.RowCount - 1).Cells(10).Value = CBool(Predefinita.Checked).GetHashCode
+                Griglia.Rows(Griglia.RowCount - 1).Cells(10).Value = Predefinita.Checked.GetHashCode
                 Griglia.Rows(Griglia.RowCount - 1).Cells(11).Value = ZonaDestinazione.Text
 
             End If

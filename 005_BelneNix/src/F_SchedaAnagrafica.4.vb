@@ -118,7 +118,7 @@ Partial Public Class F_SchedaAnagrafica
         ' mi preparo il campo OrdinamentoNumerico (con il codice senza il testo)
         Dim CampoOrdinamentoNumerico As Double
 
-        If Codice.Text.Length() > CInt(20) Then
+        If Codice.Text.Length() > 20 Then
             CampoOrdinamentoNumerico = 0
         Else
             CampoOrdinamentoNumerico = ConvertiInNumero(Codice.Text)

@@ -315,7 +315,7 @@ Partial Public Class F_SchedaArticolo
             ' The grid is compared with the trimmed text. These are barcodes added or loaded on
             ' this form and not yet saved.
             For I As Integer = 0 To GrigliaCodiciABarre.RowCount - 1
-                If (CType(GrigliaCodiciABarre.Rows.Item(I).Cells(0).FormattedValue, Object) = Trim(CodiceABarre.Text)) Then
+                If (GrigliaCodiciABarre.Rows.Item(I).Cells(0).FormattedValue = Trim(CodiceABarre.Text)) Then
                     Trovato = True
                     MsgBox("Attenzione il codice: " & CodiceABarre.Text & " è già stato associato all'articolo." & Chr(10) & Chr(13) & "Impossibile memorizzare!", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly)
                     PulisciCampiCodiciABarre()
