@@ -953,17 +953,17 @@ ErrorHandler:
         Dim LocalStringaSql As String
         Dim i As Integer
 
-        Dim LocalCheckRicevuta As New com.welretec.testfppa.GetFattureRequest
+        Dim LocalFiltro As New com.welretec.testfppa.GetFattureRequest
         ' The download restarts seven days before the newest stored DataSdi, so invoices
         ' registered late are still picked up, and the IdSdi check below drops the overlap. With
         ' no stored invoices the date is "" and no DataInizio is sent.
         If IsDateBratevia(DataUltimaFatturaRicevuta) Then
             DataUltimaFatturaRicevuta = DateAdd(DateInterval.Day, -7, DateValue(DataUltimaFatturaRicevuta))
-            LocalCheckRicevuta.DataInizio = TrasformaDataPerFE2CSol(DataUltimaFatturaRicevuta, "Inizio")
-            LocalCheckRicevuta.DataInizioSpecified = True
+            LocalFiltro.DataInizio = TrasformaDataPerFE2CSol(DataUltimaFatturaRicevuta, "Inizio")
+            LocalFiltro.DataInizioSpecified = True
         End If
 
-        Dim LocalFatturaElettronica As Array = FatturaPassivaPA1.GetFattureParam(g_CodiceClientezalvoVo, System.Text.Encoding.ASCII.GetBytes(g_PasswordCifratazalvoVo), "", LocalCheckRicevuta)
+        Dim LocalFatturaElettronica As Array = FatturaPassivaPA1.GetFattureParam(g_CodiceClientezalvoVo, System.Text.Encoding.ASCII.GetBytes(g_PasswordCifratazalvoVo), "", LocalFiltro)
 
         For i = 0 To LocalFatturaElettronica.Length - 1
             LocalStringaSql = "Select Indice FROM TabellaFERicevute where CodiceUtente2C = '" & ConvertiInStringa(g_CodiceClientezalvoVo) & "' AND IdSdi = '" & ConvertiInStringa(LocalFatturaElettronica(i).IdSdi) & "'"
